@@ -1,0 +1,73 @@
+Namespace MissionCommander
+Partial Class fclsBrigade
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents picFlag As System.Windows.Forms.PictureBox
+    Friend WithEvents lblCountry As System.Windows.Forms.Label
+    Friend WithEvents lblName As System.Windows.Forms.Label
+    Friend WithEvents btnCancel As System.Windows.Forms.Button
+    Friend WithEvents btnApply As System.Windows.Forms.Button
+    Friend WithEvents grpBaseObj As System.Windows.Forms.GroupBox
+    Friend WithEvents cboOwner As System.Windows.Forms.ComboBox
+    Friend WithEvents txtBrigadeId As System.Windows.Forms.TextBox
+    Friend WithEvents txtCampId As System.Windows.Forms.TextBox
+    Friend WithEvents lblOwner As System.Windows.Forms.Label
+    Friend WithEvents lblCampId As System.Windows.Forms.Label
+    Friend WithEvents txtSubType As System.Windows.Forms.TextBox
+    Friend WithEvents lblSubType As System.Windows.Forms.Label
+    Friend WithEvents txtDomain As System.Windows.Forms.TextBox
+    Friend WithEvents lblDomain As System.Windows.Forms.Label
+    Friend WithEvents txtType As System.Windows.Forms.TextBox
+    Friend WithEvents lblType As System.Windows.Forms.Label
+    Friend WithEvents txtClass As System.Windows.Forms.TextBox
+    Friend WithEvents lblClass As System.Windows.Forms.Label
+    Friend WithEvents txtClassId As System.Windows.Forms.TextBox
+    Friend WithEvents lblClassId As System.Windows.Forms.Label
+    Friend WithEvents lblBattalionID As System.Windows.Forms.Label
+    Friend WithEvents grpElements As System.Windows.Forms.GroupBox
+    Friend WithEvents dgvBrigadeElements As System.Windows.Forms.DataGridView
+    Friend WithEvents lblTotalVehVal As System.Windows.Forms.Label
+    Friend WithEvents lblTotalVeh As System.Windows.Forms.Label
+    Friend WithEvents btnRemoveBatt As System.Windows.Forms.Button
+    Friend WithEvents btnAddBatt As System.Windows.Forms.Button
+    Friend WithEvents btnMove As System.Windows.Forms.Button
+    Friend WithEvents lblDivision As System.Windows.Forms.Label
+    Friend WithEvents btnDeleteBrigade As System.Windows.Forms.Button
+    Friend WithEvents grpBaseFlags As System.Windows.Forms.GroupBox
+    Friend WithEvents chbBaseNothing As System.Windows.Forms.CheckBox
+    Friend WithEvents lblBaseFlagHex As System.Windows.Forms.Label
+    Friend WithEvents chbBaseEmitting As System.Windows.Forms.CheckBox
+    Friend WithEvents chbBaseJammed As System.Windows.Forms.CheckBox
+    Friend WithEvents txtBaseFlagVal As System.Windows.Forms.TextBox
+    Friend WithEvents grpUnitProperty As System.Windows.Forms.GroupBox
+    Friend WithEvents lblDiv As System.Windows.Forms.Label
+    Friend WithEvents lblHeading As System.Windows.Forms.Label
+    Friend WithEvents txtParent As System.Windows.Forms.TextBox
+    Friend WithEvents txtMoved As System.Windows.Forms.TextBox
+    Friend WithEvents lblParent As System.Windows.Forms.Label
+    Friend WithEvents lblMoved As System.Windows.Forms.Label
+    Friend WithEvents txtLosses As System.Windows.Forms.TextBox
+    Friend WithEvents lblTactic_Val As System.Windows.Forms.Label
+    Friend WithEvents lblTactic As System.Windows.Forms.Label
+    Friend WithEvents lblLosses As System.Windows.Forms.Label
+    Friend WithEvents numTactic As System.Windows.Forms.NumericUpDown
+    Friend WithEvents txtTargetId As System.Windows.Forms.TextBox
+    Friend WithEvents txtReinf As System.Windows.Forms.TextBox
+    Friend WithEvents lblReinf As System.Windows.Forms.Label
+    Friend WithEvents lblTargetId As System.Windows.Forms.Label
+    Friend WithEvents txtLastTime As System.Windows.Forms.TextBox
+    Friend WithEvents lblLastTime As System.Windows.Forms.Label
+    Friend WithEvents txtDestX As System.Windows.Forms.TextBox
+    Friend WithEvents txtDestY As System.Windows.Forms.TextBox
+    Friend WithEvents lblDestY As System.Windows.Forms.Label
+    Friend WithEvents lblDestX As System.Windows.Forms.Label
+    Friend WithEvents txtCurrWpt As System.Windows.Forms.TextBox
+    Friend WithEvents txtCargoId As System.Windows.Forms.TextBox
+    Friend WithEvents lblCargoId As System.Windows.Forms.Label
+    Friend WithEvents txtWpts As System.Windows.Forms.TextBox
+    Friend WithEvents lblWpts As System.Windows.Forms.Label
+    Friend WithEvents lblCurrWpt As System.Windows.Forms.Label
+    Friend WithEvents grpUnitFlags As System.Windows.Forms.GroupBox
+    Friend WithEvents chbIaKill As System.Windows.Forms.CheckBox
+End Class
+End Namespace

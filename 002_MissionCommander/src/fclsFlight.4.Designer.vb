@@ -1,0 +1,71 @@
+Namespace MissionCommander
+Partial Class fclsFlight
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblSpeeds As Label
+    Friend WithEvents lblAllFormations As Label
+    Friend WithEvents lblCoordinates As Label
+    Friend WithEvents picFlag As PictureBox
+    Friend WithEvents grpPilots As GroupBox
+    Friend WithEvents cboPilot1 As ComboBox
+    Friend WithEvents cboPilot4 As ComboBox
+    Friend WithEvents cboPilot3 As ComboBox
+    Friend WithEvents cboPilot2 As ComboBox
+    Friend WithEvents btnAdvOptions As Button
+    Friend WithEvents btnViewModel As Button
+    Friend WithEvents lblPackageNr As Label
+    Friend WithEvents lblSquadNr As Label
+    Friend WithEvents lblTotalFuelVal As Label
+    Friend WithEvents lblTotalFuel As Label
+    Friend WithEvents lblFullFuelVal As Label
+    Friend WithEvents lblFullFuel As Label
+    Friend WithEvents lblExtFuelVal As Label
+    Friend WithEvents lblExtFuel As Label
+    Friend WithEvents lblIntFuelVal As Label
+    Friend WithEvents lblIntFuel As Label
+    Friend WithEvents AC As DataGridViewTextBoxColumn
+    Friend WithEvents Hpt0 As DataGridViewTextBoxColumn
+    Friend WithEvents Hpt1 As DataGridViewTextBoxColumn
+    Friend WithEvents Htp2 As DataGridViewTextBoxColumn
+    Friend WithEvents Htp3 As DataGridViewTextBoxColumn
+    Friend WithEvents Htp4 As DataGridViewTextBoxColumn
+    Friend WithEvents Htp5 As DataGridViewTextBoxColumn
+    Friend WithEvents Htp6 As DataGridViewTextBoxColumn
+    Friend WithEvents Htp7 As DataGridViewTextBoxColumn
+    Friend WithEvents Htp8 As DataGridViewTextBoxColumn
+    Friend WithEvents Htp9 As DataGridViewTextBoxColumn
+    Friend WithEvents Hpt10 As DataGridViewTextBoxColumn
+    Friend WithEvents Hpt11 As DataGridViewTextBoxColumn
+    Friend WithEvents Hpt12 As DataGridViewTextBoxColumn
+    Friend WithEvents Hpt13 As DataGridViewTextBoxColumn
+    Friend WithEvents Hpt14 As DataGridViewTextBoxColumn
+    Friend WithEvents Hpt15 As DataGridViewTextBoxColumn
+    Friend WithEvents numFuelUsed As NumericUpDown
+    Friend WithEvents btnEmptyExtTanks As Button
+    Friend WithEvents lblFormationInfo As Label
+    Friend WithEvents lblAllSpaces As Label
+    Friend WithEvents cboSpaces As ComboBox
+    Friend WithEvents lblInfoVersion As Label
+    Friend WithEvents lblTot As Label
+    Friend WithEvents lblTotVal As Label
+    Friend WithEvents btnAssignToOtherSq As Button
+    Friend WithEvents btnChangeLoadout As Button
+    Friend WithEvents btnShiftReset As Button
+    Friend WithEvents lblPlaneStatus4 As Label
+    Friend WithEvents lblPlaneStatus3 As Label
+    Friend WithEvents lblPlaneStatus2 As Label
+    Friend WithEvents lblPlaneStatus1 As Label
+    Friend WithEvents btnPlaneStatus4 As Button
+    Friend WithEvents btnPlaneStatus3 As Button
+    Friend WithEvents btnPlaneStatus2 As Button
+    Friend WithEvents btnPlaneStatus1 As Button
+    Friend WithEvents dgvSpotted As DataGridView
+    Friend WithEvents clmTeam As DataGridViewTextBoxColumn
+    Friend WithEvents clm0 As DataGridViewTextBoxColumn
+    Friend WithEvents clm1 As DataGridViewTextBoxColumn
+    Friend WithEvents clm2 As DataGridViewTextBoxColumn
+    Friend WithEvents clm3 As DataGridViewTextBoxColumn
+    Friend WithEvents clm4 As DataGridViewTextBoxColumn
+    Friend WithEvents clm5 As DataGridViewTextBoxColumn
+End Class
+End Namespace

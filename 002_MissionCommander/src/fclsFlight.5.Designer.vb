@@ -1,0 +1,69 @@
+Namespace MissionCommander
+Partial Class fclsFlight
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents clm6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents clm7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cboMission As System.Windows.Forms.ComboBox
+    Friend WithEvents Mission As System.Windows.Forms.Label
+    Friend WithEvents lblMissionVal As System.Windows.Forms.Label
+    Friend WithEvents grpLoadout As System.Windows.Forms.GroupBox
+    Friend WithEvents grpLaserCodes As System.Windows.Forms.GroupBox
+    Friend WithEvents txtLaserCode_4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLaserCode_3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLaserCode_2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLaserCode_1 As System.Windows.Forms.TextBox
+    Friend WithEvents lblLaserCode_4 As System.Windows.Forms.Label
+    Friend WithEvents lblLaserCode_3 As System.Windows.Forms.Label
+    Friend WithEvents lblLaserCode_2 As System.Windows.Forms.Label
+    Friend WithEvents lblLaserCode_1 As System.Windows.Forms.Label
+    Friend WithEvents lblLaserCodeInfo As System.Windows.Forms.Label
+    Friend WithEvents btnFixGun As System.Windows.Forms.Button
+    Friend WithEvents lblPilotNr4 As System.Windows.Forms.Label
+    Friend WithEvents lblPilotNr3 As System.Windows.Forms.Label
+    Friend WithEvents lblPilotNr2 As System.Windows.Forms.Label
+    Friend WithEvents lblPilotNr1 As System.Windows.Forms.Label
+    Friend WithEvents lblUHF As System.Windows.Forms.Label
+    Friend WithEvents lblVHF As System.Windows.Forms.Label
+    Friend WithEvents lblIntFuel1 As System.Windows.Forms.Label
+    Friend WithEvents grpFuel As System.Windows.Forms.GroupBox
+    Friend WithEvents lblExtFuel4 As System.Windows.Forms.Label
+    Friend WithEvents lblExtFuel3 As System.Windows.Forms.Label
+    Friend WithEvents lblExtFuel2 As System.Windows.Forms.Label
+    Friend WithEvents lblExtFuel1 As System.Windows.Forms.Label
+    Friend WithEvents lblIntFuel4 As System.Windows.Forms.Label
+    Friend WithEvents lblIntFuel3 As System.Windows.Forms.Label
+    Friend WithEvents lblIntFuel2 As System.Windows.Forms.Label
+    Friend WithEvents lblIntPosFuel4 As System.Windows.Forms.Label
+    Friend WithEvents lblIntPosFuel3 As System.Windows.Forms.Label
+    Friend WithEvents lblIntPosFuel2 As System.Windows.Forms.Label
+    Friend WithEvents lblIntPosFuel1 As System.Windows.Forms.Label
+    Friend WithEvents lblExtPosFuel4 As System.Windows.Forms.Label
+    Friend WithEvents lblExtPosFuel3 As System.Windows.Forms.Label
+    Friend WithEvents lblExtPosFuel2 As System.Windows.Forms.Label
+    Friend WithEvents lblExtPosFuel1 As System.Windows.Forms.Label
+    Friend WithEvents lblTotalPosFuel4 As System.Windows.Forms.Label
+    Friend WithEvents lblTotalPosFuel3 As System.Windows.Forms.Label
+    Friend WithEvents lblTotalPosFuel2 As System.Windows.Forms.Label
+    Friend WithEvents lblTotalPosFuel1 As System.Windows.Forms.Label
+    Friend WithEvents lblFuelInit4 As System.Windows.Forms.Label
+    Friend WithEvents lblFuelInit3 As System.Windows.Forms.Label
+    Friend WithEvents lblFuelInit2 As System.Windows.Forms.Label
+    Friend WithEvents lblFuelInit1 As System.Windows.Forms.Label
+    Friend WithEvents lblTotalFuel4 As System.Windows.Forms.Label
+    Friend WithEvents lblTotalFuel3 As System.Windows.Forms.Label
+    Friend WithEvents lblTotalFuel2 As System.Windows.Forms.Label
+    Friend WithEvents lblTotalFuel1 As System.Windows.Forms.Label
+    Friend WithEvents trbFuel4 As System.Windows.Forms.TrackBar
+    Friend WithEvents trbFuel3 As System.Windows.Forms.TrackBar
+    Friend WithEvents trbFuel2 As System.Windows.Forms.TrackBar
+    Friend WithEvents trbFuel1 As System.Windows.Forms.TrackBar
+    Friend WithEvents lblTotal As System.Windows.Forms.Label
+    Friend WithEvents lblExternal As System.Windows.Forms.Label
+    Friend WithEvents lblInternal As System.Windows.Forms.Label
+    Friend WithEvents btnAdvancedFuel As System.Windows.Forms.Button
+    Friend WithEvents btnEmptyExtTank4 As System.Windows.Forms.Button
+    Friend WithEvents btnEmptyExtTank3 As System.Windows.Forms.Button
+    Friend WithEvents btnEmptyExtTank2 As System.Windows.Forms.Button
+End Class
+End Namespace

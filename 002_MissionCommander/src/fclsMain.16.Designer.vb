@@ -1,0 +1,73 @@
+Namespace MissionCommander
+Partial Class fclsMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtBrief As System.Windows.Forms.TextBox
+    Friend WithEvents lblBrief As System.Windows.Forms.Label
+    Friend WithEvents txtEndGame As System.Windows.Forms.TextBox
+    Friend WithEvents lblEndGame As System.Windows.Forms.Label
+    Friend WithEvents txtGroup As System.Windows.Forms.TextBox
+    Friend WithEvents lblGroup As System.Windows.Forms.Label
+    Friend WithEvents lblPlayerSquad As System.Windows.Forms.Label
+    Friend WithEvents lblLastInd As System.Windows.Forms.Label
+    Friend WithEvents txtUnk As System.Windows.Forms.TextBox
+    Friend WithEvents lblUnk As System.Windows.Forms.Label
+    Friend WithEvents txtUiName As System.Windows.Forms.TextBox
+    Friend WithEvents lblUiName As System.Windows.Forms.Label
+    Friend WithEvents txtRand As System.Windows.Forms.TextBox
+    Friend WithEvents lblRand As System.Windows.Forms.Label
+    Friend WithEvents txtCTime As System.Windows.Forms.TextBox
+    Friend WithEvents lblCTime As System.Windows.Forms.Label
+    Friend WithEvents txtIP As System.Windows.Forms.TextBox
+    Friend WithEvents lblIP As System.Windows.Forms.Label
+    Friend WithEvents txtTempo As System.Windows.Forms.TextBox
+    Friend WithEvents lblTempo As System.Windows.Forms.Label
+    Friend WithEvents txtActiveTeam As System.Windows.Forms.TextBox
+    Friend WithEvents txtNrTeTeams As System.Windows.Forms.TextBox
+    Friend WithEvents lblActiveTeam As System.Windows.Forms.Label
+    Friend WithEvents lblNrTeTeams As System.Windows.Forms.Label
+    Friend WithEvents grpTeam As System.Windows.Forms.GroupBox
+    Friend WithEvents txtFlag As System.Windows.Forms.TextBox
+    Friend WithEvents lblFlag As System.Windows.Forms.Label
+    Friend WithEvents cboTeam As System.Windows.Forms.ComboBox
+    Friend WithEvents lblTeam As System.Windows.Forms.Label
+    Friend WithEvents txtPoints As System.Windows.Forms.TextBox
+    Friend WithEvents lblPoints As System.Windows.Forms.Label
+    Friend WithEvents txtNrF16 As System.Windows.Forms.TextBox
+    Friend WithEvents lblNrF16 As System.Windows.Forms.Label
+    Friend WithEvents txtNrAc As System.Windows.Forms.TextBox
+    Friend WithEvents lblNrAC As System.Windows.Forms.Label
+    Friend WithEvents lblMotto As System.Windows.Forms.Label
+    Friend WithEvents txtMotto As System.Windows.Forms.TextBox
+    Friend WithEvents txtColour As System.Windows.Forms.TextBox
+    Friend WithEvents lblColour As System.Windows.Forms.Label
+    Friend WithEvents dgvCallsings As System.Windows.Forms.DataGridView
+    Friend WithEvents lblCallsigns As System.Windows.Forms.Label
+    Friend WithEvents lblPilots As System.Windows.Forms.Label
+    Friend WithEvents btnSaveTE As System.Windows.Forms.Button
+    Friend WithEvents lblCountry As System.Windows.Forms.Label
+    Friend WithEvents tabTeams As System.Windows.Forms.TabControl
+    Friend WithEvents Info As System.Windows.Forms.TabPage
+    Friend WithEvents lblId As System.Windows.Forms.Label
+    Friend WithEvents txtId As System.Windows.Forms.TextBox
+    Friend WithEvents Other As System.Windows.Forms.TabPage
+    Friend WithEvents Relations As System.Windows.Forms.TabPage
+    Friend WithEvents cboCountry As System.Windows.Forms.ComboBox
+    Friend WithEvents txtCountry As System.Windows.Forms.TextBox
+    Friend WithEvents lblStance As System.Windows.Forms.Label
+    Friend WithEvents cboStanceT4 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboStanceT3 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboStanceT2 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboStanceT1 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblTeam7 As System.Windows.Forms.Label
+    Friend WithEvents lblTeam6 As System.Windows.Forms.Label
+    Friend WithEvents lblTeam5 As System.Windows.Forms.Label
+    Friend WithEvents lblTeam4 As System.Windows.Forms.Label
+    Friend WithEvents lblTeam3 As System.Windows.Forms.Label
+    Friend WithEvents lblTeam2 As System.Windows.Forms.Label
+    Friend WithEvents lblTeam1 As System.Windows.Forms.Label
+    Friend WithEvents lblTeam0 As System.Windows.Forms.Label
+    Friend WithEvents cboStanceT6 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboStanceT5 As System.Windows.Forms.ComboBox
+End Class
+End Namespace

@@ -1,0 +1,73 @@
+Namespace MissionCommander
+Partial Class fclsMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cboStanceT7 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboStanceT0 As System.Windows.Forms.ComboBox
+    Friend WithEvents chbTeam6 As System.Windows.Forms.CheckBox
+    Friend WithEvents chbTeam5 As System.Windows.Forms.CheckBox
+    Friend WithEvents chbTeam4 As System.Windows.Forms.CheckBox
+    Friend WithEvents chbTeam3 As System.Windows.Forms.CheckBox
+    Friend WithEvents chbTeam2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chbTeam1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chbTeam0 As System.Windows.Forms.CheckBox
+    Friend WithEvents chbTeam7 As System.Windows.Forms.CheckBox
+    Friend WithEvents lblMember As System.Windows.Forms.Label
+    Friend WithEvents lblTeamEquipment As System.Windows.Forms.Label
+    Friend WithEvents txtTeamEquipment As System.Windows.Forms.TextBox
+    Friend WithEvents lblTeamColour As System.Windows.Forms.Label
+    Friend WithEvents txtTeamColorNr As System.Windows.Forms.TextBox
+    Friend WithEvents lblPlayerRating As System.Windows.Forms.Label
+    Friend WithEvents txtPlayerRating As System.Windows.Forms.TextBox
+    Friend WithEvents lblTeamInit As System.Windows.Forms.Label
+    Friend WithEvents txtTeamInitiative As System.Windows.Forms.TextBox
+    Friend WithEvents lblTeamMotto As System.Windows.Forms.Label
+    Friend WithEvents txtTeamMotto As System.Windows.Forms.TextBox
+    Friend WithEvents grpNames As System.Windows.Forms.GroupBox
+    Friend WithEvents txtLastWingman As System.Windows.Forms.TextBox
+    Friend WithEvents lblWingman As System.Windows.Forms.Label
+    Friend WithEvents txtWingman As System.Windows.Forms.TextBox
+    Friend WithEvents lblCmdr As System.Windows.Forms.Label
+    Friend WithEvents txtCmdr As System.Windows.Forms.TextBox
+    Friend WithEvents lblColonel As System.Windows.Forms.Label
+    Friend WithEvents txtColonel As System.Windows.Forms.TextBox
+    Friend WithEvents lblLastWingman As System.Windows.Forms.Label
+    Friend WithEvents txtTeamNr As System.Windows.Forms.TextBox
+    Friend WithEvents lblTeamNr As System.Windows.Forms.Label
+    Friend WithEvents grpAvailibility As System.Windows.Forms.GroupBox
+    Friend WithEvents lblReinforcement As System.Windows.Forms.Label
+    Friend WithEvents txtTeamReinforcement As System.Windows.Forms.TextBox
+    Friend WithEvents lblReplace As System.Windows.Forms.Label
+    Friend WithEvents txtTeamReplace As System.Windows.Forms.TextBox
+    Friend WithEvents lblFuel As System.Windows.Forms.Label
+    Friend WithEvents txtTeamFuel As System.Windows.Forms.TextBox
+    Friend WithEvents lblSupply As System.Windows.Forms.Label
+    Friend WithEvents txtTeamSupply As System.Windows.Forms.TextBox
+    Friend WithEvents grpExperiance As System.Windows.Forms.GroupBox
+    Friend WithEvents lblNaval As System.Windows.Forms.Label
+    Friend WithEvents txtTeamExpNaval As System.Windows.Forms.TextBox
+    Friend WithEvents lblAirDefence As System.Windows.Forms.Label
+    Friend WithEvents txtTeamExpAirDefence As System.Windows.Forms.TextBox
+    Friend WithEvents lblTeamGround As System.Windows.Forms.Label
+    Friend WithEvents txtTeamExpGround As System.Windows.Forms.TextBox
+    Friend WithEvents lblTeamAir As System.Windows.Forms.Label
+    Friend WithEvents txtTeamExpAir As System.Windows.Forms.TextBox
+    Friend WithEvents grpMaxVehicles As System.Windows.Forms.GroupBox
+    Friend WithEvents lblMaxVehNaval As System.Windows.Forms.Label
+    Friend WithEvents txtTeamMaxVehNaval As System.Windows.Forms.TextBox
+    Friend WithEvents lblMaxVehAirDef As System.Windows.Forms.Label
+    Friend WithEvents txtTeamMaxVehAirDef As System.Windows.Forms.TextBox
+    Friend WithEvents lblMaxVehGround As System.Windows.Forms.Label
+    Friend WithEvents txtTeamMaxVehGround As System.Windows.Forms.TextBox
+    Friend WithEvents lblMaxVehAir As System.Windows.Forms.Label
+    Friend WithEvents txtTeamMaxVehAir As System.Windows.Forms.TextBox
+    Friend WithEvents btnFileInfo As Button
+    Friend WithEvents btnDirInfo As Button
+    Friend WithEvents cmsCamp As System.Windows.Forms.ContextMenuStrip
+	Friend WithEvents DeleteSquad As System.Windows.Forms.ToolStripMenuItem
+	Friend WithEvents cboUnitCountry As System.Windows.Forms.ComboBox
+	Friend WithEvents lblCntry As System.Windows.Forms.Label
+    Friend WithEvents dgvObjDeltas As System.Windows.Forms.DataGridView
+    Friend WithEvents picPilot As System.Windows.Forms.PictureBox
+End Class
+End Namespace

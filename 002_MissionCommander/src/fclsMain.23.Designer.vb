@@ -1,0 +1,74 @@
+Namespace MissionCommander
+Partial Class fclsMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblStep1Info As System.Windows.Forms.Label
+    Friend WithEvents lblStep1 As System.Windows.Forms.Label
+    Friend WithEvents lblPrevFirstInfo As System.Windows.Forms.Label
+    Friend WithEvents lblPrevDb As System.Windows.Forms.Label
+    Friend WithEvents lblPrevTheater As System.Windows.Forms.Label
+    Friend WithEvents lblPrevF_Loc As System.Windows.Forms.Label
+    Friend WithEvents lblNewDb As System.Windows.Forms.Label
+    Friend WithEvents lblNewTheater As System.Windows.Forms.Label
+    Friend WithEvents lblNewF_Loc As System.Windows.Forms.Label
+    Friend WithEvents lblNewDatabase As System.Windows.Forms.Label
+    Friend WithEvents lblNewCurTheater As System.Windows.Forms.Label
+    Friend WithEvents lblNewFalconLoc As System.Windows.Forms.Label
+    Friend WithEvents lblPrevArrow As System.Windows.Forms.Label
+    Friend WithEvents lblNewVer As System.Windows.Forms.Label
+    Friend WithEvents lblNewVersion As System.Windows.Forms.Label
+    Friend WithEvents lblPrevVer As System.Windows.Forms.Label
+    Friend WithEvents lblPrevVersion As System.Windows.Forms.Label
+    Friend WithEvents lblOutput As System.Windows.Forms.Label
+    Friend WithEvents lblPrevFileVer As System.Windows.Forms.Label
+    Friend WithEvents lblPrevFile As System.Windows.Forms.Label
+    Friend WithEvents grpTranslate As System.Windows.Forms.GroupBox
+    Friend WithEvents dgvTranslate As System.Windows.Forms.DataGridView
+    Friend WithEvents lblStep3Info As System.Windows.Forms.Label
+    Friend WithEvents btnTransWpn As System.Windows.Forms.Button
+    Friend WithEvents btnTransAc As System.Windows.Forms.Button
+    Friend WithEvents btnTransBat As System.Windows.Forms.Button
+    Friend WithEvents btnTransTF As System.Windows.Forms.Button
+    Friend WithEvents btnDeleteAllObj As System.Windows.Forms.Button
+    Friend WithEvents btnAddTeam As System.Windows.Forms.Button
+    Friend WithEvents lblTeamColor As System.Windows.Forms.Label
+    Friend WithEvents lblEntity As System.Windows.Forms.Label
+    Friend WithEvents txtEntity As System.Windows.Forms.TextBox
+    Friend WithEvents dgvMisPriority As System.Windows.Forms.DataGridView
+    Friend WithEvents dgvBonus As System.Windows.Forms.DataGridView
+    Friend WithEvents btnIdList As System.Windows.Forms.Button
+    Friend WithEvents tabATM As System.Windows.Forms.TabPage
+    Friend WithEvents lblAtmEntity As System.Windows.Forms.Label
+    Friend WithEvents txtAtmEntity As System.Windows.Forms.TextBox
+    Friend WithEvents lblAtmId As System.Windows.Forms.Label
+    Friend WithEvents txtAtmID As System.Windows.Forms.TextBox
+    Friend WithEvents tabGTM As System.Windows.Forms.TabPage
+    Friend WithEvents tabNTM As System.Windows.Forms.TabPage
+    Friend WithEvents lblAtmAFlag As System.Windows.Forms.Label
+    Friend WithEvents txtAtmAFlag As System.Windows.Forms.TextBox
+    Friend WithEvents lblAtmMFlag As System.Windows.Forms.Label
+    Friend WithEvents txtAtmMFlag As System.Windows.Forms.TextBox
+    Friend WithEvents lblAtmOwner As System.Windows.Forms.Label
+    Friend WithEvents txtAtmOwner As System.Windows.Forms.TextBox
+    Friend WithEvents lblAtmaverageCAMissions As System.Windows.Forms.Label
+    Friend WithEvents txtAtmAverageCAMissions As System.Windows.Forms.TextBox
+    Friend WithEvents lblAtmaverageCAStrength As System.Windows.Forms.Label
+    Friend WithEvents txtAtmAverageCAStrength As System.Windows.Forms.TextBox
+    Friend WithEvents lblAtmSampleCycle As System.Windows.Forms.Label
+    Friend WithEvents txtAtmSampleCycle As System.Windows.Forms.TextBox
+    Friend WithEvents lblAtmCycle As System.Windows.Forms.Label
+    Friend WithEvents txtAtmCycle As System.Windows.Forms.TextBox
+    Friend WithEvents lblAtmSchedule As System.Windows.Forms.Label
+    Friend WithEvents dgvAtmSchedule As System.Windows.Forms.DataGridView
+    Friend WithEvents clmAtmId As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents clmSchedule1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents clmSchedule2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents clmSchedule3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents clmSchedule4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents clmSchedule5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents clmSchedule6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents lblAtmTask As System.Windows.Forms.Label
+    Friend WithEvents dgvAtmTask As System.Windows.Forms.DataGridView
+    Friend WithEvents clmAtmReq As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class
+End Namespace

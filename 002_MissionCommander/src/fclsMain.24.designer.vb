@@ -1,0 +1,74 @@
+Namespace MissionCommander
+Partial Class fclsMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents clmAtmTarget As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents clmAtmSecond As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents clmAtmPak As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents clmAtmWho As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents clmAtmVs As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents clmAtmTot As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents clmAtmX As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents clmAtmY As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents lblGtmOwner As System.Windows.Forms.Label
+    Friend WithEvents txtGtmOwner As System.Windows.Forms.TextBox
+    Friend WithEvents lblGtmAFlag As System.Windows.Forms.Label
+    Friend WithEvents txtGtmAFlag As System.Windows.Forms.TextBox
+    Friend WithEvents lblGtmMFlag As System.Windows.Forms.Label
+    Friend WithEvents txtGtmMFlag As System.Windows.Forms.TextBox
+    Friend WithEvents lblGtmEntity As System.Windows.Forms.Label
+    Friend WithEvents txtGtmEntity As System.Windows.Forms.TextBox
+    Friend WithEvents lblGtmId As System.Windows.Forms.Label
+    Friend WithEvents txtGtmID As System.Windows.Forms.TextBox
+    Friend WithEvents lblNtmOwner As System.Windows.Forms.Label
+    Friend WithEvents txtNtmOwner As System.Windows.Forms.TextBox
+    Friend WithEvents lblNtmAFlag As System.Windows.Forms.Label
+    Friend WithEvents txtNtmAFlag As System.Windows.Forms.TextBox
+    Friend WithEvents lblNtmMFlag As System.Windows.Forms.Label
+    Friend WithEvents txtNtmMFlag As System.Windows.Forms.TextBox
+    Friend WithEvents lblNtmEntity As System.Windows.Forms.Label
+    Friend WithEvents txtNtmEntity As System.Windows.Forms.TextBox
+    Friend WithEvents lblNtmId As System.Windows.Forms.Label
+    Friend WithEvents txtNtmID As System.Windows.Forms.TextBox
+    Friend WithEvents lblAtmOwnerId As System.Windows.Forms.Label
+    Friend WithEvents txtAtmOwnerId As System.Windows.Forms.TextBox
+    Friend WithEvents lblGtmOwnerId As System.Windows.Forms.Label
+    Friend WithEvents txtGtmOwnerId As System.Windows.Forms.TextBox
+    Friend WithEvents lblNtmOwnerId As System.Windows.Forms.Label
+    Friend WithEvents txtNtmOwnerId As System.Windows.Forms.TextBox
+    Friend WithEvents grpTeamGroundAction As System.Windows.Forms.GroupBox
+    Friend WithEvents lblTeamGroundActionObjective As System.Windows.Forms.Label
+    Friend WithEvents txtTeamGroundActionObjective As System.Windows.Forms.TextBox
+    Friend WithEvents lblTeamGroundActionEnd As System.Windows.Forms.Label
+    Friend WithEvents txtTeamGroundActionEnd As System.Windows.Forms.TextBox
+    Friend WithEvents lblTeamGroundActionStart As System.Windows.Forms.Label
+    Friend WithEvents lblTeamGroundActionPoints As System.Windows.Forms.Label
+    Friend WithEvents txtTeamGroundActionPoints As System.Windows.Forms.TextBox
+    Friend WithEvents lblTeamGroundActionTempo As System.Windows.Forms.Label
+    Friend WithEvents lblTeamGroundActionType As System.Windows.Forms.Label
+    Friend WithEvents grpOffensiveAirAction As System.Windows.Forms.GroupBox
+    Friend WithEvents lblTeamOffAirActionObjective As System.Windows.Forms.Label
+    Friend WithEvents txtTeamOffAirActionObjective As System.Windows.Forms.TextBox
+    Friend WithEvents lblTeamOffAirActionEnd As System.Windows.Forms.Label
+    Friend WithEvents txtTeamOffAirActionEnd As System.Windows.Forms.TextBox
+    Friend WithEvents lblTeamOffAirActionStart As System.Windows.Forms.Label
+    Friend WithEvents lblTeamOffAirActionLast As System.Windows.Forms.Label
+    Friend WithEvents txtTeamOffAirActionLast As System.Windows.Forms.TextBox
+    Friend WithEvents lblTeamOffAirActionType As System.Windows.Forms.Label
+    Friend WithEvents txtTeamOffAirActionType As System.Windows.Forms.TextBox
+    Friend WithEvents grpDefensiveAirAction As System.Windows.Forms.GroupBox
+    Friend WithEvents lblTeamDefAirActionObjective As System.Windows.Forms.Label
+    Friend WithEvents txtTeamDefAirActionObjective As System.Windows.Forms.TextBox
+    Friend WithEvents lblTeamDefAirActionEnd As System.Windows.Forms.Label
+    Friend WithEvents txtTeamDefAirActionEnd As System.Windows.Forms.TextBox
+    Friend WithEvents lblTeamDefAirActionStart As System.Windows.Forms.Label
+    Friend WithEvents lblTeamDefAirActionLast As System.Windows.Forms.Label
+    Friend WithEvents txtTeamDefAirActionLast As System.Windows.Forms.TextBox
+    Friend WithEvents lblTeamDefAirActionType As System.Windows.Forms.Label
+    Friend WithEvents txtTeamDefAirActionType As System.Windows.Forms.TextBox
+    Friend WithEvents grpTeamFlags As System.Windows.Forms.GroupBox
+    Friend WithEvents chbTEAM_MEMBER_HASSATS As System.Windows.Forms.CheckBox
+    Friend WithEvents chbTEAM_PLAYERPRIO As System.Windows.Forms.CheckBox
+    Friend WithEvents chbTEAM_UPDATED As System.Windows.Forms.CheckBox
+End Class
+End Namespace

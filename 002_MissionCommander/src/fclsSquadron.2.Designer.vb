@@ -1,0 +1,72 @@
+Namespace MissionCommander
+Partial Class fclsSquadron
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblName As System.Windows.Forms.Label
+    Friend WithEvents btnDelete As System.Windows.Forms.Button
+    Friend WithEvents txtSpotTime As System.Windows.Forms.TextBox
+    Friend WithEvents lblSpotTime As System.Windows.Forms.Label
+    Friend WithEvents txtSpotted As System.Windows.Forms.TextBox
+    Friend WithEvents lblSpotted As System.Windows.Forms.Label
+    Friend WithEvents txtZ As System.Windows.Forms.TextBox
+    Friend WithEvents lblZ As System.Windows.Forms.Label
+    Friend WithEvents txtX As System.Windows.Forms.TextBox
+    Friend WithEvents txtY As System.Windows.Forms.TextBox
+    Friend WithEvents lblY As System.Windows.Forms.Label
+    Friend WithEvents lblX As System.Windows.Forms.Label
+    Friend WithEvents cboOwner As System.Windows.Forms.ComboBox
+    Friend WithEvents txtRoster As System.Windows.Forms.TextBox
+    Friend WithEvents lblRoster As System.Windows.Forms.Label
+    Friend WithEvents txtUnitName As System.Windows.Forms.TextBox
+    Friend WithEvents lblUnitName As System.Windows.Forms.Label
+    Friend WithEvents grpStatistics As System.Windows.Forms.GroupBox
+    Friend WithEvents txtTotalLosses As System.Windows.Forms.TextBox
+    Friend WithEvents lblTotalLosses As System.Windows.Forms.Label
+    Friend WithEvents txtFuel As System.Windows.Forms.TextBox
+    Friend WithEvents lblFuel As System.Windows.Forms.Label
+    Friend WithEvents txtMissionScore As System.Windows.Forms.TextBox
+    Friend WithEvents lblMissionScore As System.Windows.Forms.Label
+    Friend WithEvents txtASKills As System.Windows.Forms.TextBox
+    Friend WithEvents lblASKills As System.Windows.Forms.Label
+    Friend WithEvents lblSquadPatch As System.Windows.Forms.Label
+    Friend WithEvents lblAirbase As System.Windows.Forms.Label
+    Friend WithEvents lblSpecial As System.Windows.Forms.Label
+    Friend WithEvents txtAGKills As System.Windows.Forms.TextBox
+    Friend WithEvents lblAGKills As System.Windows.Forms.Label
+    Friend WithEvents txtMissionFlown As System.Windows.Forms.TextBox
+    Friend WithEvents lblMissionFlown As System.Windows.Forms.Label
+    Friend WithEvents txtANKills As System.Windows.Forms.TextBox
+    Friend WithEvents txtAAKills As System.Windows.Forms.TextBox
+    Friend WithEvents lblAAKills As System.Windows.Forms.Label
+    Friend WithEvents lblANKills As System.Windows.Forms.Label
+    Friend WithEvents cboSpeciality As System.Windows.Forms.ComboBox
+    Friend WithEvents txtPilotLost As System.Windows.Forms.TextBox
+    Friend WithEvents lblPilotLost As System.Windows.Forms.Label
+    Friend WithEvents dgvPilots As System.Windows.Forms.DataGridView
+    Friend WithEvents dgvStores As System.Windows.Forms.DataGridView
+    Friend WithEvents dgvSchedule As System.Windows.Forms.DataGridView
+    Friend WithEvents btnApply As System.Windows.Forms.Button
+    Friend WithEvents btnMoveSquad As System.Windows.Forms.Button
+    Friend WithEvents lblAcTotal As System.Windows.Forms.Label
+    Friend WithEvents lblTotalPilots As System.Windows.Forms.Label
+    Friend WithEvents AircraftNr As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Amount As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Usage As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents picPatch As System.Windows.Forms.PictureBox
+    Friend WithEvents numPatch As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lblPatchName As System.Windows.Forms.Label
+    Friend WithEvents picPilot As System.Windows.Forms.PictureBox
+    Friend WithEvents lblMaxRoster As System.Windows.Forms.Label
+    Friend WithEvents dgvRoster As System.Windows.Forms.DataGridView
+    Friend WithEvents grpChange As System.Windows.Forms.GroupBox
+    Friend WithEvents lblAircraft As System.Windows.Forms.Label
+    Friend WithEvents grpInformation As System.Windows.Forms.GroupBox
+    Friend WithEvents lblRoster1 As System.Windows.Forms.Label
+    Friend WithEvents lblStores As System.Windows.Forms.Label
+    Friend WithEvents lblSchedule As System.Windows.Forms.Label
+    Friend WithEvents btnCancel As System.Windows.Forms.Button
+    Friend WithEvents Nr As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Roster As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class
+End Namespace

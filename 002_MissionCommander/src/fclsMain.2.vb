@@ -158,7 +158,7 @@ Partial Public Class fclsMain
         objIniFile.INIWrite(SetupFileName, "Map", "ShowRecon", CStr(chbRecon.CheckState))
         objIniFile.INIWrite(SetupFileName, "Map", "ShowAsw", CStr(chbAsw.CheckState))
         objIniFile.INIWrite(SetupFileName, "Map", "ShowAttackHeli", CStr(chbAttackHeli.CheckState))
-        objIniFile.INIWrite(SetupFileName, "Map", "ShowHeli", CStr(chbAttackHeli.CheckState))
+        objIniFile.INIWrite(SetupFileName, "Map", "ShowHeli", CStr(chbHeli.CheckState))
         objIniFile.INIWrite(SetupFileName, "Map", "ShowAirDefence", CStr(chbLandAirdefence.CheckState))
         objIniFile.INIWrite(SetupFileName, "Map", "ShowSam", CStr(chbLandSam.CheckState))
         objIniFile.INIWrite(SetupFileName, "Map", "ShowAaa", CStr(chbLandAAA.CheckState))
@@ -183,7 +183,7 @@ Partial Public Class fclsMain
         objIniFile.INIWrite(SetupFileName, "Map", "ShowPatrol", CStr(chbSeaPatrol.CheckState))
         objIniFile.INIWrite(SetupFileName, "Map", "ShowSupply", CStr(chbSeaSupply.CheckState))
         objIniFile.INIWrite(SetupFileName, "Map", "ShowSeaTanker", CStr(chbSeaTanker.CheckState))
-        objIniFile.INIWrite(SetupFileName, "Map", "ShowSeaTransport", CStr(chbSeaTanker.CheckState))
+        objIniFile.INIWrite(SetupFileName, "Map", "ShowSeaTransport", CStr(chbSeaTransport.CheckState))
 
         Dim strRulerColor As String
         strRulerColor = CStr(RulerColor.R) & ", " & CStr(RulerColor.G) & ", " & CStr(RulerColor.B)

@@ -116,8 +116,8 @@ Public Class F4Structs
     ''' <summary>
     ''' An entry of the class table Falcon4.ct (the file starts with an Int16 entry count; each entry
     ''' is 81 bytes): vuClassData (VuEntityType, 60 bytes) @0, visType 7 x Int16 @60,
-    ''' vehicleDataIndex Int16 @74, dataType Byte @76 (which data file dataPtr points into:
-    ''' DTYPE_* of F4Constants), dataPtr Int32 @77 (record index in that file).
+    ''' vehicleDataIndex Int16 @74, dataType Byte @76 (which data file the entry's data is in),
+    ''' dataPtr Int32 @77 (record index in that file).
     ''' </summary>
     Public Structure Falcon4EntityClassType
         Public vuClassData As VuEntityType
@@ -385,6 +385,315 @@ Public Class F4Structs
         Public flags As Integer
         Public rootIdx As Integer
         Public branchIdx As Integer
+    End Structure
+
+#End Region
+
+#Region "Model header (KoreaObj.hdr)"
+
+    ''' <summary>
+    ''' A LOD record of KoreaObj.hdr (20 bytes): 3 unused Int32 @0, fileoffset Int32 @12 and
+    ''' filesize Int32 @16 (where the LOD lies in KoreaObj.lod).
+    ''' </summary>
+    Public Structure HdrLod
+        Public fileoffset As Integer
+        Public filesize As Integer
+    End Structure
+
+    ''' <summary>
+    ''' A LOD reference of a parent in KoreaObj.hdr (8 bytes): Nr Int32 @0 (index into HDR.Lods),
+    ''' MaxRange Single @4.
+    ''' </summary>
+    Public Structure HdrLodRef
+        Public Nr As Integer
+        Public MaxRange As Single
+    End Structure
+
+    ''' <summary>
+    ''' A parent (model) record of KoreaObj.hdr (48 bytes): radius, maxX, maxY, maxZ, minX, minY, minZ
+    ''' Single @0..@24, 2 unused Int32 @28, nTextureSets Int16 @36, nDynamicCoords Int16 @38,
+    ''' nLODs Byte @40, nSwitches Byte @41, nDOFs Byte @42, nSlots Byte @43, 1 unused Int32 @44.
+    ''' After all parent records, each parent in turn has nSlots x 3 Single (slot positions),
+    ''' nDynamicCoords x 3 Single and nLODs LOD references (HdrLodRef), kept here in Lods.
+    ''' </summary>
+    Public Structure HdrParent
+        Public radius As Single
+        Public maxX As Single
+        Public maxY As Single
+        Public maxZ As Single
+        Public minX As Single
+        Public minY As Single
+        Public minZ As Single
+        Public nTextureSets As Short
+        Public nDynamicCoords As Short
+        Public nLODs As Byte
+        Public nSwitches As Byte
+        Public nDOFs As Byte
+        Public nSlots As Byte
+        Public Lods As HdrLodRef()
+    End Structure
+
+    ''' <summary>
+    ''' The model header KoreaObj.hdr: Version Int32; nColors Int32 and nColors x 4 Single;
+    ''' nDarkColors Int32; nPalettes Int32 and nPalettes x 256 UInt32; nTextures Int32,
+    ''' maxCompressedSize Int32 and nTextures x 40-byte texture records; nLODs Int32, an unused Int32
+    ''' and nLODs LOD records (HdrLod); nParents Int32, an unused Int32 and nParents parent records
+    ''' (HdrParent) followed by each parent's slots, dynamic coordinates and LOD references.
+    ''' </summary>
+    Public Structure HDR
+        Public Version As Integer
+        Public nColors As Integer
+        Public nDarkColors As Integer
+        Public nPalettes As Integer
+        Public nTextures As Integer
+        Public Lods As HdrLod()
+        Public Parents As HdrParent()
+    End Structure
+
+#End Region
+
+#Region "Campaign records (.cmp, .pol, .pst, flight loadout, archive index)"
+
+    ''' <summary>
+    ''' A team's basic info as stored in the campaign settings (.cmp) for each of the 8 teams
+    ''' (222 bytes): teamFlag Byte @0, teamColor Byte @1, teamName 20 chars @2, teamMotto 200 chars @22
+    ''' (zero-padded text).
+    ''' </summary>
+    Public Structure TeamBasicInfo
+        Public teamFlag As Byte
+        Public teamColor As Byte
+        Public teamName As String
+        Public teamMotto As String
+    End Structure
+
+    ''' <summary>
+    ''' A squadron entry of the campaign settings' squadron list (.cmp, after LastIndexNum and the
+    ''' Int16 NumAvailableSquadrons): x Single, y Single, id VU_ID, dataIndex Int16, nameId Int16,
+    ''' airbaseIcon Int16, airbaseName 40 chars, specialty Byte, currentStrength Byte, country Byte,
+    ''' descriptionIndex Int16 (class table index of the squadron's unit type, entityType - 100).
+    ''' </summary>
+    Public Structure SquadUIInfo
+        Public x As Single
+        Public y As Single
+        Public id As VU_ID
+        Public dataIndex As Short
+        Public nameId As Short
+        Public airbaseIcon As Short
+        Public airbaseName As String
+        Public specialty As Byte
+        Public currentStrength As Byte
+        Public country As Byte
+        Public descriptionIndex As Short
+    End Structure
+
+    ''' <summary>
+    ''' The campaign settings record, the embedded .cmp file (written in this order):
+    ''' CurrentTime UInt32, StartTime UInt32, TimeLimit UInt32, TE_VictoryPoints Int32, TE_Type Int32,
+    ''' TE_number_teams Int32, TE_number_aircraft 8 x Int32, TE_number_f16s 8 x Int32, TE_team Int32,
+    ''' TE_team_pts 8 x Int32, TE_flags Int32, TeamBasicInfo 8 x 222 bytes (held in the separate
+    ''' TeamBasicInfo table), lastMajorEvent, lastResupply, lastRepair, lastReinforcement (UInt32),
+    ''' TimeStamp, Group, GroundRatio, AirRatio, AirDefenseRatio, NavalRatio, Brief, TheaterSizeX,
+    ''' TheaterSizeY (Int16), CurrentDay, ActiveTeams, DayZero, EndgameResult, Situation, EnemyAirExp,
+    ''' EnemyADExp, BullseyeName (Byte), BullseyeX Int16, BullseyeY Int16, TheaterName, Scenario,
+    ''' SaveFile, UIName (40 chars each), PlayerSquadronID VU_ID, Int16 count + RecentEvents,
+    ''' Int16 count + PriorityEvents, CampMapSize Int16 + CampMap bytes, LastIndexNum Int16,
+    ''' Int16 count + SquadInfo, Tempo Byte, CreatorIP, CreationTime, CreationRand (Int32).
+    ''' The event lists are kept as their raw bytes (RecentEvents, PriorityEvents: the entries
+    ''' without the count).
+    ''' </summary>
+    Public Structure CampaignClassDataType
+        Public CurrentTime As UInteger
+        Public StartTime As UInteger
+        Public TimeLimit As UInteger
+        Public TE_VictoryPoints As Integer
+        Public TE_Type As Integer
+        Public TE_number_teams As Integer
+        Public TE_number_aircraft As Integer()
+        Public TE_number_f16s As Integer()
+        Public TE_team As Integer
+        Public TE_team_pts As Integer()
+        Public TE_flags As Integer
+        Public lastMajorEvent As UInteger
+        Public lastResupply As UInteger
+        Public lastRepair As UInteger
+        Public lastReinforcement As UInteger
+        Public TimeStamp As Short
+        Public Group As Short
+        Public GroundRatio As Short
+        Public AirRatio As Short
+        Public AirDefenseRatio As Short
+        Public NavalRatio As Short
+        Public Brief As Short
+        Public TheaterSizeX As Short
+        Public TheaterSizeY As Short
+        Public CurrentDay As Byte
+        Public ActiveTeams As Byte
+        Public DayZero As Byte
+        Public EndgameResult As Byte
+        Public Situation As Byte
+        Public EnemyAirExp As Byte
+        Public EnemyADExp As Byte
+        Public BullseyeName As Byte
+        Public BullseyeX As Short
+        Public BullseyeY As Short
+        Public TheaterName As String
+        Public Scenario As String
+        Public SaveFile As String
+        Public UIName As String
+        Public PlayerSquadronID As VU_ID
+        Public NumRecentEventEntries As Short
+        Public RecentEvents As Byte()
+        Public NumPriorityEventEntries As Short
+        Public PriorityEvents As Byte()
+        Public CampMapSize As UShort
+        Public CampMap As Byte()
+        Public LastIndexNum As Short
+        Public SquadInfo As SquadUIInfo()
+        Public Tempo As Byte
+        Public CreatorIP As Integer
+        Public CreationTime As Integer
+        Public CreationRand As Integer
+    End Structure
+
+    ''' <summary>
+    ''' A primary objective of the political file (.pol; Int16 count, then the records):
+    ''' id VU_ID (8 bytes), then one priority Byte per team (priority.Length = number of teams).
+    ''' </summary>
+    Public Structure PrimaryObjective
+        Public id As VU_ID
+        Public priority As Byte()
+    End Structure
+
+    ''' <summary>
+    ''' A persistent object of the persistent objects file (.pst; Int32 count, then the records,
+    ''' 24 bytes each): x Single @0, y Single @4, campObject VU_ID @8 (an objective's id, or for a
+    ''' timed object removeTime UInt32 in num_ and an unused creator_), visType Int16 @16,
+    ''' campIdx Int16 @18, flags Byte @20, 3 pad.
+    ''' </summary>
+    Public Structure PersistantObject
+        Public x As Single
+        Public y As Single
+        Public campObject As VU_ID
+        Public visType As Short
+        Public campIdx As Short
+        Public flags As Byte
+    End Structure
+
+    ''' <summary>
+    ''' An aircraft's stores in a flight record (48 bytes): WeaponID 16 x UInt16 @0 (weapon class
+    ''' index per hardpoint), WeaponCount 16 bytes @32.
+    ''' </summary>
+    Public Structure LoadoutStruct
+        Public WeaponID As UShort()
+        Public WeaponCount As Byte()
+    End Structure
+
+    ''' <summary>
+    ''' An entry of the mission archive's index (.cam/.tac/.trn: the file starts with the Int32
+    ''' offset of the index; per embedded file the index holds its name length, the name with its
+    ''' extension, FileOffset UInt32 and FileSizeBytes UInt32).
+    ''' </summary>
+    Public Structure EmbeddedFileInfo
+        Public fileName As String
+        Public Ext As String
+        Public FileOffset As UInteger
+        Public FileSizeBytes As UInteger
+    End Structure
+
+#End Region
+
+#Region "Editor lists (CampObjData.XML, TE lists, off-map bases, texture sets, runways)"
+
+    ''' <summary>An objective's entry of campaigndir\CampObjData.XML.</summary>
+    Public Structure CampObjData
+        Public CampId As Short
+        Public CampName As String
+        Public OcdIndex As Short
+        Public Heading As Single
+        Public PositionX As Single
+        Public PositionY As Single
+        Public PositionZ As Single
+    End Structure
+
+    ''' <summary>A line of the TE ground units list (Side, SubType, Specific, tab separated).</summary>
+    Public Structure TeUnits
+        Public Side As Integer
+        Public SubType As Integer
+        Public Specific As Integer
+    End Structure
+
+    ''' <summary>A line of the TE naval units list (Side, SubType, Specific) with the unit's name.</summary>
+    Public Structure TeNavalUnits
+        Public Side As Integer
+        Public SubType As Integer
+        Public Specific As Integer
+        Public Name As String
+    End Structure
+
+    ''' <summary>
+    ''' An entry of the TE planes list: ID, Name, Type, SubType, Specific (the aircraft's class
+    ''' bytes), textId, UnitIcon and UnitSubType (the squadron's icon and class sub type).
+    ''' </summary>
+    Public Structure TePlanes
+        Public ID As Integer
+        Public Name As String
+        Public Type As Byte
+        Public SubType As Byte
+        Public Specific As Byte
+        Public textId As Integer
+        Public UnitIcon As Integer
+        Public UnitSubType As Byte
+    End Structure
+
+    ''' <summary>An aircraft type on the valid aircraft list (ValidAc.act).</summary>
+    Public Structure ValidPlane
+        Public Name As String
+    End Structure
+
+    ''' <summary>An aircraft type not on the valid aircraft list.</summary>
+    Public Structure InValidPlane
+        Public Name As String
+    End Structure
+
+    ''' <summary>An off-map airbase: name, owning team and position in feet.</summary>
+    Public Structure OffMapAb
+        Public Name As String
+        Public Side As Integer
+        Public X As Integer
+        Public Y As Integer
+    End Structure
+
+    ''' <summary>
+    ''' A squadron texture set: the texture set tex used by squadron sq of team team for the
+    ''' aircraft of class SubType/Specific.
+    ''' </summary>
+    Public Structure SqTexSet
+        Public team As Integer
+        Public sq As Integer
+        Public SubType As Integer
+        Public Specific As Integer
+        Public tex As Integer
+    End Structure
+
+    ''' <summary>A point of a runway in feet from the objective, with its point type.</summary>
+    Public Structure RunwayPoint
+        Public FeetX As Single
+        Public FeetY As Single
+        Public Type As Integer
+    End Structure
+
+    ''' <summary>
+    ''' A runway of an airbase, put together from its point header (Prio = runwayNum, Heading =
+    ''' data, LtRt, texIdx) and points: touch-down point, take-off point and the four corners.
+    ''' </summary>
+    Public Structure Runway
+        Public Prio As Integer
+        Public Heading As Single
+        Public LtRt As Integer
+        Public texIdx As Integer
+        Public RunwayPt As RunwayPoint
+        Public TakeoffPt As RunwayPoint
+        Public RwyPt As RunwayPoint()
     End Structure
 
 #End Region

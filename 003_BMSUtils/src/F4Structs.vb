@@ -18,16 +18,8 @@ Public Class F4Structs
     Public Structure VU_ID
         Implements IEquatable(Of VU_ID), IComparable(Of VU_ID)
 
-        ''' <summary>Size of the id in a record, in bytes.</summary>
-        Public Const Size As Integer = 8
-
         Public num_ As UInteger
         Public creator_ As UInteger
-
-        Public Sub New(ByVal num As UInteger, ByVal creator As UInteger)
-            num_ = num
-            creator_ = creator
-        End Sub
 
         Public Overloads Function Equals(ByVal other As VU_ID) As Boolean Implements IEquatable(Of VU_ID).Equals
             Return num_ = other.num_ AndAlso creator_ = other.creator_
@@ -53,19 +45,6 @@ Public Class F4Structs
         Public Shared Operator <>(ByVal a As VU_ID, ByVal b As VU_ID) As Boolean
             Return Not a.Equals(b)
         End Operator
-
-        Public Shared Operator <(ByVal a As VU_ID, ByVal b As VU_ID) As Boolean
-            Return a.CompareTo(b) < 0
-        End Operator
-
-        Public Shared Operator >(ByVal a As VU_ID, ByVal b As VU_ID) As Boolean
-            Return a.CompareTo(b) > 0
-        End Operator
-
-        ''' <summary>The "num/creator" text the unit grids show, e.g. "123/4".</summary>
-        Public Overrides Function ToString() As String
-            Return num_.ToString() & "/" & creator_.ToString()
-        End Function
     End Structure
 
     ''' <summary>A point of three floats (x, y, z; 12 bytes), as stored in the game's records.</summary>

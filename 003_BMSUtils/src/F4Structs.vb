@@ -95,15 +95,19 @@ Public Class F4Structs
     ''' <summary>
     ''' An entry of the class table Falcon4.ct (the file starts with an Int16 entry count; each entry
     ''' is 81 bytes): vuClassData (VuEntityType, 60 bytes) @0, visType 7 x Int16 @60,
-    ''' vehicleDataIndex Int16 @74, dataType Byte @76 (which data file the entry's data is in),
-    ''' dataPtr Int32 @77 (record index in that file).
+    ''' vehicleDataIndex Int16 @74, then the entry's data reference: the kind of data Byte @76 (which
+    ''' data file holds the entry's record; kept in dataFile) and the record's index Int32 @77 (kept
+    ''' in dataType, the index the editor looks the entry's unit, vehicle, weapon, objective or
+    ''' feature record up by).
     ''' </summary>
     Public Structure Falcon4EntityClassType
         Public vuClassData As VuEntityType
         Public visType As Short()
         Public vehicleDataIndex As Short
-        Public dataType As Byte
-        Public dataPtr As Integer
+        ''' <summary>Kind of data of the entry (Byte @76): which data file holds its record.</summary>
+        Public dataFile As Byte
+        ''' <summary>Index of the entry's record in its data file (Int32 @77).</summary>
+        Public dataType As Integer
     End Structure
 
 #End Region
@@ -475,7 +479,7 @@ Public Class F4Structs
     ''' TheaterSizeY (Int16), CurrentDay, ActiveTeams, DayZero, EndgameResult, Situation, EnemyAirExp,
     ''' EnemyADExp, BullseyeName (Byte), BullseyeX Int16, BullseyeY Int16, TheaterName, Scenario,
     ''' SaveFile, UIName (40 chars each), PlayerSquadronID VU_ID, Int16 count + RecentEvents,
-    ''' Int16 count + PriorityEvents, CampMapSize Int16 + CampMap bytes, LastIndexNum Int16,
+    ''' Int16 count + PriorityEvents, CampMapSize UInt16 + CampMap bytes, LastIndexNum Int16,
     ''' Int16 count + SquadInfo, Tempo Byte, CreatorIP, CreationTime, CreationRand (Int32).
     ''' The event lists are kept as their raw bytes (RecentEvents, PriorityEvents: the entries
     ''' without the count).

@@ -131,7 +131,7 @@ Public Class clsBmsLocation
     Public Function FalconKey(ByVal strFalconDir As String) As String
         Using reg As New clsRegistryHelper
             For Each strSubKey As String In reg.GetSubKeyNames(clsRegistryHelper.RegistryHive.LocalMachine, COMPANY_KEY)
-                If strSubKey.StartsWith(PRODUCT_KEY) Then
+                If strSubKey.StartsWith(PRODUCT_KEY, StringComparison.OrdinalIgnoreCase) Then
                     Dim strKey As String = strSubKey.Substring(PRODUCT_KEY.Length)
                     If SameFolder(FalconLoc(strKey), strFalconDir) Then Return strKey
                 End If

@@ -4,11 +4,11 @@
 Public Class clsStringHelper
     ''' <summary>
     ''' 1-based position of the first space, as Mid counts it. A line with no space ends its first
-    ''' word at its end, so the result is its length + 1 (Mid(s, 1, result) is the whole line);
-    ''' an empty line gives -1.
+    ''' word at its end, so the result is its length + 1 (Mid(s, 1, result) is the whole line, and
+    ''' Mid(s, result + 1) is empty); Nothing gives -1.
     ''' </summary>
     Public Function FirstSpace(ByVal strLine As String) As Integer
-        If String.IsNullOrEmpty(strLine) Then Return -1
+        If strLine Is Nothing Then Return -1
         Dim intPos As Integer = InStr(strLine, " ")
         If intPos = 0 Then Return strLine.Length + 1
         Return intPos

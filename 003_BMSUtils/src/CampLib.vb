@@ -88,10 +88,11 @@ Public Class CampLib
 
     ''' <summary>
     ''' Joins the texts of day (from 1), hour, minute, second and millisecond into a campaign time.
+    ''' Day "0", the initial text of some day labels, counts as the first day.
     ''' </summary>
     Public Shared Function TimesToInteger(ByVal strDay As String, ByVal strHour As String, ByVal strMin As String,
                                           ByVal strSec As String, Optional ByVal strMilSec As String = "0") As UInteger
-        Dim lngTime As Long = (CLng(strDay) - 1) * CampaignDay
+        Dim lngTime As Long = (Math.Max(CLng(strDay), 1) - 1) * CampaignDay
         lngTime += CLng(strHour) * CampaignHours
         lngTime += CLng(strMin) * CampaignMinutes
         lngTime += CLng(strSec) * CampaignSeconds

@@ -1,0 +1,216 @@
+' Stand-in for the game's install (the game itself cannot be had here). Writes a minimal install
+' tree into the folder given on the command line: the launcher and game executables (empty
+' files), theater.lst with one .tdf, the class table Falcon4.ct and the data files beside it (a
+' few aircraft, a ground unit, a ship, weapons, an airbase and a few other objectives, written
+' through BMSUtils.F4Database), the model header KoreaObj.hdr, the unit icon bundles of the art
+' folder, and the install's registry key (Mono keeps the registry in a file).
+' Usage: FakeInstall.exe <folder> [registry key, default 4.33]
+
+Imports System.Text
+Imports Microsoft.Win32
+Imports S = BMSUtils.F4Structs
+
+Public Module Program
+
+    Public Const THEATER_NAME As String = "Korea KTO"
+
+    Function Main(ByVal args() As String) As Integer
+        If args.Length < 1 Then
+            Console.Error.WriteLine("Usage: FakeInstall <folder> [registry key]")
+            Return 1
+        End If
+        Dim strKey As String = If(args.Length > 1, args(1), "4.33")
+        Dim root As String = Path.GetFullPath(args(0))
+        WriteInstall(root)
+        WriteRegistry(root, strKey)
+        Console.WriteLine("Install written to " & root & " (registry key " & strKey & ")")
+        Return 0
+    End Function
+
+    ''' <summary>The path as the program holds it: backslashes, no drive letter.</summary>
+    Public Function ProgramPathOf(ByVal root As String) As String
+        Return root.Replace("/", "\")
+    End Function
+
+    Public Sub WriteInstall(ByVal root As String)
+        Dim data As String = Path.Combine(root, "Data")
+        Dim tdfDir As String = Path.Combine(data, "terrdata", "theaterdefinition")
+        Dim objDir As String = Path.Combine(data, "terrdata", "objects")
+        For Each d As String In {Path.Combine(root, "Bin", "x64"), tdfDir, objDir, Path.Combine(data, "terrdata", "korea"),
+                                 Path.Combine(data, "Campaign", "Save"), Path.Combine(data, "art", "resource")}
+            Directory.CreateDirectory(d)
+        Next
+        File.WriteAllBytes(Path.Combine(root, "Launcher.exe"), New Byte() {})
+        File.WriteAllBytes(Path.Combine(root, "Bin", "x64", "Falcon BMS.exe"), New Byte() {})
+
+        File.WriteAllText(Path.Combine(tdfDir, "theater.lst"), "Terrdata\theaterdefinition\korea.tdf" & vbCrLf)
+        File.WriteAllText(Path.Combine(tdfDir, "korea.tdf"),
+                          "name " & THEATER_NAME & vbCrLf &
+                          "campaigndir Campaign\Save" & vbCrLf &
+                          "objectdir terrdata\objects" & vbCrLf &
+                          "terraindir terrdata\korea" & vbCrLf &
+                          "artdir art" & vbCrLf)
+        WriteDatabase(objDir)
+        WriteIcons(Path.Combine(data, "art", "resource"))
+    End Sub
+
+    Private Function Chars(ByVal s As String) As Char()
+        Return s.ToCharArray()
+    End Function
+
+    Private Function Ct(ByVal domain As Byte, ByVal cls As Byte, ByVal type As Byte, ByVal stype As Byte, ByVal dataIndex As Integer, ByVal visType As Short) As S.Falcon4EntityClassType
+        Dim e As New S.Falcon4EntityClassType
+        e.vuClassData.classInfo_ = New Byte() {domain, cls, type, stype, 1, 0, 0, 0}
+        e.visType = New Short() {visType, visType, visType, visType, -1, -1, -1}
+        e.vehicleDataIndex = -1
+        e.dataType = dataIndex
+        Return e
+    End Function
+
+    Private Function Unit(ByVal index As Short, ByVal name As String, ByVal vehicleCt As Short, ByVal count As Integer, ByVal flags As Byte) As S.UnitClassDataType
+        Dim u As New S.UnitClassDataType
+        u.Index = index
+        u.Name = Chars(name)
+        u.NumElements = New Integer(15) {} : u.NumElements(0) = count
+        u.VehicleType = New Short(15) {} : u.VehicleType(0) = vehicleCt
+        u.ElementFlags = New Byte(15) {} : u.ElementFlags(0) = flags
+        Return u
+    End Function
+
+    Private Function Vehicle(ByVal index As Short, ByVal name As String, ByVal nctr As String, ByVal weapons() As Short) As S.VehicleClassDataType
+        Dim v As New S.VehicleClassDataType
+        v.Index = index : v.Name = Chars(name) : v.NCTR = Chars(nctr)
+        v.HitPoints = 100 : v.MaxWt = 42000 : v.EmptyWt = 19000 : v.FuelWt = 7000 : v.HighAlt = 500
+        v.Weapon = New Short(15) {} : v.Weapons = New Byte(15) {}
+        For i As Integer = 0 To weapons.Length - 1
+            v.Weapon(i) = weapons(i) : v.Weapons(i) = 2
+        Next
+        Return v
+    End Function
+
+    Private Function Weapon(ByVal index As Short, ByVal name As String, ByVal simIndex As Short, ByVal weight As Short) As S.WeaponClassDataType
+        Dim w As New S.WeaponClassDataType
+        w.Index = index : w.Name = Chars(name) : w.SimweapIndex = simIndex : w.Weight = weight : w.Strength = 50 : w.Range = 20
+        Return w
+    End Function
+
+    Private Function Objective(ByVal index As Short, ByVal name As String, ByVal firstFeature As Short, ByVal features As Byte) As S.ObjClassDataType
+        Dim o As New S.ObjClassDataType
+        o.Index = index : o.Name = Chars(name) : o.FirstFeature = firstFeature : o.Features = features : o.PtDataIndex = -1
+        Return o
+    End Function
+
+    ''' <summary>
+    ''' Class table and data files. Class table entries: 0-3 vehicles (F-16C, MiG-29, T-72, FFG-7),
+    ''' 4-7 units (two squadrons, an armor battalion, a frigate task force), 8-10 weapons,
+    ''' 11-14 objectives (airbase, city, bridge, radar), 15-16 features (runway, hangar).
+    ''' </summary>
+    Public Sub WriteDatabase(ByVal objDir As String)
+        Dim cts As New List(Of S.Falcon4EntityClassType) From {
+            Ct(2, 7, 1, 1, 0, 0), Ct(2, 7, 1, 1, 1, 1), Ct(3, 7, 3, 1, 2, 2), Ct(4, 7, 1, 5, 3, 3),
+            Ct(2, 6, 3, 1, 0, -1), Ct(2, 6, 3, 1, 1, -1), Ct(3, 6, 1, 5, 2, -1), Ct(4, 6, 1, 1, 3, -1),
+            Ct(2, 8, 1, 1, 0, -1), Ct(2, 8, 1, 1, 1, -1), Ct(2, 8, 2, 1, 2, -1),
+            Ct(3, 4, 1, 1, 0, -1), Ct(3, 4, 8, 1, 1, -1), Ct(3, 4, 6, 1, 2, -1), Ct(3, 4, 20, 1, 3, -1),
+            Ct(3, 2, 1, 1, 0, -1), Ct(3, 2, 2, 1, 1, -1)}
+        F4Database.WriteClassTable(Path.Combine(objDir, "Falcon4.ct"), cts.ToArray())
+
+        F4Database.WriteUnitData(Path.Combine(objDir, "Falcon4.ucd"), {
+            Unit(4, "F-16C", 0, 24, 0), Unit(5, "MiG-29", 1, 24, 0),
+            Unit(6, "Armor", 2, 40, 0), Unit(7, "Frigate", 3, 1, 1)})
+        F4Database.WriteVehicleData(Path.Combine(objDir, "Falcon4.vcd"), {
+            Vehicle(0, "F-16C", "F16", {0, 1, 2}), Vehicle(1, "MiG-29", "MG29", {1}),
+            Vehicle(2, "T-72", "T72", {}), Vehicle(3, "FFG-7", "FFG7", {})})
+        F4Database.WriteWeaponData(Path.Combine(objDir, "Falcon4.wcd"), {
+            Weapon(8, "AIM-120C", 0, 335), Weapon(9, "AIM-9M", 1, 190), Weapon(10, "Mk-82", 2, 500)})
+        Dim swd As New List(Of S.SimWeaponDataType)
+        For Each m As String In {"AIM120", "AIM9", "MK82"}
+            swd.Add(New S.SimWeaponDataType With {.mnemonic = Chars(m), .weaponClass = 1})
+        Next
+        F4Database.WriteSimWeaponData(Path.Combine(objDir, "Falcon4.swd"), swd.ToArray())
+        Dim wl As New S.WeaponListDataType With {.Name = Chars("Airbase stores"), .WeaponID = New Short(63) {}, .Quantity = New Byte(63) {}}
+        For i As Integer = 0 To 2 : wl.WeaponID(i) = CShort(i) : wl.Quantity(i) = 40 : Next
+        For i As Integer = 3 To 63 : wl.WeaponID(i) = -1 : Next
+        F4Database.WriteWeaponListData(Path.Combine(objDir, "Falcon4.wld"), {wl})
+
+        F4Database.WriteObjectData(Path.Combine(objDir, "Falcon4.ocd"), {
+            Objective(11, "Airbase", 0, 2), Objective(12, "City", 2, 0), Objective(13, "Bridge", 2, 0), Objective(14, "Radar Station", 2, 0)})
+        F4Database.WriteFeatureData(Path.Combine(objDir, "Falcon4.fcd"), {
+            New S.FeatureClassDataType With {.Index = 15, .Name = Chars("Runway"), .HitPoints = 500},
+            New S.FeatureClassDataType With {.Index = 16, .Name = Chars("Hangar"), .HitPoints = 200}})
+        Dim fed(1) As S.FeatureEntry
+        fed(0).Index = 15 : fed(0).Value = 100 : fed(0).Flags = 2
+        fed(1).Index = 16 : fed(1).Value = 50 : fed(1).Offset.x = 800 : fed(1).Offset.y = -300 : fed(1).Facing = 90
+        F4Database.WriteFeatureEntries(Path.Combine(objDir, "Falcon4.fed"), fed)
+        F4Database.WritePtHeaders(Path.Combine(objDir, "Falcon4.phd"), New S.PtHeaderDataType() {})
+        F4Database.WritePtDataExtended(Path.Combine(objDir, "Falcon4.pdx"), New S.PtDataTypeExtended() {})
+
+        ' One model per vehicle, each with one LOD in KoreaObj.lod.
+        Dim hdr As New S.HDR With {.Version = 1}
+        ReDim hdr.Lods(3) : ReDim hdr.Parents(3)
+        For i As Integer = 0 To 3
+            hdr.Lods(i).fileoffset = i * 1000 : hdr.Lods(i).filesize = 1000
+            hdr.Parents(i).maxX = 20 : hdr.Parents(i).minX = -20 : hdr.Parents(i).maxY = 15 : hdr.Parents(i).minY = -15
+            hdr.Parents(i).nTextureSets = 2
+            hdr.Parents(i).Lods = {New S.HdrLodRef With {.Nr = i, .MaxRange = 10000}}
+        Next
+        F4Database.WriteHDR(Path.Combine(objDir, "KoreaObj.hdr"), hdr)
+        File.WriteAllBytes(Path.Combine(objDir, "KoreaObj.lod"), New Byte(3999) {})
+    End Sub
+
+    ''' <summary>
+    ''' The unit icon bundles (.idx index and .rsc data, the layout BMSUtils.Resources reads): each
+    ''' colour set holds two 16 x 16 images of 16-bit 5-5-5 colour, a filled square and a frame.
+    ''' </summary>
+    Public Sub WriteIcons(ByVal resDir As String)
+        Dim colours As New Dictionary(Of String, UShort) From {
+            {"blu", &H1F}, {"brn", &H4A85}, {"grn", &H3E0}, {"gry", &H4210}, {"orn", &H7E00}, {"red", &H7C00},
+            {"wht", &H7FFF}, {"ylw", &H7FE0}}
+        For Each kv In colours
+            For Each strSet As String In {"dark", "lite"}
+                WriteBundle(Path.Combine(resDir, kv.Key & strSet), kv.Value)
+            Next
+        Next
+    End Sub
+
+    Private Sub WriteBundle(ByVal strBase As String, ByVal colour As UShort)
+        Const W As Integer = 16
+        Dim ids() As String = {"ICON_SQUARE", "ICON_FRAME"}
+        Dim rsc As New MemoryStream
+        Dim rw As New BinaryWriter(rsc)
+        Dim idx As New MemoryStream
+        Dim iw As New BinaryWriter(idx)
+        For n As Integer = 0 To ids.Length - 1
+            Dim offset As Integer = CInt(rsc.Length)
+            For y As Integer = 0 To W - 1
+                For x As Integer = 0 To W - 1
+                    Dim edge As Boolean = x = 0 Or y = 0 Or x = W - 1 Or y = W - 1
+                    rw.Write(If(n = 0 Or edge, colour, CUShort(&H7C1F)))
+                Next
+            Next
+            iw.Write(100)
+            Dim id(31) As Byte
+            Encoding.ASCII.GetBytes(ids(n)).CopyTo(id, 0)
+            iw.Write(id)
+            iw.Write(2) : iw.Write(CShort(W \ 2)) : iw.Write(CShort(W \ 2)) : iw.Write(CShort(W)) : iw.Write(CShort(W))
+            iw.Write(offset) : iw.Write(0) : iw.Write(0)
+        Next
+        Using bw As New BinaryWriter(File.Create(strBase & ".idx"))
+            bw.Write(CInt(idx.Length)) : bw.Write(1) : bw.Write(idx.ToArray())
+        End Using
+        Using bw As New BinaryWriter(File.Create(strBase & ".rsc"))
+            bw.Write(CInt(rsc.Length)) : bw.Write(rsc.ToArray())
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' HKEY_LOCAL_MACHINE\SOFTWARE\Benchmark Sims\Falcon BMS &lt;key&gt;: baseDir (the folder as the
+    ''' program holds it) and curTheater.
+    ''' </summary>
+    Public Sub WriteRegistry(ByVal root As String, ByVal strKey As String)
+        Using key As RegistryKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\Benchmark Sims\Falcon BMS " & strKey)
+            key.SetValue("baseDir", ProgramPathOf(root))
+            key.SetValue("curTheater", THEATER_NAME)
+        End Using
+    End Sub
+
+End Module

@@ -1,0 +1,93 @@
+Imports System.Windows.Forms
+Imports MissionCommander
+
+''' <summary>
+''' Start-up: the theater and database readers on the files of the stand-in install
+''' (stubs/FakeInstall), and their missing and malformed file paths. The program's paths use
+''' backslashes; the tests run with MONO_IOMAP=all as .ci/run sets it.
+''' </summary>
+Public Class StartupTests
+    Implements IDisposable
+
+    Private ReadOnly m_Root As String = Path.Combine(Path.GetTempPath(), "fakeinstall_" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly m_Dir As String
+
+    Public Sub New()
+        FakeInstall.Program.WriteInstall(m_Root)
+        m_Dir = FakeInstall.Program.ProgramPathOf(m_Root)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Directory.Delete(m_Root, True)
+    End Sub
+
+    Private Function NewMain() As fclsMain
+        Dim frm As New fclsMain
+        frm.strFalconDir = m_Dir
+        frm.FalconVer = fclsMain.FalconType.BMS
+        Return frm
+    End Function
+
+    <Fact>
+    Public Sub SetTheater_TakesTheFoldersOfTheInstallsTheaterFromItsTdf()
+        Using frm As fclsMain = NewMain()
+            frm.CurTheater = FakeInstall.Program.THEATER_NAME
+            frm.SetTheater(False)
+            Assert.Equal(FakeInstall.Program.THEATER_NAME, frm.Theater)
+            Assert.Equal(m_Dir & "\data\terrdata\objects\", frm.objectdir)
+            Assert.Equal(m_Dir & "\data\Campaign\Save\", frm.campaigndir)
+            Assert.Equal(m_Dir & "\data\art\", frm.artdir)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LoadTheaterData_FillsTheTablesAndIconsFromTheClassTableFolder()
+        Using frm As fclsMain = NewMain()
+            frm.objectdir = m_Dir & "\data\terrdata\objects\"
+            frm.artdir = m_Dir & "\data\art\"
+            frm.LoadTheaterData()
+            Assert.Equal(17, frm.classTableEntries.Length)
+            ' Unit 2 (the armor battalion) has the T-72 in slot 0; weapon 1 is the AIM-9M.
+            Assert.Equal("T-72", frm.GetVehName(2))
+            Assert.Equal("AIM-9M", frm.GetWpnName(1))
+            Assert.Equal(2, frm.FeatureEntryDataTable.Length)
+            Dim strModel As String = "", intParent, intLod, intSize, intTexSets As Integer, lngOffset As Long
+            Assert.True(frm.GetModelData(1, 0, strModel, intParent, intLod, lngOffset, intSize, intTexSets))
+            Assert.Equal({1, 1000L, 2}, {intParent, lngOffset, intTexSets})
+            Assert.Equal(2, frm.IconsRed.Length)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UpdateRecent_MovesTheFileToTheTopOnceAndHidesEmptyEntries()
+        Using frm As fclsMain = NewMain()
+            frm.arrRecentTeList(0) = "\m\a.tac"
+            frm.arrRecentTeList(1) = "\m\b.tac"
+            frm.arrRecentCampList(0) = "\m\c.cam"
+            GetType(fclsMain).GetField("strLastFile", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(frm, "\m\B.tac")
+            frm.UpdateRecent()
+            Assert.Equal({"\m\B.tac", "\m\a.tac", ""}, frm.arrRecentTeList.Take(3).ToArray())
+            Assert.Equal("\m\c.cam", frm.arrRecentCampList(0))
+            Dim menu As ToolStripItemCollection = frm.MainMenuStrip.Items
+            Assert.Equal("\m\c.cam", menu.Find("mnuRecent7", True)(0).Text)
+            Assert.True(menu.Find("mnuRecent1", True)(0).Available)
+            Assert.False(menu.Find("mnuRecent2", True)(0).Available)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DatabaseReader_MissingFileThrows()
+        Assert.ThrowsAny(Of IOException)(Function() F4Database.ReadClassTable(Path.Combine(m_Root, "none", "Falcon4.ct")))
+    End Sub
+
+    <Fact>
+    Public Sub DatabaseReader_CutOffOrNegativeCountThrows()
+        Dim strCt As String = Path.Combine(m_Root, "Data", "terrdata", "objects", "Falcon4.ct")
+        Dim abyt() As Byte = File.ReadAllBytes(strCt)
+        File.WriteAllBytes(strCt, abyt.Take(abyt.Length - 1).ToArray())
+        Assert.Throws(Of EndOfStreamException)(Function() F4Database.ReadClassTable(strCt))
+        File.WriteAllBytes(strCt, {&HFF, &HFF})
+        Assert.Throws(Of InvalidDataException)(Function() F4Database.ReadClassTable(strCt))
+    End Sub
+
+End Class

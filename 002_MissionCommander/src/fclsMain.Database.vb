@@ -52,6 +52,10 @@ Partial Public Class fclsMain
             m_LoadErrors.Add(strHdr & ": " & ex.Message)
         End Try
 
+        ' The icon loaders append to their arrays, so a reload starts them empty.
+        IconsBrown = Nothing : IconsGray = Nothing : IconsGreen = Nothing : IconsOrange = Nothing : IconsRed = Nothing
+        IconsWhite = Nothing : IconsYellow = Nothing : IconsLiteBlue = Nothing : IconsLiteBrown = Nothing : IconsLiteGray = Nothing
+        IconsLiteGreen = Nothing : IconsLiteOrange = Nothing : IconsLiteRed = Nothing : IconsLiteWhite = Nothing : IconsLiteYellow = Nothing
         blnLoaded = True
         LoadIconBrown() : LoadIconGray() : LoadIconGreen() : LoadIconOrange() : LoadIconRed() : LoadIconWhite() : LoadIconYellow()
         LoadIconLiteBlue() : LoadIconLiteBrown() : LoadIconLiteGray() : LoadIconLiteGreen() : LoadIconLiteOrange()
@@ -153,12 +157,29 @@ Partial Public Class fclsMain
     End Function
 
     ''' <summary>
-    ''' Name of the vehicle in roster slot intSlot of unit UnitNr, or "" when the slot lies past
-    ''' intMaxRoster or holds no vehicle.
+    ''' Number of vehicles of one kind in the first intMaxRoster roster slots of an air defence
+    ''' unit: 0 SAM radars, 1 SAM launchers, 2 SAM support, 3 AAA radars, 4 AAA guns, 5 AAA
+    ''' support. A radar slot counts as radar first; support is a slot that is neither radar nor
+    ''' launcher (SAM) or gun (AAA).
     ''' </summary>
-    Public Function GetUnitVehicleType(ByVal UnitNr As Integer, ByVal intSlot As Integer, ByVal intMaxRoster As Integer) As String
-        If intSlot >= intMaxRoster OrElse UnitDataEntries(UnitNr).VehicleType(intSlot) <= 0 Then Return ""
-        Return UnitVehicleName(UnitNr, intSlot)
+    Public Function GetUnitVehicleType(ByVal UnitNr As Integer, ByVal intType As Integer, ByVal intMaxRoster As Integer) As Integer
+        Dim intCount As Integer = 0
+        With UnitDataEntries(UnitNr)
+            For slot As Integer = 0 To Math.Min(intMaxRoster, .NumElements.Length) - 1
+                Dim VTE As Integer = .VehicleType(slot)
+                Dim intFlags As Integer = .ElementFlags(slot)
+                Dim intKind As Integer
+                If VehIsRad(VTE, intFlags) Then
+                    intKind = 0
+                ElseIf If(intType >= 3, VehIsAAA(VTE, intFlags), VehIsLauncher(VTE, intFlags)) Then
+                    intKind = 1
+                Else
+                    intKind = 2
+                End If
+                If intKind = intType Mod 3 Then intCount += .NumElements(slot)
+            Next
+        End With
+        Return intCount
     End Function
 
     ''' <summary>An id out of range comes back as its number in text.</summary>

@@ -34,7 +34,7 @@ Partial Public Class fclsMain
         blnLoaded = False
         lblDatabase.Text = objectdir
         Dim workers() As BackgroundWorker = {bgwLoadCT, bgwLoadUCD, bgwLoadVCD, bgwLoadWCD, bgwLoadWLD, bgwLoadSWD,
-                                             bgwLoadOCD, bgwLoadFCD, bgwLoadFED, bgwLoadPHD, bgwLoadPDX}
+                                             bgwLoadOCD, bgwLoadFCD, bgwLoadFED, bgwLoadPHD, bgwLoadPDX, bgwLoadSSD}
         For Each w As BackgroundWorker In workers
             If Not w.IsBusy Then w.RunWorkerAsync(objectdir)
         Next
@@ -125,10 +125,14 @@ Partial Public Class fclsMain
         PtDataEntriesExtended = LoadTable(e, "Falcon4.pdx", AddressOf BMSUtils.F4Database.ReadPtDataExtended)
     End Sub
 
+    Private Sub bgwLoadSSD_DoWork(ByVal sender As Object, ByVal e As DoWorkEventArgs) Handles bgwLoadSSD.DoWork
+        SquadronStoresDataTable = LoadTable(e, "Falcon4.ssd", AddressOf BMSUtils.F4Database.ReadSquadronStores)
+    End Sub
+
     Private Sub bgwLoad_RunWorkerCompleted(ByVal sender As Object, ByVal e As RunWorkerCompletedEventArgs) Handles bgwLoadCT.RunWorkerCompleted,
         bgwLoadUCD.RunWorkerCompleted, bgwLoadVCD.RunWorkerCompleted, bgwLoadWCD.RunWorkerCompleted, bgwLoadWLD.RunWorkerCompleted,
         bgwLoadSWD.RunWorkerCompleted, bgwLoadOCD.RunWorkerCompleted, bgwLoadFCD.RunWorkerCompleted, bgwLoadFED.RunWorkerCompleted,
-        bgwLoadPHD.RunWorkerCompleted, bgwLoadPDX.RunWorkerCompleted
+        bgwLoadPHD.RunWorkerCompleted, bgwLoadPDX.RunWorkerCompleted, bgwLoadSSD.RunWorkerCompleted
         If e.Error IsNot Nothing Then
             m_LoadErrors.Add(e.Error.Message)
         ElseIf e.Result IsNot Nothing Then

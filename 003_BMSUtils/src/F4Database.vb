@@ -1,6 +1,21 @@
+Partial Public Class F4Structs
+
+    ''' <summary>
+    ''' A record of the squadron stores file (Falcon4.ssd; Int16 count, then the records): Stores,
+    ''' one Byte per weapon type (the weapon data index) giving how many of that weapon a squadron
+    ''' of the type keeps; all records have the same length, 600 or 1000 weapon types as the
+    ''' squadron records of the campaign. UnitClassDataType.SpecialIndex of a squadron selects its
+    ''' record.
+    ''' </summary>
+    Public Structure SquadronStoresDataType
+        Public Stores As Byte()
+    End Structure
+
+End Class
+
 ''' <summary>
 ''' Reader and writer of the theater database files: the class table (Falcon4.ct) and the data
-''' files beside it (.ucd .vcd .wcd .wld .swd .ocd .fcd .fed .phd .pd .pdx). Every file starts with
+''' files beside it (.ucd .vcd .wcd .wld .swd .ocd .fcd .fed .phd .pdx .ssd). Every file starts with
 ''' an Int16 record count followed by the records, each of a fixed size; the layouts are those given
 ''' in the summaries of the F4Structs structures ("@n" offsets, little-endian). Fields the editor
 ''' keeps beside a record are neither read nor written.
@@ -444,6 +459,29 @@ Public Class F4Database
         bw.Write(p.xOffset) : bw.Write(p.yOffset) : bw.Write(p.zOffset)
         bw.Write(p.maxHeight) : bw.Write(p.maxWidth) : bw.Write(p.maxLength)
         bw.Write(p.type) : bw.Write(p.flags) : bw.Write(p.rootIdx) : bw.Write(p.branchIdx)
+    End Sub
+
+#End Region
+
+#Region "Squadron stores (.ssd)"
+
+    ''' <summary>
+    ''' Reads the squadron stores file; the record length is the file's length after the count
+    ''' divided by the count. A length that does not divide evenly throws InvalidDataException.
+    ''' </summary>
+    Public Shared Function ReadSquadronStores(ByVal fileName As String) As F4Structs.SquadronStoresDataType()
+        Dim abyt() As Byte = File.ReadAllBytes(fileName)
+        If abyt.Length < 2 Then Throw New EndOfStreamException(fileName & ": no record count")
+        Dim count As Integer = BitConverter.ToInt16(abyt, 0)
+        If count <= 0 Then Return New F4Structs.SquadronStoresDataType() {}
+        If (abyt.Length - 2) Mod count <> 0 Then Throw New InvalidDataException(fileName & ": " & (abyt.Length - 2) & " bytes do not hold " & count & " records of one length")
+        Dim recSize As Integer = (abyt.Length - 2) \ count
+        Return ReadRecords(fileName, recSize, Function(br) New F4Structs.SquadronStoresDataType With {.Stores = br.ReadBytes(recSize)})
+    End Function
+
+    Public Shared Sub WriteSquadronStores(ByVal fileName As String, ByVal entries() As F4Structs.SquadronStoresDataType)
+        Dim recSize As Integer = If(entries.Length = 0, 0, entries(0).Stores.Length)
+        WriteRecords(fileName, entries, recSize, Sub(bw, s) PutBytes(bw, s.Stores, recSize))
     End Sub
 
 #End Region

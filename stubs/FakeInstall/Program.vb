@@ -74,6 +74,7 @@ Public Module Program
         u.NumElements = New Integer(15) {} : u.NumElements(0) = count
         u.VehicleType = New Short(15) {} : u.VehicleType(0) = vehicleCt
         u.ElementFlags = New Byte(15) {} : u.ElementFlags(0) = flags
+        u.SpecialIndex = 0
         Return u
     End Function
 
@@ -141,6 +142,10 @@ Public Module Program
         fed(0).Index = 15 : fed(0).Value = 100 : fed(0).Flags = 2
         fed(1).Index = 16 : fed(1).Value = 50 : fed(1).Offset.x = 800 : fed(1).Offset.y = -300 : fed(1).Facing = 90
         F4Database.WriteFeatureEntries(Path.Combine(objDir, "Falcon4.fed"), fed)
+        ' Squadrons (SpecialIndex 0) keep 40 of each of the three weapons.
+        Dim ssd As New S.SquadronStoresDataType With {.Stores = New Byte(999) {}}
+        For i As Integer = 0 To 2 : ssd.Stores(i) = 40 : Next
+        F4Database.WriteSquadronStores(Path.Combine(objDir, "Falcon4.ssd"), {ssd})
         F4Database.WritePtHeaders(Path.Combine(objDir, "Falcon4.phd"), New S.PtHeaderDataType() {})
         F4Database.WritePtDataExtended(Path.Combine(objDir, "Falcon4.pdx"), New S.PtDataTypeExtended() {})
 

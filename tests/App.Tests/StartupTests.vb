@@ -1,3 +1,4 @@
+Imports System.Drawing
 Imports System.Windows.Forms
 Imports MissionCommander
 
@@ -55,6 +56,24 @@ Public Class StartupTests
             Assert.True(frm.GetModelData(1, 0, strModel, intParent, intLod, lngOffset, intSize, intTexSets))
             Assert.Equal({1, 1000L, 2}, {intParent, lngOffset, intTexSets})
             Assert.Equal(2, frm.IconsRed.Length)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ReadSetup_GivesBackWhatSaveSetupWrote()
+        Using frm1 As fclsMain = NewMain(), frm2 As New fclsMain
+            frm1.SetupFileName = m_Dir & "\Setup.ini"
+            frm2.SetupFileName = frm1.SetupFileName
+            frm1.FoundKeyName = "4.33"
+            frm1.arrRecentTeList(1) = "\m\b.tac"
+            frm1.arrRecentCampList(9) = "\m\j.cam"
+            frm1.RulerColor = Color.FromArgb(10, 20, 30)
+            frm1.Size = New Size(900, 700)
+            frm1.SaveSetup()
+            frm2.ReadSetup()
+            Assert.Equal({m_Dir, "4.33", "\m\b.tac", "\m\j.cam"}, {frm2.strFalconDir, frm2.FoundKeyName, frm2.arrRecentTeList(1), frm2.arrRecentCampList(9)})
+            Assert.Equal(Color.FromArgb(10, 20, 30).ToArgb(), frm2.RulerColor.ToArgb())
+            Assert.Equal(New Size(900, 700), frm2.Size)
         End Using
     End Sub
 

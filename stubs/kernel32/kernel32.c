@@ -5,8 +5,8 @@
  * with `make -C stubs/kernel32` and put libkernel32.so beside App.exe (or on LD_LIBRARY_PATH).
  * The declarations are VB Declare statements with ByVal String parameters, which Mono passes as
  * NUL-terminated UTF-8 strings (vbbyrefstr) and copies back from the buffer after the call.
- * Only what clsIni uses: reading one key (with a default), writing one key, deleting a key
- * (NULL value) or a section (NULL key). Section and key names compare without regard to case.
+ * Only what the program asks of clsIni: reading one key (with a default), writing one key,
+ * deleting a key (NULL value) or a section (NULL key). Names compare without regard to case.
  */
 #include <stdio.h>
 #include <stdlib.h>

@@ -63,7 +63,7 @@ Partial Public Class fclsMain
         txtCheckResults.Text = s
     End Sub
 
-    Private Sub numEnterCampMap_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub numEnterCampMap_ValueChanged(sender As Object, e As EventArgs) Handles numEnterCampMap.ValueChanged
         ' Caps the spinner at the last byte of the map so its value can index map_data.
         numEnterCampMap.Maximum = CampaignTable(0).CampMap.Length - 1
         lblReturnCampMap.Text = CStr(ReturnFromCampMap(CampaignTable(0).CampMap, numEnterCampMap.Value))

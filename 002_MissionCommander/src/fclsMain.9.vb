@@ -450,7 +450,7 @@ nextX:
         CampaignTable(0).CurrentTime = TimesToInteger(lblCurrTimeDay.Text, lblCurrTimeHour.Text, lblCurrTimeMin.Text, lblCurrTimeSec.Text)
 
         Dim d As Byte
-        If IsNumeric(txtDayZero.Text) Then CampaignTable(0).DayZero = d
+        If IsNumeric(txtDayZero.Text) Then CampaignTable(0).DayZero = txtDayZero.Text
         If IsNumeric(txtEndGame.Text) Then CampaignTable(0).EndgameResult = txtEndGame.Text
         If IsNumeric(txtExpAd.Text) Then CampaignTable(0).EnemyADExp = txtExpAd.Text
         If IsNumeric(txtExpAir.Text) Then CampaignTable(0).EnemyAirExp = txtExpAir.Text
@@ -492,13 +492,12 @@ nextX:
         lblCurrentTimeMain.Text = "Current Time " & lblCurrTimeDay.Text & ", " & lblCurrTimeHour.Text & ":" & lblCurrTimeMin.Text & ":" & lblCurrTimeSec.Text
 
         'Set Team Data
-        If IsNumeric(txtFlag.Text) Then TeamBasicInfoTable(cboTeam.SelectedIndex + 1).teamFlag = txtFlag.Text
-        ' TeamBasicInfoTable is indexed one higher than the TE_ arrays above.
-        If IsNumeric(txtColour.Text) Then TeamBasicInfoTable(cboTeam.SelectedIndex + 1).teamColor = txtColour.Text
+        If IsNumeric(txtFlag.Text) Then TeamBasicInfoTable(cboTeam.SelectedIndex).teamFlag = txtFlag.Text
+        If IsNumeric(txtColour.Text) Then TeamBasicInfoTable(cboTeam.SelectedIndex).teamColor = txtColour.Text
         s = txtMotto.Text
         ' The motto is cut to 200 characters.
         If s.Length > 200 Then s = Mid(s, 1, 200)
-        TeamBasicInfoTable(cboTeam.SelectedIndex + 1).teamMotto = s
+        TeamBasicInfoTable(cboTeam.SelectedIndex).teamMotto = s
 
         ' CShort throws above 32767.
         CampaignTable(0).LastIndexNum = CShort(numLastInd.Value)
@@ -527,22 +526,22 @@ nextX:
         DeleteTeam()
     End Sub
 
-    Private Sub btnTeamDelThisAirTasks_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnTeamDelThisAirTasks_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTeamDelThisAirTasks.Click
         DeleteThisAirTasks()
         FillAtmTask()
     End Sub
 
-    Private Sub btnTeamDelAllAirTasks_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnTeamDelAllAirTasks_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTeamDelAllAirTasks.Click
         DeleteAllAirTasks()
         FillAtmTask()
     End Sub
 
-    Private Sub btnTeamDelThisAirSchedules_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnTeamDelThisAirSchedules_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTeamDelThisAirSchedules.Click
         DeleteThisAirSchedules()
         FillAtmSchedule()
     End Sub
 
-    Private Sub btnTeamDelAllAirSchedules_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnTeamDelAllAirSchedules_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTeamDelAllAirSchedules.Click
         DeleteAllAirSchedules()
         FillAtmSchedule()
     End Sub

@@ -432,7 +432,6 @@ Partial Public Class fclsMain
             TeamBasicInfoTable(SelTeam).teamColor = t.teamColor
         End If
         If blnNewName Then FillTeamNames()
-        MessageBox.Show("Applied but Not yet saved", "Message", MessageBoxButtons.OK)
     End Sub
 
     Private Sub ApplyAirAction(ByVal a As TeamAirAction, ByVal txtType As TextBox, ByVal txtStart As TextBox, ByVal txtEnd As TextBox)

@@ -187,7 +187,7 @@ Partial Public Class fclsBrigade
     Private Sub btnDelBrigadeComplete_Click(sender As Object, e As EventArgs) Handles btnDelBrigadeComplete.Click
         ' This acts on the main form's table and not on thisBrigade. FillUnits refreshes the main
         ' unit list before this dialog closes.
-        My.Forms.fclsMain.DeleteBrigade(Me.BriNr)
+        My.Forms.fclsMain.DeleteBrigade(Me.BriNr, True)
         My.Forms.fclsMain.FillUnits()
         Me.Close()
     End Sub

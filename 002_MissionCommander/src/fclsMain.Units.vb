@@ -80,23 +80,22 @@ Partial Public Class fclsMain
     End Function
 
     ''' <summary>
-    ''' Reads one part of an id written as "num/creator": Num True gives the num part, False the
-    ''' creator part. "12/3" gives 12 and 3; text without "/" gives 0.
+    ''' Reads one part of an id written as "num/creator", alone or in the last "(...)" of a list
+    ''' entry: Num True gives the num part, False the creator part. "12/3" and "Brigade (12/3)"
+    ''' give 12 and 3; "Brigade (12)" gives 12 and 0; text without a number gives 0.
     ''' </summary>
     Public Function GetIdFromString(ByVal strId As String, Optional ByVal Num As Boolean = True) As UInteger
         If strId Is Nothing Then Return 0
+        If strId.LastIndexOf("(") <> -1 Then strId = strId.Substring(strId.LastIndexOf("(") + 1).Replace(")", "")
+        Dim strPart As String = strId
         Dim Pos As Integer = strId.IndexOf("/")
-        If Pos = -1 Then Return 0
-        Dim strPart As String
-        If Num Then
-            strPart = strId.Substring(0, Pos)
-            ' A leading "name (" is dropped, so "Brigade (12/3)" reads as well as "12/3".
-            If strPart.LastIndexOf("(") <> -1 Then strPart = strPart.Substring(strPart.LastIndexOf("(") + 1)
-        Else
-            strPart = strId.Substring(Pos + 1).Replace(")", "")
+        If Pos <> -1 Then
+            If Num Then strPart = strId.Substring(0, Pos) Else strPart = strId.Substring(Pos + 1)
+        ElseIf Not Num Then
+            Return 0
         End If
         strPart = Trim(strPart)
-        If IsNumeric(strPart) Then Return CUInt(strPart)
+        If IsNumeric(strPart) AndAlso CDbl(strPart) >= 0 Then Return CUInt(strPart)
         Return 0
     End Function
 

@@ -38,7 +38,7 @@ Public Class fclsDivision
 
         dNr = GetDivNr()
 
-        ' With no matching row, the labels are cleared and the method returns before FillElments
+        ' With no matching row, the labels are cleared and the method returns before FillElements
         ' and GetVehCount, which both index DivisionTable with dNr and cannot take -1.
         If dNr = -1 Then
             lblDivisionName.Text = ""
@@ -53,7 +53,7 @@ Public Class fclsDivision
         lblX.Text = "X: " & fclsMain.DivisionTable(dNr).x
         lblY.Text = "Y: " & fclsMain.DivisionTable(dNr).y
 
-        FillElments()
+        FillElements()
 
         lblVehValue.Text = GetVehCount()
 
@@ -185,7 +185,7 @@ Public Class fclsDivision
             fclsBrigade.BriNr = BriNr
             fclsBrigade.ShowDialog()
             fclsBrigade.Dispose()
-            FillElments()
+            FillElements()
             Exit Sub
         End If
 
@@ -201,7 +201,7 @@ Public Class fclsDivision
             fclsBattalion.BrigadeTable = fclsMain.BrigadeTable
             fclsBattalion.ShowDialog()
             fclsBattalion.Dispose()
-            FillElments()
+            FillElements()
         End If
 
     End Sub

@@ -1,0 +1,40 @@
+Imports BMSUtils
+
+Namespace MissionCommander
+Partial Public Class fclsAdvBatOptions
+
+    ''' <summary>Shows thisBattalion's owner, ids, class, destination, route count and parent.</summary>
+    Private Sub LoadData()
+        cboOwner.Items.Clear()
+        For t As Integer = 0 To fclsMain.TeamTable.Length - 1
+            cboOwner.Items.Add(L.FixName(fclsMain.TeamTable(t).name))
+        Next
+        If thisBattalion.owner < cboOwner.Items.Count Then cboOwner.SelectedIndex = thisBattalion.owner
+        txtBattalionId.Text = thisBattalion.id.num_ & "/" & thisBattalion.id.creator_
+        txtCampId.Text = CStr(thisBattalion.campId)
+        txtClassId.Text = CStr(thisBattalion.entityType)
+        Dim ClassNr As Integer = thisBattalion.entityType - 100
+        If ClassNr >= 0 And ClassNr < fclsMain.classTableEntries.Length Then
+            txtDomain.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(0))
+            txtClass.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(1))
+            txtType.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(2))
+            txtSubType.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(3))
+        End If
+        txtDestX.Text = CStr(thisBattalion.dest_x)
+        txtDestY.Text = CStr(thisBattalion.dest_y)
+        txtWpts.Text = CStr(thisBattalion.numWaypoints)
+        txtParent.Text = thisBattalion.parent_id.num_ & "/" & thisBattalion.parent_id.creator_
+        txtUnitFlags.Text = CStr(thisBattalion.unit_flags)
+    End Sub
+
+    ''' <summary>Writes the flags, owner and destination back to thisBattalion.</summary>
+    Private Sub Apply()
+        If IsNumeric(txtBaseFlagVal.Text) Then thisBattalion.baseFlags = CShort(txtBaseFlagVal.Text)
+        If IsNumeric(txtUnitFlags.Text) Then thisBattalion.unit_flags = CInt(txtUnitFlags.Text)
+        If cboOwner.SelectedIndex <> -1 Then thisBattalion.owner = CByte(cboOwner.SelectedIndex)
+        If IsNumeric(txtDestX.Text) Then thisBattalion.dest_x = CShort(txtDestX.Text)
+        If IsNumeric(txtDestY.Text) Then thisBattalion.dest_y = CShort(txtDestY.Text)
+    End Sub
+
+End Class
+End Namespace

@@ -90,8 +90,9 @@ Partial Public Class fclsBrigade
     ''' <summary>A new pick in the list becomes the brigade's assigned objective.</summary>
     Private Sub cboAobj_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboAobj.SelectedIndexChanged
         If blnLoading Then Exit Sub
-        thisBrigade.aobj.num_ = fclsMain.GetIdFromString(CStr(cboAobj.SelectedItem), True)
-        thisBrigade.aobj.creator_ = 0
+        Dim AObj As VU_ID
+        AObj.num_ = fclsMain.GetIdFromString(CStr(cboAobj.SelectedItem), True)
+        thisBrigade.aobj = AObj
         SetAobjBox()
     End Sub
 

@@ -238,6 +238,40 @@ Partial Public Class fclsMain
     End Function
 #End Region
 
+#Region "Routes"
+    ''' <summary>
+    ''' True airspeed in knots flying from grid X1/Y1 (leaving at Depart) to X2/Y2 (arriving at
+    ''' Arrive): the leg in nm over the time in hours; 0 when no time lies between them.
+    ''' </summary>
+    Public Function GetTasGrid(ByVal X1 As Integer, ByVal Y1 As Integer, ByVal Depart As Long, ByVal X2 As Integer, ByVal Y2 As Integer, ByVal Arrive As Long) As Single
+        If Arrive <= Depart Then Return 0
+        Dim DistNm As Double = Math.Sqrt(CDbl(X2 - X1) ^ 2 + CDbl(Y2 - Y1) ^ 2) / P.NM_TO_KM
+        Return CSng(DistNm / ((Arrive - Depart) / CDbl(L.CampaignHours)))
+    End Function
+
+    ''' <summary>
+    ''' Calibrated airspeed of a true airspeed at an altitude in feet, by the standard atmosphere's
+    ''' density ratio: CAS = TAS * sqrt(density / sea level density).
+    ''' </summary>
+    Public Function GetCasFromTas(ByVal Tas As Single, ByVal AltFeet As Integer) As Single
+        Dim Sigma As Double
+        If AltFeet < 36089 Then
+            Sigma = (1 - 0.0000068756 * Math.Max(AltFeet, 0)) ^ 4.2559
+        Else
+            Sigma = 0.2971 * Math.Exp(-(AltFeet - 36089) / 20806.0)
+        End If
+        Return CSng(Tas * Math.Sqrt(Sigma))
+    End Function
+
+    ''' <summary>First feature (FED) number of an objective class (class table index), -1 if none.</summary>
+    Public Function GetFedNr(ByVal ClassNr As Integer) As Integer
+        If ClassNr < 0 Or ClassNr >= classTableEntries.Length Then Return -1
+        Dim DataNr As Integer = classTableEntries(ClassNr).dataType
+        If DataNr < 0 Or DataNr >= ObjectDataEntries.Length Then Return -1
+        Return ObjectDataEntries(DataNr).FirstFeature
+    End Function
+#End Region
+
 #Region "Carriers, off-map bases, squadron info"
     ''' <summary>
     ''' Name of the taskforce carrying the carrier objective class ClassNr (class table index): the

@@ -24,7 +24,7 @@ Partial Public Class fclsBrigade
         Dim TypeName As String = ""
         If DataNr >= 0 And DataNr < fclsMain.UnitDataEntries.Length Then
             TypeName = L.FixName(New String(fclsMain.UnitDataEntries(DataNr).Name))
-            lblDescription.Text = fclsMain.GetUnitDescription(DataNr)
+            lblDescription.Text = fclsMain.GetUnitDescription(ClassNr)
         End If
         lblName.Text = thisBrigade.name_id & L.GetNumExt(CInt(thisBrigade.name_id)) & " " & TypeName
         txtNameId.Text = CStr(thisBrigade.name_id)

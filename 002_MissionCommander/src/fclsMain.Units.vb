@@ -202,7 +202,7 @@ Partial Public Class fclsMain
 
     ''' <summary>Description of a taskforce class (class table index) from its unit data.</summary>
     Public Function GetTFDescription(ByVal ClassNr As Integer) As String
-        Return GetUnitDescription(GetUnitNr(ClassNr))
+        Return GetUnitDescription(ClassNr)
     End Function
 
     ''' <summary>

@@ -52,7 +52,7 @@ Partial Public Class fclsMain
         SetUnitFilter("Taskforces")
     End Sub
 
-    Private Sub cboType_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboType.SelectedIndexChanged
+    Private Sub cboUnitType_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboType.SelectedIndexChanged
         If Not blnUnitFilling Then FillUnits()
     End Sub
 

@@ -3,7 +3,7 @@ Imports BMSUtils
 Namespace MissionCommander
 Partial Public Class fclsAdvBatOptions
 
-    ''' <summary>Shows thisBattalion's owner, ids, class, destination, route count and parent.</summary>
+    ''' <summary>Shows thisBattalion's owner, ids, class, destination, route, parent and state values.</summary>
     Private Sub LoadData()
         cboOwner.Items.Clear()
         For t As Integer = 0 To fclsMain.TeamTable.Length - 1
@@ -25,15 +25,30 @@ Partial Public Class fclsAdvBatOptions
         txtWpts.Text = CStr(thisBattalion.numWaypoints)
         txtParent.Text = thisBattalion.parent_id.num_ & "/" & thisBattalion.parent_id.creator_
         txtUnitFlags.Text = CStr(thisBattalion.unit_flags)
+        txtCurrWpt.Text = CStr(thisBattalion.current_wp)
+        txtTargetId.Text = thisBattalion.target_id.num_ & "/" & thisBattalion.target_id.creator_
+        txtCargoId.Text = thisBattalion.cargo_id.num_ & "/" & thisBattalion.cargo_id.creator_
+        txtLastObj.Text = thisBattalion.last_obj.num_ & "/" & thisBattalion.last_obj.creator_
+        txtLastTime.Text = CStr(thisBattalion.last_check)
+        txtLastMove.Text = CStr(thisBattalion.last_move)
+        txtLastCombat.Text = CStr(thisBattalion.last_combat)
+        txtMoved.Text = CStr(thisBattalion.moved)
+        txtLosses.Text = CStr(thisBattalion.losses)
+        txtReinf.Text = CStr(thisBattalion.reinforcement)
+        txtHeading.Text = CStr(thisBattalion.heading)
+        txtFinalHeading.Text = CStr(thisBattalion.final_heading)
+        txtPostion.Text = CStr(thisBattalion.position)
+        If thisBattalion.tactic <= numTactic.Maximum Then numTactic.Value = thisBattalion.tactic
     End Sub
 
-    ''' <summary>Writes the flags, owner and destination back to thisBattalion.</summary>
+    ''' <summary>Writes the flags, owner, destination and tactic back to thisBattalion.</summary>
     Private Sub Apply()
         If IsNumeric(txtBaseFlagVal.Text) Then thisBattalion.baseFlags = CShort(txtBaseFlagVal.Text)
         If IsNumeric(txtUnitFlags.Text) Then thisBattalion.unit_flags = CInt(txtUnitFlags.Text)
         If cboOwner.SelectedIndex <> -1 Then thisBattalion.owner = CByte(cboOwner.SelectedIndex)
         If IsNumeric(txtDestX.Text) Then thisBattalion.dest_x = CShort(txtDestX.Text)
         If IsNumeric(txtDestY.Text) Then thisBattalion.dest_y = CShort(txtDestY.Text)
+        thisBattalion.tactic = CByte(numTactic.Value)
     End Sub
 
 End Class

@@ -3,7 +3,7 @@ Imports BMSUtils
 Namespace MissionCommander
 Partial Public Class fclsAdvTFOptions
 
-    ''' <summary>Shows thisTaskF's owner, ids, class, route and flags.</summary>
+    ''' <summary>Shows thisTaskF's owner, ids, class, route, flags and state values.</summary>
     Private Sub LoadData()
         cboOwner.Items.Clear()
         For t As Integer = 0 To fclsMain.TeamTable.Length - 1
@@ -23,13 +23,23 @@ Partial Public Class fclsAdvTFOptions
         txtCurrWpt.Text = CStr(thisTaskF.current_wp)
         txtWpts.Text = CStr(thisTaskF.numWaypoints)
         txtUnitFlags.Text = CStr(thisTaskF.unit_flags)
+        txtDestX.Text = CStr(thisTaskF.dest_x)
+        txtDestY.Text = CStr(thisTaskF.dest_y)
+        txtTargetId.Text = thisTaskF.target_id.num_ & "/" & thisTaskF.target_id.creator_
+        txtCargoId.Text = thisTaskF.cargo_id.num_ & "/" & thisTaskF.cargo_id.creator_
+        txtLastTime.Text = CStr(thisTaskF.last_check)
+        txtMoved.Text = CStr(thisTaskF.moved)
+        txtLosses.Text = CStr(thisTaskF.losses)
+        txtReinf.Text = CStr(thisTaskF.reinforcement)
+        If thisTaskF.tactic <= numTactic.Maximum Then numTactic.Value = thisTaskF.tactic
     End Sub
 
-    ''' <summary>Writes the flags and owner back to thisTaskF.</summary>
+    ''' <summary>Writes the flags, owner and tactic back to thisTaskF.</summary>
     Private Sub Apply()
         If IsNumeric(txtBaseFlagVal.Text) Then thisTaskF.baseFlags = CShort(txtBaseFlagVal.Text)
         If IsNumeric(txtUnitFlags.Text) Then thisTaskF.unit_flags = CInt(txtUnitFlags.Text)
         If cboOwner.SelectedIndex <> -1 Then thisTaskF.owner = CByte(cboOwner.SelectedIndex)
+        thisTaskF.tactic = CByte(numTactic.Value)
     End Sub
 
 End Class

@@ -22,7 +22,7 @@ Partial Public Class fclsAddBattalion
     End Sub
 
 #Region "Campaign names (the form's CampLib)"
-    Private Function FixName(ByVal Name As Object) As String
+    Private Function FixName(ByVal Name As String) As String
         Return L.FixName(Name)
     End Function
 

@@ -1,0 +1,271 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports MissionCommander
+Imports BMSUtils.F4Structs
+
+''' <summary>
+''' Units: creating, deleting and naming the mission's ground and naval units through fclsMain,
+''' the id and roster rules they rest on, the division table and the Units grid's filter. Each
+''' test puts a small database (class table and unit data) and mission into a main window.
+''' They open a form, so they run under xvfb-run.
+''' </summary>
+Public Class UnitsTabTests
+
+    ' Class table entries: 1 battalion, 2 SAM battalion, 3 AAA battalion, 4 brigade, 5 taskforce.
+    Private Const CT_BAT As Integer = 1
+    Private Const CT_SAM As Integer = 2
+    Private Const CT_AAA As Integer = 3
+    Private Const CT_BRI As Integer = 4
+    Private Const CT_TF As Integer = 5
+
+    Private Shared Function Id(ByVal num As UInteger) As VU_ID
+        Dim v As New VU_ID
+        v.num_ = num
+        Return v
+    End Function
+
+    Private Shared Function ClassEntry(ByVal info As Byte(), ByVal dataType As Integer) As Falcon4EntityClassType
+        Dim c As New Falcon4EntityClassType
+        c.vuClassData.classInfo_ = info
+        c.dataType = dataType
+        Return c
+    End Function
+
+    ''' <summary>Unit data of class ct: slot 0 holds 3 elements, slot 1 holds 2 (flags per slot).</summary>
+    Private Shared Function UnitEntry(ByVal ct As Short, ByVal name As String, ByVal flags As Byte) As UnitClassDataType
+        Dim u As New UnitClassDataType
+        u.Index = ct
+        u.Name = name.ToCharArray()
+        u.VehicleType = New Short(15) {}
+        u.NumElements = New Integer(15) {}
+        u.ElementFlags = New Byte(15) {}
+        u.VehicleType(0) = 6 : u.NumElements(0) = 3 * 256 : u.ElementFlags(0) = flags
+        u.VehicleType(1) = 6 : u.NumElements(1) = 2 * 256
+        Return u
+    End Function
+
+    ''' <summary>A main window with the small database and an empty mission.</summary>
+    Private Shared Function NewMain() As fclsMain
+        Dim frm As New fclsMain
+        frm.intFileVer = 109
+        frm.classTableEntries = {ClassEntry({0, 0, 0, 0, 0, 0, 0, 0}, 0),
+                                 ClassEntry({3, 6, 1, 5, 0, 0, 0, 0}, 0),
+                                 ClassEntry({3, 6, 1, 1, 0, 0, 0, 0}, 1),
+                                 ClassEntry({3, 6, 1, 1, 0, 0, 0, 0}, 2),
+                                 ClassEntry({3, 6, 2, 7, 0, 0, 0, 0}, 3),
+                                 ClassEntry({4, 6, 1, 3, 0, 0, 0, 0}, 4),
+                                 ClassEntry({3, 7, 1, 1, 0, 0, 0, 0}, 0)}
+        frm.UnitDataEntries = {UnitEntry(CT_BAT, "Infantry Battalion", 0),
+                               UnitEntry(CT_SAM, "SAM Battalion", 2),
+                               UnitEntry(CT_AAA, "AAA Battalion", 4),
+                               UnitEntry(CT_BRI, "Infantry Brigade", 0),
+                               UnitEntry(CT_TF, "Naval Group", 0)}
+        frm.UnitTable = New BMSUtils.Unit() {}
+        frm.BattalionTable = New BMSUtils.Battalion() {}
+        frm.BrigadeTable = New BMSUtils.Brigade() {}
+        frm.TaskForceTable = New BMSUtils.TaskForce() {}
+        Return frm
+    End Function
+
+    ''' <summary>A battalion of the mission, in UnitTable and BattalionTable.</summary>
+    Private Shared Function AddBat(ByVal frm As fclsMain, ByVal ct As Integer, ByVal owner As Integer, ByVal nameId As Short) As Integer
+        Return frm.CreateBattalion(ct, owner, nameId, Id(0), 10, 20, False)
+    End Function
+
+    <Fact>
+    Public Sub CreateBattalion_PutsOneRecordIntoBothTablesAtTheObjective()
+        Using frm As fclsMain = NewMain()
+            Dim first As Integer = AddBat(frm, CT_BAT, 2, 5)
+            Dim nr As Integer = frm.CreateBattalion(CT_SAM, 3, 7, Id(4321), 100, 200, False)
+
+            Assert.Equal(1, nr)
+            Assert.Equal(2, frm.UnitTable.Length)
+            Dim bat As BMSUtils.Battalion = frm.BattalionTable(nr)
+            Assert.Same(bat, frm.UnitTable(frm.GetUnitNrinUnitTable(bat.id)))
+            Assert.Equal(CT_SAM + 100, CInt(bat.entityType))
+            Assert.Equal(3, CInt(bat.owner))
+            Assert.Equal(7, CInt(bat.name_id))
+            Assert.Equal(4321UI, bat.aobj.num_)
+            Assert.Equal(100, CInt(bat.x))
+            Assert.Equal(200, CInt(bat.dest_y))
+            ' Slot 0 holds 3 elements and slot 1 two: roster bits 11 and 10, binary 1011.
+            Assert.Equal(11, bat.roster)
+            ' Ids and CampIds are new: above those the mission has, in the non-volatile range.
+            Assert.True(bat.id.num_ > frm.BattalionTable(first).id.num_)
+            Assert.True(bat.id.num_ >= frm.FIRST_NON_VOLITILE_VU_ID_NUMBER)
+            Assert.NotEqual(frm.BattalionTable(first).campId, bat.campId)
+            Assert.Equal(nr, frm.GetBattalionNr(bat.id))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CreateBattalion_TypeOutsideTheClassTableAddsNothing()
+        Using frm As fclsMain = NewMain()
+            Assert.Equal(-1, frm.CreateBattalion(99, 1, 1, Id(0), 1, 1, True))
+            Assert.Empty(frm.UnitTable)
+            Assert.Empty(frm.BattalionTable)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CreateBrigadeAndTaskForce_TakeUnitDataIndexesAndAreFoundById()
+        Using frm As fclsMain = NewMain()
+            Dim bri As Integer = frm.CreateBrigade(3, 2, 9, Id(0), 5, 6)
+            Dim tf As Integer = frm.CreateTaskForce(4, 2, 3, 7, 8)
+            Assert.Equal(CT_BRI + 100, CInt(frm.BrigadeTable(bri).entityType))
+            Assert.Empty(frm.BrigadeTable(bri).element)
+            Assert.Equal(CT_TF + 100, CInt(frm.TaskForceTable(tf).entityType))
+            Assert.Equal(tf, frm.GetTaskForceNr(frm.TaskForceTable(tf).id))
+            Assert.Equal(-1, frm.GetBrigadeNr(frm.TaskForceTable(tf).id))
+            Assert.Equal(2, frm.UnitTable.Length)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DeleteBattalion_RemovesItFromBothTablesOnly()
+        Using frm As fclsMain = NewMain()
+            Dim a As Integer = AddBat(frm, CT_BAT, 1, 1)
+            Dim b As Integer = AddBat(frm, CT_BAT, 1, 2)
+            Dim keep As VU_ID = frm.BattalionTable(b).id
+            Dim gone As VU_ID = frm.BattalionTable(a).id
+
+            frm.DeleteBattalion(a)
+
+            Assert.Equal(-1, frm.GetBattalionNr(gone))
+            Assert.Equal(-1, frm.GetUnitNrinUnitTable(gone))
+            Assert.Equal(0, frm.GetBattalionNr(keep))
+            Assert.Single(frm.UnitTable)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DeleteBrigade_KeepsItsBattalionsWithoutParentUnlessAskedToDeleteThem()
+        Using frm As fclsMain = NewMain()
+            For Each inclBat As Boolean In {False, True}
+                Dim bri As Integer = frm.CreateBrigade(3, 1, 1, Id(0), 1, 1)
+                Dim bat As Integer = AddBat(frm, CT_BAT, 1, 1)
+                Dim batId As VU_ID = frm.BattalionTable(bat).id
+                frm.BattalionTable(bat).parent_id = frm.BrigadeTable(bri).id
+                frm.BrigadeTable(bri).element = {batId}
+                frm.BrigadeTable(bri).elements = 1
+
+                frm.DeleteBrigade(bri, inclBat)
+
+                Assert.Empty(frm.BrigadeTable)
+                If inclBat Then
+                    Assert.Equal(-1, frm.GetBattalionNr(batId))
+                Else
+                    Assert.Equal(0UI, frm.BattalionTable(frm.GetBattalionNr(batId)).parent_id.num_)
+                End If
+            Next
+            Assert.Single(frm.UnitTable)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FreeNames_TakeTheLowestNumberTheOwnerDoesNotUse()
+        Using frm As fclsMain = NewMain()
+            AddBat(frm, CT_BAT, 1, 1)
+            AddBat(frm, CT_BAT, 1, 2)
+            AddBat(frm, CT_BAT, 1, 4)
+            AddBat(frm, CT_BAT, 2, 3)
+            AddBat(frm, CT_SAM, 1, 1)
+            frm.CreateBrigade(3, 1, 1, Id(0), 1, 1)
+            frm.CreateTaskForce(4, 1, 2, 1, 1)
+
+            ' Battalion 3 belongs to another owner; air defence names count apart.
+            Assert.Equal(3, frm.FreeBattalionName(1, CT_BAT))
+            Assert.Equal(2, frm.FreeBattalionName(1, CT_AAA))
+            Assert.Equal(1, frm.FreeBattalionName(3, CT_BAT))
+            Assert.Equal(2, frm.FreeBrigadeName(1))
+            Assert.Equal(1, frm.FreeBrigadeName(2))
+            Assert.Equal("1", frm.FreeTaskForceName(1))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UnitIsSamOrAaa_LauncherMakesSamGunMakesAaaOtherwiseNeither()
+        Using frm As fclsMain = NewMain()
+            Assert.Equal(1, frm.UnitIsSamOrAaa(CT_SAM))
+            Assert.Equal(2, frm.UnitIsSamOrAaa(CT_AAA))
+            Assert.Equal(0, frm.UnitIsSamOrAaa(CT_BAT))
+            Assert.Equal(0, frm.UnitIsSamOrAaa(99))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RosterRules_PackTwoBitsPerSlotAndTallyThem()
+        Using frm As fclsMain = NewMain()
+            Assert.Equal(11, frm.MaxRoster(CT_BAT))
+            Assert.Equal(0, frm.MaxRoster(99))
+            Dim nr As Integer = AddBat(frm, CT_BAT, 1, 1)
+            frm.BattalionTable(nr).roster = &HC000000B
+            Assert.Equal(3 + 2 + 3, frm.GetBatVehTally(nr))
+        End Using
+    End Sub
+
+    <Theory>
+    <InlineData("12/3", True, 12UI)>
+    <InlineData("12/3", False, 3UI)>
+    <InlineData("1st Brigade (45/2)", True, 45UI)>
+    <InlineData("1st Brigade (45/2)", False, 2UI)>
+    <InlineData("Kunsan (42)", True, 42UI)>
+    <InlineData("Kunsan (42)", False, 0UI)>
+    <InlineData("No id", True, 0UI)>
+    Public Sub GetIdFromString_ReadsGridAndListIds(ByVal text As String, ByVal num As Boolean, ByVal expected As UInteger)
+        Using frm As fclsMain = NewMain()
+            Assert.Equal(expected, frm.GetIdFromString(text, num))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BuildDivisionData_GroupsByOwnerAndNumberAndSkipsBattalionsOfBrigades()
+        Using frm As fclsMain = NewMain()
+            Dim bri As Integer = frm.CreateBrigade(3, 1, 1, Id(0), 30, 40)
+            frm.BrigadeTable(bri).division = 7
+            Dim inBri As Integer = AddBat(frm, CT_BAT, 1, 1)
+            frm.BattalionTable(inBri).division = 7
+            frm.BattalionTable(inBri).parent_id = frm.BrigadeTable(bri).id
+            Dim alone As Integer = AddBat(frm, CT_BAT, 1, 2)
+            frm.BattalionTable(alone).division = 7
+            Dim other As Integer = AddBat(frm, CT_BAT, 2, 3)
+            frm.BattalionTable(other).division = 7
+            AddBat(frm, CT_BAT, 1, 4)
+
+            frm.BuildDivisionData()
+
+            Assert.Equal(2, frm.DivisionTable.Length)
+            Dim d As fclsMain.Division = frm.DivisionTable(0)
+            Assert.Equal(7, d.nid)
+            Assert.Equal(1, d.owner)
+            Assert.Equal(30, d.x)
+            Assert.Equal({frm.BrigadeTable(bri).id, frm.BattalionTable(alone).id}, d.element)
+            Assert.Equal(2, frm.DivisionTable(1).owner)
+            Assert.Equal("7th Division", frm.GetDivisionName(7))
+            Assert.Equal("", frm.GetDivisionName(0))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UnitsGrid_ListsOnlyTheKindOfTheFilterButton()
+        Using frm As fclsMain = NewMain()
+            AddBat(frm, CT_BAT, 1, 1)
+            AddBat(frm, CT_SAM, 1, 2)
+            frm.CreateTaskForce(4, 1, 3, 1, 1)
+            Dim dgvUnits As DataGridView = CType(frm.Controls.Find("dgvUnits", True)(0), DataGridView)
+            Dim setFilter As MethodInfo = GetType(fclsMain).GetMethod("SetUnitFilter", BindingFlags.NonPublic Or BindingFlags.Instance)
+
+            setFilter.Invoke(frm, New Object() {"Battalions"})
+            Assert.Equal(2, dgvUnits.Rows.Count)
+            Assert.Equal("Battalion", dgvUnits.Rows(0).Cells(6).Value)
+
+            setFilter.Invoke(frm, New Object() {"Taskforces"})
+            Assert.Equal(1, dgvUnits.Rows.Count)
+            Assert.Equal("3rd Naval Group", dgvUnits.Rows(0).Cells(1).Value)
+
+            setFilter.Invoke(frm, New Object() {"All"})
+            Assert.Equal(3, dgvUnits.Rows.Count)
+        End Using
+    End Sub
+
+End Class

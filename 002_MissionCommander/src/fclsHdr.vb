@@ -30,8 +30,15 @@ Partial Public Class fclsHdr
             lblParent.Text = "Parent: " & m_ParentNr & vbCrLf & _
                              "X: " & .minX & " to " & .maxX & "   Y: " & .minY & " to " & .maxY
             dgvLods.Rows.Clear()
+            ' A parent's LOD references index the header's LOD records, which say where each LOD
+            ' lies in the LOD file.
             For i As Integer = 0 To .Lods.Length - 1
-                dgvLods.Rows.Add(.Lods(i).Nr, .Lods(i).fileoffset, .Lods(i).filesize)
+                Dim Nr As Integer = .Lods(i).Nr
+                If Nr >= 0 And Nr < fclsMain.HDRTable.Lods.Length Then
+                    dgvLods.Rows.Add(Nr, fclsMain.HDRTable.Lods(Nr).fileoffset, fclsMain.HDRTable.Lods(Nr).filesize)
+                Else
+                    dgvLods.Rows.Add(Nr, "", "")
+                End If
             Next
         End With
     End Sub

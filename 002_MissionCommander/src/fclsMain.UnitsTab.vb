@@ -239,6 +239,23 @@ Partial Public Class fclsMain
         Draw()
     End Sub
 
+    ''' <summary>
+    ''' Opens the advanced (flag) options of the unit in the selected row; they work on the unit's
+    ''' record itself.
+    ''' </summary>
+    Private Sub btnAdvUnitOpt_Click(sender As Object, e As EventArgs) Handles btnAdvUnitOpt.Click
+        Dim id As VU_ID
+        If Not GetSelectedUnitId(id) Then Exit Sub
+        Dim frm As Form = Nothing
+        If GetBattalionNr(id) <> -1 Then frm = New fclsAdvBatOptions With {.BatNr = GetBattalionNr(id), .thisBattalion = BattalionTable(GetBattalionNr(id))}
+        If GetTaskForceNr(id) <> -1 Then frm = New fclsAdvTFOptions With {.TfNr = GetTaskForceNr(id), .thisTaskF = TaskForceTable(GetTaskForceNr(id))}
+        If GetFlightNr(id) <> -1 Then frm = New fclsAdvFltOptions With {.FltNr = GetFlightNr(id), .thisFlight = FlightTable(GetFlightNr(id))}
+        If GetPackageNr(id) <> -1 Then frm = New fclsAdvPackOptions With {.FltNr = GetPackageNr(id), .thisPackage = PackageTable(GetPackageNr(id))}
+        If frm Is Nothing Then Exit Sub
+        If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then FillUnits()
+        frm.Dispose()
+    End Sub
+
     Private Sub ToolStripMenuItem3_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem3.Click
         OpenSelectedUnit()
     End Sub

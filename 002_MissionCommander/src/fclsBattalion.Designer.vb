@@ -41,10 +41,13 @@ Partial Class fclsBattalion
         Me.cboAobj = New System.Windows.Forms.ComboBox()
         Me.lblParent = New System.Windows.Forms.Label()
         Me.btnAdvOptions = New System.Windows.Forms.Button()
+        Me.numWpt = New System.Windows.Forms.NumericUpDown()
+        Me.btnWaypoint = New System.Windows.Forms.Button()
         Me.btnDelete = New System.Windows.Forms.Button()
         Me.btnCancel = New System.Windows.Forms.Button()
         Me.btnApply = New System.Windows.Forms.Button()
         CType(Me.numDivision, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.numWpt, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'lblName
@@ -200,7 +203,7 @@ Partial Class fclsBattalion
         '
         Me.lblParent.Location = New System.Drawing.Point(12, 258)
         Me.lblParent.Name = "lblParent"
-        Me.lblParent.Size = New System.Drawing.Size(400, 20)
+        Me.lblParent.Size = New System.Drawing.Size(254, 20)
         Me.lblParent.TabIndex = 19
         Me.lblParent.Text = ""
         '
@@ -242,6 +245,24 @@ Partial Class fclsBattalion
         Me.btnApply.Text = "Apply"
         Me.btnApply.UseVisualStyleBackColor = True
         '
+        'numWpt
+        '
+        Me.numWpt.Location = New System.Drawing.Point(272, 256)
+        Me.numWpt.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
+        Me.numWpt.Name = "numWpt"
+        Me.numWpt.Size = New System.Drawing.Size(40, 20)
+        Me.numWpt.TabIndex = 24
+        Me.numWpt.Value = New Decimal(New Integer() {1, 0, 0, 0})
+        '
+        'btnWaypoint
+        '
+        Me.btnWaypoint.Location = New System.Drawing.Point(318, 254)
+        Me.btnWaypoint.Name = "btnWaypoint"
+        Me.btnWaypoint.Size = New System.Drawing.Size(94, 23)
+        Me.btnWaypoint.TabIndex = 25
+        Me.btnWaypoint.Text = "Waypoint"
+        Me.btnWaypoint.UseVisualStyleBackColor = True
+        '
         'fclsBattalion
         '
         Me.AcceptButton = Me.btnApply
@@ -249,6 +270,8 @@ Partial Class fclsBattalion
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.btnCancel
         Me.ClientSize = New System.Drawing.Size(424, 325)
+        Me.Controls.Add(Me.btnWaypoint)
+        Me.Controls.Add(Me.numWpt)
         Me.Controls.Add(Me.btnApply)
         Me.Controls.Add(Me.btnCancel)
         Me.Controls.Add(Me.btnDelete)
@@ -282,6 +305,7 @@ Partial Class fclsBattalion
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "Battalion"
         CType(Me.numDivision, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.numWpt, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -310,5 +334,7 @@ Partial Class fclsBattalion
     Friend WithEvents btnDelete As System.Windows.Forms.Button
     Friend WithEvents btnCancel As System.Windows.Forms.Button
     Friend WithEvents btnApply As System.Windows.Forms.Button
+    Friend WithEvents numWpt As System.Windows.Forms.NumericUpDown
+    Friend WithEvents btnWaypoint As System.Windows.Forms.Button
 End Class
 End Namespace

@@ -117,6 +117,18 @@ Partial Public Class fclsBattalion
         frm.Dispose()
     End Sub
 
+    ''' <summary>Shows the battalion's waypoint chosen in numWpt (1 is the first).</summary>
+    Private Sub btnWaypoint_Click(sender As Object, e As EventArgs) Handles btnWaypoint.Click
+        Dim Wpt As Integer = CInt(numWpt.Value) - 1
+        If Wpt >= fclsMain.BattalionTable(BatNr).waypoints.Length Then
+            MessageBox.Show("The Battalion has " & fclsMain.BattalionTable(BatNr).waypoints.Length & " waypoints.", "Message", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
+        Dim frm As New fclsWaypointsGnd With {.BattalionNr = BatNr, .Wpt = Wpt}
+        frm.ShowDialog()
+        frm.Dispose()
+    End Sub
+
     Private Sub btnDelete_Click(sender As Object, e As EventArgs) Handles btnDelete.Click
         If MessageBox.Show("Are you sure you want to delete this Battalion?", "Warning", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
             fclsMain.DeleteBattalion(BatNr)

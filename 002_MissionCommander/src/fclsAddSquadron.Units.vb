@@ -36,6 +36,9 @@ Partial Public Class fclsAddSquadron
         If cboAircraft.Items.Count > 0 Then cboAircraft.SelectedIndex = 0
         FillOffMapAb()
         FillCountry()
+        ' FillCountry picks the second team only when there are more than two; else the first
+        ' one is taken, so the airbase list is filled either way.
+        If cboCountry.SelectedIndex = -1 AndAlso cboCountry.Items.Count > 0 Then cboCountry.SelectedIndex = 0
         SetName()
         SetPatch()
         blnLoading = False

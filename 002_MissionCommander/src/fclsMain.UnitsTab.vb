@@ -131,9 +131,11 @@ Partial Public Class fclsMain
     ''' <summary>
     ''' Lists the mission's units in dgvUnits: those of the chosen kind (filter buttons), of the
     ''' chosen type (cboType) and owned by the chosen country, or by the second country too when
-    ''' "and" is checked. The first entry of each combo lists all.
+    ''' "and" is checked. The first entry of each combo lists all. The division table is rebuilt
+    ''' first, so it follows the units listed.
     ''' </summary>
     Public Sub FillUnits()
+        BuildDivisionData()
         If cboUnitCountry.Items.Count <> TeamTable.Length + 1 Then
             blnUnitFilling = True
             cboUnitCountry.Items.Clear()

@@ -122,6 +122,26 @@ Public Class UnitsTabTests
     End Sub
 
     <Fact>
+    Public Sub CreateSquadron_AddsItAtItsAirbaseAndToTheSquadronList()
+        Using frm As fclsMain = NewMain()
+            frm.SquadronTable = New BMSUtils.Squadron() {}
+            frm.CampaignTable(0).SquadInfo = New SquadUIInfo() {}
+            Dim nr As Integer = frm.CreateSquadron(1, 2, 1, 4, Id(77), 300, 400)
+
+            Dim sq As BMSUtils.Squadron = frm.SquadronTable(nr)
+            Assert.Equal(nr, frm.GetSquadNr(sq.id))
+            Assert.Same(sq, frm.UnitTable(frm.GetUnitNrinUnitTable(sq.id)))
+            Assert.Equal(CT_SAM + 100, CInt(sq.entityType))
+            Assert.Equal(77UI, sq.airbase_id.num_)
+            Assert.Equal(4, CInt(sq.squadron_patch))
+            Assert.Equal(300, CInt(sq.x))
+            Assert.Equal(0, frm.GetSquadNrinInfoTable(sq.id))
+            Assert.Equal("2", frm.FreeSquadronName(2))
+            Assert.Equal("1", frm.FreeSquadronName(1))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DeleteBattalion_RemovesItFromBothTablesOnly()
         Using frm As fclsMain = NewMain()
             Dim a As Integer = AddBat(frm, CT_BAT, 1, 1)

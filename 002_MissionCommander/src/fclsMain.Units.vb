@@ -12,7 +12,7 @@ Partial Public Class fclsMain
     ''' <summary>Unit type lists filter by the in-service year (Setup.ini YearOn).</summary>
     Public blnYearOn As Boolean = False
     ''' <summary>The service year the type lists filter on (Setup.ini YearSelected).</summary>
-    Public YearSelected As Integer = 2000
+    Public YearSelected As Integer = 2015
     ''' <summary>Last brigade template file (Setup.ini BrigadeSaveFile).</summary>
     Public LastBrigadeSaveFile As String = ""
     ''' <summary>Last unit export file (Setup.ini UnitExportFile).</summary>
@@ -46,10 +46,13 @@ Partial Public Class fclsMain
 #End Region
 
 #Region "Look-ups by id"
-    ''' <summary>Index of the battalion with this id in BattalionTable, -1 when there is none.</summary>
+    ''' <summary>
+    ''' Index of the battalion with this id in BattalionTable, -1 when there is none. Ids are
+    ''' matched by num_, as the lists the dialogs read ids from give creator 0.
+    ''' </summary>
     Public Function GetBattalionNr(ByVal id As VU_ID) As Integer
         For i As Integer = 0 To BattalionTable.Length - 1
-            If BattalionTable(i) IsNot Nothing AndAlso BattalionTable(i).id.num_ = id.num_ AndAlso BattalionTable(i).id.creator_ = id.creator_ Then Return i
+            If BattalionTable(i) IsNot Nothing AndAlso BattalionTable(i).id.num_ = id.num_ Then Return i
         Next
         Return -1
     End Function
@@ -57,7 +60,7 @@ Partial Public Class fclsMain
     ''' <summary>Index of the brigade with this id in BrigadeTable, -1 when there is none.</summary>
     Public Function GetBrigadeNr(ByVal id As VU_ID) As Integer
         For i As Integer = 0 To BrigadeTable.Length - 1
-            If BrigadeTable(i) IsNot Nothing AndAlso BrigadeTable(i).id.num_ = id.num_ AndAlso BrigadeTable(i).id.creator_ = id.creator_ Then Return i
+            If BrigadeTable(i) IsNot Nothing AndAlso BrigadeTable(i).id.num_ = id.num_ Then Return i
         Next
         Return -1
     End Function
@@ -65,7 +68,7 @@ Partial Public Class fclsMain
     ''' <summary>Index of the taskforce with this id in TaskForceTable, -1 when there is none.</summary>
     Public Function GetTaskForceNr(ByVal id As VU_ID) As Integer
         For i As Integer = 0 To TaskForceTable.Length - 1
-            If TaskForceTable(i) IsNot Nothing AndAlso TaskForceTable(i).id.num_ = id.num_ AndAlso TaskForceTable(i).id.creator_ = id.creator_ Then Return i
+            If TaskForceTable(i) IsNot Nothing AndAlso TaskForceTable(i).id.num_ = id.num_ Then Return i
         Next
         Return -1
     End Function
@@ -287,7 +290,7 @@ Partial Public Class fclsMain
     ''' <summary>Index of the carrier objective with this id in ObjectiveTable, -1 when none.</summary>
     Public Function GetCarrierObjNr(ByVal id As VU_ID) As Integer
         For i As Integer = 0 To ObjectiveTable.Length - 1
-            If ObjectiveTable(i).id.num_ = id.num_ AndAlso ObjectiveTable(i).id.creator_ = id.creator_ AndAlso IsCarrierObjective(i) Then Return i
+            If ObjectiveTable(i).id.num_ = id.num_ AndAlso IsCarrierObjective(i) Then Return i
         Next
         Return -1
     End Function
@@ -320,7 +323,7 @@ Partial Public Class fclsMain
         Dim SquadInfo = CampaignTable(0).SquadInfo
         If SquadInfo Is Nothing Then Return -1
         For i As Integer = 0 To SquadInfo.Length - 1
-            If SquadInfo(i).id.num_ = id.num_ AndAlso SquadInfo(i).id.creator_ = id.creator_ Then Return i
+            If SquadInfo(i).id.num_ = id.num_ Then Return i
         Next
         Return -1
     End Function

@@ -153,12 +153,12 @@ Partial Public Class fclsMain
     End Function
 
     ''' <summary>
-    ''' A SAM battalion is fixed (needs the objective's points) when its unit's movement type is 0
-    ''' (it cannot move). UnitNr is a unit data index.
+    ''' A SAM battalion is fixed (needs the objective's points) when its unit cannot move: its
+    ''' move speed is 0 or its move type is none (0). UnitNr is a unit data index.
     ''' </summary>
     Public Function SamBatIsFixed(ByVal UnitNr As Integer) As Boolean
         If UnitNr < 0 Or UnitNr >= UnitDataEntries.Length Then Return False
-        Return UnitDataEntries(UnitNr).MovementSpeed = 0
+        Return UnitDataEntries(UnitNr).MovementSpeed = 0 Or UnitDataEntries(UnitNr).MoveType = 0
     End Function
 
     ''' <summary>An objective whose obj_flags carry O_SAM_CAPABLE (bit 6) can take a SAM.</summary>
@@ -217,16 +217,18 @@ Partial Public Class fclsMain
         Dim DataNr As Integer = classTableEntries(ClassNr).dataType
         If DataNr < 0 Or DataNr >= ObjectDataEntries.Length Then Return 0
         Dim Count As Integer = 0
-        Dim Hdr As Integer = ObjectDataEntries(DataNr).PtDataIndex
-        ' A header's nextHeader of 0 ends the chain, as in the station runway scan.
-        Do While Hdr > 0 And Hdr < PtHeaderDataEntries.Length
+        Dim First As Integer = ObjectDataEntries(DataNr).PtDataIndex
+        ' As in the station runway scan: at most 11 headers from PtDataIndex on, up to the first
+        ' whose nextHeader is 0.
+        For Hdr As Integer = First To First + 10
+            If Hdr < 0 Or Hdr >= PtHeaderDataEntries.Length Then Exit For
             If PtHeaderDataEntries(Hdr).type = HeaderType Then
                 For n As Integer = PtHeaderDataEntries(Hdr).first To PtHeaderDataEntries(Hdr).first + PtHeaderDataEntries(Hdr).count - 1
                     If n >= 0 And n < PtDataEntriesExtended.Length AndAlso PtDataEntriesExtended(n).type = PtType Then Count += 1
                 Next
             End If
-            Hdr = PtHeaderDataEntries(Hdr).nextHeader
-        Loop
+            If PtHeaderDataEntries(Hdr).nextHeader = 0 Then Exit For
+        Next
         Return Count
     End Function
 

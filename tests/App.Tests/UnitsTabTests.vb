@@ -224,6 +224,32 @@ Public Class UnitsTabTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub GetObjPtCount_CountsPointsOfTheKindInTheObjectivesHeaderChain()
+        Using frm As fclsMain = NewMain()
+            ' Objective class 6 uses objective data 0, whose headers start at 1: a SAM header
+            ' (type 4) with two SAM points and a radar point, then an AAA header that ends the chain.
+            ' Header 3 lies after the end and is not counted.
+            Dim obj As New ObjClassDataType
+            obj.PtDataIndex = 1
+            frm.ObjectDataEntries = {obj}
+            Dim hdr(3) As PtHeaderDataType
+            hdr(1).type = 4 : hdr(1).first = 0 : hdr(1).count = 3 : hdr(1).nextHeader = 2
+            hdr(2).type = 6 : hdr(2).first = 3 : hdr(2).count = 1 : hdr(2).nextHeader = 0
+            hdr(3).type = 4 : hdr(3).first = 0 : hdr(3).count = 3
+            frm.PtHeaderDataEntries = hdr
+            Dim pts(3) As PtDataTypeExtended
+            pts(0).type = 4 : pts(1).type = 7 : pts(2).type = 4 : pts(3).type = 6
+            frm.PtDataEntriesExtended = pts
+
+            Assert.Equal(2, frm.GetObjPtCount(6, 4, 4))
+            Assert.Equal(1, frm.GetObjPtCount(6, 4, 7))
+            Assert.Equal(1, frm.GetObjPtCount(6, 6, 6))
+            Assert.Equal(0, frm.GetObjPtCount(6, 14, 16))
+            Assert.Equal(0, frm.GetObjPtCount(99, 4, 4))
+        End Using
+    End Sub
+
     <Theory>
     <InlineData("12/3", True, 12UI)>
     <InlineData("12/3", False, 3UI)>

@@ -266,6 +266,15 @@ Partial Public Class fclsMain
         DeleteSelectedUnit()
     End Sub
 
+    ''' <summary>A right click on a unit row selects it and opens the unit menu (Open, Delete).</summary>
+    Private Sub dgvUnits_MouseClick(sender As Object, e As MouseEventArgs) Handles dgvUnits.MouseClick
+        If e.Button <> MouseButtons.Right Then Exit Sub
+        Dim Row As Integer = dgvUnits.HitTest(e.X, e.Y).RowIndex
+        If Row = -1 Then Exit Sub
+        dgvUnits.CurrentCell = dgvUnits.Rows(Row).Cells(Column5.Index)
+        cmsUnits.Show(dgvUnits, e.Location)
+    End Sub
+
     Private Sub dgvUnits_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles dgvUnits.MouseDoubleClick
         If dgvUnits.HitTest(e.X, e.Y).RowIndex <> -1 Then OpenSelectedUnit()
     End Sub

@@ -40,6 +40,9 @@ Partial Public Class fclsMain
         End Get
     End Property
 
+    ''' <summary>The TeamTable the team lists and the Campaign tab show; a new table (another mission, a team added or deleted) fills them again.</summary>
+    Private m_ShownTeamTable As Team()
+
     ''' <summary>True while the Teams tab is being filled, so the boxes' change events write nothing back.</summary>
     Private m_blnFillingTeams As Boolean
 #End Region
@@ -103,11 +106,12 @@ Partial Public Class fclsMain
 
 #Region "Fill"
     ''' <summary>
-    ''' Fills the Teams tab with team SelTeam. When the team lists do not match TeamTable (a newly
-    ''' read mission, a team added or deleted) the lists and the Campaign tab are filled first.
+    ''' Fills the Teams tab with team SelTeam. For a TeamTable not shown yet (a newly read mission,
+    ''' a team added or deleted) the team lists and the Campaign tab are filled first.
     ''' </summary>
     Public Sub FillTeams()
-        If cboCountry.Items.Count <> TeamTable.Length Then
+        If TeamTable IsNot m_ShownTeamTable Then
+            m_ShownTeamTable = TeamTable
             FillTeamNames()
             FillCamp()
         End If

@@ -730,25 +730,25 @@ Public Class fclsFed
                 ElseIf Selection = "Set No Damage" Then
                     ' A missing delta record is created first, and ObjDeltaRow is refreshed before
                     ' SetFeatureStatus needs it.
-                    If fclsMain.CheckForObjDelta(ObjectId) = 0 Then
+                    If fclsMain.CheckForObjDelta(ObjectId) = -1 Then
                         fclsMain.CreateObjDelta(ObjectId)
                     End If
                     FindObjDeltaRow()
                     SetFeatureStatus(i, 0)
                 ElseIf Selection = "Set Destroyed" Then
-                    If fclsMain.CheckForObjDelta(ObjectId) = 0 Then
+                    If fclsMain.CheckForObjDelta(ObjectId) = -1 Then
                         fclsMain.CreateObjDelta(ObjectId)
                     End If
                     FindObjDeltaRow()
                     SetFeatureStatus(i, 3)
                 ElseIf Selection = "Set Damaged" Then
-                    If fclsMain.CheckForObjDelta(ObjectId) = 0 Then
+                    If fclsMain.CheckForObjDelta(ObjectId) = -1 Then
                         fclsMain.CreateObjDelta(ObjectId)
                     End If
                     FindObjDeltaRow()
                     SetFeatureStatus(i, 2)
                 ElseIf Selection = "Set Repaired" Then
-                    If fclsMain.CheckForObjDelta(ObjectId) = 0 Then
+                    If fclsMain.CheckForObjDelta(ObjectId) = -1 Then
                         fclsMain.CreateObjDelta(ObjectId)
                     End If
                     FindObjDeltaRow()

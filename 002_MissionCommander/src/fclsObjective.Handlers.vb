@@ -200,6 +200,7 @@ Partial Public Class fclsObjective
         cboParentId.SelectedIndex = If(Obj.parent.num_ = 0 Or intParent = -1, 0, intParent + 1)
 
         chbHasRadarData.Checked = Obj.hasRadarData <> 0
+        grpRadarMetrics.Enabled = chbHasRadarData.Checked
         For i As Integer = 0 To RadarBoxes.Length - 1
             RadarBoxes(i).Text = CStr(Obj.detect_ratio(i))
         Next

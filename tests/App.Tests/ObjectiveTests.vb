@@ -1,0 +1,156 @@
+Imports BMSUtils
+Imports MissionCommander
+
+''' <summary>
+''' Objectives: delta records (create, find, damage, clean, export/import), feature status in both
+''' fStatus layouts, link cost and the bounds of a map area edit.
+''' </summary>
+Public Class ObjectiveTests
+
+    Private Shared Function NewObjective(ByVal num As UInteger, ByVal x As Short, ByVal y As Short, ByVal owner As Byte) As Objective
+        Dim Obj As New Objective(New Byte(1300) {}, 0, 109, 0)
+        Obj.id.num_ = num
+        Obj.x = x
+        Obj.y = y
+        Obj.owner = owner
+        Obj.fStatus = New Byte(3) {}
+        Return Obj
+    End Function
+
+    ''' <summary>
+    ''' A main form holding three objectives of team 1 at (10,10), (20,20) and (30,30), file
+    ''' version 109, not a scenario.
+    ''' </summary>
+    Private Shared Function NewMain() As fclsMain
+        Dim f As New fclsMain()
+        f.intFileVer = 109
+        f.IsScenario = False
+        f.ObjectiveTable = New Objective() {NewObjective(1, 10, 10, 1), NewObjective(2, 20, 20, 1), NewObjective(3, 30, 30, 1)}
+        f.ObjectiveDeltaTable = New ObjectiveDeltas() {}
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub CreateObjDelta_DamagedObjective_IsFoundWithItsDamage()
+        Dim f As fclsMain = NewMain()
+        Dim id As F4Structs.VU_ID = f.ObjectiveTable(1).id
+        Assert.Equal(-1, f.CheckForObjDelta(id))
+
+        Dim p As Integer = f.CreateObjDelta(id)
+        f.ObjectiveDeltaTable(p).fStatus(2) = fclsMain.FEATURE_DESTROYED
+
+        Assert.Equal(p, f.CheckForObjDelta(id))
+        Assert.Equal(p, f.CreateObjDelta(id))
+        Assert.Single(f.ObjectiveDeltaTable)
+        Assert.True(f.ObjHasDamage(id))
+        Assert.False(f.ObjHasDamage(f.ObjectiveTable(0).id))
+    End Sub
+
+    <Fact>
+    Public Sub CleanObjDeltas_KeepsOnlyOwnerChangesAndDamage()
+        Dim f As fclsMain = NewMain()
+        f.CreateObjDelta(f.ObjectiveTable(0).id)
+        Dim pOwner As Integer = f.CreateObjDelta(f.ObjectiveTable(1).id)
+        f.ObjectiveDeltaTable(pOwner).owner = 2
+        Dim pDamage As Integer = f.CreateObjDelta(f.ObjectiveTable(2).id)
+        f.ObjectiveDeltaTable(pDamage).fStatus(0) = fclsMain.FEATURE_DAMAGED
+
+        f.CleanObjDeltas()
+
+        Assert.Equal(2, f.ObjectiveDeltaTable.Length)
+        Assert.Equal(-1, f.CheckForObjDelta(f.ObjectiveTable(0).id))
+        Assert.NotEqual(-1, f.CheckForObjDelta(f.ObjectiveTable(1).id))
+        Assert.NotEqual(-1, f.CheckForObjDelta(f.ObjectiveTable(2).id))
+    End Sub
+
+    <Fact>
+    Public Sub CleanObjDeltas_DropsDeltaOfDeletedObjective()
+        Dim f As fclsMain = NewMain()
+        Dim p As Integer = f.CreateObjDelta(f.ObjectiveTable(2).id)
+        f.ObjectiveDeltaTable(p).owner = 2
+        f.DeleteObjective(2)
+        f.CleanObjDeltas()
+        Assert.Empty(f.ObjectiveDeltaTable)
+    End Sub
+
+    <Fact>
+    Public Sub GetFeatureStatus_ReadsBothLayouts()
+        Dim f As fclsMain = NewMain()
+        Dim p As Integer = f.CreateObjDelta(f.ObjectiveTable(0).id)
+        ' Feature 5 in the packed layout is byte 1, bits 2 and 3.
+        f.ObjectiveDeltaTable(p).fStatus = New Byte() {0, &HC, 0, 0}
+        f.intFileVer = 100
+        Assert.Equal(fclsMain.FEATURE_DESTROYED, f.GetFeatureStatus(p, 5))
+        Assert.Equal(fclsMain.FEATURE_NO_DAMAGE, f.GetFeatureStatus(p, 4))
+        Assert.Equal(fclsMain.FEATURE_NO_DAMAGE, f.GetFeatureStatus(p, 99))
+        f.intFileVer = 107
+        Assert.Equal(&HC, f.GetFeatureStatus(p, 1))
+        Assert.Equal(fclsMain.FEATURE_NO_DAMAGE, f.GetFeatureStatus(p, 5))
+    End Sub
+
+    <Fact>
+    Public Sub ExportThenImportObjDeltas_GivesTheSameList()
+        Dim f As fclsMain = NewMain()
+        Dim p As Integer = f.CreateObjDelta(f.ObjectiveTable(1).id)
+        f.ObjectiveDeltaTable(p).owner = 2
+        f.ObjectiveDeltaTable(p).fStatus(3) = 2
+        Dim strFile As String = Path.GetTempFileName()
+        Try
+            f.ExportObjDeltas(strFile)
+            f.ObjectiveDeltaTable = New ObjectiveDeltas() {}
+            Assert.Equal(1, f.ImportObjDeltas(strFile))
+        Finally
+            File.Delete(strFile)
+        End Try
+        Assert.Single(f.ObjectiveDeltaTable)
+        Assert.Equal(2UI, f.ObjectiveDeltaTable(0).id.num_)
+        Assert.Equal(CByte(2), f.ObjectiveDeltaTable(0).owner)
+        Assert.Equal(New Byte() {0, 0, 0, 2}, f.ObjectiveDeltaTable(0).fStatus)
+    End Sub
+
+    <Fact>
+    Public Sub GetCost_GrowsWithDistanceWithinTheSliderRange()
+        Dim f As New fclsMain()
+        Assert.Equal(255, f.GetCost(10, 0))
+        Assert.True(f.GetCost(30, 2) < f.GetCost(60, 2))
+        Assert.True(f.GetCost(30, 1) > f.GetCost(30, 2))
+        Assert.Equal(1, f.GetCost(0, 5))
+        Assert.Equal(254, f.GetCost(5000, 1))
+    End Sub
+
+    <Fact>
+    Public Sub SetOwnerSelArea_ChangesOnlyObjectivesInsideTheBox()
+        Dim f As fclsMain = NewMain()
+        ' The box edges count as inside: (10,10) and (20,20) are in, (30,30) is out.
+        f.SetOwnerSelArea(10, 10, 20, 20, 2, -1)
+        Assert.Equal(2, f.GetObjCurrentOwner(f.ObjectiveTable(0).id))
+        Assert.Equal(2, f.GetObjCurrentOwner(f.ObjectiveTable(1).id))
+        Assert.Equal(1, f.GetObjCurrentOwner(f.ObjectiveTable(2).id))
+        ' Outside a scenario the objective keeps its owner and the delta carries the new one.
+        Assert.Equal(CByte(1), f.ObjectiveTable(0).owner)
+        Assert.Equal(2, f.ObjectiveDeltaTable.Length)
+    End Sub
+
+    <Fact>
+    Public Sub SetOwnerSelArea_BackToOwnOwner_RemovesTheDelta()
+        Dim f As fclsMain = NewMain()
+        f.SetOwnerSelArea(0, 0, 15, 15, 2, -1)
+        f.SetOwnerSelArea(0, 0, 15, 15, 1, -1)
+        Assert.Empty(f.ObjectiveDeltaTable)
+    End Sub
+
+    <Fact>
+    Public Sub DeleteObjective_RemovesLinksToIt()
+        Dim f As fclsMain = NewMain()
+        Dim Link As New Objective.LinkData
+        Link.id = f.ObjectiveTable(2).id
+        Link.costs = New Byte(6) {}
+        f.ObjectiveTable(0).link_data = New Objective.LinkData() {Link}
+        f.ObjectiveTable(0).links = 1
+        f.DeleteObjective(2)
+        Assert.Equal(2, f.ObjectiveTable.Length)
+        Assert.Empty(f.ObjectiveTable(0).link_data)
+        Assert.Equal(CByte(0), f.ObjectiveTable(0).links)
+    End Sub
+
+End Class

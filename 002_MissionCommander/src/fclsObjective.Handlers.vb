@@ -318,6 +318,13 @@ Partial Public Class fclsObjective
 
         If AddObj Then
             If cboOwner.SelectedIndex >= 0 Then Obj.owner = CByte(cboOwner.SelectedIndex)
+            ' A new objective gets a status slot for every feature of its class: one byte each from
+            ' file version 107, four to a byte before.
+            If ObjDataNr >= 0 And ObjDataNr < fclsMain.ObjectDataEntries.Length Then
+                Dim n As Integer = fclsMain.ObjectDataEntries(ObjDataNr).Features
+                Obj.fStatus = New Byte(If(fclsMain.intFileVer >= 107, n, (n + 3) \ 4) - 1) {}
+                Obj.numStatuses = CByte(Obj.fStatus.Length)
+            End If
             ReDim Preserve fclsMain.ObjectiveTable(fclsMain.ObjectiveTable.Length)
             Nr = fclsMain.ObjectiveTable.Length - 1
             fclsMain.ObjectiveTable(Nr) = Obj

@@ -12,6 +12,10 @@ Partial Public Class fclsObjective
     ''' Class table entry of each cboSubType item, in item order.
     ''' </summary>
     Private SubTypeEntries As New List(Of Integer)
+    ''' <summary>
+    ''' Links made both ways: on Apply each linked objective gets the same link back to this one.
+    ''' </summary>
+    Private BackLinks As New List(Of Objective.LinkData)
     Private ObjFlagBits As New Dictionary(Of CheckBox, UInteger)
     Private BaseFlagBits As New Dictionary(Of CheckBox, Integer)
     Private m_ObjFlags As UInteger
@@ -333,7 +337,31 @@ Partial Public Class fclsObjective
             fclsMain.SetObjOwner(Nr, cboOwner.SelectedIndex, -1)
             fclsMain.CleanObjDeltas()
         End If
+        WriteBackLinks()
         DialogResult = DialogResult.OK
+    End Sub
+
+    ''' <summary>
+    ''' Gives each objective linked both ways the link back to this one (replacing an earlier one),
+    ''' as long as it has fewer than eight links.
+    ''' </summary>
+    Private Sub WriteBackLinks()
+        For Each Link As Objective.LinkData In BackLinks
+            Dim intOther As Integer = fclsMain.GetObjNr(Link.id)
+            If intOther = -1 Or intOther = Nr Then Continue For
+            Dim Back As New Objective.LinkData
+            Back.id = thisObjective.id
+            Back.costs = CType(Link.costs.Clone(), Byte())
+            Dim Others As New List(Of Objective.LinkData)(fclsMain.ObjectiveTable(intOther).link_data)
+            Dim intBack As Integer = Others.FindIndex(Function(l) l.id.num_ = Back.id.num_)
+            If intBack <> -1 Then
+                Others(intBack) = Back
+            ElseIf Others.Count < 8 Then
+                Others.Add(Back)
+            End If
+            fclsMain.ObjectiveTable(intOther).link_data = Others.ToArray()
+            fclsMain.ObjectiveTable(intOther).links = CByte(Others.Count)
+        Next
     End Sub
 
     Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
@@ -562,8 +590,8 @@ Partial Public Class fclsObjective
 
     ''' <summary>
     ''' Opens the link dialog for link Index (-1 adds one). The dialog's costs follow the record's
-    ''' order (foot, wheeled, tracked, low air, air, naval, rail). A link made both ways is also
-    ''' written into the other objective, which then links back here.
+    ''' order (foot, wheeled, tracked, low air, air, naval, rail). A link made both ways is kept
+    ''' for Apply, which writes it into the other objective too.
     ''' </summary>
     Private Sub EditLink(ByVal Index As Integer)
         Dim frm As New fclsObjLinks
@@ -594,22 +622,9 @@ Partial Public Class fclsObjective
             ObjLinks(Index) = Link
         End If
 
-        If frm.LinkBoth And Not AddObj Then
-            Dim intOther As Integer = fclsMain.GetObjNr(Link.id)
-            If intOther <> -1 Then
-                Dim Back As New Objective.LinkData
-                Back.id = thisObjective.id
-                Back.costs = CType(Link.costs.Clone(), Byte())
-                Dim Others As New List(Of Objective.LinkData)(fclsMain.ObjectiveTable(intOther).link_data)
-                Dim intBack As Integer = Others.FindIndex(Function(l) l.id.num_ = Back.id.num_)
-                If intBack <> -1 Then
-                    Others(intBack) = Back
-                ElseIf Others.Count < 8 Then
-                    Others.Add(Back)
-                End If
-                fclsMain.ObjectiveTable(intOther).link_data = Others.ToArray()
-                fclsMain.ObjectiveTable(intOther).links = CByte(Others.Count)
-            End If
+        If frm.LinkBoth Then
+            BackLinks.RemoveAll(Function(l) l.id.num_ = Link.id.num_)
+            BackLinks.Add(Link)
         End If
         FillLinks()
     End Sub

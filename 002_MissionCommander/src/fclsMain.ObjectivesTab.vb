@@ -331,7 +331,7 @@ Partial Public Class fclsMain
         frm.StartY = BoxStartY
         frm.EndX = BoxEndX
         frm.EndY = BoxEndY
-        frm.Show(Me)
+        frm.ShowDialog(Me)
     End Sub
 
     ''' <summary>

@@ -299,7 +299,7 @@ Partial Public Class fclsObjective
         If IsNumeric(txtSpotted.Text) Then Obj.spotted = CShort(txtSpotted.Text)
         Obj.spotTime = SpotTime
         Obj.obj_flags = m_ObjFlags
-        Obj.baseFlags = CShort(m_BaseFlags)
+        Obj.baseFlags = BitConverter.ToInt16(BitConverter.GetBytes(m_BaseFlags), 0)
         If cboName.SelectedIndex >= 0 Then
             Obj.nameId = CShort(cboName.SelectedIndex)
             ' A changed name is written into the objective strings, which are saved with them.

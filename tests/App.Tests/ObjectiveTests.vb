@@ -19,7 +19,7 @@ Public Class ObjectiveTests
 
     ''' <summary>
     ''' A main form holding three objectives of team 1 at (10,10), (20,20) and (30,30), file
-    ''' version 109, not a scenario.
+    ''' version 109, not a scenario, with an empty database.
     ''' </summary>
     Private Shared Function NewMain() As fclsMain
         Dim f As New fclsMain()
@@ -27,6 +27,9 @@ Public Class ObjectiveTests
         f.IsScenario = False
         f.ObjectiveTable = New Objective() {NewObjective(1, 10, 10, 1), NewObjective(2, 20, 20, 1), NewObjective(3, 30, 30, 1)}
         f.ObjectiveDeltaTable = New ObjectiveDeltas() {}
+        ' An empty database, as loaded before a mission.
+        f.classTableEntries = New F4Structs.Falcon4EntityClassType() {}
+        f.VehicleDataEntries = New F4Structs.VehicleClassDataType() {}
         Return f
     End Function
 

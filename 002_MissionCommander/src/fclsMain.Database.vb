@@ -210,10 +210,13 @@ Partial Public Class fclsMain
         Return 0
     End Function
 
-    ''' <summary>Index in UnitTable of the unit with this id; -1 when the mission has none.</summary>
+    ''' <summary>
+    ''' Index in UnitTable of the unit with this id (matched by num_, as the other look-ups by id);
+    ''' -1 when the mission has none.
+    ''' </summary>
     Public Function GetUnitNrinUnitTable(ByVal id As BMSUtils.F4Structs.VU_ID) As Integer
         For i As Integer = 0 To UnitTable.Length - 1
-            If UnitTable(i).id.num_ = id.num_ AndAlso UnitTable(i).id.creator_ = id.creator_ Then Return i
+            If UnitTable(i).id.num_ = id.num_ Then Return i
         Next
         Return -1
     End Function

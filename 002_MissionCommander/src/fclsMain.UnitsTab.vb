@@ -225,6 +225,8 @@ Partial Public Class fclsMain
             frm.ShowDialog()
             frm.Dispose()
         End If
+        If GetFlightNr(id) <> -1 Then OpenFlight(GetFlightNr(id))
+        If GetPackageNr(id) <> -1 Then OpenSelection()
         FillUnits()
     End Sub
 
@@ -237,6 +239,7 @@ Partial Public Class fclsMain
         If GetBrigadeNr(id) <> -1 Then DeleteBrigade(GetBrigadeNr(id))
         If GetBattalionNr(id) <> -1 Then DeleteBattalion(GetBattalionNr(id))
         If GetTaskForceNr(id) <> -1 Then DeleteTaskForce(GetTaskForceNr(id))
+        If GetFlightNr(id) <> -1 Then DeleteFlight(GetFlightNr(id))
         FillUnits()
         Draw()
     End Sub
@@ -264,6 +267,27 @@ Partial Public Class fclsMain
 
     Private Sub ToolStripMenuItem4_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem4.Click
         DeleteSelectedUnit()
+    End Sub
+
+    ''' <summary>
+    ''' Clone Flight: clones the flight in the selected row into a new package (No) or into the
+    ''' package picked in the dialog (Yes), with the dialog's callsign.
+    ''' </summary>
+    Private Sub ToolStripMenuItem5_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem5.Click
+        Dim id As VU_ID
+        If Not GetSelectedUnitId(id) Then Exit Sub
+        Dim Nr As Integer = GetFlightNr(id)
+        If Nr = -1 Then Exit Sub
+        Dim frm As New fclsCloneFlight
+        frm.FlightTab(0) = FlightTable(Nr)
+        Select Case frm.ShowDialog()
+            Case Windows.Forms.DialogResult.No
+                CloneFlight(Nr, -1, frm.Callsign_ID, frm.Callsign_Num)
+            Case Windows.Forms.DialogResult.Yes
+                If GetPackageNr(frm.MoveToPack) <> -1 Then CloneFlight(Nr, GetPackageNr(frm.MoveToPack), frm.Callsign_ID, frm.Callsign_Num)
+        End Select
+        frm.Dispose()
+        FillUnits()
     End Sub
 
     ''' <summary>A right click on a unit row selects it and opens the unit menu (Open, Delete).</summary>

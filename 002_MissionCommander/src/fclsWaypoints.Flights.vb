@@ -530,26 +530,36 @@ Partial Public Class fclsWaypoints
 
     End Sub
 
+    ''' <summary>
+    ''' Marks departure field Field as the one numDepart edits; as for the arrival, the range runs one
+    ''' past each end so that stepping past a limit wraps.
+    ''' </summary>
+    Private Sub SelectDepartField(ByVal Field As Label, ByVal Min As Integer, ByVal Max As Integer)
+        For Each lbl As Label In New Label() {lblDepartDay, lblDepartHour, lblDepartMin, lblDepartSec}
+            lbl.ForeColor = If(lbl Is Field, fclsMain.TimeColor, Color.Black)
+        Next
+        numDepart.Minimum = Min
+        numDepart.Maximum = Max
+        numDepart.Value = CInt(Field.Text)
+        numDepart.Visible = True
+        numDepart.Focus()
+    End Sub
+
     Private Sub lblDepartDay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblDepartDay.Click
-
+        SelectDepartField(lblDepartDay, 1, 15)
     End Sub
+
     Private Sub lblDepartHour_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblDepartHour.Click
-
+        SelectDepartField(lblDepartHour, -1, 24)
     End Sub
+
     Private Sub lblDepartMin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblDepartMin.Click
-        Call DepartMin()
-
-    End Sub
-    Private Sub DepartMin()
+        SelectDepartField(lblDepartMin, -1, 60)
     End Sub
 
     Private Sub lblDepartSec_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDepartSec.Click
-        Call DepartSec()
+        SelectDepartField(lblDepartSec, -1, 60)
     End Sub
-    Private Sub DepartSec()
-
-    End Sub
-
 
     ''' <summary>
     ''' Writes Depart directly, without SinkTime or recalculation of the neighbours.
@@ -800,123 +810,6 @@ Partial Public Class fclsWaypoints
         TimeLock()
         SpeedLock()
     End Sub
-    Private Sub FillWptFlagsOld()
-
-        Dim intflag As UInteger = m_Waypoints(m_SelWpt).Flags
-        Dim m_arr() As Integer = {CInt(intflag)}
-        Dim bit As New System.Collections.BitArray(m_arr)
-        Dim strAllBits As String = "" ' The string containing all the bits
-        Dim intCounter As Integer = 0 ' This counter you use to count bits. You add "," every 4 bits just to make it nicer
-        Dim i As Integer ' Counter
-        For i = 0 To bit.Length - 1
-            intCounter = intCounter + 1
-            If intCounter = 5 Or intCounter = 9 Or intCounter = 13 Or intCounter = 17 Or intCounter = 21 Or intCounter = 25 Or intCounter = 29 Then strAllBits = strAllBits + ","
-            If bit(i) Then
-                strAllBits = strAllBits + "1"
-            Else
-                strAllBits = strAllBits + "0"
-            End If
-        Next
-        If bit(0) Then
-            chbTarget.Checked = True
-        Else
-            chbTarget.Checked = False
-        End If
-        If bit(1) Then
-            chbAssemble.Checked = True
-        Else
-            chbAssemble.Checked = False
-        End If
-        If bit(2) Then
-            chbBreakPoint.Checked = True
-        Else
-            chbBreakPoint.Checked = False
-        End If
-        If bit(3) Then
-            chbIP.Checked = True
-        Else
-            chbIP.Checked = False
-        End If
-        If bit(4) Then
-            chbTurnPoint.Checked = True
-        Else
-            chbTurnPoint.Checked = False
-        End If
-        If bit(5) Then
-            chbCP.Checked = True
-        Else
-            chbCP.Checked = False
-        End If
-        If bit(6) Then
-            chbRepeat.Checked = True
-        Else
-            chbRepeat.Checked = False
-        End If
-        If bit(7) Then
-            chbTakeoff.Checked = True
-        Else
-            chbTakeoff.Checked = False
-        End If
-        If bit(8) Then
-            chbLand.Checked = True
-        Else
-            chbLand.Checked = False
-        End If
-        If bit(9) Then
-            chbDivert.Checked = True
-        Else
-            chbDivert.Checked = False
-        End If
-        If bit(10) Then
-            chbAlternate.Checked = True
-        Else
-            chbAlternate.Checked = False
-        End If
-        If bit(11) Then
-            chbHoldCurrent.Checked = True
-        Else
-            chbHoldCurrent.Checked = False
-        End If
-        If bit(12) Then
-            chbRepeatCont.Checked = True
-        Else
-            chbRepeatCont.Checked = False
-        End If
-        If bit(13) Then
-            chbInPackage.Checked = True
-        Else
-            chbInPackage.Checked = False
-        End If
-        If bit(14) Then
-            chbTimeLocked.Checked = True
-        Else
-            chbTimeLocked.Checked = False
-        End If
-        If bit(15) Then
-            chbSpeedLocked.Checked = True
-        Else
-            chbSpeedLocked.Checked = False
-        End If
-        If bit(16) Then
-            chbRefuelInfo.Checked = True
-        Else
-            chbRefuelInfo.Checked = False
-        End If
-        If bit(17) Then
-            chbReqHelp.Checked = True
-        Else
-            chbReqHelp.Checked = False
-        End If
-        If bit(18) Then
-            chbFuelTiming.Checked = True
-        Else
-            chbFuelTiming.Checked = False
-        End If
-        lblFlagDec.Text = m_Waypoints(m_SelWpt).Flags
-        lblFlagHex.Text = "0x" & Hex(m_Waypoints(m_SelWpt).Flags)
-
-    End Sub
-
     Private Function StatusText(ByVal Status As Integer) As String
 
         Dim intd As String = ""

@@ -1,0 +1,161 @@
+Imports MissionCommander
+Imports BMSUtils.F4Structs
+Imports BMSUtils.F4Enums
+
+''' <summary>
+''' Flights and packages: the waypoint flag and time shift rules of the flight editor, and the
+''' package membership, clone, delete and look-up rules of fclsMain. The fclsMain tests open a
+''' form, so they run under xvfb-run.
+''' </summary>
+Public Class FlightTests
+
+    Private Const VER As Integer = 109
+
+    Private Shared Function Id(ByVal num As UInteger) As VU_ID
+        Dim v As New VU_ID
+        v.num_ = num
+        Return v
+    End Function
+
+    Private Shared Function Wpt(ByVal arrive As UInteger, ByVal flags As Integer) As BMSUtils.Waypoint
+        Dim w As New BMSUtils.Waypoint(New Byte(200) {}, 0, VER)
+        w.Arrive = arrive
+        w.Depart = arrive + 500UI
+        w.Flags = flags
+        Return w
+    End Function
+
+    Private Shared Function NewFlight(ByVal num As UInteger, ByVal pack As UInteger) As BMSUtils.Flight
+        Dim f As New BMSUtils.Flight(New Byte(1300) {}, 0, VER)
+        f.id = Id(num)
+        f.campId = CShort(num)
+        f.package = Id(pack)
+        f.callsign_id = 1
+        f.callsign_num = 1
+        f.waypoints = {Wpt(1000, 0), Wpt(2000, 0)}
+        Return f
+    End Function
+
+    Private Shared Function NewPackage(ByVal num As UInteger, ByVal nameId As Short, ByVal ParamArray flights As UInteger()) As BMSUtils.Package
+        Dim p As New BMSUtils.Package(New Byte(1300) {}, 0, VER)
+        p.id = Id(num)
+        p.campId = CShort(num)
+        p.name_id = nameId
+        p.element = flights.Select(Function(n) Id(n)).ToArray()
+        p.elements = CByte(flights.Length)
+        Return p
+    End Function
+
+    ''' <summary>A main window whose mission holds these flights and packages (also in UnitTable).</summary>
+    Private Shared Function NewMain(ByVal flights As BMSUtils.Flight(), ByVal packages As BMSUtils.Package()) As fclsMain
+        Dim frm As New fclsMain
+        frm.intFileVer = VER
+        frm.FlightTable = flights
+        frm.PackageTable = packages
+        frm.UnitTable = flights.Cast(Of BMSUtils.Unit)().Concat(packages).ToArray()
+        Return frm
+    End Function
+
+    <Fact>
+    Public Sub WaypointFlags_SetByBitNumberAndReadByMask()
+        Dim flags As Integer = fclsFlight.SetWptFlag(&H8000, 14, True)
+        Assert.Equal(&HC000, flags)
+        Assert.True(fclsFlight.GetWptFlag(flags, WptFlags.Locked))
+        Assert.False(fclsFlight.GetWptFlag(flags, WptFlags.Target))
+        flags = fclsFlight.SetWptFlag(flags, 15, False)
+        Assert.Equal(&H4000, flags)
+        Assert.False(fclsFlight.GetWptFlag(flags, WptFlags.SpeedLocked))
+    End Sub
+
+    <Fact>
+    Public Sub TimeShift_MovesEveryWaypointButTheTimeLockedOne()
+        Dim wpts = {Wpt(1000, 0), Wpt(2000, &H4000), Wpt(3000, &H8000)}
+        fclsFlight.ShiftWaypointTimes(wpts, 60000)
+        Assert.Equal({61000UI, 2000UI, 63000UI}, wpts.Select(Function(w) w.Arrive).ToArray())
+        Assert.Equal({61500UI, 2500UI, 63500UI}, wpts.Select(Function(w) w.Depart).ToArray())
+        ' A shift back past the start stops at time 0.
+        fclsFlight.ShiftWaypointTimes(wpts, -62000)
+        Assert.Equal({0UI, 2000UI, 1000UI}, wpts.Select(Function(w) w.Arrive).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub IsPackageFull_AtFiveFlights()
+        Using frm = NewMain({}, {NewPackage(10, 1, 1, 2, 3, 4), NewPackage(11, 2, 1, 2, 3, 4, 5)})
+            Assert.False(frm.IsPackageFull(0))
+            Assert.True(frm.IsPackageFull(1))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CloneFlight_IntoAPackage_AddsACopyWithNewIdAndTheCallsign()
+        Using frm = NewMain({NewFlight(1, 10)}, {NewPackage(10, 1, 1), NewPackage(11, 2)})
+            Dim nr As Integer = frm.CloneFlight(0, 1, 3, 2)
+            Dim copy As BMSUtils.Flight = frm.FlightTable(nr)
+            Assert.Equal(2, frm.FlightTable.Length)
+            Assert.NotEqual(1UI, copy.id.num_)
+            Assert.NotEqual(frm.FlightTable(0).campId, copy.campId)
+            Assert.Equal(3, CInt(copy.callsign_id))
+            Assert.Equal(2, CInt(copy.callsign_num))
+            Assert.Equal(2, copy.waypoints.Length)
+            Assert.Equal(11UI, copy.package.num_)
+            Assert.Equal(copy.id.num_, frm.PackageTable(1).element.Single().num_)
+            Assert.Equal(1, CInt(frm.PackageTable(0).elements))
+            Assert.Equal(nr, frm.GetFlightNr(copy.id))
+            Assert.NotEqual(-1, frm.GetUnitNrinUnitTable(copy.id))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CloneFlight_IntoANewPackage_PackageHoldsOnlyTheClone()
+        Using frm = NewMain({NewFlight(1, 10)}, {NewPackage(10, 7, 1)})
+            Dim nr As Integer = frm.CloneFlight(0, -1, 1, 2)
+            Assert.Equal(2, frm.PackageTable.Length)
+            Dim pak As BMSUtils.Package = frm.PackageTable(1)
+            Assert.Equal(frm.FlightTable(nr).id.num_, pak.element.Single().num_)
+            Assert.Equal(pak.id.num_, frm.FlightTable(nr).package.num_)
+            Assert.NotEqual(frm.FlightTable(nr).id.num_, pak.id.num_)
+            Assert.Equal(8, CInt(pak.name_id))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DeleteFlight_TakesItOutOfItsPackageAndTheTables()
+        Using frm = NewMain({NewFlight(1, 10), NewFlight(2, 10)}, {NewPackage(10, 1, 1, 2)})
+            frm.DeleteFlight(0)
+            Assert.Equal(2UI, frm.FlightTable.Single().id.num_)
+            Assert.Equal(2UI, frm.PackageTable(0).element.Single().num_)
+            Assert.Equal(1, CInt(frm.PackageTable(0).elements))
+            Assert.Equal(-1, frm.GetUnitNrinUnitTable(Id(1)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MoveFlightToPackage_ChangesBothPackages()
+        Using frm = NewMain({NewFlight(1, 10)}, {NewPackage(10, 1, 1), NewPackage(11, 2)})
+            frm.MoveFlightToPackage(0, 1)
+            Assert.Empty(frm.PackageTable(0).element)
+            Assert.Equal(1UI, frm.PackageTable(1).element.Single().num_)
+            Assert.Equal(11UI, frm.FlightTable(0).package.num_)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GetPackageNrByName_CampIdBeforeMinorPart33_NameIdFromThen()
+        Using frm = NewMain({}, {NewPackage(10, 20), NewPackage(20, 10)})
+            frm.MinorPart = 32
+            Assert.Equal(0, frm.GetPackageNrByName(10))
+            frm.MinorPart = 33
+            Assert.Equal(1, frm.GetPackageNrByName(10))
+            Assert.Equal(-1, frm.GetPackageNrByName(30))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GetCallsignID_IndexOfTheName()
+        Using frm = NewMain({}, {})
+            frm.CallsignTable = {New BMSUtils.CallsignInfo With {.Name = "Viper"}, New BMSUtils.CallsignInfo With {.Name = "Cobra"}}
+            Assert.Equal(1, frm.GetCallsignID("Cobra"))
+            Assert.Equal(-1, frm.GetCallsignID("Eagle"))
+        End Using
+    End Sub
+End Class

@@ -253,8 +253,9 @@ Partial Public Class fclsFlight
         Dim Ld As LoadoutStruct = m_thisFlight.loadout(Math.Min(Ac, m_thisFlight.loadouts - 1))
         Dim Fuel As Integer = 0
         For h As Integer = 0 To Ld.WeaponID.Length - 1
+            If Ld.WeaponCount(h) = 0 Or Ld.WeaponID(h) >= fclsMain.WeaponDataEntries.Length Then Continue For
             Dim Ct As Integer = fclsMain.WeaponDataEntries(Ld.WeaponID(h)).Index
-            If Ld.WeaponCount(h) > 0 And Ct > 0 And Ct < fclsMain.classTableEntries.Length Then
+            If Ct > 0 And Ct < fclsMain.classTableEntries.Length Then
                 ' Fuel tanks are weapons of class info 7/4; their Strength is the fuel they hold.
                 If fclsMain.classTableEntries(Ct).vuClassData.classInfo_(1) = 7 And fclsMain.classTableEntries(Ct).vuClassData.classInfo_(2) = 4 Then
                     Fuel += fclsMain.WeaponDataEntries(Ld.WeaponID(h)).Strength * Ld.WeaponCount(h)
@@ -732,6 +733,7 @@ Partial Public Class fclsFlight
             Next
         End If
         fclsMain.FlightTable(FlightNr) = m_thisFlight
+        fclsMain.NeedToSave = True
         DialogResult = Windows.Forms.DialogResult.OK
         Close()
     End Sub
@@ -740,6 +742,7 @@ Partial Public Class fclsFlight
     Private Sub btnDelete_Click(sender As Object, e As EventArgs) Handles btnDelete.Click
         If MessageBox.Show("Are you sure you want to delete this flight?", "Warning", MessageBoxButtons.YesNo) <> Windows.Forms.DialogResult.Yes Then Exit Sub
         fclsMain.DeleteFlight(FlightNr)
+        fclsMain.NeedToSave = True
         DialogResult = Windows.Forms.DialogResult.OK
         Close()
     End Sub

@@ -681,27 +681,16 @@ Partial Public Class fclsFlight
         End If
     End Sub
 
-    ''' <summary>Shows the skins of the aircraft's model from the texture set in the aircraft's box.</summary>
-    Private Sub ViewSkin(ByVal Texture As NumericUpDown)
-        Dim frm As New fclsSkins With {.ParentNr = GetVisType(), .TextSets = CInt(Math.Max(1, Texture.Value + 1))}
+    ''' <summary>Shows the skins (texture sets) of the aircraft's model.</summary>
+    Private Sub ViewSkin()
+        Dim VisType As Integer = GetVisType()
+        Dim frm As New fclsSkins With {.ParentNr = VisType, .TextSets = Math.Max(1, CInt(fclsMain.HDRTable.Parents(VisType).nTextureSets))}
         frm.ShowDialog()
         frm.Dispose()
     End Sub
 
-    Private Sub btnViewSkin1_Click(sender As Object, e As EventArgs) Handles btnViewSkin1.Click
-        ViewSkin(numTexture1)
-    End Sub
-
-    Private Sub btnViewSkin2_Click(sender As Object, e As EventArgs) Handles btnViewSkin2.Click
-        ViewSkin(numTexture2)
-    End Sub
-
-    Private Sub btnViewSkin3_Click(sender As Object, e As EventArgs) Handles btnViewSkin3.Click
-        ViewSkin(numTexture3)
-    End Sub
-
-    Private Sub btnViewSkin4_Click(sender As Object, e As EventArgs) Handles btnViewSkin4.Click
-        ViewSkin(numTexture4)
+    Private Sub btnViewSkin_Click(sender As Object, e As EventArgs) Handles btnViewSkin1.Click, btnViewSkin2.Click, btnViewSkin3.Click, btnViewSkin4.Click
+        ViewSkin()
     End Sub
 
     Private Sub btnShowFlightplan_Click(sender As Object, e As EventArgs) Handles btnShowFlightplan.Click

@@ -291,36 +291,12 @@ Partial Public Class fclsFlight
         ShowFuel()
     End Sub
 
-    Private Sub trbFuel1_Scroll(sender As Object, e As EventArgs) Handles trbFuel1.Scroll
-        FuelFromBar(0, trbFuel1)
+    Private Sub trbFuel_Scroll(sender As Object, e As EventArgs) Handles trbFuel1.Scroll, trbFuel2.Scroll, trbFuel3.Scroll, trbFuel4.Scroll
+        FuelFromBar(Array.IndexOf(New TrackBar() {trbFuel1, trbFuel2, trbFuel3, trbFuel4}, sender), DirectCast(sender, TrackBar))
     End Sub
 
-    Private Sub trbFuel2_Scroll(sender As Object, e As EventArgs) Handles trbFuel2.Scroll
-        FuelFromBar(1, trbFuel2)
-    End Sub
-
-    Private Sub trbFuel3_Scroll(sender As Object, e As EventArgs) Handles trbFuel3.Scroll
-        FuelFromBar(2, trbFuel3)
-    End Sub
-
-    Private Sub trbFuel4_Scroll(sender As Object, e As EventArgs) Handles trbFuel4.Scroll
-        FuelFromBar(3, trbFuel4)
-    End Sub
-
-    Private Sub btnEmptyExtTanks1_Click(sender As Object, e As EventArgs) Handles btnEmptyExtTanks1.Click
-        EmptyExtTanks(0)
-    End Sub
-
-    Private Sub btnEmptyExtTank2_Click(sender As Object, e As EventArgs) Handles btnEmptyExtTank2.Click
-        EmptyExtTanks(1)
-    End Sub
-
-    Private Sub btnEmptyExtTank3_Click(sender As Object, e As EventArgs) Handles btnEmptyExtTank3.Click
-        EmptyExtTanks(2)
-    End Sub
-
-    Private Sub btnEmptyExtTank4_Click(sender As Object, e As EventArgs) Handles btnEmptyExtTank4.Click
-        EmptyExtTanks(3)
+    Private Sub btnEmptyExtTank_Click(sender As Object, e As EventArgs) Handles btnEmptyExtTanks1.Click, btnEmptyExtTank2.Click, btnEmptyExtTank3.Click, btnEmptyExtTank4.Click
+        EmptyExtTanks(Array.IndexOf(New Button() {btnEmptyExtTanks1, btnEmptyExtTank2, btnEmptyExtTank3, btnEmptyExtTank4}, sender))
     End Sub
 
     ''' <summary>Empties the external tanks of every aircraft of the flight.</summary>
@@ -546,26 +522,12 @@ Partial Public Class fclsFlight
         FillCft()
     End Sub
 
-    Private Sub ResetPlaneStatus(ByVal Ac As Integer)
+    ''' <summary>Reset: the aircraft's status becomes 1 (in the flight).</summary>
+    Private Sub btnPlaneStatus_Click(sender As Object, e As EventArgs) Handles btnPlaneStatus1.Click, btnPlaneStatus2.Click, btnPlaneStatus3.Click, btnPlaneStatus4.Click
+        Dim Ac As Integer = Array.IndexOf(New Button() {btnPlaneStatus1, btnPlaneStatus2, btnPlaneStatus3, btnPlaneStatus4}, sender)
         m_thisFlight.plane_stats(Ac) = 1
         NrOfAc = GetNrOfAc()
         FillPlaneStatus()
-    End Sub
-
-    Private Sub btnPlaneStatus1_Click(sender As Object, e As EventArgs) Handles btnPlaneStatus1.Click
-        ResetPlaneStatus(0)
-    End Sub
-
-    Private Sub btnPlaneStatus2_Click(sender As Object, e As EventArgs) Handles btnPlaneStatus2.Click
-        ResetPlaneStatus(1)
-    End Sub
-
-    Private Sub btnPlaneStatus3_Click(sender As Object, e As EventArgs) Handles btnPlaneStatus3.Click
-        ResetPlaneStatus(2)
-    End Sub
-
-    Private Sub btnPlaneStatus4_Click(sender As Object, e As EventArgs) Handles btnPlaneStatus4.Click
-        ResetPlaneStatus(3)
     End Sub
 
     ''' <summary>A laser code outside the range the label names (1511 to 1788) is refused.</summary>

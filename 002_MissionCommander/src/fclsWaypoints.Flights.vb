@@ -69,8 +69,13 @@ Partial Public Class fclsWaypoints
         numWpt.Maximum = m_Waypoints.Length
         blnLoaded = True
         ' This assignment reaches SetWpt only through numWpt_ValueChanged, which is why blnLoaded
-        ' is set just before it.
-        numWpt.Value = m_SelWpt + 1
+        ' is set just before it. Setting Maximum may already have moved Value onto the selected
+        ' waypoint (the last one), and then no change event comes: the handler is called here.
+        If numWpt.Value = m_SelWpt + 1 Then
+            numWpt_ValueChanged(numWpt, EventArgs.Empty)
+        Else
+            numWpt.Value = m_SelWpt + 1
+        End If
         blnAllowRecalc = True
 
     End Sub

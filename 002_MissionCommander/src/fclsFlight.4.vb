@@ -79,7 +79,7 @@ Partial Public Class fclsFlight
                     If isAirbase Then
                         tgtname2 = fclsMain.GetAirbaseName(fclsMain.ObjectiveTable(index).id)
                     Else
-                        tgtname2 = fclsMain.GetObjTNameWithType(fclsMain.ObjectiveTable(index).id)
+                        tgtname2 = fclsMain.GetObjTName(fclsMain.ObjectiveTable(index).id)
                     End If
                 Else
                     tgtname2 = fclsMain.GetTgtName(m_thisFlight.waypoints(wpnr).TargetID) _

@@ -61,11 +61,6 @@ Partial Public Class fclsMain
         Return PackageTable(Nr).elements >= MAX_UNITS_PER_PACKAGE
     End Function
 
-    ''' <summary>Objective name plus type text of the objective with this id.</summary>
-    Public Function GetObjTNameWithType(ByVal id As VU_ID) As String
-        Return GetObjTName(id)
-    End Function
-
     ''' <summary>
     ''' Name of a waypoint's target: the objective's name and type, else the unit's name (number,
     ''' suffix and unit type), else "".

@@ -1,3 +1,5 @@
+Imports System.Reflection
+Imports System.Windows.Forms
 Imports MissionCommander
 Imports BMSUtils.F4Structs
 Imports BMSUtils.F4Enums
@@ -156,6 +158,36 @@ Public Class FlightTests
             frm.CallsignTable = {New BMSUtils.CallsignInfo With {.Name = "Viper"}, New BMSUtils.CallsignInfo With {.Name = "Cobra"}}
             Assert.Equal(1, frm.GetCallsignID("Cobra"))
             Assert.Equal(-1, frm.GetCallsignID("Eagle"))
+        End Using
+    End Sub
+    <Fact>
+    Public Sub SelectionTree_CountryPackageAndFlightNodes()
+        ' The default instance, the one fclsSelection reads as fclsMain.
+        Dim MyForms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+        Dim main As fclsMain = CType(MyForms.GetType().GetProperty("fclsMain").GetValue(MyForms), fclsMain)
+        Dim flightClass As New Falcon4EntityClassType With {.dataType = 0}
+        Dim vehicleClass As New Falcon4EntityClassType With {.dataType = 0}
+        main.classTableEntries = {flightClass, vehicleClass}
+        main.UnitDataEntries = {New UnitClassDataType With {.VehicleType = New Short() {1}, .Name = "Flight".ToCharArray()}}
+        main.VehicleDataEntries = {New VehicleClassDataType With {.Name = "F-16C".ToCharArray()}}
+        main.CallsignTable = {New BMSUtils.CallsignInfo With {.Name = "Viper"}}
+        main.MinorPart = 33
+        Dim f1 = NewFlight(1, 10), f2 = NewFlight(2, 10)
+        f1.owner = 2 : f2.owner = 2 : f2.callsign_num = 2
+        f1.entityType = 100 : f2.entityType = 100
+        main.FlightTable = {f1, f2}
+        main.PackageTable = {NewPackage(10, 7, 1, 2)}
+
+        Using frm As New fclsSelection
+            GetType(fclsSelection).GetMethod("FillNodes", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, Nothing)
+            Dim tree As TreeView = CType(frm.Controls.Find("tvwSelection", True)(0), TreeView)
+            Dim country As TreeNode = tree.Nodes.Cast(Of TreeNode)().Single()
+            Dim pack As TreeNode = country.Nodes.Cast(Of TreeNode)().Single()
+            Assert.Equal("", country.Name)
+            Assert.Equal("7", CStr(pack.Tag))
+            Assert.Equal("", pack.Name)
+            Assert.Equal({"0", "1"}, pack.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Name).ToArray())
+            Assert.StartsWith("Viper2 - F-16C", pack.Nodes(1).Text)
         End Using
     End Sub
 End Class

@@ -173,7 +173,7 @@ Public Class FlightTests
         main.CallsignTable = {New BMSUtils.CallsignInfo With {.Name = "Viper"}}
         main.MinorPart = 33
         Dim f1 = NewFlight(1, 10), f2 = NewFlight(2, 10)
-        f1.owner = 2 : f2.owner = 2 : f2.callsign_num = 2
+        f1.owner = 2 : f2.owner = 2 : f1.callsign_id = 0 : f2.callsign_id = 0 : f2.callsign_num = 2
         f1.entityType = 100 : f2.entityType = 100
         main.FlightTable = {f1, f2}
         main.PackageTable = {NewPackage(10, 7, 1, 2)}

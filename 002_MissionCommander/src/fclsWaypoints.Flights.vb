@@ -426,14 +426,14 @@ Partial Public Class fclsWaypoints
             If numArrive.Value = 1000 Then numArrive.Value = 0 Else If numArrive.Value = -1 Then numArrive.Value = 999
             lblArriveMilSec.Text = Format(numArrive.Value, "000")
         End If
-        ' Order matters: arrival first, then the speed from it, then the neighbours, then
-        ' departure from arrival plus patrol.
+        ' Order matters: arrival first, then the speed from it, then departure from arrival plus
+        ' patrol, then the neighbours (the next leg starts from that departure), as in ChangeTime.
         If blnAllowRecalc Then
             m_Waypoints(m_SelWpt).Arrive = L.TimesToInteger(lblArriveDay.Text, lblArriveHour.Text, lblArriveMin.Text, lblArriveSec.Text, lblArriveMilSec.Text)
             lblArriveVal.Text = m_Waypoints(m_SelWpt).Arrive
             Call SetTas() 'always?
-            Call recalculate_waypoint_list()
             Call SinkTime()
+            Call recalculate_waypoint_list()
         End If
     End Sub
 
@@ -1177,66 +1177,68 @@ Partial Public Class fclsWaypoints
     End Sub
 
     ''' <summary>
-    ''' Runs only while blnAllowRecalc is True. If the selected waypoint is time-locked, its
-    ''' neighbours are updated. Otherwise the whole span between the surrounding locked points is
-    ''' re-timed.
+    ''' Runs only while blnAllowRecalc is True. The selected waypoint keeps the time just set: while
+    ''' its neighbours are updated it counts as time-locked (its own lock flag is restored after).
+    ''' An unlocked neighbour's span is re-timed; towards a locked neighbour only the leg speed is
+    ''' recomputed. The first and the last waypoint have a neighbour on one side only.
     ''' </summary>
     Private Sub recalculate_waypoint_list()
         If Not blnAllowRecalc Then Exit Sub
-        If (m_Waypoints(m_SelWpt).Flags And &H4000) <> 0 Then
-            Dim xa As Integer
-            Dim ya As Integer
-            Dim xb As Integer
-            Dim yb As Integer
-            Dim numDistance As Single
-            Dim wp_time As UInteger
-            Dim cwp As Integer = SelWpt
-            Dim lower_locked_pt As Integer = cwp - 1
-            Dim higher_locked_pt As Integer = cwp + 1
+        Dim SelFlags As Integer = m_Waypoints(m_SelWpt).Flags
+        m_Waypoints(m_SelWpt).Flags = SelFlags Or &H4000
+        Dim xa As Integer
+        Dim ya As Integer
+        Dim xb As Integer
+        Dim yb As Integer
+        Dim numDistance As Single
+        Dim wp_time As UInteger
+        Dim cwp As Integer = SelWpt
+        Dim lower_locked_pt As Integer = cwp - 1
+        Dim higher_locked_pt As Integer = cwp + 1
 
-            ' True when the lower neighbour is not time-locked. That neighbour's span is then
-            ' re-timed. If the neighbour is also locked, both times are fixed and only the leg
-            ' speed is recomputed.
-            If (Not (m_Waypoints(lower_locked_pt).Flags) And &H4000) <> 0 Then
-                recalculate_waypoint(lower_locked_pt)
-            Else
-                xa = m_Waypoints(m_SelWpt).GridX
-                ya = m_Waypoints(m_SelWpt).GridY
-                xb = m_Waypoints(lower_locked_pt).GridX
-                yb = m_Waypoints(lower_locked_pt).GridY
-                numDistance = Distance(xa, ya, xb, yb)
-                wp_time = m_Waypoints(m_SelWpt).Arrive - m_Waypoints(lower_locked_pt).Depart
-                If wp_time <> 0 Then
-                    ' Speed is distance times CampaignHours divided by the elapsed time. A zero
-                    ' time gives speed 0 instead of dividing by zero.
-                    m_Waypoints(m_SelWpt).Speed = Math.Round(numDistance * L.CampaignHours / wp_time)
-                Else
-                    m_Waypoints(m_SelWpt).Speed = 0
-                End If
-            End If
-            ' The same rule is applied to the leg towards the next waypoint. Here the speed is
-            ' stored on the next waypoint, because speeds belong to the leg arriving at a
-            ' waypoint.
-            If (Not (m_Waypoints(higher_locked_pt).Flags) And &H4000) <> 0 Then
-                recalculate_waypoint(higher_locked_pt)
-            Else
-                xa = m_Waypoints(m_SelWpt).GridX
-                ya = m_Waypoints(m_SelWpt).GridY
-                xb = m_Waypoints(higher_locked_pt).GridX
-                yb = m_Waypoints(higher_locked_pt).GridY
-                numDistance = Distance(xa, ya, xb, yb)
-                wp_time = m_Waypoints(higher_locked_pt).Arrive - m_Waypoints(m_SelWpt).Depart
-                If wp_time <> 0 Then
-                    m_Waypoints(higher_locked_pt).Speed = Math.Round(numDistance * L.CampaignHours / wp_time)
-                Else
-                    m_Waypoints(higher_locked_pt).Speed = 0
-                End If
-            End If
-
+        ' True when the lower neighbour is not time-locked. That neighbour's span is then
+        ' re-timed. If the neighbour is also locked, both times are fixed and only the leg
+        ' speed is recomputed.
+        If lower_locked_pt < 0 Then
+            ' The first waypoint has no leg before it.
+        ElseIf (Not (m_Waypoints(lower_locked_pt).Flags) And &H4000) <> 0 Then
+            recalculate_waypoint(lower_locked_pt)
         Else
-            Call recalculate_waypoint(m_SelWpt)
+            xa = m_Waypoints(m_SelWpt).GridX
+            ya = m_Waypoints(m_SelWpt).GridY
+            xb = m_Waypoints(lower_locked_pt).GridX
+            yb = m_Waypoints(lower_locked_pt).GridY
+            numDistance = Distance(xa, ya, xb, yb)
+            wp_time = m_Waypoints(m_SelWpt).Arrive - m_Waypoints(lower_locked_pt).Depart
+            If wp_time <> 0 Then
+                ' Speed is distance times CampaignHours divided by the elapsed time. A zero
+                ' time gives speed 0 instead of dividing by zero.
+                m_Waypoints(m_SelWpt).Speed = Math.Round(numDistance * L.CampaignHours / wp_time)
+            Else
+                m_Waypoints(m_SelWpt).Speed = 0
+            End If
         End If
-
+        ' The same rule is applied to the leg towards the next waypoint. Here the speed is
+        ' stored on the next waypoint, because speeds belong to the leg arriving at a
+        ' waypoint.
+        If higher_locked_pt >= m_Waypoints.Length Then
+            ' The last waypoint has no leg after it.
+        ElseIf (Not (m_Waypoints(higher_locked_pt).Flags) And &H4000) <> 0 Then
+            recalculate_waypoint(higher_locked_pt)
+        Else
+            xa = m_Waypoints(m_SelWpt).GridX
+            ya = m_Waypoints(m_SelWpt).GridY
+            xb = m_Waypoints(higher_locked_pt).GridX
+            yb = m_Waypoints(higher_locked_pt).GridY
+            numDistance = Distance(xa, ya, xb, yb)
+            wp_time = m_Waypoints(higher_locked_pt).Arrive - m_Waypoints(m_SelWpt).Depart
+            If wp_time <> 0 Then
+                m_Waypoints(higher_locked_pt).Speed = Math.Round(numDistance * L.CampaignHours / wp_time)
+            Else
+                m_Waypoints(higher_locked_pt).Speed = 0
+            End If
+        End If
+        m_Waypoints(m_SelWpt).Flags = SelFlags
     End Sub
 
     ''' <summary>

@@ -190,4 +190,27 @@ Public Class FlightTests
             Assert.StartsWith("Viper2 - F-16C", pack.Nodes(1).Text)
         End Using
     End Sub
+    <Fact>
+    Public Sub WaypointEditor_ArrivalEditKeepsTheTimeAndMovesTheNextLeg()
+        Dim MyForms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+        Dim main As fclsMain = CType(MyForms.GetType().GetProperty("fclsMain").GetValue(MyForms), fclsMain)
+        main.CampaignTable(0).TheaterSizeX = 1024
+        main.CampaignTable(0).TheaterSizeY = 1024
+        ' 02:00 and 02:30 at the second and third waypoint, 50 km apart.
+        Dim wpts = {Wpt(3600000, 0), Wpt(7200000, 0), Wpt(9000000, 0)}
+        wpts(1).GridX = 50 : wpts(2).GridX = 100
+        wpts(0).Depart = 3600000 : wpts(1).Depart = 7200000 : wpts(2).Depart = 9000000
+        Dim frm As New fclsWaypoints With {.Waypoints = wpts, .SelWpt = 1, .FileVer = VER}
+        AddHandler frm.Shown, Sub()
+                                  ' Minutes are the field numArrive edits first: 02:00 becomes 02:40.
+                                  CType(frm.Controls.Find("numArrive", True)(0), NumericUpDown).Value = 40
+                                  CType(frm.Controls.Find("btnApply", True)(0), Button).PerformClick()
+                              End Sub
+        Assert.Equal(DialogResult.OK, frm.ShowDialog())
+        Assert.Equal(9600000UI, wpts(1).Arrive)
+        Assert.Equal(0, wpts(1).Flags)
+        ' The next leg keeps its 30 minutes (to the rounding of its speed).
+        Assert.InRange(CLng(wpts(2).Arrive), 11390000L, 11410000L)
+        frm.Dispose()
+    End Sub
 End Class

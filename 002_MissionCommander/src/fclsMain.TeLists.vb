@@ -1,0 +1,408 @@
+Imports System.IO
+Imports BMSUtils.F4Structs
+
+Namespace MissionCommander
+Partial Public Class fclsMain
+    Inherits System.Windows.Forms.Form
+
+#Region "TeUnits"
+
+    Private Sub btnReloadTeUnits_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnReloadTeUnits.Click
+        Dim ofdTeUnits = New OpenFileDialog
+        ofdTeUnits.InitialDirectory = campaigndir
+        ofdTeUnits.FileName = campaigndir & "teunits.lst"
+        ofdTeUnits.DefaultExt = ".lst"
+        ofdTeUnits.Filter = "lst|*.lst"
+
+        If ofdTeUnits.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            TeUnits = ReadTeList(ofdTeUnits.FileName)
+            FillTeUnits()
+        End If
+    End Sub
+
+    Private Sub btnSaveTeUnits_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSaveTeUnits.Click
+        SaveTeUnits()
+    End Sub
+
+    Private Sub btnAddTeUnits_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAddTeUnits.Click
+        AddTeUnit()
+    End Sub
+
+    ''' <summary>
+    ''' Deletes the first selected row, as the naval list does.
+    ''' </summary>
+    Private Sub btnDeleteTeUnit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDeleteTeUnit.Click
+        Dim result As String = GetSelectedTeUnit()
+        Dim FirstRow As Integer = dgvTeUnits.FirstDisplayedScrollingRowIndex
+        If IsNumeric(result) Then
+            DeleteTeUnit(CInt(result))
+            FillTeUnits()
+        End If
+        Try
+            dgvTeUnits.FirstDisplayedScrollingRowIndex = FirstRow
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub btnMoveTeUnitsUp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMoveTeUnitsUp.Click
+        MoveTeUnitsUpDown(True)
+    End Sub
+
+    Private Sub btnMoveTeUnitsDown_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMoveTeUnitsDown.Click
+        MoveTeUnitsUpDown(False)
+    End Sub
+
+    Private Sub dgvTeUnits_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgvTeUnits.MouseDoubleClick
+        If CType(sender.HitTest(e.X, e.Y), DataGridView.HitTestInfo).RowIndex <> -1 Then
+            Dim result As String = GetSelectedTeUnit()
+            Dim FirstRow As Integer = dgvTeUnits.FirstDisplayedScrollingRowIndex
+            If IsNumeric(result) Then
+                OpenTeUnit(CInt(result))
+                FillTeUnits()
+            End If
+            Try
+                dgvTeUnits.FirstDisplayedScrollingRowIndex = FirstRow
+            Catch ex As Exception
+            End Try
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' A single-row click shows the roster of the clicked unit in dgvTeUnitsElem.
+    ''' </summary>
+    Private Sub dgvTeUnits_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgvTeUnits.MouseClick
+        If dgvTeUnits.SelectedRows.Count <= 1 Then
+            Dim RowIndex As Integer = CType(sender.HitTest(e.X, e.Y), DataGridView.HitTestInfo).RowIndex
+            If RowIndex <> -1 Then FillTeUnitElements(RowIndex)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The hovered roster row shows the vehicle's in-service date and description as a tooltip,
+    ''' rebuilt only when the pointer enters another row (TeUnitsRosterRow).
+    ''' </summary>
+    Private Sub dgvTeUnitsElem_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgvTeUnitsElem.MouseMove
+        Dim hti As DataGridView.HitTestInfo = dgvTeUnitsElem.HitTest(e.X, e.Y)
+        If hti.RowIndex = -1 Or hti.RowIndex = TeUnitsRosterRow Or e.Button = Windows.Forms.MouseButtons.Left Then Exit Sub
+        TeUnitsRosterRow = hti.RowIndex
+        Dim Info As String = "No extra info"
+        Dim UnitNr As Integer = GetTeUnitNrOfRow(dgvTeUnits.CurrentCell.RowIndex)
+        Dim Slot As Integer = CInt(dgvTeUnitsElem(0, hti.RowIndex).Value)
+        If UnitNr >= 0 And UnitNr < UnitDataEntries.Length Then
+            Dim VehicleId As Integer = UnitDataEntries(UnitNr).VehicleType(Slot)
+            If VehicleId > 0 And VehicleId < classTableEntries.Length Then
+                Dim Description As String = GetVehDescription(VehicleId)
+                Dim InService As String = GetVehInServiceDate(VehicleId)
+                If InService <> "" Or Description <> "" Then Info = InService & ", " & Description
+            End If
+        End If
+        ttpInfo.Hide(dgvTeUnitsElem)
+        ttpInfo.SetToolTip(dgvTeUnitsElem, Info)
+    End Sub
+
+    ''' <summary>
+    ''' Column 0 of the first selected row (the array index), or "" when no row is selected.
+    ''' </summary>
+    Private Function GetSelectedTeUnit() As String
+        For i As Integer = 0 To dgvTeUnits.Rows.Count - 1
+            If dgvTeUnits.Rows(i).Selected Then
+                Return CStr(dgvTeUnits.Item(0, i).Value)
+            End If
+        Next
+        Return ""
+    End Function
+
+    ''' <summary>
+    ''' Rebuilds the ground units grid from TeUnits, one row per entry with its array index in
+    ''' column 0, and colours the side cell as the naval list does.
+    ''' </summary>
+    Private Sub FillTeUnits()
+        Me.Cursor = Cursors.WaitCursor
+        dgvTeUnits.Rows.Clear()
+        For i As Integer = 0 To TeUnits.Length - 1
+            Dim Name As String = ""
+            Dim InService As String = ""
+            Dim UnitDesc As String = ""
+            Dim UnitNr As Integer = GetTeUnitNr(3, 1, TeUnits(i).SubType, TeUnits(i).Specific)
+            If UnitNr >= 0 And UnitNr < UnitDataEntries.Length Then
+                Name = New String(UnitDataEntries(UnitNr).Name) & " - " & GetTeUnitVehName(UnitNr)
+                InService = GetUnitInServiceDate(UnitDataEntries(UnitNr).Index)
+                UnitDesc = UnitDataEntries(UnitNr).Description
+            End If
+            dgvTeUnits.Rows.Add(i, GetTeamEquipment(TeUnits(i).Side), TeUnits(i).SubType, TeUnits(i).Specific, UnitNr, Name, InService, UnitDesc)
+            Dim SideCell As DataGridViewCell = dgvTeUnits.Item(1, dgvTeUnits.Rows.Count - 1)
+            If TeUnits(i).Side = 1 Then
+                SideCell.Style.BackColor = Color.LightYellow
+            ElseIf TeUnits(i).Side = 2 Then
+                SideCell.Style.BackColor = Color.LightGray
+            ElseIf TeUnits(i).Side = 3 Then
+                SideCell.Style.BackColor = Color.LightGreen
+            ElseIf TeUnits(i).Side = 4 Then
+                SideCell.Style.BackColor = Color.Red
+            ElseIf TeUnits(i).Side = 5 Then
+                SideCell.Style.BackColor = Color.LightBlue
+            End If
+        Next
+        Try
+            dgvTeUnits.CurrentCell = dgvTeUnits(0, 0)
+        Catch ex As Exception
+        End Try
+        Me.Cursor = Cursors.Arrow
+    End Sub
+
+    ''' <summary>
+    ''' Unit data index of the grid row's SubType and Specific (columns 2 and 3).
+    ''' </summary>
+    Private Function GetTeUnitNrOfRow(ByVal RowIndex As Integer) As Integer
+        Return GetTeUnitNr(3, 1, CInt(dgvTeUnits.Item(2, RowIndex).Value), CInt(dgvTeUnits.Item(3, RowIndex).Value))
+    End Function
+
+    ''' <summary>
+    ''' Lists the 16 roster slots of the row's unit: slot, vehicle name and the element count (the
+    ''' high byte of NumElements).
+    ''' </summary>
+    Private Sub FillTeUnitElements(ByVal RowIndex As Integer)
+        dgvTeUnitsElem.Rows.Clear()
+        TeUnitsRosterRow = -1
+        Dim index As Integer = GetTeUnitNrOfRow(RowIndex)
+        If index < 0 Or index >= UnitDataEntries.Length Then Exit Sub
+        For j As Integer = 0 To 15
+            Dim Name As String = ""
+            Dim VehicleNr As Integer = UnitDataEntries(index).VehicleType(j)
+            If VehicleNr > 0 And VehicleNr < classTableEntries.Length Then
+                Dim Count As Integer = classTableEntries(VehicleNr).dataType
+                If Count >= 0 And Count < VehicleDataEntries.Length Then Name = L.FixName(New String(VehicleDataEntries(Count).Name))
+            End If
+            dgvTeUnitsElem.Rows.Add(j, Name, CInt(UnitDataEntries(index).NumElements(j) / 256))
+        Next
+    End Sub
+
+#End Region
+
+#Region "Lists"
+
+    ''' <summary>
+    ''' Reads the tenavalunits.lst file fName into TeNavalUnits and refills the naval grid.
+    ''' </summary>
+    Private Sub ReadTeNavalUnits(ByVal fName As String)
+        Dim Units As TeUnits() = ReadTeList(fName)
+        ReDim TeNavalUnits(Units.Length - 1)
+        For i As Integer = 0 To Units.Length - 1
+            TeNavalUnits(i).Side = Units(i).Side
+            TeNavalUnits(i).SubType = Units(i).SubType
+            TeNavalUnits(i).Specific = Units(i).Specific
+        Next
+        FillTeNavalUnits()
+    End Sub
+
+    ''' <summary>
+    ''' Reads a TE unit list (teunits.lst, tenavalunits.lst): one unit per line as "Side SubType
+    ''' Specific" split by tabs or spaces, the form SaveTeUnits writes. Text after "//" is a
+    ''' comment and lines without three numbers are skipped.
+    ''' </summary>
+    Private Function ReadTeList(ByVal fName As String) As TeUnits()
+        Dim Units(-1) As TeUnits
+        If Not File.Exists(fName) Then Return Units
+        For Each strLine As String In File.ReadAllLines(fName)
+            Dim intComment As Integer = strLine.IndexOf("//")
+            If intComment >= 0 Then strLine = strLine.Substring(0, intComment)
+            Dim Parts As String() = strLine.Split(New Char() {" "c, CChar(vbTab)}, StringSplitOptions.RemoveEmptyEntries)
+            If Parts.Length >= 3 AndAlso IsNumeric(Parts(0)) AndAlso IsNumeric(Parts(1)) AndAlso IsNumeric(Parts(2)) Then
+                Array.Resize(Units, Units.Length + 1)
+                Units(Units.Length - 1).Side = CInt(Parts(0))
+                Units(Units.Length - 1).SubType = CInt(Parts(1))
+                Units(Units.Length - 1).Specific = CInt(Parts(2))
+            End If
+        Next
+        Return Units
+    End Function
+
+    ''' <summary>
+    ''' Index into UnitDataEntries of the unit class with this domain (3 ground, 4 naval), class 6
+    ''' (unit), type, sub type and specific; -1 when the class table has none.
+    ''' </summary>
+    Public Function GetTeUnitNr(ByVal Domain As Integer, ByVal Type As Integer, ByVal SubType As Integer, ByVal Specific As Integer) As Integer
+        If IsNothing(classTableEntries) Then Return -1
+        For index As Integer = 0 To classTableEntries.Length - 1
+            With classTableEntries(index).vuClassData
+                If .classInfo_(0) = Domain AndAlso .classInfo_(1) = 6 AndAlso .classInfo_(2) = Type AndAlso
+                   .classInfo_(3) = SubType AndAlso .classInfo_(4) = Specific Then
+                    Return classTableEntries(index).dataType
+                End If
+            End With
+        Next
+        Return -1
+    End Function
+
+    ''' <summary>
+    ''' Name of the first vehicle of unit data entry UnitNr; "" when it has none.
+    ''' </summary>
+    Public Function GetTeUnitVehName(ByVal UnitNr As Integer) As String
+        Dim vehId As Integer
+        Dim vehType As Integer = -1
+        If UnitNr >= 0 And UnitNr < UnitDataEntries.Length Then vehId = UnitDataEntries(UnitNr).VehicleType(0)
+        If vehId > 0 And vehId < classTableEntries.Length Then vehType = classTableEntries(vehId).dataType
+        If vehType >= 0 And vehType < VehicleDataEntries.Length Then
+            Return L.FixName(New String(VehicleDataEntries(vehType).Name))
+        End If
+        Return ""
+    End Function
+
+    ''' <summary>
+    ''' Name of the equipment side Nr of the TE lists (the side headers of tenavalunits.lst).
+    ''' </summary>
+    Public Function GetTeamEquipment(ByVal Nr As Integer) As String
+        Select Case Nr
+            Case 0
+                Return "None"
+            Case 1
+                Return "Chinese"
+            Case 2
+                Return "DPRK"
+            Case 3
+                Return "ROK"
+            Case 4
+                Return "Soviet"
+            Case 5
+                Return "US"
+        End Select
+        Return CStr(Nr)
+    End Function
+
+#End Region
+
+#Region "TePlanes"
+
+    ''' <summary>
+    ''' A name and its number from an id list of the art folder (Main\TextIds.id, Dgft\userids.id):
+    ''' one "NAME ID" pair a line, split at spaces or tabs.
+    ''' </summary>
+    Public Structure TextId
+        Public Name As String
+        Public Id As Integer
+    End Structure
+
+    ''' <summary>
+    ''' The dogfight aircraft texts of Dgft\userids.id (DF_AC_...) with their ids.
+    ''' </summary>
+    Public DfTextIds(-1) As TextId
+    ''' <summary>
+    ''' The user interface texts of Main\TextIds.id (TXT_...) with their ids.
+    ''' </summary>
+    Public TextIds(-1) As TextId
+
+    Private Sub btnNextFreeId_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNextFreeId.Click
+        MessageBox.Show("Next free ID: " & GetTePlanesFreeId, "Message", MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    ''' <summary>
+    ''' Reads an id list file of the art folder; a missing file gives an empty list.
+    ''' </summary>
+    Private Function ReadTextIds(ByVal fName As String) As TextId()
+        Dim Ids(-1) As TextId
+        If Not File.Exists(fName) Then Return Ids
+        For Each strLine As String In File.ReadAllLines(fName)
+            Dim Parts As String() = strLine.Split(New Char() {" "c, CChar(vbTab)}, StringSplitOptions.RemoveEmptyEntries)
+            If Parts.Length >= 2 AndAlso IsNumeric(Parts(1)) Then
+                Array.Resize(Ids, Ids.Length + 1)
+                Ids(Ids.Length - 1).Name = Parts(0)
+                Ids(Ids.Length - 1).Id = CInt(Parts(1))
+            End If
+        Next
+        Return Ids
+    End Function
+
+    ''' <summary>
+    ''' Loads TextIds and DfTextIds from the art folder while they are empty.
+    ''' </summary>
+    Private Sub LoadTextIds()
+        Dim strArt As String = artdir
+        If Not strArt.EndsWith("\") Then strArt = strArt & "\"
+        If TextIds.Length = 0 Then TextIds = ReadTextIds(strArt & "Main\TextIds.id")
+        If DfTextIds.Length = 0 Then DfTextIds = ReadTextIds(strArt & "Dgft\userids.id")
+    End Sub
+
+    ''' <summary>
+    ''' Name of the dogfight text with this id (e.g. DF_AC_F16); "" when there is none.
+    ''' </summary>
+    Public Function GetDfTextName(ByVal Id As Integer) As String
+        LoadTextIds()
+        For i As Integer = 0 To DfTextIds.Length - 1
+            If DfTextIds(i).Id = Id Then Return DfTextIds(i).Name
+        Next
+        Return ""
+    End Function
+
+    ''' <summary>
+    ''' Name of the user interface text with this id (e.g. TXT_F16); "" when there is none.
+    ''' </summary>
+    Public Function GetTextName(ByVal Id As Integer) As String
+        LoadTextIds()
+        For i As Integer = 0 To TextIds.Length - 1
+            If TextIds(i).Id = Id Then Return TextIds(i).Name
+        Next
+        Return ""
+    End Function
+
+    ''' <summary>
+    ''' Name of the TePlanes entry that shows text textId; "" when none does.
+    ''' </summary>
+    Public Function GetPlaneText(ByVal textId As Integer) As String
+        For i As Integer = 0 To TePlanes.Length - 1
+            If TePlanes(i).textId = textId Then Return TePlanes(i).Name
+        Next
+        Return ""
+    End Function
+
+    ''' <summary>
+    ''' One above the highest id of TePlanes and of the dogfight texts.
+    ''' </summary>
+    Public ReadOnly Property GetTePlanesFreeId As Integer
+        Get
+            LoadTextIds()
+            Dim intMax As Integer = 0
+            For i As Integer = 0 To TePlanes.Length - 1
+                If TePlanes(i).ID > intMax Then intMax = TePlanes(i).ID
+            Next
+            For i As Integer = 0 To DfTextIds.Length - 1
+                If DfTextIds(i).Id > intMax Then intMax = DfTextIds(i).Id
+            Next
+            Return intMax + 1
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The unit icon IconId (its resource id) in team colour intColor (0 white, 1 green, 2 blue,
+    ''' 3 brown, 4 orange, 5 yellow, 6 red, 7 gray), from the lite set when intLite is 1 or the
+    ''' colour has no dark set. Nothing when the icon is not loaded.
+    ''' </summary>
+    Public Function GetPlaneIcon(ByVal IconId As Integer, ByVal intColor As Integer, ByVal intLite As Integer) As Bitmap
+        If intColor < 0 Or intColor > 7 Then Return Nothing
+        Dim Dark As IconIDs()() = {IconsWhite, IconsGreen, Nothing, IconsBrown, IconsOrange, IconsYellow, IconsRed, IconsGray}
+        Dim Lite As IconIDs()() = {IconsLiteWhite, IconsLiteGreen, IconsLiteBlue, IconsLiteBrown, IconsLiteOrange, IconsLiteYellow, IconsLiteRed, IconsLiteGray}
+        Dim Icons As IconIDs() = If(intLite = 1 Or Dark(intColor) Is Nothing, Lite(intColor), Dark(intColor))
+        If Icons Is Nothing Then Return Nothing
+        For i As Integer = 0 To Icons.Length - 1
+            If Icons(i).Name = CStr(IconId) Then Return Icons(i).Icon
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' Whether the first aircraft of unit data entry UnitNr is on the valid aircraft list
+    ''' (ValidPlanes, from ValidAc.act). With no list loaded every aircraft is valid.
+    ''' </summary>
+    Public Function ValidAcCheck(ByVal UnitNr As Integer) As Boolean
+        If ValidPlanes.Length = 0 Then Return True
+        If UnitNr < 0 Or UnitNr >= UnitDataEntries.Length Then Return False
+        Dim strName As String = Trim(GetVehName(UnitNr))
+        For i As Integer = 0 To ValidPlanes.Length - 1
+            If String.Equals(Trim(ValidPlanes(i).Name), strName, StringComparison.OrdinalIgnoreCase) Then Return True
+        Next
+        Return False
+    End Function
+
+#End Region
+
+End Class
+End Namespace

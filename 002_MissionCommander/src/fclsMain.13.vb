@@ -747,7 +747,7 @@ Partial Public Class fclsMain
 
 #End Region
 
-  Private Sub btnFltCommAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub btnFltCommAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFltCommAdd.Click
     AddRadio()
   End Sub
 

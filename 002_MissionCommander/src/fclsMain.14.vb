@@ -111,6 +111,12 @@ Partial Public Class fclsMain
                     If xMissionDataAllChild.ChildNodes(i).ChildNodes(j).Name = "MisStrength" Then arrMissionData(intTeam).MissionData(intIndex).strength = CByte(xMissionDataAllChild.ChildNodes(i).ChildNodes(j).InnerText)
                     If xMissionDataAllChild.ChildNodes(i).ChildNodes(j).Name = "MinPlanTime" Then arrMissionData(intTeam).MissionData(intIndex).minPlanTime = CByte(xMissionDataAllChild.ChildNodes(i).ChildNodes(j).InnerText)
                     If xMissionDataAllChild.ChildNodes(i).ChildNodes(j).Name = "MaxPlanTime" Then arrMissionData(intTeam).MissionData(intIndex).maxPlanTime = CByte(xMissionDataAllChild.ChildNodes(i).ChildNodes(j).InnerText)
+                    If xMissionDataAllChild.ChildNodes(i).ChildNodes(j).Name = "HoldingTime" Then arrMissionData(intTeam).MissionData(intIndex).holdingTime = CShort(xMissionDataAllChild.ChildNodes(i).ChildNodes(j).InnerText)
+                    If xMissionDataAllChild.ChildNodes(i).ChildNodes(j).Name = "HoldingDist" Then arrMissionData(intTeam).MissionData(intIndex).holdingDist = CShort(xMissionDataAllChild.ChildNodes(i).ChildNodes(j).InnerText)
+                    If xMissionDataAllChild.ChildNodes(i).ChildNodes(j).Name = "MaxAirThreat" Then arrMissionData(intTeam).MissionData(intIndex).maxAirThreat = CShort(xMissionDataAllChild.ChildNodes(i).ChildNodes(j).InnerText)
+                    If xMissionDataAllChild.ChildNodes(i).ChildNodes(j).Name = "MaxGndThreat" Then arrMissionData(intTeam).MissionData(intIndex).maxGndThreat = CShort(xMissionDataAllChild.ChildNodes(i).ChildNodes(j).InnerText)
+                    If xMissionDataAllChild.ChildNodes(i).ChildNodes(j).Name = "MinDistToFlot" Then arrMissionData(intTeam).MissionData(intIndex).minDistToFlot = CShort(xMissionDataAllChild.ChildNodes(i).ChildNodes(j).InnerText)
+                    If xMissionDataAllChild.ChildNodes(i).ChildNodes(j).Name = "MaxDistToFlot" Then arrMissionData(intTeam).MissionData(intIndex).maxDistToFlot = CShort(xMissionDataAllChild.ChildNodes(i).ChildNodes(j).InnerText)
                     If xMissionDataAllChild.ChildNodes(i).ChildNodes(j).Name = "EscortType" Then arrMissionData(intTeam).MissionData(intIndex).escortType = CByte(xMissionDataAllChild.ChildNodes(i).ChildNodes(j).InnerText)
                     If xMissionDataAllChild.ChildNodes(i).ChildNodes(j).Name = "MinDistSimilar" Then arrMissionData(intTeam).MissionData(intIndex).minDistSimilar = CShort(xMissionDataAllChild.ChildNodes(i).ChildNodes(j).InnerText)
                     If xMissionDataAllChild.ChildNodes(i).ChildNodes(j).Name = "MinTimeSimilar" Then arrMissionData(intTeam).MissionData(intIndex).minTimeSimilar = CShort(xMissionDataAllChild.ChildNodes(i).ChildNodes(j).InnerText)
@@ -153,8 +159,8 @@ Partial Public Class fclsMain
                 arrMissionData(i).MissionData(j).formationTypePostTgt = 0
                 arrMissionData(i).MissionData(j).formationTypePrePush = 0
                 arrMissionData(i).MissionData(j).formationTypePreTgt = 0
-                ' The holding, threat and FLOT fields are never read from the XML above, so after
-                ' a load they are always zero.
+                ' The holding, threat and FLOT fields stay zero when the file has none of them
+                ' (files of versions before 36 build 21278).
                 arrMissionData(i).MissionData(j).holdingDist = 0
                 arrMissionData(i).MissionData(j).holdingTime = 0
                 arrMissionData(i).MissionData(j).loiterDirection = 0

@@ -539,7 +539,7 @@ Partial Public Class fclsMain
         End If
     End Sub
 
-    Private Sub btnCheckTextures_Click(sender As Object, e As EventArgs)
+    Private Sub btnCheckTextures_Click(sender As Object, e As EventArgs) Handles btnCheckTextures.Click
 
         Call CheckDbTextures()
 
@@ -550,7 +550,7 @@ Partial Public Class fclsMain
     ''' Saves the check results text to a file chosen by the user; the suggested name is
     ''' "Report.text".
     ''' </summary>
-    Private Sub btnSaveReport_Click(sender As Object, e As EventArgs)
+    Private Sub btnSaveReport_Click(sender As Object, e As EventArgs) Handles btnSaveReport.Click
 
         Dim FileDialog As SaveFileDialog
         FileDialog = New SaveFileDialog()

@@ -1,3 +1,4 @@
+Imports BMSUtils.BMSUtils.Resources
 Imports System.IO
 Imports BMSUtils.F4Structs
 

@@ -891,7 +891,7 @@ Partial Public Class fclsMain
     ''' Toggles the strings tab. BringToFront is only needed when showing it, so the tab is drawn
     ''' over the controls that share its parent.
     ''' </summary>
-    Private Sub btnText_Click(sender As Object, e As EventArgs)
+    Private Sub btnText_Click(sender As Object, e As EventArgs) Handles btnText.Click
         If tabObjStrings.Visible Then
             tabObjStrings.Visible = False
             Exit Sub

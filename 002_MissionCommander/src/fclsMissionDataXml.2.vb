@@ -43,7 +43,7 @@ Partial Public Class fclsMissionDataXml
 #End Region
 
 #Region "methods"
-    Private Sub fclsMissionDataXml_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub fclsMissionDataXml_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'hide version 36+ stuff
         If fclsMain.MinorPart < 36 Or fclsMain.Build < 21278 Then

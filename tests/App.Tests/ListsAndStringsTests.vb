@@ -1,0 +1,173 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports MissionCommander
+
+''' <summary>
+''' Area K: frequency rules and the double-frequency report of Station ILS, the TE unit lists,
+''' the text strings files, the mission data file and the pilots tab.
+''' </summary>
+Public Class ListsAndStringsTests
+
+    Private ReadOnly m_Dir As String = Path.Combine(Path.GetTempPath(), "ListsAndStrings_" & Guid.NewGuid().ToString("N")) & Path.DirectorySeparatorChar
+
+    Public Sub New()
+        Directory.CreateDirectory(m_Dir)
+    End Sub
+
+    ''' <summary>
+    ''' Runs a private member of the main window.
+    ''' </summary>
+    Private Shared Function Run(ByVal f As fclsMain, ByVal Name As String, ParamArray Args As Object()) As Object
+        Return GetType(fclsMain).GetMethod(Name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(f, Args)
+    End Function
+
+    ''' <summary>
+    ''' A designer control of the main window (Friend, so reached by reflection).
+    ''' </summary>
+    Private Shared Function Ctl(Of T As Control)(ByVal f As fclsMain, ByVal Name As String) As T
+        Return CType(GetType(fclsMain).GetProperty(Name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(f, Nothing), T)
+    End Function
+
+    <Fact>
+    Public Sub FrequencyRules_RangeRasterAndReserved()
+        Using f As New fclsMain
+            Assert.Equal({-1, 0, 0, 2, 3, 1, 4}, {f.CheckValidUHF(0), f.CheckValidUHF(225000), f.CheckValidUHF(399975), f.CheckValidUHF(224975),
+                                                  f.CheckValidUHF(400000), f.CheckValidUHF(251010), f.CheckValidUHF(243000)})
+            Assert.Equal({-1, 0, 4, 7, 3, 1}, {f.CheckValidVHF(0), f.CheckValidVHF(118000), f.CheckValidVHF(121500), f.CheckValidVHF(123450),
+                                               f.CheckValidVHF(144025), f.CheckValidVHF(127010)})
+            ' The 30 to 61 MHz band is valid only from version 36 build 23140 on.
+            f.MinorPart = 35
+            f.Build = 23140
+            Assert.Equal(2, f.CheckValidVHF(40500))
+            f.MinorPart = 36
+            Assert.Equal({0, 1, 2}, {f.CheckValidVHF(40500), f.CheckValidVHF(80000), f.CheckValidVHF(29975)})
+            ' Localizer channels: 108.10 to 111.95 with an odd tenth.
+            Assert.Equal({2, 0, 0, 1, 1, 1}, {f.CheckValidILS(0), f.CheckValidILS(10810), f.CheckValidILS(10955), f.CheckValidILS(10820),
+                                              f.CheckValidILS(11205), f.CheckValidILS(10812)})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DoubleReport_ListsTheDoubledUhf()
+        Using f As New fclsMain
+            ReDim f.StationIls(2)
+            f.StationIls(0).CampId = 10
+            f.StationIls(0).UHF = 251000
+            f.StationIls(1).CampId = 11
+            f.StationIls(1).GroundUHF = 251000
+            f.StationIls(2).CampId = 12
+            f.StationIls(2).UHF = 260000
+            ReDim f.FltRadio(0)
+            f.FltRadio(0).Uhf = "260000"
+            f.FltRadio(0).Vhf = "NONE"
+            Assert.Equal({9, 9, 8, 0}, {f.CheckDoubleUhf(1, 0, 251000), f.CheckDoubleUhf(1, 1, 251000), f.CheckDoubleUhf(1, 2, 260000), f.CheckDoubleUhf(1, 2, 0)})
+            Dim Report As String = CStr(Run(f, "GetDoubleReport"))
+            Assert.Contains("0 (CampId 10) UHF 251.000", Report)
+            Assert.Contains("1 (CampId 11) GND 251.000", Report)
+            ' A station's tower and ATIS on one frequency is a double, its own tower alone is not.
+            f.StationIls(0).VHF = 126200
+            Assert.Equal(0, f.CheckDoubleVhf(1, 0, 126200))
+            f.StationIls(0).ATIS_freq_VHF = 126200
+            Assert.Equal(9, f.CheckDoubleVhf(1, 0, 126200))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TeNavalList_ReadsWhatTheSaverWrites()
+        File.WriteAllText(m_Dir & "tenavalunits.lst",
+                          "// Side SubType Specific" & vbNewLine & vbNewLine & "// Side 1 = Chinese //" & vbNewLine & "1" & vbTab & "3" & vbTab & "7" & vbNewLine &
+                          "5 2 4 // comment" & vbNewLine & "x 1 2" & vbNewLine)
+        Using f As New fclsMain
+            f.classTableEntries = New BMSUtils.F4Structs.Falcon4EntityClassType() {}
+            f.UnitDataEntries = New BMSUtils.F4Structs.UnitClassDataType() {}
+            Run(f, "ReadTeNavalUnits", m_Dir & "tenavalunits.lst")
+            Assert.Equal(2, f.TeNavalUnits.Length)
+            Assert.Equal({1, 3, 7, 5, 2, 4}, {f.TeNavalUnits(0).Side, f.TeNavalUnits(0).SubType, f.TeNavalUnits(0).Specific,
+                                              f.TeNavalUnits(1).Side, f.TeNavalUnits(1).SubType, f.TeNavalUnits(1).Specific})
+            Dim dgv As DataGridView = Ctl(Of DataGridView)(f, "dgvTeNavalUnits")
+            Assert.Equal(2, dgv.Rows.Count)
+            Assert.Equal("US", CStr(dgv(1, 1).Value))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TeGroundList_AddedUnitMovesAndFillsTheGrid()
+        Using f As New fclsMain
+            f.classTableEntries = New BMSUtils.F4Structs.Falcon4EntityClassType() {}
+            f.UnitDataEntries = New BMSUtils.F4Structs.UnitClassDataType() {}
+            f.TeUnits = CType(Run(f, "ReadTeList", m_Dir & "none.lst"), BMSUtils.F4Structs.TeUnits())
+            Assert.Empty(f.TeUnits)
+            ReDim f.TeUnits(1)
+            f.TeUnits(0).Side = 3
+            f.TeUnits(1).Side = 4
+            f.TeUnits(1).SubType = 9
+            Run(f, "FillTeUnits")
+            Dim dgv As DataGridView = Ctl(Of DataGridView)(f, "dgvTeUnits")
+            dgv.ClearSelection()
+            dgv.Rows(1).Selected = True
+            Run(f, "MoveTeUnitsUpDown", True)
+            Assert.Equal({4, 3}, {f.TeUnits(0).Side, f.TeUnits(1).Side})
+            Assert.Equal({"Soviet", "9"}, {CStr(dgv(1, 0).Value), CStr(dgv(2, 0).Value)})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TextStrings_TxtExportImportAndIdxWchRoundTrip()
+        Using f As New fclsMain
+            f.campaigndir = m_Dir
+            f.StringText = {"Alpha", "", "Two" & vbCrLf & "lines", "Tab" & vbTab & "in"}
+            Run(f, "WriteTextStringsTXT", m_Dir & "strings.txt")
+            Assert.Equal(f.StringText, CType(Run(f, "ReadTextStringsTXT", m_Dir & "strings.txt"), String()))
+            f.SaveTextStrings()
+            Dim Saved As String() = f.StringText
+            f.StringText = New String() {}
+            Run(f, "ReadTextStrings")
+            Assert.Equal(Saved, f.StringText)
+            Assert.Equal({0, 5, 5, 15, 21}, f.StringIndex.Select(Function(x) CInt(x)).ToArray())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MissionData_SavedFileReadsBackAndCopyAllGivesTheDefault()
+        Using f As New fclsMain
+            f.MinorPart = 36
+            f.Build = 21278
+            File.WriteAllText(m_Dir & "md.xml", "<MissionData><Team Num=""-1""><AMIS_BARCAP><LoiterTime>30</LoiterTime><HoldingTime>120</HoldingTime>" &
+                              "<Flags>0x5</Flags></AMIS_BARCAP></Team><Team Num=""2""/></MissionData>")
+            Run(f, "LoadMissionData", m_Dir & "md.xml")
+            Run(f, "SaveMissionData", m_Dir & "md2.xml")
+            Assert.True(CBool(Run(f, "ReadMissionData", m_Dir & "md2.xml")))
+            Dim Data As fclsMain.MissionDataTeams() = CType(GetType(fclsMain).GetField("arrMissionData", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f), fclsMain.MissionDataTeams())
+            Dim i As Integer = BMSUtils.CampLib.AmisInteger("AMIS_BARCAP", 36, 21278)
+            Assert.Equal({30, 120}, {CInt(Data(8).MissionData(i).loiterTime), CInt(Data(8).MissionData(i).holdingTime)})
+            Assert.Equal("0x5", Data(8).MissionData(i).flags)
+            Assert.False(Data(3).TeamIncluded)
+            GetType(fclsMain).GetField("MissionDataFile", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, m_Dir & "md2.xml")
+            Run(f, "btnMissionDataCopyAll_Click", Nothing, EventArgs.Empty)
+            Run(f, "ReadMissionData", m_Dir & "md2.xml")
+            Data = CType(GetType(fclsMain).GetField("arrMissionData", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f), fclsMain.MissionDataTeams())
+            Assert.True(Data(3).TeamIncluded)
+            Assert.Equal(120, CInt(Data(3).MissionData(i).holdingTime))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Pilots_GridListsThePilotsAndClearResetsTheirUse()
+        Using f As New fclsMain
+            ReDim f.PilotsTable(1)
+            f.PilotsTable(1).Name = "Smith"
+            f.PilotsTable(1).Usage = 3
+            ReDim f.CallsignTable(0)
+            f.CallsignTable(0).Usage = 255
+            f.FillPilots()
+            Dim dgv As DataGridView = Ctl(Of DataGridView)(f, "dgvPilots")
+            Assert.Equal(2, dgv.Rows.Count)
+            Assert.Equal({"Smith", "3"}, {CStr(dgv(1, 1).Value), CStr(dgv(2, 1).Value)})
+            Run(f, "btnClearPilots_Click", Nothing, EventArgs.Empty)
+            Assert.Equal({"0", "0"}, {CStr(dgv(2, 1).Value), CStr(f.PilotsTable(1).Usage)})
+            Run(f, "btnClearSpecificCallsigns_Click", Nothing, EventArgs.Empty)
+            Assert.Equal(0, CInt(f.CallsignTable(0).Usage))
+        End Using
+    End Sub
+
+End Class

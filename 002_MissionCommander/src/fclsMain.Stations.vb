@@ -45,6 +45,10 @@ Partial Public Class fclsMain
         OpenStation(False, CInt(dgvStationsNew(0, Row).Value), CInt(dgvStationsNew(2, Row).Value))
     End Sub
 
+    Private Sub btnAddStation_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAddStation.Click
+        OpenStation(True, -1, 0)
+    End Sub
+
     ''' <summary>
     ''' Opens fclsStation on entry Nr (or a new entry when blnAdd) and refills the grid after OK.
     ''' </summary>

@@ -91,7 +91,7 @@ Public Class ListsAndStringsTests
     End Sub
 
     <Fact>
-    Public Sub TeGroundList_AddedUnitMovesAndFillsTheGrid()
+    Public Sub TeGroundList_MoveKeepsListAndGridInStep()
         Using f As New fclsMain
             f.classTableEntries = New BMSUtils.F4Structs.Falcon4EntityClassType() {}
             f.UnitDataEntries = New BMSUtils.F4Structs.UnitClassDataType() {}

@@ -45,6 +45,32 @@ Partial Public Class fclsMain
         OpenStation(False, CInt(dgvStationsNew(0, Row).Value), CInt(dgvStationsNew(2, Row).Value))
     End Sub
 
+    ''' <summary>
+    ''' A right click on a station row selects it and opens the station menu (Open, Add, Delete).
+    ''' </summary>
+    Private Sub dgvStationsNew_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgvStationsNew.MouseClick
+        Dim Row As Integer = CType(sender.HitTest(e.X, e.Y), DataGridView.HitTestInfo).RowIndex
+        If e.Button <> Windows.Forms.MouseButtons.Right Or Row = -1 Then Exit Sub
+        selDatagridStationRow = Row
+        dgvStationsNew.CurrentCell = dgvStationsNew(0, Row)
+        cmsStations.Show(dgvStationsNew, e.Location)
+    End Sub
+
+    ''' <summary>
+    ''' Station menu Open.
+    ''' </summary>
+    Private Sub ToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
+        Dim Row As Integer = selDatagridStationRow
+        OpenStation(False, CInt(dgvStationsNew(0, Row).Value), CInt(dgvStationsNew(2, Row).Value))
+    End Sub
+
+    ''' <summary>
+    ''' Station menu Add.
+    ''' </summary>
+    Private Sub ToolStripMenuItem6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem6.Click
+        OpenStation(True, -1, 0)
+    End Sub
+
     Private Sub btnAddStation_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAddStation.Click
         OpenStation(True, -1, 0)
     End Sub

@@ -37,6 +37,17 @@ Partial Public Class fclsMain
     End Sub
 
     ''' <summary>
+    ''' Saves the text strings in the form the version reads, as fclsPilotEdit does.
+    ''' </summary>
+    Private Sub btnSaveTextStrings_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSaveTextStrings.Click
+        If MinorPart >= 36 And Build >= 23081 Then
+            SaveTextStringsTXT()
+        Else
+            SaveTextStrings()
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Lists StringText in dgvText: index and text.
     ''' </summary>
     Private Sub FillTextStrings()

@@ -36,15 +36,8 @@ Partial Public Class fclsMain
         End If
     End Sub
 
-    ''' <summary>
-    ''' Saves the text strings in the form the version reads, as fclsPilotEdit does.
-    ''' </summary>
     Private Sub btnSaveTextStrings_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSaveTextStrings.Click
-        If MinorPart >= 36 And Build >= 23081 Then
-            SaveTextStringsTXT()
-        Else
-            SaveTextStrings()
-        End If
+        SaveTextStrings()
     End Sub
 
     ''' <summary>

@@ -294,7 +294,7 @@ Partial Public Class fclsMain
         FillUnits()
     End Sub
 
-    ''' <summary>A right click on a unit row selects it and opens the unit menu (Open, Delete).</summary>
+    ''' <summary>A right click on a unit row selects it and opens the unit menu (Open, Delete, Clone Flight).</summary>
     Private Sub dgvUnits_MouseClick(sender As Object, e As MouseEventArgs) Handles dgvUnits.MouseClick
         If e.Button <> MouseButtons.Right Then Exit Sub
         Dim Row As Integer = dgvUnits.HitTest(e.X, e.Y).RowIndex

@@ -13,6 +13,7 @@ Partial Public Class fclsMain
     Public FeatureDataEntries() As BMSUtils.F4Structs.FeatureClassDataType
     Public FeatureEntryDataTable() As BMSUtils.F4Structs.FeatureEntry
     Public PtHeaderDataEntries() As BMSUtils.F4Structs.PtHeaderDataType
+    Public PtDataEntries() As BMSUtils.F4Structs.PtDataType
     Public PtDataEntriesExtended() As BMSUtils.F4Structs.PtDataTypeExtended
     ''' <summary>Model header of the theater (KoreaObj.hdr in objectdir, else in DefObjDir).</summary>
     Public HDRTable As BMSUtils.F4Structs.HDR
@@ -76,7 +77,7 @@ Partial Public Class fclsMain
         Try
             Return reader(strPath)
         Catch ex As Exception
-            e.Result = strPath & ": " & ex.Message
+            e.Result = If(e.Result Is Nothing, "", e.Result & vbNewLine) & strPath & ": " & ex.Message
             Return New T() {}
         End Try
     End Function
@@ -122,11 +123,14 @@ Partial Public Class fclsMain
     End Sub
 
     Private Sub bgwLoadPDX_DoWork(ByVal sender As Object, ByVal e As DoWorkEventArgs) Handles bgwLoadPDX.DoWork
+        ' The point data: the plain points (.pd) and the extended ones (.pdx).
+        PtDataEntries = LoadTable(e, "Falcon4.pd", AddressOf BMSUtils.F4Database.ReadPtData)
         PtDataEntriesExtended = LoadTable(e, "Falcon4.pdx", AddressOf BMSUtils.F4Database.ReadPtDataExtended)
     End Sub
 
     Private Sub bgwLoadSSD_DoWork(ByVal sender As Object, ByVal e As DoWorkEventArgs) Handles bgwLoadSSD.DoWork
-        SquadronStoresDataTable = LoadTable(e, "Falcon4.ssd", AddressOf BMSUtils.F4Database.ReadSquadronStores)
+        SquadronStoresDataTable = LoadTable(e, "Falcon4.ssd", AddressOf BMSUtils.F4Database.ReadSquadronStores).
+            Select(Function(abyt) New SquadronStoresData With {.Stores = abyt}).ToArray()
     End Sub
 
     Private Sub bgwLoad_RunWorkerCompleted(ByVal sender As Object, ByVal e As RunWorkerCompletedEventArgs) Handles bgwLoadCT.RunWorkerCompleted,

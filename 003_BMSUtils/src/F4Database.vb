@@ -1,21 +1,6 @@
-Partial Public Class F4Structs
-
-    ''' <summary>
-    ''' A record of the squadron stores file (Falcon4.ssd; Int16 count, then the records): Stores,
-    ''' one Byte per weapon type (the weapon data index) giving how many of that weapon a squadron
-    ''' of the type keeps; all records have the same length, 600 or 1000 weapon types as the
-    ''' squadron records of the campaign. UnitClassDataType.SpecialIndex of a squadron selects its
-    ''' record.
-    ''' </summary>
-    Public Structure SquadronStoresDataType
-        Public Stores As Byte()
-    End Structure
-
-End Class
-
 ''' <summary>
 ''' Reader and writer of the theater database files: the class table (Falcon4.ct) and the data
-''' files beside it (.ucd .vcd .wcd .wld .swd .ocd .fcd .fed .phd .pdx .ssd). Every file starts with
+''' files beside it (.ucd .vcd .wcd .wld .swd .ocd .fcd .fed .phd .pd .pdx .ssd). Every file starts with
 ''' an Int16 record count followed by the records, each of a fixed size; the layouts are those given
 ''' in the summaries of the F4Structs structures ("@n" offsets, little-endian). Fields the editor
 ''' keeps beside a record are neither read nor written.
@@ -439,6 +424,24 @@ Public Class F4Database
         bw.Write(h.runwayNum) : bw.Write(h.ltrt) : bw.Write(h.nextHeader)
     End Sub
 
+    Public Shared Function ReadPtData(ByVal fileName As String) As F4Structs.PtDataType()
+        Return ReadRecords(fileName, SizePD, AddressOf ReadPD)
+    End Function
+
+    Public Shared Sub WritePtData(ByVal fileName As String, ByVal entries() As F4Structs.PtDataType)
+        WriteRecords(fileName, entries, SizePD, AddressOf WritePD)
+    End Sub
+
+    Private Shared Function ReadPD(ByVal br As BinaryReader) As F4Structs.PtDataType
+        Dim p As New F4Structs.PtDataType
+        p.xOffset = br.ReadSingle() : p.yOffset = br.ReadSingle() : p.type = br.ReadByte() : p.flags = br.ReadByte()
+        Return p
+    End Function
+
+    Private Shared Sub WritePD(ByVal bw As BinaryWriter, ByVal p As F4Structs.PtDataType)
+        bw.Write(p.xOffset) : bw.Write(p.yOffset) : bw.Write(p.type) : bw.Write(p.flags)
+    End Sub
+
     Public Shared Function ReadPtDataExtended(ByVal fileName As String) As F4Structs.PtDataTypeExtended()
         Return ReadRecords(fileName, SizePDX, AddressOf ReadPDX)
     End Function
@@ -466,22 +469,26 @@ Public Class F4Database
 #Region "Squadron stores (.ssd)"
 
     ''' <summary>
-    ''' Reads the squadron stores file; the record length is the file's length after the count
-    ''' divided by the count. A length that does not divide evenly throws InvalidDataException.
+    ''' Reads the squadron stores file (Int16 count, then the records): each record is the stores
+    ''' of one squadron type, one Byte per weapon type (weapon data index) with how many of that
+    ''' weapon it keeps; UnitClassDataType.SpecialIndex of a squadron selects its record. All
+    ''' records have one length (600 or 1000 weapon types, as the campaign's squadron records): the
+    ''' file's length after the count divided by the count; a length that does not divide evenly
+    ''' throws InvalidDataException.
     ''' </summary>
-    Public Shared Function ReadSquadronStores(ByVal fileName As String) As F4Structs.SquadronStoresDataType()
+    Public Shared Function ReadSquadronStores(ByVal fileName As String) As Byte()()
         Dim abyt() As Byte = File.ReadAllBytes(fileName)
         If abyt.Length < 2 Then Throw New EndOfStreamException(fileName & ": no record count")
         Dim count As Integer = BitConverter.ToInt16(abyt, 0)
-        If count <= 0 Then Return New F4Structs.SquadronStoresDataType() {}
+        If count <= 0 Then Return New Byte()() {}
         If (abyt.Length - 2) Mod count <> 0 Then Throw New InvalidDataException(fileName & ": " & (abyt.Length - 2) & " bytes do not hold " & count & " records of one length")
         Dim recSize As Integer = (abyt.Length - 2) \ count
-        Return ReadRecords(fileName, recSize, Function(br) New F4Structs.SquadronStoresDataType With {.Stores = br.ReadBytes(recSize)})
+        Return ReadRecords(fileName, recSize, Function(br) br.ReadBytes(recSize))
     End Function
 
-    Public Shared Sub WriteSquadronStores(ByVal fileName As String, ByVal entries() As F4Structs.SquadronStoresDataType)
-        Dim recSize As Integer = If(entries.Length = 0, 0, entries(0).Stores.Length)
-        WriteRecords(fileName, entries, recSize, Sub(bw, s) PutBytes(bw, s.Stores, recSize))
+    Public Shared Sub WriteSquadronStores(ByVal fileName As String, ByVal entries()() As Byte)
+        Dim recSize As Integer = If(entries.Length = 0, 0, entries(0).Length)
+        WriteRecords(fileName, entries, recSize, Sub(bw, s) PutBytes(bw, s, recSize))
     End Sub
 
 #End Region

@@ -143,10 +143,11 @@ Public Module Program
         fed(1).Index = 16 : fed(1).Value = 50 : fed(1).Offset.x = 800 : fed(1).Offset.y = -300 : fed(1).Facing = 90
         F4Database.WriteFeatureEntries(Path.Combine(objDir, "Falcon4.fed"), fed)
         ' Squadrons (SpecialIndex 0) keep 40 of each of the three weapons.
-        Dim ssd As New S.SquadronStoresDataType With {.Stores = New Byte(999) {}}
-        For i As Integer = 0 To 2 : ssd.Stores(i) = 40 : Next
+        Dim ssd(999) As Byte
+        For i As Integer = 0 To 2 : ssd(i) = 40 : Next
         F4Database.WriteSquadronStores(Path.Combine(objDir, "Falcon4.ssd"), {ssd})
         F4Database.WritePtHeaders(Path.Combine(objDir, "Falcon4.phd"), New S.PtHeaderDataType() {})
+        F4Database.WritePtData(Path.Combine(objDir, "Falcon4.pd"), New S.PtDataType() {})
         F4Database.WritePtDataExtended(Path.Combine(objDir, "Falcon4.pdx"), New S.PtDataTypeExtended() {})
 
         ' One model per vehicle, each with one LOD in KoreaObj.lod.

@@ -73,8 +73,10 @@ Public Class clsIni
     ByVal KeyName As String, _
     ByVal TheValue As String)
 
+        ' Mono cannot pass a Nothing string through a Declare's ByVal String, so a value that is
+        ' Nothing is written empty; it reads back as "" either way.
         WritePrivateProfileString(SectionName, KeyName, _
-        TheValue, INIPath)
+        If(TheValue, ""), INIPath)
 
     End Sub
 

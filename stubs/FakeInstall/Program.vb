@@ -33,7 +33,7 @@ Public Module Program
     End Function
 
     Public Sub WriteInstall(ByVal root As String)
-        Dim data As String = Path.Combine(root, "Data")
+        Dim data As String = Path.Combine(root, "data")
         Dim tdfDir As String = Path.Combine(data, "terrdata", "theaterdefinition")
         Dim objDir As String = Path.Combine(data, "terrdata", "objects")
         For Each d As String In {Path.Combine(root, "Bin", "x64"), tdfDir, objDir, Path.Combine(data, "terrdata", "korea"),
@@ -52,7 +52,17 @@ Public Module Program
                           "artdir art" & vbCrLf)
         WriteDatabase(objDir)
         WriteIcons(Path.Combine(data, "art", "resource"))
+        ' The program names these folders in other cases too ("Data\Terrdata\..." for theater.lst),
+        ' which a Windows file system does not tell apart; on Linux links stand for them.
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            symlink("data", Path.Combine(root, "Data"))
+            symlink("terrdata", Path.Combine(data, "Terrdata"))
+        End If
     End Sub
+
+    <Runtime.InteropServices.DllImport("libc", SetLastError:=True)>
+    Private Function symlink(ByVal target As String, ByVal linkPath As String) As Integer
+    End Function
 
     Private Function Chars(ByVal s As String) As Char()
         Return s.ToCharArray()

@@ -87,10 +87,10 @@ Public Class StartupTests
             frm.UpdateRecent()
             Assert.Equal({"\m\B.tac", "\m\a.tac", ""}, frm.arrRecentTeList.Take(3).ToArray())
             Assert.Equal("\m\c.cam", frm.arrRecentCampList(0))
-            Dim menu As ToolStripItemCollection = frm.MainMenuStrip.Items
-            Assert.Equal("\m\c.cam", menu.Find("mnuRecent7", True)(0).Text)
-            Assert.True(menu.Find("mnuRecent1", True)(0).Available)
-            Assert.False(menu.Find("mnuRecent2", True)(0).Available)
+            Dim menu As ToolStripItemCollection = DirectCast(frm.MainMenuStrip.Items("mnuFile"), ToolStripMenuItem).DropDownItems
+            Assert.Equal("\m\c.cam", menu("mnuRecent7").Text)
+            Assert.True(menu("mnuRecent1").Available)
+            Assert.False(menu("mnuRecent2").Available)
         End Using
     End Sub
 

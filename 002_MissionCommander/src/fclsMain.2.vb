@@ -325,7 +325,9 @@ Partial Public Class fclsMain
         End With
         If FalconOpenFileDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
 
-            strFalconLoc = FalconOpenFileDialog.FileName
+            ' The folder is cut at the last backslash below; a dialog that answers with slashes (Mono)
+            ' gets backslashes, as every path the program holds has.
+            strFalconLoc = FalconOpenFileDialog.FileName.Replace("/", "\")
             lblFalconLoc.Text = ""
             lblDatabase.Text = ""
             lblNewDatabase.Text = ""

@@ -4,7 +4,8 @@
 ' few aircraft, a ground unit, a ship, weapons, an airbase and a few other objectives, written
 ' through BMSUtils.F4Database), the model header KoreaObj.hdr, the unit icon bundles of the art
 ' folder, and the install's registry key (Mono keeps the registry in a file).
-' Usage: FakeInstall.exe <folder> [registry key, default 4.33]
+' Usage: FakeInstall.exe <folder> [registry key, default 4.32: the version the program takes for an
+' install whose executable names none, as these empty files do]
 
 Imports System.Text
 Imports Microsoft.Win32
@@ -19,7 +20,7 @@ Public Module Program
             Console.Error.WriteLine("Usage: FakeInstall <folder> [registry key]")
             Return 1
         End If
-        Dim strKey As String = If(args.Length > 1, args(1), "4.33")
+        Dim strKey As String = If(args.Length > 1, args(1), "4.32")
         Dim root As String = Path.GetFullPath(args(0))
         WriteInstall(root)
         WriteRegistry(root, strKey)

@@ -9,8 +9,6 @@ Partial Public Class fclsMain
     Dim StationComments As String
     Private selDatagridStationRow As Integer
 
-    Friend WithEvents txtStationComments As System.Windows.Forms.TextBox
-    Friend WithEvents dgvStationsNew As System.Windows.Forms.DataGridView
 
 #Region " Menu Stations 34 "
 

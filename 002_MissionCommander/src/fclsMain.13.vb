@@ -6,7 +6,6 @@ Namespace MissionCommander
 Partial Public Class fclsMain
   Inherits System.Windows.Forms.Form
 
-  Friend WithEvents lblTeNavalUnitDescription As System.Windows.Forms.Label
 
   Public VehicleDataEntries() As VehicleClassDataType
 

@@ -10,11 +10,7 @@ Partial Public Class fclsMain
 
     Public ObjectDataEntries() As F4Structs.ObjClassDataType
 
-    'Required by the Windows Form Designer
-    Private components As System.ComponentModel.IContainer
 
-    Friend WithEvents lblReturnCampMap As System.Windows.Forms.Label
-    Friend WithEvents numEnterCampMap As System.Windows.Forms.NumericUpDown
 
     Private Sub btnUniCt_Click(sender As Object, e As EventArgs) Handles btnUniCt.Click
         'CT dataType should be the UnitID.  That number is the index to the unitclassdatatable [untypedndx]

@@ -7,8 +7,6 @@ Namespace MissionCommander
 Partial Public Class fclsMain
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents lblFileName As System.Windows.Forms.Label
-    Friend WithEvents Teams As System.Windows.Forms.TabPage
 
     Public campaigndir As String
     Private strLastFile As String

@@ -2,21 +2,6 @@ Namespace MissionCommander
 Partial Public Class fclsMain
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents cboAaaType As ComboBox
-    Friend WithEvents cboSamType As ComboBox
-    Friend WithEvents cboEngineerType As ComboBox
-    Friend WithEvents cboSupplyType As ComboBox
-    Friend WithEvents cboMlrsType As ComboBox
-    Friend WithEvents cboTowedArtType As ComboBox
-    Friend WithEvents cboSpArtType As ComboBox
-    Friend WithEvents cboMissileType As ComboBox
-    Friend WithEvents cboMechType As ComboBox
-    Friend WithEvents cboMarineType As ComboBox
-    Friend WithEvents cboInfantryType As ComboBox
-    Friend WithEvents cboHqType As ComboBox
-    Friend WithEvents cboArmoredCavType As ComboBox
-    Friend WithEvents cboAirmobileType As ComboBox
-    Friend WithEvents cboArmoredType As ComboBox
 
     'COMBAT FILTER VARIABLES
     Private FilterSamCt As Int32

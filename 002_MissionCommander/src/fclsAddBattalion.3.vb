@@ -522,8 +522,8 @@ Partial Public Class fclsAddBattalion
             lastY = CInt(lblPosY.Text)
         End If
 
-        m_Pos.X = cntAddBatMap.IntX()
-        m_Pos.Y = cntAddBatMap.IntY()
+        m_Pos.X = cntAddBatMap.IntX
+        m_Pos.Y = cntAddBatMap.IntY
 
         lblPosX.Text = m_Pos.X
         lblPosY.Text = m_Pos.Y
@@ -588,8 +588,8 @@ Partial Public Class fclsAddBattalion
 
                 ' Otherwise the battalion gets a free map location with no objective.
                 cboObjectives.SelectedItem = "No Objective (0)"
-                lblLocX.Text = cntAddBatMap.IntX()
-                lblLocY.Text = cntAddBatMap.IntY()
+                lblLocX.Text = cntAddBatMap.IntX
+                lblLocY.Text = cntAddBatMap.IntY
                 m_X = CInt(lblLocX.Text)
                 m_Y = CInt(lblLocY.Text)
 

@@ -259,7 +259,7 @@ Partial Public Class fclsMain
     ''' Only the Normal state hides and minimizes. Minimized or Maximized is shown and restored to
     ''' Normal, so double-clicking a maximized window restores it rather than hiding it.
     ''' </summary>
-    Private Sub trayIcon_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub trayIcon_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles trayicon.DoubleClick
         If WindowState = FormWindowState.Normal Then
             Me.Hide()
             WindowState = FormWindowState.Minimized

@@ -2,6 +2,12 @@ Namespace MissionCommander
 Partial Class fclsMain
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' The Win32 message number of WM_COPYDATA (0x4A). The designer parts (and the file version check)
+    ''' use it as the number 74.
+    ''' </summary>
+    Public Const WM_COPYDATA As Integer = 74
+
     ' Controls that the designer parts create and lay out (Me.X = New T) and that no other part declares.
     Friend WithEvents bgwCreateChart As System.ComponentModel.BackgroundWorker
     Friend WithEvents bgwCreateMap As System.ComponentModel.BackgroundWorker

@@ -93,23 +93,23 @@ Partial Public Class fclsMain
     ''' Uses 32bppArgb so the blank image keeps an alpha channel.
     ''' </summary>
     Public FlagBlank As Bitmap = New Bitmap(53, 31, Imaging.PixelFormat.Format32bppArgb)
-    Public FlagImage0() As Image = Nothing 'new bitmap for flag team 0 - White/Draw
-    Public FlagImage1() As Image = Nothing 'new bitmap for flag team 1 - Green
-    Public FlagImage2() As Image = Nothing 'new bitmap for flag team 2 - Blue
-    Public FlagImage3() As Image = Nothing 'new bitmap for flag team 3 - Brown
-    Public FlagImage4() As Image = Nothing 'new bitmap for flag team 4 - Orange
-    Public FlagImage5() As Image = Nothing 'new bitmap for flag team 5 - Yellow
-    Public FlagImage6() As Image = Nothing 'new bitmap for flag team 6 - Red
-    Public FlagImage7() As Image = Nothing 'new bitmap for flag team 7 - Dark Blue
-    Public FlagImage8() As Image = Nothing 'new bitmap for flag team 8 - No team, not winning
-    Public FlagImage9() As Image = Nothing
-    Public FlagImage10() As Image = Nothing
-    Public FlagImage11() As Image = Nothing
-    Public FlagImage12() As Image = Nothing
-    Public FlagImage13() As Image = Nothing
-    Public FlagImage14() As Image = Nothing
-    Public FlagImage15() As Image = Nothing
-    Public FlagImage16() As Image = Nothing
+    Public FlagImage0 As Image = Nothing 'new bitmap for flag team 0 - White/Draw
+    Public FlagImage1 As Image = Nothing 'new bitmap for flag team 1 - Green
+    Public FlagImage2 As Image = Nothing 'new bitmap for flag team 2 - Blue
+    Public FlagImage3 As Image = Nothing 'new bitmap for flag team 3 - Brown
+    Public FlagImage4 As Image = Nothing 'new bitmap for flag team 4 - Orange
+    Public FlagImage5 As Image = Nothing 'new bitmap for flag team 5 - Yellow
+    Public FlagImage6 As Image = Nothing 'new bitmap for flag team 6 - Red
+    Public FlagImage7 As Image = Nothing 'new bitmap for flag team 7 - Dark Blue
+    Public FlagImage8 As Image = Nothing 'new bitmap for flag team 8 - No team, not winning
+    Public FlagImage9 As Image = Nothing
+    Public FlagImage10 As Image = Nothing
+    Public FlagImage11 As Image = Nothing
+    Public FlagImage12 As Image = Nothing
+    Public FlagImage13 As Image = Nothing
+    Public FlagImage14 As Image = Nothing
+    Public FlagImage15 As Image = Nothing
+    Public FlagImage16 As Image = Nothing
 
     Public PatchList(-1) As Patch
     Public PatchresourceBundleReader As New F4ResourceBundleReader
@@ -873,10 +873,12 @@ Partial Public Class fclsMain
 
     ''' <summary>
     ''' The field initializers above, including the paths, colours and brushes, run before this
-    ''' body. They are set before InitializeComponent creates the controls.
+    ''' body. They are set before InitializeComponent creates the controls. MakeTrayIcon then gives
+    ''' the tray icon its menu.
     ''' </summary>
     Public Sub New()
         InitializeComponent()
+        MakeTrayIcon()
     End Sub
 
     Private Sub btnSaveTE_Click(sender As Object, e As EventArgs) Handles btnSaveTE.Click

@@ -1,7 +1,7 @@
 Namespace MissionCommander
 ''' <summary>
-''' The pan-and-zoom picture surface inside cntImageControl. It draws Image (or initialimage while
-''' Image is Nothing) from the image pixel Origin at ZoomFactor screen pixels per image pixel, pans
+''' The pan-and-zoom picture surface inside cntImageControl. It draws Image (else BackgroundImage,
+''' else initialimage) from the image pixel Origin at ZoomFactor screen pixels per image pixel, pans
 ''' with a drag of PanButton, zooms with ZoomIn/ZoomOut and the mouse wheel, and raises
 ''' SetScrollPositions whenever the visible part of the image changes so the owner can move its bars.
 ''' </summary>
@@ -22,6 +22,7 @@ Public Class cntDrawingBoard
 
     Private m_Image As Image
     Private m_InitialImage As Image
+    Private m_BackgroundImage As Image
     Private m_Origin As Point = New Point(0, 0)
     Private m_ZoomFactor As Double = 1.0
     Private m_ZoomLimit As Double = 0.0
@@ -58,7 +59,28 @@ Public Class cntDrawingBoard
     End Property
 
     ''' <summary>
-    ''' The picture shown while Image is Nothing.
+    ''' The map picture the owners draw and hand over (then dispose their own bitmap): the board keeps
+    ''' a copy and shows it zoomed and panned like Image when Image is Nothing.
+    ''' </summary>
+    Public Overrides Property BackgroundImage() As Image
+        Get
+            Return m_BackgroundImage
+        End Get
+        Set(ByVal value As Image)
+            Dim old As Image = m_BackgroundImage
+            If value Is Nothing Then
+                m_BackgroundImage = Nothing
+            Else
+                m_BackgroundImage = New Bitmap(value)
+            End If
+            If old IsNot Nothing Then old.Dispose()
+            Me.Invalidate()
+            RaiseEvent SetScrollPositions()
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' The picture shown while Image and BackgroundImage are Nothing.
     ''' </summary>
     Public Property initialimage() As Image
         Get
@@ -227,21 +249,23 @@ Public Class cntDrawingBoard
     End Sub
 
     ''' <summary>
-    ''' Rotates and/or flips the image in place.
+    ''' Rotates and/or flips the image shown in place.
     ''' </summary>
     Public Sub RotateFlip(ByVal RotateFlipType As RotateFlipType)
-        If m_Image Is Nothing Then Exit Sub
-        m_Image.RotateFlip(RotateFlipType)
+        Dim img As Image = ShownImage()
+        If img Is Nothing Then Exit Sub
+        img.RotateFlip(RotateFlipType)
         Me.Invalidate()
         RaiseEvent SetScrollPositions()
     End Sub
 
     ''' <summary>
-    ''' Replaces the image with its colour negative (alpha kept).
+    ''' Replaces the image shown with its colour negative (alpha kept).
     ''' </summary>
     Public Sub InvertColors()
-        If m_Image Is Nothing Then Exit Sub
-        Dim inverted As New Bitmap(m_Image.Width, m_Image.Height)
+        Dim img As Image = ShownImage()
+        If img Is Nothing Then Exit Sub
+        Dim inverted As New Bitmap(img.Width, img.Height)
         Dim matrix As New Imaging.ColorMatrix(New Single()() { _
             New Single() {-1, 0, 0, 0, 0}, _
             New Single() {0, -1, 0, 0, 0}, _
@@ -251,11 +275,18 @@ Public Class cntDrawingBoard
         Using attributes As New Imaging.ImageAttributes()
             attributes.SetColorMatrix(matrix)
             Using g As Graphics = Graphics.FromImage(inverted)
-                g.DrawImage(m_Image, New Rectangle(0, 0, m_Image.Width, m_Image.Height), _
-                            0, 0, m_Image.Width, m_Image.Height, GraphicsUnit.Pixel, attributes)
+                g.DrawImage(img, New Rectangle(0, 0, img.Width, img.Height), _
+                            0, 0, img.Width, img.Height, GraphicsUnit.Pixel, attributes)
             End Using
         End Using
-        m_Image = inverted
+        If img Is m_Image Then
+            m_Image = inverted
+        ElseIf img Is m_BackgroundImage Then
+            m_BackgroundImage = inverted
+            img.Dispose()
+        Else
+            m_InitialImage = inverted
+        End If
         Me.Invalidate()
     End Sub
 
@@ -264,12 +295,22 @@ Public Class cntDrawingBoard
 #Region " Drawing and mouse"
 
     ''' <summary>
-    ''' Image if set, else initialimage.
+    ''' Image if set, else BackgroundImage, else initialimage.
     ''' </summary>
     Private Function ShownImage() As Image
         If m_Image IsNot Nothing Then Return m_Image
+        If m_BackgroundImage IsNot Nothing Then Return m_BackgroundImage
         Return m_InitialImage
     End Function
+
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        ' The copy of BackgroundImage belongs to the board.
+        If disposing AndAlso m_BackgroundImage IsNot Nothing Then
+            m_BackgroundImage.Dispose()
+            m_BackgroundImage = Nothing
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
 
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
         MyBase.OnPaint(e)

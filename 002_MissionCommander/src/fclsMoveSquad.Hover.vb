@@ -1,4 +1,7 @@
+Imports BMSUtils.F4Structs
 Imports BMSUtils.F4Constants
+Imports BMSUtils
+Imports BMSUtils.DBWDP
 
 Namespace MissionCommander
 Partial Public Class fclsMoveSquad

@@ -65,6 +65,22 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub DrawingBoard_KeepsACopyOfTheMapItIsHandedAndShowsIt()
+        ' The map dialogs hand their drawn bitmap over and dispose it at once.
+        Using board As New cntDrawingBoard()
+            Dim bmp As New Bitmap(300, 200)
+            board.ZoomFactor = 2.0
+            board.BackgroundImage = bmp
+            bmp.Dispose()
+            Assert.Equal(New Size(600, 400), board.ApparentImageSize)
+            Using shot As New Bitmap(50, 50)
+                board.Size = New Size(50, 50)
+                board.DrawToBitmap(shot, New Rectangle(0, 0, 50, 50))
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DrawingBoard_FitToScreenShowsTheWholeImage()
         Using board As New cntDrawingBoard()
             board.Size = New Size(400, 300)

@@ -13,7 +13,7 @@ Public Class MainWindowTests
         Return If(found.Length = 0, Nothing, found(0))
     End Function
 
-    <Fact(Skip:="fclsMain's constructor (fclsMain.vb) and InitializeComponent wait in the Compile Remove list for cntImageControl.vb")>
+    <Fact>
     Public Sub MainWindow_TeamsSubTabsHoldTheirControls()
         Using frm As New fclsMain()
             Dim tabTeams As TabControl = CType(Find(frm, "tabTeams"), TabControl)

@@ -196,9 +196,6 @@ Partial Public Class fclsMain
 
                     unPacksize = uData.Length
                     fil3 = Lzss.Codec.Compress(uData)
-                    ' The last 6 bytes of the compressed output are dropped. packsize is taken
-                    ' after this trim, so the header matches the stored bytes.
-                    Array.Resize(fil3, fil3.Length - 6)
                     packsize = fil3.Length
                     Dim specByte(2) As Byte, packSizeByte(4) As Byte, unpackSizeByte(4) As Byte
                     packSizeByte = BitConverter.GetBytes(packsize)

@@ -16,8 +16,8 @@ Partial Public Class fclsMain
     ''' <summary>
     ''' Pilots and callsigns of the .plt section.
     ''' </summary>
-    Public PilotsTable(-1) As BMSUtils.F4Structs.PilotInfo
-    Public CallsignTable(-1) As BMSUtils.F4Structs.CallsignInfo
+    Public PilotsTable(-1) As PilotInfo
+    Public CallsignTable(-1) As CallsignInfo
     ''' <summary>
     ''' Primary objective list of the .pol section.
     ''' </summary>
@@ -25,11 +25,18 @@ Partial Public Class fclsMain
     ''' <summary>
     ''' Campaign events of the .evt section.
     ''' </summary>
-    Public EventsTable(-1) As BMSUtils.F4Structs.CampaignEvent
+    Public EventsTable(-1) As CampEvent
     ''' <summary>
     ''' Stores of each squadron type, indexed by UnitClassDataType.SpecialIndex.
     ''' </summary>
-    Public SquadronStoresDataTable(-1) As BMSUtils.F4Structs.SquadronStoresDataType
+    Public SquadronStoresDataTable(-1) As SquadronStoresData
+
+    ''' <summary>
+    ''' The stores of one squadron type: the count of each weapon type it starts with.
+    ''' </summary>
+    Public Structure SquadronStoresData
+        Public Stores As Byte()
+    End Structure
 
 #End Region
 
@@ -185,10 +192,10 @@ Partial Public Class fclsMain
         Public AirTaskingManagers(-1) As AirTaskingManager
         Public GroundTaskingManagers(-1) As GroundTaskingManager
         Public NavalTaskingManagers(-1) As NavalTaskingManager
-        Public Events(-1) As BMSUtils.F4Structs.CampaignEvent
+        Public Events(-1) As CampEvent
         Public Political(-1) As BMSUtils.F4Structs.PrimaryObjective
-        Public Pilots(-1) As BMSUtils.F4Structs.PilotInfo
-        Public Callsigns(-1) As BMSUtils.F4Structs.CallsignInfo
+        Public Pilots(-1) As PilotInfo
+        Public Callsigns(-1) As CallsignInfo
         Public Persistant(-1) As BMSUtils.F4Structs.PersistantObject
     End Class
 
@@ -299,7 +306,7 @@ Partial Public Class fclsMain
                     Dim packSize As Integer = BitConverter.ToInt32(Data, 0)
                     Dim unPackSize As Integer = BitConverter.ToInt32(Data, 4)
                     Dim uData As Byte() = Unpack(Data, 8, packSize, unPackSize)
-                    Reader.Cmp(uData, Mission.Version, Mission.Campaign, Mission.TeamBasicInfo)
+                    Mission.Campaign(0) = Reader.Cmp(uData, Mission.Version, Mission.TeamBasicInfo)
 
                 Case ".obj"
                     ' Count (2), unpacked size (4), packed size (4), then the packed objectives.
@@ -331,15 +338,17 @@ Partial Public Class fclsMain
                 Case ".evt"
                     Mission.Events = Reader.EventFile(Data)
 
-                Case ".pol"
-                    Mission.Political = Reader.PoliticalFile(Data)
-
                 Case ".plt"
-                    Reader.PilotsFile(Data, Mission.Pilots, Mission.Callsigns)
+                    Mission.Pilots = Reader.PilotsFile(Data, Mission.Callsigns)
 
                 Case ".pst"
                     Mission.Persistant = Reader.Persistance(Data, Mission.Version)
             End Select
+        Next
+
+        ' The primary objectives hold one priority per team, so they are read after the teams.
+        For Each Entry In Mission.Index
+            If Entry.Ext = ".pol" Then Mission.Political = Reader.PoliticalFile(Section(Buf, Entry), CByte(Mission.Teams.Length))
         Next
 
         Return Mission

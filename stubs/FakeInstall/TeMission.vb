@@ -1,0 +1,235 @@
+' Part of the stand-in for the game's install (see Program.vb): the theater's small training
+' mission te_new.tac in the campaign folder. Its records are built as the program builds new ones
+' (a record read from zero bytes, then its fields set) and written through the library's own
+' writers (BMSUtils.CreateByteArray, Lzss), in the archive layout the program's SaveTE writes:
+' an Int32 offset of the index, the embedded files, then the index (an Int32 count and per file a
+' 1-byte name length, the name, a UInt32 offset and a UInt32 size). Its objects and units use the
+' class table entries Program.WriteDatabase writes.
+
+Imports S = BMSUtils.F4Structs
+
+Public Module TeMission
+
+    ''' <summary>The file version the mission is written in.</summary>
+    Public Const FILE_VERSION As Integer = 109
+    Public Const FILE_NAME As String = "te_new.tac"
+
+    ''' <summary>Class table entries of Program.WriteDatabase; a record's type is entry + 100.</summary>
+    Private Const CT_SQUADRON_F16 As Integer = 4
+    Private Const CT_SQUADRON_MIG29 As Integer = 5
+    Private Const CT_BATTALION As Integer = 6
+    Private Const CT_TASKFORCE As Integer = 7
+    Private Const CT_AIRBASE As Integer = 11
+    Private Const CT_CITY As Integer = 12
+    Private Const CT_BRIDGE As Integer = 13
+    Private Const CT_RADAR As Integer = 14
+
+    Private Function Id(ByVal num As UInteger) As S.VU_ID
+        Dim v As New S.VU_ID
+        v.num_ = num
+        v.creator_ = 0
+        Return v
+    End Function
+
+    Private Function NewObjective(ByVal num As UInteger, ByVal ct As Integer, ByVal x As Short, ByVal y As Short, ByVal owner As Byte, ByVal nameId As Short, ByVal features As Byte) As BMSUtils.Objective
+        Dim o As New BMSUtils.Objective(New Byte(1300) {}, 0, FILE_VERSION)
+        o.id = Id(num)
+        o.entityType = CUShort(ct + 100)
+        o.x = x : o.y = y
+        o.owner = owner : o.first_owner = owner
+        o.campId = CShort(num)
+        o.nameId = nameId
+        o.supply = 100 : o.fuel = 100 : o.priority = 50
+        o.numStatuses = features
+        o.fStatus = New Byte(features - 1) {}
+        Return o
+    End Function
+
+    Private Sub Link(ByVal a As BMSUtils.Objective, ByVal b As BMSUtils.Objective)
+        For Each p In {New BMSUtils.Objective() {a, b}, New BMSUtils.Objective() {b, a}}
+            Dim l As New BMSUtils.Objective.LinkData
+            l.costs = New Byte() {10, 10, 10, 10, 10, 10, 10}
+            l.id = p(1).id
+            ReDim Preserve p(0).link_data(p(0).link_data.Length)
+            p(0).link_data(p(0).link_data.Length - 1) = l
+            p(0).links = CByte(p(0).link_data.Length)
+        Next
+    End Sub
+
+    Private Sub SetUnit(ByVal u As BMSUtils.Unit, ByVal num As UInteger, ByVal ct As Integer, ByVal x As Short, ByVal y As Short, ByVal owner As Byte, ByVal nameId As Short)
+        u.id = Id(num)
+        u.entityType = CUShort(ct + 100)
+        u.x = x : u.y = y
+        u.owner = owner
+        u.name_id = nameId
+        u.roster = &HFFFF
+    End Sub
+
+    Private Function NewSquadron(ByVal num As UInteger, ByVal ct As Integer, ByVal airbase As BMSUtils.Objective, ByVal nameId As Short, ByVal firstPilot As Short) As BMSUtils.Squadron
+        Dim sq As New BMSUtils.Squadron(New Byte(2000) {}, 0, FILE_VERSION, False)
+        SetUnit(sq, num, ct, airbase.x, airbase.y, airbase.owner, nameId)
+        sq.airbase_id = airbase.id
+        sq.fuel = 50000
+        For i As Integer = 0 To 2
+            sq.stores(i) = 40
+        Next
+        For i As Integer = 0 To sq.pilots.Length - 1
+            sq.pilots(i).pilot_id = CShort(firstPilot + (i Mod 4))
+            sq.pilots(i).pilot_skill_and_rating = 33
+        Next
+        sq.squadronName = nameId & "th Squadron"
+        Return sq
+    End Function
+
+    Private Function NewTeam(ByVal nr As Integer, ByVal name As String, ByVal flag As Byte, ByVal color As Byte) As BMSUtils.Team
+        Dim t As New BMSUtils.Team
+        t.id = Id(CUInt(nr + 1))
+        t.who = CByte(nr)
+        t.cteam = CByte(nr)
+        t.member(nr) = 1
+        t.name = name
+        t.teamMotto = name & " stands"
+        t.teamFlag = flag
+        t.teamColor = color
+        Return t
+    End Function
+
+    ''' <summary>
+    ''' Writes te_new.tac into campaignDir: two teams of eight in use, five objectives (two airbases,
+    ''' a city, a bridge, a radar), two squadrons, an armor battalion and a frigate task force,
+    ''' eight pilots, four callsigns, one primary objective and one event.
+    ''' </summary>
+    Public Sub WriteTeNew(ByVal campaignDir As String)
+        Dim v As Integer = FILE_VERSION
+        Dim w As New BMSUtils.CreateByteArray
+
+        ' Teams: 0 is neutral, 1 and 2 are the two sides.
+        Dim names As String() = {"Neutral", "Blue", "Red", "Green", "Yellow", "Orange", "Purple", "Gray"}
+        Dim teams(7) As BMSUtils.Team
+        Dim teamInfo(7) As S.TeamBasicInfo
+        For i As Integer = 0 To 7
+            teams(i) = NewTeam(i, names(i), CByte(i), CByte(i))
+            teamInfo(i).teamName = names(i)
+            teamInfo(i).teamMotto = teams(i).teamMotto
+            teamInfo(i).teamFlag = CByte(i)
+            teamInfo(i).teamColor = CByte(i)
+        Next
+        teams(1).stance(2) = 4 : teams(2).stance(1) = 4
+
+        ' Objectives, ids from 4 on.
+        Dim alpha = NewObjective(4, CT_AIRBASE, 300, 400, 1, 1, 2)
+        Dim bravo = NewObjective(5, CT_AIRBASE, 700, 650, 2, 2, 2)
+        Dim city = NewObjective(6, CT_CITY, 350, 450, 1, 3, 0)
+        Dim bridge = NewObjective(7, CT_BRIDGE, 500, 520, 2, 4, 0)
+        Dim radar = NewObjective(8, CT_RADAR, 680, 600, 2, 5, 0)
+        Link(alpha, city) : Link(city, bridge) : Link(bridge, radar) : Link(radar, bravo)
+        Dim objectives As BMSUtils.Objective() = {alpha, bravo, city, bridge, radar}
+
+        ' Units, ids from 8005 on.
+        Dim sq1 = NewSquadron(8005, CT_SQUADRON_F16, alpha, 35, 0)
+        Dim sq2 = NewSquadron(8006, CT_SQUADRON_MIG29, bravo, 57, 4)
+        Dim bat As New BMSUtils.Battalion(New Byte(1300) {}, 0, v)
+        SetUnit(bat, 8007, CT_BATTALION, 520, 540, 2, 12)
+        Dim tf As New BMSUtils.TaskForce(New Byte(1300) {}, 0, v)
+        SetUnit(tf, 8008, CT_TASKFORCE, 200, 300, 1, 3)
+
+        Dim campaign(0) As S.CampaignClassDataType
+        With campaign(0)
+            .CurrentTime = 28800000 : .StartTime = 28800000 : .TimeLimit = 86400000
+            .TE_Type = 1 : .TE_number_teams = 2 : .TE_team = 1
+            .GroundRatio = 1 : .AirRatio = 1 : .AirDefenseRatio = 1 : .NavalRatio = 1
+            .TheaterSizeX = 1024 : .TheaterSizeY = 1024
+            .ActiveTeams = 3
+            .BullseyeX = 500 : .BullseyeY = 500
+            .TheaterName = Program.THEATER_NAME
+            .Scenario = "Training"
+            .SaveFile = "te_new"
+            .UIName = "Training mission"
+            .PlayerSquadronID = sq1.id
+        End With
+
+        Dim pilots(7) As PilotInfo
+        For i As Integer = 0 To 7
+            pilots(i).Usage = 12 : pilots(i).Voice = CByte(i Mod 3) : pilots(i).Photo = CByte(i)
+        Next
+        Dim callsigns(3) As CallsignInfo
+        callsigns(0).Usage = 1
+        Dim pol(0) As S.PrimaryObjective
+        pol(0).id = bridge.id
+        pol(0).priority = New Byte() {0, 80, 60, 0, 0, 0, 0, 0}
+        Dim events As CampEvent() = {New CampEvent With {.id = 1, .status = 0}}
+
+        ' The embedded files, in index order. .cmp: packed size, unpacked size, packed data.
+        Dim files As New List(Of KeyValuePair(Of String, Byte()))
+        Dim cmp As Byte() = w.Cmp(campaign, teamInfo, v)
+        files.Add(New KeyValuePair(Of String, Byte())(".cmp", Packed(cmp, Nothing, False)))
+
+        ' .obj: count (2), unpacked size, packed size, packed data.
+        Dim objData As New List(Of Byte)
+        Dim objNr As Integer = 0
+        For Each o In objectives
+            objData.AddRange(w.Objectives(o, v, objNr))
+        Next
+        files.Add(New KeyValuePair(Of String, Byte())(".obj", Packed(objData.ToArray(), CShort(objectives.Length), True)))
+
+        ' .obd without deltas: the 10-byte header whose first Int32 reads 6.
+        files.Add(New KeyValuePair(Of String, Byte())(".obd", New Byte() {6, 0, 0, 0, 0, 0, 0, 0, 0, 0}))
+
+        ' .uni: packed size, count (2), unpacked size, packed data.
+        Dim uniData As New List(Of Byte)
+        uniData.AddRange(w.Squadron(sq1, v, False))
+        uniData.AddRange(w.Squadron(sq2, v, False))
+        uniData.AddRange(w.Battalion(bat, v))
+        uniData.AddRange(w.TaskForce(tf, v))
+        files.Add(New KeyValuePair(Of String, Byte())(".uni", Packed(uniData.ToArray(), 4S, False)))
+
+        files.Add(New KeyValuePair(Of String, Byte())(".tea", w.Team(teams, v, Nothing, Nothing, Nothing)))
+        files.Add(New KeyValuePair(Of String, Byte())(".evt", w.EventFile(events)))
+        files.Add(New KeyValuePair(Of String, Byte())(".pol", w.PoliticalFile(pol, CByte(teams.Length))))
+        files.Add(New KeyValuePair(Of String, Byte())(".plt", w.PilotsFile(pilots, callsigns)))
+        files.Add(New KeyValuePair(Of String, Byte())(".pst", w.Persistance(New S.PersistantObject() {}, v)))
+        files.Add(New KeyValuePair(Of String, Byte())(".ver", w.Version(v)))
+
+        Dim archive As New List(Of Byte)(New Byte(3) {})
+        Dim index As New List(Of Byte)(BitConverter.GetBytes(files.Count))
+        For Each f In files
+            Dim name As Byte() = System.Text.Encoding.Default.GetBytes("te_new" & f.Key)
+            index.Add(CByte(name.Length))
+            index.AddRange(name)
+            index.AddRange(BitConverter.GetBytes(archive.Count))
+            index.AddRange(BitConverter.GetBytes(f.Value.Length))
+            archive.AddRange(f.Value)
+        Next
+        Dim indexPos As Byte() = BitConverter.GetBytes(archive.Count)
+        For i As Integer = 0 To 3
+            archive(i) = indexPos(i)
+        Next
+        archive.AddRange(index)
+        File.WriteAllBytes(Path.Combine(campaignDir, FILE_NAME), archive.ToArray())
+    End Sub
+
+    ''' <summary>
+    ''' The Lzss-packed form of data behind its header: for .obj the count (2), unpacked size (4)
+    ''' and packed size (4); for .uni the packed size (4), count (2) and unpacked size (4); with no
+    ''' count (.cmp) the packed size (4) and unpacked size (4).
+    ''' </summary>
+    Private Function Packed(ByVal data As Byte(), ByVal count As Short?, ByVal countFirst As Boolean) As Byte()
+        Dim pack As Byte() = Lzss.Codec.Compress(data)
+        Dim head As New List(Of Byte)
+        If Not count.HasValue Then
+            head.AddRange(BitConverter.GetBytes(pack.Length))
+            head.AddRange(BitConverter.GetBytes(data.Length))
+        ElseIf countFirst Then
+            head.AddRange(BitConverter.GetBytes(count.Value))
+            head.AddRange(BitConverter.GetBytes(data.Length))
+            head.AddRange(BitConverter.GetBytes(pack.Length))
+        Else
+            head.AddRange(BitConverter.GetBytes(pack.Length))
+            head.AddRange(BitConverter.GetBytes(count.Value))
+            head.AddRange(BitConverter.GetBytes(data.Length))
+        End If
+        head.AddRange(pack)
+        Return head.ToArray()
+    End Function
+
+End Module

@@ -1,0 +1,133 @@
+Imports System.Windows.Forms
+Imports MissionCommander
+
+''' <summary>
+''' Opening and saving a mission archive: the stand-in install's te_new.tac (stubs/FakeInstall)
+''' read by OpenMission and written back by SaveTE, a truncated archive, and the force/deny link
+''' file. The program's paths use backslashes; the tests run with MONO_IOMAP=all as .ci/run sets it.
+''' </summary>
+Public Class MissionFileTests
+    Implements IDisposable
+
+    Private ReadOnly m_Root As String = Path.Combine(Path.GetTempPath(), "mission_" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly m_Dir As String
+
+    Public Sub New()
+        FakeInstall.Program.WriteInstall(m_Root)
+        m_Dir = FakeInstall.Program.ProgramPathOf(m_Root)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Directory.Delete(m_Root, True)
+    End Sub
+
+    Private ReadOnly Property TeNewFile() As String
+        Get
+            Return m_Dir & "\Data\Campaign\Save\" & FakeInstall.TeMission.FILE_NAME
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' A main window with the install's database loaded and te_new.tac open.
+    ''' </summary>
+    Private Function OpenTeNew() As fclsMain
+        Dim frm As New fclsMain
+        frm.strFalconDir = m_Dir
+        frm.objectdir = m_Dir & "\Data\terrdata\objects\"
+        frm.artdir = m_Dir & "\Data\art\"
+        frm.campaigndir = m_Dir & "\Data\Campaign\Save\"
+        frm.LoadTheaterData()
+        frm.OpenMission(TeNewFile)
+        Return frm
+    End Function
+
+    ''' <summary>
+    ''' Runs act while a timer closes the message boxes it shows.
+    ''' </summary>
+    Private Shared Sub CloseMessages(ByVal act As Action)
+        Using t As New Timer With {.Interval = 100}
+            AddHandler t.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                                       If f.Modal Then f.Close()
+                                   Next
+                               End Sub
+            t.Start()
+            act()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The embedded files of an archive by extension, read through its index.
+    ''' </summary>
+    Private Shared Function Sections(ByVal fileName As String) As Dictionary(Of String, Byte())
+        Dim buf As Byte() = File.ReadAllBytes(fileName.Replace("\", "/"))
+        Dim result As New Dictionary(Of String, Byte())
+        Dim pos As Integer = BitConverter.ToInt32(buf, 0)
+        Dim n As Integer = BitConverter.ToInt32(buf, pos)
+        pos += 4
+        For i As Integer = 1 To n
+            Dim name As String = Text.Encoding.Default.GetString(buf, pos + 1, buf(pos))
+            pos += 1 + buf(pos)
+            Dim data(BitConverter.ToInt32(buf, pos + 4) - 1) As Byte
+            Array.Copy(buf, BitConverter.ToInt32(buf, pos), data, 0, data.Length)
+            pos += 8
+            result(Path.GetExtension(name)) = data
+        Next
+        Return result
+    End Function
+
+    <Fact>
+    Public Sub OpenThenSave_WithoutChange_WritesTheSameEmbeddedFiles()
+        Using frm As fclsMain = OpenTeNew()
+            Assert.Equal(5, frm.ObjectiveTable.Length)
+            Assert.Equal(2, frm.SquadronTable.Length)
+            Assert.Same(frm.SquadronTable(1), frm.UnitTable(frm.GetSquadNr(frm.SquadronTable(1).id)))
+            Dim strCopy As String = m_Dir & "\copy.tac"
+            frm.SaveFile = strCopy
+            CloseMessages(Sub() frm.SaveTE())
+
+            Dim orig = Sections(TeNewFile)
+            Dim saved = Sections(strCopy)
+            Assert.Equal(orig.Keys.OrderBy(Function(k) k), saved.Keys.OrderBy(Function(k) k))
+            For Each ext As String In orig.Keys
+                Assert.True(orig(ext).SequenceEqual(saved(ext)), ext & " differs")
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Open_TruncatedArchive_KeepsTheOpenMission()
+        Using frm As fclsMain = OpenTeNew()
+            Dim objectives = frm.ObjectiveTable
+            Dim buf As Byte() = File.ReadAllBytes(TeNewFile.Replace("\", "/"))
+            Dim strCut As String = m_Dir & "\cut.tac"
+            File.WriteAllBytes(strCut.Replace("\", "/"), buf.Take(buf.Length - 20).ToArray())
+
+            CloseMessages(Sub() frm.OpenMission(strCut))
+
+            Assert.Same(objectives, frm.ObjectiveTable)
+            Assert.Equal(TeNewFile, frm.OrigFileName)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ForceDenyLinks_SavedAndReadBack_AreTheSame()
+        Using frm As New fclsMain
+            Dim link As New fclsMain.ForceDenyLink With {.ForceDeny = True}
+            link.ID_one.num_ = 4 : link.ID_two.num_ = 8 : link.ID_two.creator_ = 1
+            frm.arrForceDenyLink = {link, New fclsMain.ForceDenyLink With {.ID_one = link.ID_two, .ID_two = link.ID_one}}
+            frm.ForceDenyFile = m_Dir & "\links.fdl"
+            frm.SaveForceDenyLink(frm.ForceDenyFile)
+            frm.arrForceDenyLink = New fclsMain.ForceDenyLink() {}
+
+            frm.ReadForceDenyLink(True)
+
+            Assert.Equal(2, frm.arrForceDenyLink.Length)
+            Assert.True(frm.arrForceDenyLink(0).ForceDeny)
+            Assert.False(frm.arrForceDenyLink(1).ForceDeny)
+            Assert.Equal(8UI, frm.arrForceDenyLink(0).ID_two.num_)
+            Assert.Equal(1UI, frm.arrForceDenyLink(1).ID_one.creator_)
+        End Using
+    End Sub
+
+End Class

@@ -129,7 +129,7 @@ Partial Public Class fclsMain
         With dlgOpen
             .Title = "Open Mission"
             .InitialDirectory = campaigndir
-            If File.Exists(strLastFile) Then .FileName = Path.GetFileName(strLastFile)
+            .FileName = Path.GetFileName(strLastFile)
             .Filter = "all|*.cam;*.tac;*.trn|(*.cam)|*.cam|(*.tac)|*.tac|(*.trn)|*.trn"
             .FilterIndex = 1
         End With
@@ -251,10 +251,13 @@ Partial Public Class fclsMain
         lblFileName.Text = strFileName
         lblFileVer.Text = "File Version: " & intFileVer
 
+        If ForceDenyFile <> "" Then ReadForceDenyLink(True)
+
         ReadObjectives()
         FillUnits()
         FillTeams()
         FillPilots()
+        Draw()
 
         UpdateRecent()
         Cursor = Cursors.Arrow
@@ -643,7 +646,9 @@ Partial Public Class fclsMain
     ''' fclsLinkList and hands the list to it. A missing file gives an empty list.
     ''' </summary>
     Public Sub ReadForceDenyLink(ByVal blnMain As Boolean)
-        Dim fName As String = If(blnMain, ForceDenyFile, My.Forms.fclsLinkList.ForceDenyFile)
+        Dim frmList As fclsLinkList = Application.OpenForms.OfType(Of fclsLinkList)().FirstOrDefault()
+        If Not blnMain AndAlso frmList Is Nothing Then Exit Sub
+        Dim fName As String = If(blnMain, ForceDenyFile, frmList.ForceDenyFile)
         ReDim arrForceDenyLink(-1)
         If File.Exists(fName) Then
             Dim FDLdata As Byte() = File.ReadAllBytes(fName)
@@ -661,7 +666,7 @@ Partial Public Class fclsMain
             Next
         End If
         If Not blnMain Then
-            My.Forms.fclsLinkList.ForceDenyList = CType(arrForceDenyLink.Clone(), ForceDenyLink())
+            frmList.ForceDenyList = CType(arrForceDenyLink.Clone(), ForceDenyLink())
         End If
     End Sub
 

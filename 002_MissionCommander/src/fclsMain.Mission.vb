@@ -586,8 +586,8 @@ Partial Public Class fclsMain
         Next
         ObjectsIndex(ObjectsText.Length) = CUShort(Wch.Length)
         Idx.Write(BitConverter.GetBytes(ObjectsIndex(ObjectsText.Length)), 0, 2)
-        File.WriteAllBytes(campaigndir & "\objects.idx", Idx.ToArray())
-        File.WriteAllBytes(campaigndir & "\objects.wch", Wch.ToArray())
+        File.WriteAllBytes(campaigndir & "objects.idx", Idx.ToArray())
+        File.WriteAllBytes(campaigndir & "objects.wch", Wch.ToArray())
         NeedToSave = False
     End Sub
 

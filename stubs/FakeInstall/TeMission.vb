@@ -206,6 +206,25 @@ Public Module TeMission
         Next
         archive.AddRange(index)
         File.WriteAllBytes(Path.Combine(campaignDir, FILE_NAME), archive.ToArray())
+
+        WriteStrings(campaignDir, "objects", {"", "Alpha Airbase", "Bravo Airbase", "Riverside", "Long Bridge", "Hill Radar"})
+    End Sub
+
+    ''' <summary>
+    ''' A string file pair as the program's SaveObjStrings writes it: name.wch holds the texts one
+    ''' after the other, name.idx the count (UInt16), then the start of each text and the end of
+    ''' the last (UInt16 each). Objective nameId n is text n.
+    ''' </summary>
+    Private Sub WriteStrings(ByVal campaignDir As String, ByVal name As String, ByVal texts As String())
+        Dim idx As New List(Of Byte)(BitConverter.GetBytes(CUShort(texts.Length)))
+        Dim wch As New List(Of Byte)
+        For Each t As String In texts
+            idx.AddRange(BitConverter.GetBytes(CUShort(wch.Count)))
+            wch.AddRange(System.Text.Encoding.Default.GetBytes(t))
+        Next
+        idx.AddRange(BitConverter.GetBytes(CUShort(wch.Count)))
+        File.WriteAllBytes(Path.Combine(campaignDir, name & ".idx"), idx.ToArray())
+        File.WriteAllBytes(Path.Combine(campaignDir, name & ".wch"), wch.ToArray())
     End Sub
 
     ''' <summary>

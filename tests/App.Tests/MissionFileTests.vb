@@ -33,6 +33,7 @@ Public Class MissionFileTests
     Private Function OpenTeNew() As fclsMain
         Dim frm As New fclsMain
         frm.strFalconDir = m_Dir
+        frm.FalconVer = fclsMain.FalconType.BMS
         frm.objectdir = m_Dir & "\Data\terrdata\objects\"
         frm.artdir = m_Dir & "\Data\art\"
         frm.campaigndir = m_Dir & "\Data\Campaign\Save\"

@@ -1,6 +1,14 @@
 Imports BMSUtils
 
 Namespace MissionCommander
+
+''' <summary>
+''' What a click on a map does; fclsMain.SelMapMode holds it.
+''' </summary>
+Public Enum MapMode
+    mmNormal = 0
+End Enum
+
 Partial Public Class fclsMain
     Inherits System.Windows.Forms.Form
 

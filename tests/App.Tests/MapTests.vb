@@ -1,0 +1,152 @@
+Imports System.Drawing
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports MissionCommander
+
+''' <summary>
+''' The Map tab: map positions, the filter rule, click selection, terrain reads, the DDS reader and
+''' the occupation map cells.
+''' </summary>
+Public Class MapTests
+
+    ''' <summary>
+    ''' A designer control of the main window (Friend, so reached by reflection).
+    ''' </summary>
+    Private Shared Function Ctl(Of T As Control)(ByVal f As fclsMain, ByVal Name As String) As T
+        Dim p As PropertyInfo = GetType(fclsMain).GetProperty(Name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
+        Return CType(p.GetValue(f, Nothing), T)
+    End Function
+
+    Private Shared Function NewMain() As fclsMain
+        Dim f As New fclsMain
+        f.CampaignTable(0).TheaterSizeX = 1024
+        f.CampaignTable(0).TheaterSizeY = 1024
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub MapPos_ScalesKmToPixelsAtTwoMapSizes()
+        Using f As fclsMain = NewMain()
+            f.picMapW = 4096
+            Assert.Equal(New Point(400, 3696), f.MapPos(100, 100))
+            f.picMapW = 2048
+            Assert.Equal(New Point(200, 1848), f.MapPos(100, 100))
+            ' Feet go through km: 100 km east, 100 km north.
+            Assert.Equal(f.MapPos(100, 100), f.FeetToMapPos(100 * 3279.98F, 100 * 3279.98F))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ObjectiveFilter_HidesAndShowsItsKind()
+        Using f As fclsMain = NewMain()
+            Dim chbAirports As CheckBox = Ctl(Of CheckBox)(f, "chbAirports")
+            Ctl(Of CheckBox)(f, "chbAllObjectives").Checked = False
+            chbAirports.Checked = False
+            Assert.False(f.ObjectiveShown(1, 0))
+            chbAirports.Checked = True
+            Assert.True(f.ObjectiveShown(1, 0))
+            ' A bridge of subtype 185 is a maritime patrol point and follows its own box.
+            Ctl(Of CheckBox)(f, "chbBridge").Checked = True
+            Ctl(Of CheckBox)(f, "chbMaritimePatrol").Checked = False
+            Assert.False(f.ObjectiveShown(6, 185))
+            Assert.True(f.ObjectiveShown(6, 1))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ComboCt_ReadsTheClassIndexOfTheItem()
+        Using f As fclsMain = NewMain()
+            Dim cbo As New ComboBox
+            cbo.Items.AddRange(New Object() {"- ALL -", "T-72 Armor Bn (CT:412)"})
+            cbo.SelectedIndex = 0
+            Assert.Equal(-1, f.ComboCt(cbo))
+            cbo.SelectedIndex = 1
+            Assert.Equal(412, f.ComboCt(cbo))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ObjectivesAt_FindsTheNearestObjectiveUnderTheClick()
+        Using f As fclsMain = NewMain()
+            Dim a As New Objective : a.x = 100 : a.y = 100
+            Dim b As New Objective : b.x = 103 : b.y = 101
+            Dim c As New Objective : c.x = 300 : c.y = 300
+            f.ObjectiveTable = New Objective() {a, b, c}
+            Dim Found As List(Of Integer) = f.ObjectivesAt(New Point(102, 101), 3)
+            Assert.Equal(New List(Of Integer) From {1, 0}, Found)
+            Assert.Empty(f.ObjectivesAt(New Point(200, 200), 3))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub HeightMap_ReadsTheHeightAndCoverAtAPlace()
+        Dim Dir As String = Path.Combine(Path.GetTempPath(), "MapTests_" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(Path.Combine(Dir, "NewTerrain", "Heightmaps"))
+        ' 4 x 4 posts, row 0 at the north edge: height = 100 * row + col, row 3 all sea.
+        Using w As New BinaryWriter(File.Create(Path.Combine(Dir, "NewTerrain", "Heightmaps", "Heightmap.raw")))
+            For r As Integer = 0 To 3
+                For c As Integer = 0 To 3
+                    w.Write(CShort(If(r = 3, 0, 100 * r + c + 1)))
+                Next
+            Next
+        End Using
+        Using f As fclsMain = NewMain()
+            f.terraindir = Dir & Path.DirectorySeparatorChar
+            f.CampW = 4000 : f.CampH = 4000
+            ' 3500 ft north lies in row 0, 2500 ft east in column 2.
+            Assert.Equal(3.0F, f.ReadNewTerrainElvLoc(3500, 2500))
+            Assert.Equal(f.ReadNewTerrainElvLoc(1500, 500), f.GetTerrainHeight(1500, 500))
+            Assert.Equal(0.0F, f.ReadNewTerrainElvLoc(-10, 500))
+        End Using
+        Directory.Delete(Dir, True)
+    End Sub
+
+    <Fact>
+    Public Sub HeightColor_PicksSeaAndBands()
+        Using f As fclsMain = NewMain()
+            Dim E = f.DefaultElevationData()
+            Assert.Equal(E.ColorWater, f.HeightColor(0, E, 0))
+            Assert.Equal(E.Color1, f.HeightColor(50, E, 0))
+            Assert.Equal(E.Color2, f.HeightColor(101, E, 0))
+            Assert.Equal(E.Color16, f.HeightColor(20000, E, 0))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ReadDDS_DecodesADxt1Block()
+        Dim fName As String = Path.GetTempFileName()
+        Dim b(128 + 8 - 1) As Byte
+        System.Text.Encoding.ASCII.GetBytes("DDS ").CopyTo(b, 0)
+        BitConverter.GetBytes(124).CopyTo(b, 4)
+        BitConverter.GetBytes(4).CopyTo(b, 12)       ' height
+        BitConverter.GetBytes(4).CopyTo(b, 16)       ' width
+        BitConverter.GetBytes(4).CopyTo(b, 80)       ' four-cc format
+        System.Text.Encoding.ASCII.GetBytes("DXT1").CopyTo(b, 84)
+        ' colour 0 pure red, colour 1 pure blue; first row uses 0, 1, 0, 1, the rest colour 0.
+        BitConverter.GetBytes(CUShort(&HF800)).CopyTo(b, 128)
+        BitConverter.GetBytes(CUShort(&H1F)).CopyTo(b, 130)
+        b(132) = &H44
+        File.WriteAllBytes(fName, b)
+        Using f As fclsMain = NewMain()
+            Dim bmp As Bitmap = f.ReadDDS(fName)
+            Assert.Equal(4, bmp.Width)
+            Assert.Equal(Color.FromArgb(255, 255, 0, 0), bmp.GetPixel(0, 0))
+            Assert.Equal(Color.FromArgb(255, 0, 0, 255), bmp.GetPixel(1, 0))
+            Assert.Equal(Color.FromArgb(255, 255, 0, 0), bmp.GetPixel(3, 3))
+        End Using
+        File.Delete(fName)
+    End Sub
+
+    <Fact>
+    Public Sub SetCampMapCell_WritesTheNibbleOfTheCell()
+        Using f As fclsMain = NewMain()
+            f.CampaignTable(0).CampMap = New Byte(3) {}
+            f.SetCampMapCell(7, 5)
+            f.SetCampMapCell(6, 2)
+            Assert.Equal(CByte(&H52), f.CampaignTable(0).CampMap(3))
+            f.SetCampMapCell(7, 1)
+            Assert.Equal(CByte(&H12), f.CampaignTable(0).CampMap(3))
+        End Using
+    End Sub
+
+End Class

@@ -7,6 +7,11 @@ Partial Public Class fclsMain
 #Region "Map filters"
 
     ''' <summary>
+    ''' True while the type combos are being filled, so their selection does not redraw.
+    ''' </summary>
+    Private blnFillingFilters As Boolean = False
+
+    ''' <summary>
     ''' Every objective and unit filter box redraws the map with its new state.
     ''' </summary>
     Private Sub MapFilter_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRefreshMap.Click, _
@@ -154,7 +159,7 @@ Partial Public Class fclsMain
         FilterSpArtCt = ComboCt(cboSpArtType)
         FilterSupplyCt = ComboCt(cboSupplyType)
         FilterTowedArtCt = ComboCt(cboTowedArtType)
-        Draw()
+        If Not blnFillingFilters Then Draw()
     End Sub
 
     Private Sub trbPriority_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles trbPriority.Scroll
@@ -335,6 +340,62 @@ Partial Public Class fclsMain
         Draw()
     End Sub
 
+    ''' <summary>
+    ''' Create all Apt Charts: one height chart of AptChartKm km around every airbase, in the map
+    ''' colours with the base marked and named, saved as ProgramPath\Charts\name.png.
+    ''' </summary>
+    Private Sub btnCreateAptCharts_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCreateAptCharts.Click
+        If HeightData() Is Nothing Then
+            MessageBox.Show("No height map found in " & HeightmapFileName(), "Create all Apt Charts", MessageBoxButtons.OK)
+            Exit Sub
+        End If
+        Dim strDir As String = ProgramPath & "\Charts\"
+        Directory.CreateDirectory(strDir)
+        Dim Count As Integer = 0
+        For i As Integer = 0 To ObjectiveTable.Length - 1
+            Dim Ct As Integer = ObjectiveTable(i).entityType - 100
+            If Ct < 0 Or Ct >= classTableEntries.Length Then Continue For
+            If classTableEntries(Ct).vuClassData.classInfo_(2) <> 1 Or IsCarrierObjective(i) Then Continue For
+            Dim strName As String = GetObjName(ObjectiveTable(i).id)
+            Dim bmp As Bitmap = CreateAptChart(ObjectiveTable(i).x, ObjectiveTable(i).y, strName)
+            For Each c As Char In Path.GetInvalidFileNameChars()
+                strName = strName.Replace(c, "_"c)
+            Next
+            bmp.Save(strDir & strName & ".png", Imaging.ImageFormat.Png)
+            bmp.Dispose()
+            Count += 1
+        Next
+        MessageBox.Show(CStr(Count) & " charts written to " & strDir, "Create all Apt Charts", MessageBoxButtons.OK)
+    End Sub
+
+    Private Const AptChartKm As Integer = 40
+    Private Const AptChartRes As Integer = 1024
+
+    ''' <summary>
+    ''' Height chart of AptChartKm km square centred on km cell (X, Y), north up.
+    ''' </summary>
+    Public Function CreateAptChart(ByVal X As Integer, ByVal Y As Integer, ByVal Name As String) As Bitmap
+        Dim E As ElevationData = DefaultElevationData()
+        Dim bmp As New Bitmap(AptChartRes, AptChartRes)
+        Dim FeetPerPx As Single = CSng(AptChartKm * L.FEET_PER_KM / AptChartRes)
+        Dim West As Single = (X + 0.5F - AptChartKm / 2.0F) * L.FEET_PER_KM
+        Dim North As Single = (Y + 0.5F + AptChartKm / 2.0F) * L.FEET_PER_KM
+        For py As Integer = 0 To AptChartRes - 1
+            For px As Integer = 0 To AptChartRes - 1
+                bmp.SetPixel(px, py, HeightColor(ReadNewTerrainElvLoc(North - py * FeetPerPx, West + px * FeetPerPx), E, 0))
+            Next
+        Next
+        Using g As Graphics = Graphics.FromImage(bmp)
+            Dim c As Integer = AptChartRes \ 2
+            g.DrawEllipse(New Pen(Color.Magenta, 3), c - 12, c - 12, 24, 24)
+            Using f As New Font(FF, 20, FontStyle.Bold, GraphicsUnit.Pixel)
+                g.DrawString(Name, f, Brushes.Black, 10, 10)
+                g.DrawString(CStr(AptChartKm) & " km", f, Brushes.Black, 10, AptChartRes - 34)
+            End Using
+        End Using
+        Return bmp
+    End Function
+
 #End Region
 
 #Region "Background workers"
@@ -344,7 +405,20 @@ Partial Public Class fclsMain
     ''' </summary>
     Private Sub bgwLoadMap_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwLoadMap.DoWork
         LoadMap()
-        Me.Invoke(New MethodInvoker(AddressOf Draw))
+        Me.Invoke(New MethodInvoker(AddressOf MapLoaded))
+    End Sub
+
+    ''' <summary>
+    ''' With the class table loaded, the type combos are filled from it, then the map is drawn
+    ''' once.
+    ''' </summary>
+    Private Sub MapLoaded()
+        blnFillingFilters = True
+        FillAdTypes()
+        FillCombatTypes()
+        FillSupportTypes()
+        blnFillingFilters = False
+        Draw()
     End Sub
 
     ''' <summary>

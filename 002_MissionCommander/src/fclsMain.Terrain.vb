@@ -19,6 +19,7 @@ Partial Public Class fclsMain
     ''' Rows of the square height file; 0 until it is first read.
     ''' </summary>
     Private HeightmapRows As Integer = 0
+    Private HeightRaw() As Byte = Nothing
     Private TexIdRowsMain As Integer = 0
 
     ''' <summary>
@@ -43,16 +44,24 @@ Partial Public Class fclsMain
     ''' 719, column 152.
     ''' </summary>
     Public Function ReadNewTerrainElvLoc(ByVal FeetNorth As Single, ByVal FeetEast As Single) As Single
-        Dim fName As String = HeightmapFileName()
-        If Not File.Exists(fName) Then Return 0
-        Using r As New BinaryReader(File.Open(fName, FileMode.Open, FileAccess.Read, FileShare.Read))
-            If HeightmapRows = 0 Then HeightmapRows = CInt(Math.Sqrt(r.BaseStream.Length / 2))
-            Dim Row As Integer = CInt(Math.Floor((CampH - FeetNorth) / CampH * HeightmapRows))
-            Dim Col As Integer = CInt(Math.Floor(FeetEast / CampW * HeightmapRows))
-            If Row < 0 Or Col < 0 Or Row >= HeightmapRows Or Col >= HeightmapRows Then Return 0
-            r.BaseStream.Position = (CLng(Row) * HeightmapRows + Col) * 2
-            Return r.ReadInt16
-        End Using
+        Dim Raw() As Byte = HeightData()
+        If Raw Is Nothing Then Return 0
+        Dim Row As Integer = CInt(Math.Floor((CampH - FeetNorth) / CampH * HeightmapRows))
+        Dim Col As Integer = CInt(Math.Floor(FeetEast / CampW * HeightmapRows))
+        If Row < 0 Or Col < 0 Or Row >= HeightmapRows Or Col >= HeightmapRows Then Return 0
+        Return BitConverter.ToInt16(Raw, (Row * HeightmapRows + Col) * 2)
+    End Function
+
+    ''' <summary>
+    ''' The height file's bytes, read once (LoadMap reads it again); Nothing without the file.
+    ''' </summary>
+    Private Function HeightData() As Byte()
+        If HeightRaw Is Nothing Then
+            If Not File.Exists(HeightmapFileName()) Then Return Nothing
+            HeightRaw = File.ReadAllBytes(HeightmapFileName())
+            HeightmapRows = CInt(Math.Sqrt(HeightRaw.Length / 2))
+        End If
+        Return HeightRaw
     End Function
 
     ''' <summary>
@@ -184,10 +193,9 @@ Partial Public Class fclsMain
     ''' map.
     ''' </summary>
     Public Function CreateHeightMap(ByVal ElvData As ElevationData, ByVal Options As Integer, ByVal Res As Integer, ByVal WaterLim As Single) As Bitmap
-        Dim fName As String = HeightmapFileName()
-        If Not File.Exists(fName) Then Return Nothing
-        Dim Raw() As Byte = File.ReadAllBytes(fName)
-        Dim Rows As Integer = CInt(Math.Sqrt(Raw.Length / 2))
+        Dim Raw() As Byte = HeightData()
+        If Raw Is Nothing Then Return Nothing
+        Dim Rows As Integer = HeightmapRows
         If Rows = 0 Then Return Nothing
 
         Dim bmp As New Bitmap(Res, Res, Imaging.PixelFormat.Format32bppArgb)
@@ -234,7 +242,7 @@ Partial Public Class fclsMain
             End Using
         End If
         NewTerrainElvLoaded = File.Exists(HeightmapFileName())
-        HeightmapRows = 0
+        HeightRaw = Nothing
         TexIdRowsMain = 0
         picMapW = bmp.Width
         picMapH = bmp.Height

@@ -511,6 +511,18 @@ Partial Public Class fclsMain
 #Region "Clicks"
 
     ''' <summary>
+    ''' While a dialog is in front its mini-map takes the map clicks, so the main map has the
+    ''' focus only while the main window is active.
+    ''' </summary>
+    Private Sub fclsMain_ActivatedMap(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+        MainMapFocused = True
+    End Sub
+
+    Private Sub fclsMain_DeactivateMap(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
+        MainMapFocused = False
+    End Sub
+
+    ''' <summary>
     ''' Objectives within Radius km of MapClick, nearest first.
     ''' </summary>
     Public Function ObjectivesAt(ByVal Pos As Point, ByVal Radius As Integer) As List(Of Integer)

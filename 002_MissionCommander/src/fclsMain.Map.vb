@@ -186,7 +186,9 @@ Partial Public Class fclsMain
         Select Case ObjType
             Case 1 : Return chbAirports.Checked
             Case 2 : Return chbHighwayStrips.Checked
-            Case 3 : Return chbArmyBase.Checked
+            Case 3
+                If chbArmyBaseSubType.Checked AndAlso SubType <> 255 Then Return False
+                Return chbArmyBase.Checked
             Case 4 : Return chbBeach.Checked
             Case 5 : Return chbBorder.Checked
             Case 6
@@ -195,7 +197,9 @@ Partial Public Class fclsMain
             Case 7 : Return chbChemical.Checked
             Case 8 : Return chbCity.Checked
             Case 9 : Return chbCCC.Checked
-            Case 10 : Return chbDepot.Checked
+            Case 10
+                If chbDepotSubType.Checked AndAlso SubType <> 255 Then Return False
+                Return chbDepot.Checked
             Case 11 : Return chbFactory.Checked
             Case 13 : Return chbFortification.Checked
             Case 14 : Return chbHilltop.Checked
@@ -270,6 +274,33 @@ Partial Public Class fclsMain
     End Function
 
     ''' <summary>
+    ''' The state boxes on top of the kind: SAM Cap flag keeps the air-defence sites that can take
+    ''' a SAM, No Links the objectives without links.
+    ''' </summary>
+    Private Function ObjectiveStateShown(ByVal i As Integer, ByVal ObjType As Integer) As Boolean
+        If chbSamCapOnly.Checked AndAlso ObjType = 31 AndAlso Not ObjSamCap(ObjectiveTable(i).obj_flags) Then Return False
+        If chbNoObjLinks.Checked AndAlso ObjectiveTable(i).link_data IsNot Nothing AndAlso ObjectiveTable(i).link_data.Length > 0 Then Return False
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' The unit state boxes: Show Inactive Only keeps units flagged inactive (131072); for ground
+    ''' units Moving keeps the moving ones (1024) and In Brigade only the battalions with a parent.
+    ''' The flags are read from the unit's own record type.
+    ''' </summary>
+    Private Function UnitStateShown(ByVal i As Integer) As Boolean
+        Dim u As Object = UnitTable(i)
+        If chbShowInactiveOnly.Checked AndAlso (u.unit_flags And 131072) = 0 Then Return False
+        With classTableEntries(UnitTable(i).entityType - 100).vuClassData
+            If .classInfo_(0) = 3 Then
+                If chbFilterUnitsMoving.Checked AndAlso (u.unit_flags And 1024) = 0 Then Return False
+                If chbBatInBrigadeOnly.Checked AndAlso .classInfo_(2) = 1 AndAlso u.parent_id.num_ <= 0 Then Return False
+            End If
+        End With
+        Return True
+    End Function
+
+    ''' <summary>
     ''' A type combo left on "- ALL -" (-1) matches every class entry.
     ''' </summary>
     Private Function TypeMatch(ByVal FilterCt As Integer, ByVal Ct As Integer) As Boolean
@@ -322,7 +353,8 @@ Partial Public Class fclsMain
         For i As Integer = 0 To ObjectiveTable.Length - 1
             Dim Ct As Integer = ObjectiveTable(i).entityType - 100
             If Ct >= 0 And Ct < classTableEntries.Length Then
-                If ObjectiveShown(classTableEntries(Ct).vuClassData.classInfo_(2), classTableEntries(Ct).vuClassData.classInfo_(3)) Then
+                Dim ObjType As Integer = classTableEntries(Ct).vuClassData.classInfo_(2)
+                If ObjectiveShown(ObjType, classTableEntries(Ct).vuClassData.classInfo_(3)) AndAlso ObjectiveStateShown(i, ObjType) Then
                     bmp = DrawObjective(bmp, i, blnNames)
                 End If
             End If
@@ -330,7 +362,7 @@ Partial Public Class fclsMain
 
         For i As Integer = 0 To UnitTable.Length - 1
             Dim Ct As Integer = UnitTable(i).entityType - 100
-            If UnitShown(Ct) Then
+            If UnitShown(Ct) AndAlso UnitStateShown(i) Then
                 Select Case classTableEntries(Ct).vuClassData.classInfo_(0)
                     Case 4
                         bmp = DrawSeaUnits(bmp, i, blnNames, False)

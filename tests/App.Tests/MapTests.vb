@@ -17,6 +17,16 @@ Public Class MapTests
         Return CType(p.GetValue(f, Nothing), T)
     End Function
 
+    ''' <summary>
+    ''' An objective record at km (X, Y), its other fields empty.
+    ''' </summary>
+    Private Shared Function ObjAt(ByVal X As Integer, ByVal Y As Integer) As Objective
+        Dim o As Objective = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(Objective)), Objective)
+        o.x = X
+        o.y = Y
+        Return o
+    End Function
+
     Private Shared Function NewMain() As fclsMain
         Dim f As New fclsMain
         f.CampaignTable(0).TheaterSizeX = 1024
@@ -34,6 +44,35 @@ Public Class MapTests
             ' Feet go through km: 100 km east, 100 km north.
             Assert.Equal(f.MapPos(100, 100), f.FeetToMapPos(100 * 3279.98F, 100 * 3279.98F))
         End Using
+    End Sub
+
+    ''' <summary>
+    ''' The main window the program's own code reaches as fclsMain (its default instance).
+    ''' </summary>
+    Private Shared Function DefaultMain() As fclsMain
+        Dim tProject As Type = GetType(fclsMain).Assembly.GetType("My.MyProject")
+        Dim Forms As Object = tProject.GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(Nothing, Nothing)
+        Return CType(Forms.GetType().GetProperty("fclsMain").GetValue(Forms, Nothing), fclsMain)
+    End Function
+
+    <Fact>
+    Public Sub MouseOnMap_AndMapPos_MeetAtTwoZoomLevels()
+        Dim f As fclsMain = DefaultMain()
+        f.MainMapFocused = False
+        f.picMapW = 2048
+        f.CampaignTable(0).TheaterSizeX = 1024
+        Using c As New cntImageControl
+            For Each Zoom As Double In New Double() {1, 2}
+                f.MapZoom = Zoom
+                c.DrawingBoard1_MouseMove(c, New MouseEventArgs(MouseButtons.None, 0, 100, 50, 0))
+                ' The mouse lies on map pixel (100, 50) / zoom / ZoomLimit; its km cell maps back
+                ' to within one cell (2 px) of it.
+                Dim p As Point = f.MapPos(c.IntX, c.IntY)
+                Assert.InRange(p.X, 100 / Zoom / f.ZoomLimit - 2, 100 / Zoom / f.ZoomLimit + 2)
+                Assert.InRange(p.Y, 50 / Zoom / f.ZoomLimit - 2, 50 / Zoom / f.ZoomLimit + 2)
+            Next
+        End Using
+        f.MapZoom = 1
     End Sub
 
     <Fact>
@@ -68,10 +107,7 @@ Public Class MapTests
     <Fact>
     Public Sub ObjectivesAt_FindsTheNearestObjectiveUnderTheClick()
         Using f As fclsMain = NewMain()
-            Dim a As New Objective : a.x = 100 : a.y = 100
-            Dim b As New Objective : b.x = 103 : b.y = 101
-            Dim c As New Objective : c.x = 300 : c.y = 300
-            f.ObjectiveTable = New Objective() {a, b, c}
+            f.ObjectiveTable = New Objective() {ObjAt(100, 100), ObjAt(103, 101), ObjAt(300, 300)}
             Dim Found As List(Of Integer) = f.ObjectivesAt(New Point(102, 101), 3)
             Assert.Equal(New List(Of Integer) From {1, 0}, Found)
             Assert.Empty(f.ObjectivesAt(New Point(200, 200), 3))

@@ -141,11 +141,20 @@ Partial Public Class fclsMain
     ''' the quarter-degree points in world feet that AddGrid draws.
     ''' </summary>
     Private Sub SetTheaterGrid()
-        Const FeetPerDegLat As Double = 364566.0
+        Dim Inv As Globalization.CultureInfo = Globalization.CultureInfo.InvariantCulture
+        objC.FALCON_ORIGIN_LAT = FALCON_ORIGIN_LAT
+        objC.FALCON_ORIGIN_LONG = FALCON_ORIGIN_LONG
+        objC.CampW = CampW
+        objC.CampH = CampH
+        objC.EnableNewTerrain = g_bEnableNewTerrain
+        objC.TransverseMercatorMeta = TransverseMercatorMeta
+
+        ' The far corner of the theater gives the north and east borders.
+        Dim Corner() As String = objC.FeetToCoordsBoth(CampH, CampW).Split("/"c)
         TheaterSouth = CInt(Math.Floor(FALCON_ORIGIN_LAT))
         TheaterWest = CInt(Math.Floor(FALCON_ORIGIN_LONG))
-        TheaterNorth = TheaterSouth + CInt(Math.Ceiling(CampH / FeetPerDegLat)) + 1
-        TheaterEast = TheaterWest + CInt(Math.Ceiling(CampW / (FeetPerDegLat * Math.Cos(FALCON_ORIGIN_LAT * Math.PI / 180)))) + 1
+        TheaterNorth = CInt(Math.Ceiling(Double.Parse(Corner(0), Inv)))
+        TheaterEast = CInt(Math.Ceiling(Double.Parse(Corner(1), Inv)))
 
         Dim nA As Integer = Math.Abs(TheaterEast - TheaterWest) * 4
         Dim nB As Integer = Math.Abs(TheaterNorth - TheaterSouth) * 4
@@ -154,7 +163,7 @@ Partial Public Class fclsMain
             For b As Integer = 0 To nB
                 Dim Lat As Double = TheaterSouth + b / 4
                 Dim Lon As Double = TheaterWest + a / 4
-                Dim CoordXY As String = objC.CoordsToFeet(CStr(Lat) & "/" & CStr(Lon), FALCON_ORIGIN_LAT, FALCON_ORIGIN_LONG)
+                Dim CoordXY As String = objC.CoordsToFeet(Lat.ToString(Inv) & "/" & Lon.ToString(Inv), FALCON_ORIGIN_LAT, FALCON_ORIGIN_LONG)
                 GridNew(a, b).FeetX = CInt(objC.GetEastFeet(CoordXY))
                 GridNew(a, b).FeetY = CInt(objC.GetNorthFeet(CoordXY))
                 GridNew(a, b).NrX = TheaterWest + a \ 4

@@ -42,7 +42,7 @@ Public Class MapTests
             f.picMapW = 2048
             Assert.Equal(New Point(200, 1848), f.MapPos(100, 100))
             ' Feet go through km: 100 km east, 100 km north.
-            Dim K As Single = New CampLib().FEET_PER_KM
+            Dim K As Single = CampLib.FEET_PER_KM
             Assert.Equal(f.MapPos(100, 100), f.FeetToMapPos(100 * K, 100 * K))
         End Using
     End Sub
@@ -135,7 +135,7 @@ Public Class MapTests
             Assert.Equal(f.ReadNewTerrainElvLoc(1500, 500), f.GetTerrainHeight(1500, 500))
             Assert.Equal(0.0F, f.ReadNewTerrainElvLoc(-10, 500))
             ' Over 8 km the rows are 2 km high: km cell (0, 0) lies in the sea row, (0, 7) on land.
-            f.CampW = 8 * New CampLib().FEET_PER_KM : f.CampH = f.CampW
+            f.CampW = 8 * CampLib.FEET_PER_KM : f.CampH = f.CampW
             Assert.Equal(0, f.GetCover(0, 0))
             Assert.Equal(1, f.GetCover(0, 7))
         End Using

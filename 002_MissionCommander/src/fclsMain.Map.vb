@@ -381,9 +381,14 @@ Partial Public Class fclsMain
             End Using
         End If
 
+        ' The pictures drawn before are no longer shown once the new one is.
+        Dim OldMap As Bitmap = MapDrawn
+        Dim OldTemp As Bitmap = TempMap
         MapDrawn = bmp
         TempMap = Nothing
         DrawSelectBox()
+        If OldMap IsNot Nothing Then OldMap.Dispose()
+        If OldTemp IsNot Nothing Then OldTemp.Dispose()
     End Sub
 
     ''' <summary>

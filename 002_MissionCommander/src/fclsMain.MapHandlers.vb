@@ -228,7 +228,7 @@ Partial Public Class fclsMain
     End Sub
 
     ''' <summary>
-    ''' Opens the line of lsbSelect: an objective in its dialog; a unit is highlighted.
+    ''' Opens the line of lsbSelect: an objective in its dialog; a unit is ringed on the map.
     ''' </summary>
     Private Sub lsbSelect_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lsbSelect.Click
         Dim i As Integer = lsbSelect.SelectedIndex
@@ -237,8 +237,12 @@ Partial Public Class fclsMain
         If SelectList(i).Key = "O" Then
             OpenObjective(SelectList(i).Value)
         Else
+            If MapDrawn Is Nothing Then Exit Sub
             Dim u As Integer = SelectList(i).Value
-            MapDrawn = DrawGndUnitsLoc(New Bitmap(MapDrawn), u, UnitTable(u).x, UnitTable(u).y, True, True)
+            Dim p As Point = MapPos(UnitTable(u).x, UnitTable(u).y)
+            Using g As Graphics = Graphics.FromImage(MapDrawn)
+                g.DrawEllipse(New Pen(Color.Yellow, 2), p.X - 10, p.Y - 10, 20, 20)
+            End Using
             DrawSelectBox()
         End If
     End Sub

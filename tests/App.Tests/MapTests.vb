@@ -143,6 +143,29 @@ Public Class MapTests
     End Sub
 
     <Fact>
+    Public Sub CreateHeightMap_ColoursThePictureByTheChosenBands()
+        Dim Dir As String = Path.Combine(Path.GetTempPath(), "MapTests_" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(Path.Combine(Dir, "NewTerrain", "Heightmaps"))
+        ' 2 x 2 posts: sea and 50 ft in the north row, 5000 and 20000 ft in the south row.
+        Using w As New BinaryWriter(File.Create(Path.Combine(Dir, "NewTerrain", "Heightmaps", "Heightmap.raw")))
+            For Each h As Short In New Short() {0, 50, 5000, 20000}
+                w.Write(h)
+            Next
+        End Using
+        Using f As fclsMain = NewMain()
+            f.terraindir = Dir & Path.DirectorySeparatorChar
+            Dim E = f.DefaultElevationData()
+            E.Color1 = Color.FromArgb(255, 1, 2, 3)
+            Dim bmp As Bitmap = f.CreateHeightMap(E, 0, 4, 0)
+            Assert.Equal(E.ColorWater.ToArgb, bmp.GetPixel(0, 0).ToArgb)
+            Assert.Equal(E.Color1.ToArgb, bmp.GetPixel(3, 1).ToArgb)
+            Assert.Equal(E.Color11.ToArgb, bmp.GetPixel(0, 3).ToArgb)
+            Assert.Equal(E.Color16.ToArgb, bmp.GetPixel(2, 2).ToArgb)
+        End Using
+        Directory.Delete(Dir, True)
+    End Sub
+
+    <Fact>
     Public Sub HeightColor_PicksSeaAndBands()
         Using f As fclsMain = NewMain()
             Dim E = f.DefaultElevationData()

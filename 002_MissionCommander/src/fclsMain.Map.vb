@@ -560,7 +560,7 @@ Partial Public Class fclsMain
     End Sub
 
     ''' <summary>
-    ''' Objectives within Radius km of MapClick, nearest first.
+    ''' Objectives within Radius km of Pos, nearest first.
     ''' </summary>
     Public Function ObjectivesAt(ByVal Pos As Point, ByVal Radius As Integer) As List(Of Integer)
         Dim Found As New List(Of KeyValuePair(Of Double, Integer))

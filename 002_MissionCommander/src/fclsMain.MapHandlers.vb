@@ -258,7 +258,7 @@ Partial Public Class fclsMain
     End Sub
 
     ''' <summary>
-    ''' Takes a picture of the user's as map and keeps it as LastUsedOwnMap.
+    ''' Takes a picture of the user's own as the map and keeps it as LastUsedOwnMap.
     ''' </summary>
     Private Sub btnOwnMap_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOwnMap.Click
         Dim FD As New OpenFileDialog

@@ -334,14 +334,40 @@ Partial Public Class fclsMain
         Dim frmElv As New fclsElevationSelection
         frmElv.m_Newterrain = File.Exists(HeightmapFileName())
         If frmElv.ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
-        Dim bmp As Bitmap = CreateHeightMap(frmElv.ElvData, frmElv.Options, frmElv.Res, frmElv.WaterLim)
-        If bmp Is Nothing Then
+        If HeightData() Is Nothing Then
             MessageBox.Show("No height map found in " & HeightmapFileName(), "Create Map", MessageBoxButtons.OK)
             Exit Sub
         End If
-        bmp.Save(frmElv.fName & ".png", Imaging.ImageFormat.Png)
+        MakeHeightMapFiles(frmElv.fName, frmElv.ElvData, frmElv.Options, frmElv.Res, frmElv.WaterLim)
         LoadMap()
         Draw()
+    End Sub
+
+    ''' <summary>
+    ''' Writes the height-map picture as 4096-pixel tiles fName_N.png when Res is larger (4 at
+    ''' 8192, 16 at 16384), and always fName.png at 4096 pixels, the picture the Map tab shows.
+    ''' </summary>
+    Public Sub MakeHeightMapFiles(ByVal fName As String, ByVal ElvData As ElevationData, ByVal Options As Integer, ByVal Res As Integer, ByVal WaterLim As Single)
+        Dim n As Integer = Math.Max(1, Res \ 4096)
+        If n = 1 Then
+            Using bmp As Bitmap = CreateHeightMap(ElvData, Options, Res, WaterLim)
+                bmp.Save(fName & ".png", Imaging.ImageFormat.Png)
+            End Using
+            Exit Sub
+        End If
+        Dim Part As Integer = 4096 \ n
+        Using Overview As New Bitmap(4096, 4096)
+            Using g As Graphics = Graphics.FromImage(Overview)
+                For Tile As Integer = 0 To n * n - 1
+                    Using bmp As Bitmap = CreateHeightMap(ElvData, Options, Res, WaterLim, n * n, Tile)
+                        bmp.Save(fName & "_" & CStr(Tile) & ".png", Imaging.ImageFormat.Png)
+                        ' Tile \ n is the column from the west, Tile Mod n the row from the south.
+                        g.DrawImage(bmp, (Tile \ n) * Part, (n - 1 - Tile Mod n) * Part, Part, Part)
+                    End Using
+                Next
+            End Using
+            Overview.Save(fName & ".png", Imaging.ImageFormat.Png)
+        End Using
     End Sub
 
     ''' <summary>

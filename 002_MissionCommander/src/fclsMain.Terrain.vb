@@ -197,33 +197,50 @@ Partial Public Class fclsMain
     End Function
 
     ''' <summary>
-    ''' Makes a Res x Res picture of the theater from the height map in the colours of ElvData;
-    ''' Options 1024 adds the lat/long grid, 8192 the magnetic variation. Nothing without a height
-    ''' map.
+    ''' Colour of every 16-bit height (index height + 32768) by the bands of ElvData.
     ''' </summary>
-    Public Function CreateHeightMap(ByVal ElvData As ElevationData, ByVal Options As Integer, ByVal Res As Integer, ByVal WaterLim As Single) As Bitmap
+    Private Function HeightPalette(ByVal ElvData As ElevationData, ByVal WaterLim As Single) As Integer()
+        Dim Pal(65535) As Integer
+        For h As Integer = -32768 To 32767
+            Pal(h + 32768) = HeightColor(h, ElvData, WaterLim).ToArgb
+        Next
+        Return Pal
+    End Function
+
+    ''' <summary>
+    ''' Makes one tile of a Res x Res picture of the theater from the height map in the colours of
+    ''' ElvData. Tiles (1, 4 or 16) split the picture as GetBasePointMap counts them, columns from
+    ''' the west and each column from the south. Options 1024 adds the lat/long grid, 8192 the
+    ''' magnetic variation. Nothing without a height map.
+    ''' </summary>
+    Public Function CreateHeightMap(ByVal ElvData As ElevationData, ByVal Options As Integer, ByVal Res As Integer, ByVal WaterLim As Single, _
+                                    Optional ByVal Tiles As Integer = 1, Optional ByVal Tile As Integer = 0) As Bitmap
         Dim Raw() As Byte = HeightData()
         If Raw Is Nothing Then Return Nothing
         Dim Rows As Integer = HeightmapRows
         If Rows = 0 Then Return Nothing
 
-        Dim bmp As New Bitmap(Res, Res, Imaging.PixelFormat.Format32bppArgb)
-        Dim Rect As New Rectangle(0, 0, Res, Res)
-        Dim Data As Imaging.BitmapData = bmp.LockBits(Rect, Imaging.ImageLockMode.WriteOnly, Imaging.PixelFormat.Format32bppArgb)
-        Dim Pixels(Res * Res - 1) As Integer
-        For y As Integer = 0 To Res - 1
-            Dim Row As Integer = CInt(Math.Floor(y / Res * Rows))
-            For x As Integer = 0 To Res - 1
-                Dim Col As Integer = CInt(Math.Floor(x / Res * Rows))
-                Dim Elv As Short = BitConverter.ToInt16(Raw, (Row * Rows + Col) * 2)
-                Pixels(y * Res + x) = HeightColor(Elv, ElvData, WaterLim).ToArgb
+        Dim Size As Integer = Res \ CInt(Math.Sqrt(Tiles))
+        Dim Base As PointF = GetBasePointMap(Tiles, Tile)
+        Dim Pal() As Integer = HeightPalette(ElvData, WaterLim)
+        Dim bmp As New Bitmap(Size, Size, Imaging.PixelFormat.Format32bppArgb)
+        Dim Data As Imaging.BitmapData = bmp.LockBits(New Rectangle(0, 0, Size, Size), Imaging.ImageLockMode.WriteOnly, Imaging.PixelFormat.Format32bppArgb)
+        Dim Pixels(Size * Size - 1) As Integer
+        For y As Integer = 0 To Size - 1
+            ' Pixel rows run down from the tile's north edge.
+            Dim FeetNorth As Double = Base.Y + (Size - y - 0.5) * CampH / Res
+            Dim Row As Integer = Math.Min(Math.Max(CInt(Math.Floor((CampH - FeetNorth) / CampH * Rows)), 0), Rows - 1)
+            For x As Integer = 0 To Size - 1
+                Dim FeetEast As Double = Base.X + (x + 0.5) * CampW / Res
+                Dim Col As Integer = Math.Min(Math.Max(CInt(Math.Floor(FeetEast / CampW * Rows)), 0), Rows - 1)
+                Pixels(y * Size + x) = Pal(BitConverter.ToInt16(Raw, (Row * Rows + Col) * 2) + 32768)
             Next
         Next
         Runtime.InteropServices.Marshal.Copy(Pixels, 0, Data.Scan0, Pixels.Length)
         bmp.UnlockBits(Data)
 
-        If (Options And 1024) <> 0 Then bmp = AddGrid(bmp, Res, Options, 0)
-        If (Options And 8192) <> 0 And blnGotMagVar Then bmp = AddMagVar(bmp, Res, Options, 1, 0, CSng(CampH / Res))
+        If (Options And 1024) <> 0 Then bmp = AddGrid(bmp, Res, Options, Tile)
+        If (Options And 8192) <> 0 And blnGotMagVar Then bmp = AddMagVar(bmp, Res, Options, Tiles, Tile, CSng(CampH / Res))
         Return bmp
     End Function
 

@@ -161,6 +161,9 @@ Public Class MapTests
             Assert.Equal(E.Color1.ToArgb, bmp.GetPixel(3, 1).ToArgb)
             Assert.Equal(E.Color11.ToArgb, bmp.GetPixel(0, 3).ToArgb)
             Assert.Equal(E.Color16.ToArgb, bmp.GetPixel(2, 2).ToArgb)
+            ' In four tiles, tile 3 is the north-east quarter and tile 2 the south-east one.
+            Assert.Equal(E.Color1.ToArgb, f.CreateHeightMap(E, 0, 4, 0, 4, 3).GetPixel(0, 0).ToArgb)
+            Assert.Equal(E.Color16.ToArgb, f.CreateHeightMap(E, 0, 4, 0, 4, 2).GetPixel(1, 1).ToArgb)
         End Using
         Directory.Delete(Dir, True)
     End Sub

@@ -1,0 +1,96 @@
+Imports BMSUtils
+
+Namespace MissionCommander
+Partial Public Class fclsMain
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Height bands and colours of a height map or low level chart: sixteen heights (feet) with
+    ''' their colours, the colours of forest, roads, rivers, water and urban areas (sixteen shades by
+    ''' height), the height above which no forest is drawn and the water limit.
+    ''' </summary>
+    Public Structure ElevationData
+        Public Height1, Height2, Height3, Height4, Height5, Height6, Height7, Height8 As Integer
+        Public Height9, Height10, Height11, Height12, Height13, Height14, Height15, Height16 As Integer
+        Public Color1, Color2, Color3, Color4, Color5, Color6, Color7, Color8 As Color
+        Public Color9, Color10, Color11, Color12, Color13, Color14, Color15, Color16 As Color
+        Public ColorForest, ColorHighway, ColorRoad, ColorRiverLarge, ColorRiverSmall, ColorWater, ColorUrban As Color
+        Public ColorUrbanShade1, ColorUrbanShade2, ColorUrbanShade3, ColorUrbanShade4 As Color
+        Public ColorUrbanShade5, ColorUrbanShade6, ColorUrbanShade7, ColorUrbanShade8 As Color
+        Public ColorUrbanShade9, ColorUrbanShade10, ColorUrbanShade11, ColorUrbanShade12 As Color
+        Public ColorUrbanShade13, ColorUrbanShade14, ColorUrbanShade15, ColorUrbanShade16 As Color
+        Public NoForestHeight As Integer
+        Public WaterLim As Single
+    End Structure
+
+    ''' <summary>
+    ''' One texture set of the old terrain and its tiles (tName: the tile's image file name).
+    ''' </summary>
+    Public Structure TextureSetData
+        Public Tiles() As TextureTileData
+    End Structure
+
+    Public Structure TextureTileData
+        Public tName As String
+    End Structure
+
+#Region "Terrain tool settings (Setup.ini section Terrain)"
+    Public TerrainFlatFile As String = ""
+    Public ShiftListFile As String = ""
+    Public TerrGrid As Integer = 5
+    Public TerrShowForest As Boolean
+    Public TerrShowWater As Boolean
+#End Region
+
+    ''' <summary>
+    ''' The old terrain's texture sets, its tile set name (texture_&lt;tileSet&gt; folder, empty for
+    ''' the plain texture folder) and whether they are loaded.
+    ''' </summary>
+    Public textureSet(-1) As TextureSetData
+    Public tileSet As String = ""
+    Public terrainLoaded As Boolean
+
+    ''' <summary>
+    ''' Side in feet of the squares the MSA building index keeps the highest feature of.
+    ''' </summary>
+    Private Const MSA_CELL_FEET As Single = 1000.0F
+    Private m_MsaBuildings As Dictionary(Of Long, Single)
+    Private m_MsaObjectives() As Objective
+    Private m_MsaFeatures() As F4Structs.FeatureEntry
+
+    ''' <summary>
+    ''' Height in feet of the highest building (objective feature) standing in the 1000 ft square
+    ''' of the point X (east), Y (north) in feet, -1 when there is none. Chart makers add it to the
+    ''' terrain height for the MSA. The squares are indexed once per loaded objective and feature
+    ''' table. A feature stands at its objective's km cell centre plus its offset.
+    ''' </summary>
+    Public Function CheckMsaBuilding(ByVal X As Single, ByVal Y As Single) As Single
+        If m_MsaBuildings Is Nothing OrElse m_MsaObjectives IsNot ObjectiveTable OrElse m_MsaFeatures IsNot FeatureEntryDataTable Then
+            m_MsaBuildings = New Dictionary(Of Long, Single)
+            m_MsaObjectives = ObjectiveTable
+            m_MsaFeatures = FeatureEntryDataTable
+            If FeatureEntryDataTable IsNot Nothing Then
+                For Each obj As Objective In ObjectiveTable
+                    Dim objData As F4Structs.ObjClassDataType = ObjectDataEntries(classTableEntries(obj.entityType - 100).dataType)
+                    For i As Integer = objData.FirstFeature To objData.FirstFeature + objData.Features - 1
+                        If i < 0 Or i >= FeatureEntryDataTable.Length Then Continue For
+                        Dim fe As F4Structs.FeatureEntry = FeatureEntryDataTable(i)
+                        Dim sngHeight As Single = FeatureDataEntries(classTableEntries(fe.Index).dataType).Height
+                        Dim lngKey As Long = MsaKey((obj.x + 0.5F) * CampLib.KM_TO_FT + fe.Offset.x, (obj.y + 0.5F) * CampLib.KM_TO_FT + fe.Offset.y)
+                        Dim sngHigh As Single
+                        If Not m_MsaBuildings.TryGetValue(lngKey, sngHigh) OrElse sngHeight > sngHigh Then m_MsaBuildings(lngKey) = sngHeight
+                    Next
+                Next
+            End If
+        End If
+        Dim sngFound As Single
+        If m_MsaBuildings.TryGetValue(MsaKey(X, Y), sngFound) Then Return sngFound
+        Return -1
+    End Function
+
+    Private Shared Function MsaKey(ByVal X As Single, ByVal Y As Single) As Long
+        Return CLng(Math.Floor(X / MSA_CELL_FEET)) * 100000L + CLng(Math.Floor(Y / MSA_CELL_FEET))
+    End Function
+
+End Class
+End Namespace

@@ -720,7 +720,13 @@ Partial Public Class fclsObjective
         frm.TheaterSize = fclsMain.CampaignTable(0).TheaterSizeX
         frm.ObjNr = Nr
         frm.Hdg = CSng(numHeading.Value)
+        frm.CampH = CInt(fclsMain.CampH)
+        frm.TerrainFlatFile = fclsMain.TerrainFlatFile
+        frm.HeightmapFile = fclsMain.terraindir & "NewTerrain\Heightmaps\Heightmap.raw"
+        frm.WaterHeightmapFile = fclsMain.terraindir & "NewTerrain\Heightmaps\WaterHeightmap.raw"
+        frm.ForestmapFile = fclsMain.terraindir & "NewTerrain\Heightmaps\Forestmap.raw"
         frm.ShowDialog()
+        fclsMain.TerrainFlatFile = frm.TerrainFlatFile
     End Sub
 
     ''' <summary>

@@ -267,7 +267,7 @@ Partial Public Class fclsTerrainElevation
         MSG.Text = "Standby, Writing Terrain Elevation " & percent & " %"
         MSG.Refresh()
       End If
-      If FlatData(cb).LocSoft3.Length > 0 Then
+      If FlatData(cb).LocSoft3 IsNot Nothing AndAlso FlatData(cb).LocSoft3.Length > 0 Then
         ' Reading and writing the same file needs two streams whose share modes admit each other.
         ' The reader allows writing and the writer allows reading; otherwise the second Open
         ' fails. The streams are reopened for each ring, so the next ring reads what this one
@@ -312,7 +312,7 @@ Partial Public Class fclsTerrainElevation
         End Using
       End If
 
-      If FlatData(cb).LocSoft2.Length > 0 Then
+      If FlatData(cb).LocSoft2 IsNot Nothing AndAlso FlatData(cb).LocSoft2.Length > 0 Then
         'interpolate to 50%
         Using fsRead As FileStream = File.Open(fName, FileMode.Open, FileAccess.Read, FileShare.Write), _
               fsWrite As FileStream = File.Open(fName, FileMode.Open, FileAccess.Write, FileShare.Read)
@@ -346,7 +346,7 @@ Partial Public Class fclsTerrainElevation
         End Using
       End If
 
-      If FlatData(cb).LocSoft1.Length > 0 Then
+      If FlatData(cb).LocSoft1 IsNot Nothing AndAlso FlatData(cb).LocSoft1.Length > 0 Then
         'interpolate to 25%
         Using fsRead As FileStream = File.Open(fName, FileMode.Open, FileAccess.Read, FileShare.Write), _
               fsWrite As FileStream = File.Open(fName, FileMode.Open, FileAccess.Write, FileShare.Read)
@@ -382,7 +382,7 @@ Partial Public Class fclsTerrainElevation
 
       ' Flat cells take the area elevation exactly. Their offset comes from GetIntMapPos rather
       ' than the inline formula used by the rings.
-      If FlatData(cb).Locations.Length > 0 Then
+      If FlatData(cb).Locations IsNot Nothing AndAlso FlatData(cb).Locations.Length > 0 Then
         Using fsWriter As BinaryWriter = New BinaryWriter(File.Open(fName, FileMode.OpenOrCreate))
           For i As Integer = 0 To FlatData(cb).Locations.Length - 1
             jIntSampleX = FlatData(cb).Locations(i).X

@@ -473,6 +473,7 @@ Partial Class fclsTerrainElevation
         Me.rbnNormal.TabIndex = 21
         Me.rbnNormal.Text = "Normal"
         Me.rbnNormal.UseVisualStyleBackColor = True
+        Me.rbnNormal.Checked = True
         '
         'rbnSoft1
         '
@@ -536,6 +537,7 @@ Partial Class fclsTerrainElevation
         Me.rbnTerrainMode.TabIndex = 28
         Me.rbnTerrainMode.Text = "Terrain"
         Me.rbnTerrainMode.UseVisualStyleBackColor = True
+        Me.rbnTerrainMode.Checked = True
         '
         'rbnTreeMode
         '
@@ -670,6 +672,7 @@ Partial Class fclsTerrainElevation
         Me.grpTree.Size = New System.Drawing.Size(300, 200)
         Me.grpTree.TabIndex = 42
         Me.grpTree.Text = "Trees"
+        Me.grpTree.Visible = False
         '
         'lblTreeDrawValue
         '
@@ -744,6 +747,7 @@ Partial Class fclsTerrainElevation
         Me.grpWater.Size = New System.Drawing.Size(300, 200)
         Me.grpWater.TabIndex = 50
         Me.grpWater.Text = "Water Height"
+        Me.grpWater.Visible = False
         '
         'lblWaterDrawValue
         '
@@ -819,6 +823,7 @@ Partial Class fclsTerrainElevation
         Me.grpRawWater.Size = New System.Drawing.Size(300, 200)
         Me.grpRawWater.TabIndex = 58
         Me.grpRawWater.Text = "Water Map"
+        Me.grpRawWater.Visible = False
         '
         'rbnRiver
         '
@@ -954,6 +959,7 @@ Partial Class fclsTerrainElevation
         Me.grpGlobalAlphaRed.Size = New System.Drawing.Size(300, 200)
         Me.grpGlobalAlphaRed.TabIndex = 72
         Me.grpGlobalAlphaRed.Text = "Global Alpha Red"
+        Me.grpGlobalAlphaRed.Visible = False
         '
         'lblGlobalAlphaRed
         '
@@ -1541,8 +1547,7 @@ Partial Class fclsTerrainElevation
         '
         'fclsTerrainElevation
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(1424, 881)
         Me.Controls.Add(Me.picTerrainElevation)
         Me.Controls.Add(Me.grpFlatteningData)

@@ -1,0 +1,198 @@
+Imports System.Drawing
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports BMSUtils
+Imports MissionCommander
+Imports Flat = BMSUtils.BMSUtils.Terrain.Structs.FlatteningData.Flattening
+
+''' <summary>
+''' Terrain flattening tool: processing areas onto a height map, the area list's save and open,
+''' painting area cells with the mouse, and the MSA building look-up of the charts. The tool runs
+''' on a 32 km theater with a height map of 16 samples per km, every sample 300 ft.
+''' </summary>
+Public Class TerrainToolTests
+
+    Private Const KM As Integer = 32
+    Private Const ROWS As Integer = KM * 16
+
+    Private Shared Function NewHeightmap() As String
+        Dim strFile As String = Path.Combine(Path.GetTempPath(), "L_" & Guid.NewGuid().ToString("N") & ".raw")
+        Using bw As New BinaryWriter(File.Create(strFile))
+            For i As Integer = 0 To ROWS * ROWS - 1
+                bw.Write(CShort(300))
+            Next
+        End Using
+        Return strFile
+    End Function
+
+    Private Shared Function HeightAt(ByVal strFile As String, ByVal intRow As Integer, ByVal intCol As Integer) As Short
+        Using br As New BinaryReader(File.OpenRead(strFile))
+            br.BaseStream.Position = (intRow * ROWS + intCol) * 2
+            Return br.ReadInt16()
+        End Using
+    End Function
+
+    Private Shared Function Area(ByVal intCampId As Short, ByVal intElevation As Integer, ByVal aLoc() As Point, ByVal aSoft1() As Point) As Flat
+        Dim a As New Flat
+        a.CampID = intCampId : a.Name = ("Area " & intCampId).ToCharArray() : a.Elevation = intElevation
+        a.Locations = aLoc : a.numLoc = aLoc.Length
+        a.LocSoft1 = aSoft1
+        If aSoft1 IsNot Nothing Then a.numSoft1 = aSoft1.Length
+        Return a
+    End Function
+
+    Private Shared Function Ctl(ByVal frm As Form, ByVal strName As String) As Control
+        Return frm.Controls.Find(strName, True)(0)
+    End Function
+
+    Private Shared Function CallPrivate(ByVal obj As Object, ByVal strName As String, ByVal ParamArray args() As Object) As Object
+        Return obj.GetType().GetMethod(strName, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(obj, args)
+    End Function
+
+    ''' <summary>
+    ''' The program's main form as the tool reaches it (fclsMain.X), set to the 32 km theater.
+    ''' </summary>
+    Private Shared Function DefaultMain() As fclsMain
+        Dim forms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        Dim f As fclsMain = CType(forms.GetType().GetProperty("fclsMain").GetValue(forms), fclsMain)
+        f.CampaignTable(0).TheaterSizeX = KM
+        f.CampaignTable(0).TheaterSizeY = KM
+        f.CampH = KM * CampLib.FEET_PER_KM
+        Return f
+    End Function
+
+    ''' <summary>
+    ''' The tool opened at an airbase (campId 7) in the middle of the theater, on the given area
+    ''' list and height map, with the sat background off.
+    ''' </summary>
+    Private Shared Function OpenTool(ByVal strFlatFile As String, ByVal strHeightmap As String) As fclsTerrainElevation
+        Dim ct As New F4Structs.Falcon4EntityClassType
+        ct.vuClassData.classInfo_ = New Byte() {3, 4, 1, 1, 1, 0, 0, 0}
+        Dim obj As New Objective(New Byte(1300) {}, 0, 109, 0)
+        obj.campId = 7 : obj.entityType = 100 : obj.x = KM \ 2 : obj.y = KM \ 2
+        obj.simPostion.x = (KM \ 2 + 0.5F) * CampLib.FEET_PER_KM
+        obj.simPostion.y = (KM \ 2 + 0.5F) * CampLib.FEET_PER_KM
+        Dim main As fclsMain = DefaultMain()
+        main.ObjectiveTable = New Objective() {obj}
+        main.classTableEntries = New F4Structs.Falcon4EntityClassType() {ct}
+
+        Dim frm As New fclsTerrainElevation
+        frm.TheaterSize = KM
+        frm.CampH = CInt(KM * CampLib.FEET_PER_KM)
+        frm.terrainDir = Path.GetDirectoryName(strHeightmap) & Path.DirectorySeparatorChar
+        frm.ClassTableEntries = main.classTableEntries
+        frm.ObjectDataEntries = New F4Structs.ObjClassDataType() {New F4Structs.ObjClassDataType}
+        frm.FeatureEntryDataTable = New F4Structs.FeatureEntry() {}
+        frm.ObjectiveTable = main.ObjectiveTable
+        frm.ObjNr = 0
+        frm.TerrainFlatFile = strFlatFile
+        frm.HeightmapFile = strHeightmap
+        frm.Show()
+        For Each mnu As ToolStripMenuItem In frm.MainMenuStrip.Items
+            For Each item As ToolStripItem In mnu.DropDownItems
+                If item.Name = "mnuShowSat" Then item.PerformClick()
+            Next
+        Next
+        Return frm
+    End Function
+
+    <Fact>
+    Public Sub ProcessFlattening_SetsAreaCellsToItsElevationAndSoftensTheRing()
+        Dim strMap As String = NewHeightmap()
+        Dim frm As New fclsTerrainElevation
+        ' The second area was added in the tool and has no soft rings yet (Nothing).
+        Dim aFlat() As Flat = {Area(7, 500, {New Point(10, 21), New Point(11, 21)}, {New Point(12, 21)}),
+                               Area(8, 100, {New Point(30, 41)}, Nothing)}
+        Assert.True(CBool(CallPrivate(frm, "ProcessFlattening", aFlat, strMap)))
+        ' A cell (X, Y) of the list is row Y - 1, column X of the height map.
+        Assert.Equal(500S, HeightAt(strMap, 20, 10))
+        Assert.Equal(500S, HeightAt(strMap, 20, 11))
+        Assert.Equal(450S, HeightAt(strMap, 20, 12))
+        Assert.Equal(100S, HeightAt(strMap, 40, 30))
+        Assert.Equal(300S, HeightAt(strMap, 20, 13))
+        frm.Dispose()
+        File.Delete(strMap)
+    End Sub
+
+    <Fact>
+    Public Sub SavedAreaList_OpensWithItsAreasListed()
+        Dim strMap As String = NewHeightmap()
+        Dim strFlat As String = Path.ChangeExtension(strMap, ".aef")
+        Dim saver As New fclsTerrainElevation
+        saver.SaveFlatFile(strFlat, {Area(7, 420, {New Point(5, 6), New Point(6, 6)}, {New Point(7, 6)}), Area(9, 80, {}, {})})
+        saver.Dispose()
+
+        Dim frm As fclsTerrainElevation = OpenTool(strFlat, strMap)
+        Dim dgv As DataGridView = CType(Ctl(frm, "dgvFlattening"), DataGridView)
+        Assert.Equal(2, dgv.Rows.Count)
+        Assert.Equal(7, CInt(dgv.Item(1, 0).Value))
+        Assert.Equal("Area 7", CStr(dgv.Item(2, 0).Value))
+        Assert.Equal(420, CInt(dgv.Item(3, 0).Value))
+        Assert.Equal(2, CInt(dgv.Item(4, 0).Value))
+        Assert.Equal(1, CInt(dgv.Item(6, 0).Value))
+        ' The open area is the one of the airbase the tool was started on.
+        Assert.Equal("420", Ctl(frm, "txtElevation").Text)
+        frm.Close()
+        File.Delete(strFlat) : File.Delete(strMap)
+    End Sub
+
+    <Fact>
+    Public Sub PaintOnTerrain_LeftClickAddsAreaCellAndRightClickRemovesIt()
+        Dim strMap As String = NewHeightmap()
+        Dim strFlat As String = Path.ChangeExtension(strMap, ".aef")
+        Dim saver As New fclsTerrainElevation
+        saver.SaveFlatFile(strFlat, {Area(7, 420, {}, {})})
+        saver.Dispose()
+        Dim frm As fclsTerrainElevation = OpenTool(strFlat, strMap)
+        Dim dgv As DataGridView = CType(Ctl(frm, "dgvFlattening"), DataGridView)
+        Dim pic As Control = Ctl(frm, "picTerrainElevation")
+        Dim intMid As Integer = pic.Width \ 2
+
+        For Each btn As MouseButtons In {MouseButtons.Left, MouseButtons.Left, MouseButtons.Right}
+            Dim e As New MouseEventArgs(btn, 1, intMid, intMid, 0)
+            CallPrivate(frm, "picTerrainElevation_MouseClick", pic, e)
+            CallPrivate(frm, "picTerrainElevation_MouseUp", pic, e)
+            ' A second click on the same cell does not add it twice.
+            Assert.Equal(If(btn = MouseButtons.Left, 1, 0), CInt(dgv.Item(4, 0).Value))
+        Next
+        ' With Soft 1 chosen the cell goes to the area's first soft ring.
+        CType(Ctl(frm, "rbnSoft1"), RadioButton).Checked = True
+        CallPrivate(frm, "picTerrainElevation_MouseClick", pic, New MouseEventArgs(MouseButtons.Left, 1, intMid, intMid, 0))
+        CallPrivate(frm, "picTerrainElevation_MouseUp", pic, New MouseEventArgs(MouseButtons.Left, 1, intMid, intMid, 0))
+        Assert.Equal(1, CInt(dgv.Item(6, 0).Value))
+        Assert.Equal(0, CInt(dgv.Item(4, 0).Value))
+        frm.Close()
+        File.Delete(strFlat) : File.Delete(strMap)
+    End Sub
+
+    <Fact>
+    Public Sub CheckMsaBuilding_GivesHighestFeatureOfTheSquare()
+        Dim f As New fclsMain()
+        Dim obj As New Objective(New Byte(1300) {}, 0, 109, 0)
+        obj.entityType = 100 : obj.x = 10 : obj.y = 20
+        f.ObjectiveTable = New Objective() {obj}
+        ' Class 0: the objective (data 0); classes 1 and 2: features of heights 40 and 120 ft.
+        Dim ct(2) As F4Structs.Falcon4EntityClassType
+        ct(1).dataType = 0 : ct(2).dataType = 1
+        f.classTableEntries = ct
+        Dim od As New F4Structs.ObjClassDataType
+        od.FirstFeature = 0 : od.Features = 3
+        f.ObjectDataEntries = New F4Structs.ObjClassDataType() {od}
+        Dim fc(1) As F4Structs.FeatureClassDataType
+        fc(0).Height = 40 : fc(1).Height = 120
+        f.FeatureDataEntries = fc
+        Dim fe(2) As F4Structs.FeatureEntry
+        fe(0).Index = 1 : fe(1).Index = 2 : fe(2).Index = 1
+        fe(0).Offset.x = 100 : fe(1).Offset.x = 200 : fe(2).Offset.x = 5000
+        f.FeatureEntryDataTable = fe
+        Dim sngX As Single = (10 + 0.5F) * CampLib.FEET_PER_KM
+        Dim sngY As Single = (20 + 0.5F) * CampLib.FEET_PER_KM
+        Assert.Equal(120.0F, f.CheckMsaBuilding(sngX + 150, sngY))
+        Assert.Equal(40.0F, f.CheckMsaBuilding(sngX + 5000, sngY))
+        Assert.Equal(-1.0F, f.CheckMsaBuilding(sngX + 3000, sngY))
+        ' A new feature table is indexed again.
+        f.FeatureEntryDataTable = New F4Structs.FeatureEntry() {}
+        Assert.Equal(-1.0F, f.CheckMsaBuilding(sngX + 150, sngY))
+    End Sub
+
+End Class

@@ -1,5 +1,3 @@
-Imports BMSUtils
-
 Namespace MissionCommander
 Partial Public Class fclsMain
     Inherits System.Windows.Forms.Form

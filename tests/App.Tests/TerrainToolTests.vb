@@ -7,8 +7,9 @@ Imports Flat = BMSUtils.BMSUtils.Terrain.Structs.FlatteningData.Flattening
 
 ''' <summary>
 ''' Terrain flattening tool: processing areas onto a height map, the area list's save and open,
-''' painting area cells with the mouse, and the MSA building look-up of the charts. The tool runs
-''' on a 32 km theater with a height map of 16 samples per km, every sample 300 ft.
+''' listing the airbases, painting area cells with the mouse, and the MSA building look-up of the
+''' charts. The tool runs on a 32 km theater with a height map of 16 samples per km, every sample
+''' 300 ft.
 ''' </summary>
 Public Class TerrainToolTests
 
@@ -61,20 +62,26 @@ Public Class TerrainToolTests
         Return f
     End Function
 
-    ''' <summary>
-    ''' The tool opened at an airbase (campId 7) in the middle of the theater, on the given area
-    ''' list and height map, with the sat background off.
-    ''' </summary>
-    Private Shared Function OpenTool(ByVal strFlatFile As String, ByVal strHeightmap As String) As fclsTerrainElevation
-        Dim ct As New F4Structs.Falcon4EntityClassType
-        ct.vuClassData.classInfo_ = New Byte() {3, 4, 1, 1, 1, 0, 0, 0}
+    Private Shared Function NewObjective(ByVal intCampId As Short, ByVal intCt As Integer, ByVal intKm As Integer) As Objective
         Dim obj As New Objective(New Byte(1300) {}, 0, 109, 0)
-        obj.campId = 7 : obj.entityType = 100 : obj.x = KM \ 2 : obj.y = KM \ 2
-        obj.simPostion.x = (KM \ 2 + 0.5F) * CampLib.FEET_PER_KM
-        obj.simPostion.y = (KM \ 2 + 0.5F) * CampLib.FEET_PER_KM
+        obj.campId = intCampId : obj.entityType = CUShort(100 + intCt) : obj.x = CShort(intKm) : obj.y = CShort(intKm)
+        obj.simPostion.x = (intKm + 0.5F) * CampLib.FEET_PER_KM
+        obj.simPostion.y = (intKm + 0.5F) * CampLib.FEET_PER_KM
+        Return obj
+    End Function
+
+    ''' <summary>
+    ''' The tool opened at an airbase (campId 7, class 1) in the middle of the theater, on the given
+    ''' area list and height map, with the sat background off. Class 2 is a city. More objectives
+    ''' may follow the airbase.
+    ''' </summary>
+    Private Shared Function OpenTool(ByVal strFlatFile As String, ByVal strHeightmap As String, ByVal ParamArray aMore() As Objective) As fclsTerrainElevation
+        Dim ct(2) As F4Structs.Falcon4EntityClassType
+        ct(1).vuClassData.classInfo_ = New Byte() {3, 4, 1, 1, 1, 0, 0, 0}
+        ct(2).vuClassData.classInfo_ = New Byte() {3, 4, 8, 1, 1, 0, 0, 0}
         Dim main As fclsMain = DefaultMain()
-        main.ObjectiveTable = New Objective() {obj}
-        main.classTableEntries = New F4Structs.Falcon4EntityClassType() {ct}
+        main.ObjectiveTable = {NewObjective(7, 1, KM \ 2)}.Concat(aMore).ToArray()
+        main.classTableEntries = ct
 
         Dim frm As New fclsTerrainElevation
         frm.TheaterSize = KM
@@ -161,6 +168,23 @@ Public Class TerrainToolTests
         CallPrivate(frm, "picTerrainElevation_MouseUp", pic, New MouseEventArgs(MouseButtons.Left, 1, intMid, intMid, 0))
         Assert.Equal(1, CInt(dgv.Item(6, 0).Value))
         Assert.Equal(0, CInt(dgv.Item(4, 0).Value))
+        frm.Close()
+        File.Delete(strFlat) : File.Delete(strMap)
+    End Sub
+
+    <Fact>
+    Public Sub AirbaseList_AddsAnAreaForEachAirbaseWithoutOne()
+        Dim strMap As String = NewHeightmap()
+        Dim strFlat As String = Path.ChangeExtension(strMap, ".aef")
+        Dim saver As New fclsTerrainElevation
+        saver.SaveFlatFile(strFlat, {Area(7, 420, {}, {})})
+        saver.Dispose()
+        Dim frm As fclsTerrainElevation = OpenTool(strFlat, strMap, NewObjective(8, 2, 5), NewObjective(9, 1, 20))
+        CType(Ctl(frm, "btnAirbaseList"), Button).PerformClick()
+        Dim dgv As DataGridView = CType(Ctl(frm, "dgvFlattening"), DataGridView)
+        ' The airbase with an area keeps its one row; the city gets none.
+        Assert.Equal(2, dgv.Rows.Count)
+        Assert.Equal(9, CInt(dgv.Item(1, 1).Value))
         frm.Close()
         File.Delete(strFlat) : File.Delete(strMap)
     End Sub

@@ -159,7 +159,7 @@ Partial Public Class CreateByteArray
 
     ''' <summary>
     ''' The political file (.pol): the count (2), then each primary objective's id (8) and one
-    ''' priority byte for each of the numTeams teams.
+    ''' signed priority byte (-1 unset) for each of the numTeams teams.
     ''' </summary>
     Public Function PoliticalFile(ByVal objectives As F4Structs.PrimaryObjective(), ByVal numTeams As Byte) As Byte()
         Dim w As New CampRecordWriter()
@@ -167,7 +167,9 @@ Partial Public Class CreateByteArray
         w.WriteInt16(CShort(list.Length))
         For Each p As F4Structs.PrimaryObjective In list
             w.WriteVuId(p.id)
-            w.WriteFixed(p.priority, numTeams)
+            For t As Integer = 0 To numTeams - 1
+                w.WriteByte(If(p.priority IsNot Nothing AndAlso t < p.priority.Length, CByte(p.priority(t) And &HFF), CByte(0)))
+            Next
         Next
         Return w.ToArray()
     End Function
@@ -351,7 +353,10 @@ Partial Public Class ReadByteArray
         Dim list(Math.Max(n, 0) - 1) As F4Structs.PrimaryObjective
         For i As Integer = 0 To n - 1
             list(i).id = r.ReadVuId()
-            list(i).priority = r.ReadBytes(numTeams)
+            ReDim list(i).priority(numTeams - 1)
+            For t As Integer = 0 To numTeams - 1
+                list(i).priority(t) = r.ReadSByte()
+            Next
         Next
         Return list
     End Function

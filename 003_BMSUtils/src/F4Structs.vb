@@ -540,11 +540,11 @@ Public Class F4Structs
 
     ''' <summary>
     ''' A primary objective of the political file (.pol; Int16 count, then the records):
-    ''' id VU_ID (8 bytes), then one priority Byte per team (priority.Length = number of teams).
+    ''' id VU_ID (8 bytes), then one signed priority byte per team (-1 unset; priority.Length = number of teams).
     ''' </summary>
     Public Structure PrimaryObjective
         Public id As VU_ID
-        Public priority As Byte()
+        Public priority As Short()
     End Structure
 
     ''' <summary>

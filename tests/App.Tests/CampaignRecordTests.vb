@@ -195,7 +195,7 @@ Public Class CampaignRecordTests
         Assert.Equal(pl, W.PilotsFile(plBack, calls))
         Assert.Equal(2, calls.Length)
 
-        Dim pol = W.PoliticalFile(New F4Structs.PrimaryObjective() {New F4Structs.PrimaryObjective With {.id = Id(7, 0), .priority = New Byte() {1, 2, 3}}}, 3)
+        Dim pol = W.PoliticalFile(New F4Structs.PrimaryObjective() {New F4Structs.PrimaryObjective With {.id = Id(7, 0), .priority = New Short() {1, -1, 100}}}, 3)
         Assert.Equal(2 + 8 + 3, pol.Length)
         Assert.Equal(pol, W.PoliticalFile(R.PoliticalFile(pol, 3), 3))
 

@@ -52,6 +52,7 @@ Public Module Program
                           "artdir art" & vbCrLf)
         WriteDatabase(objDir)
         WriteIcons(Path.Combine(data, "art", "resource"))
+        Terrain.WriteTerrain(Path.Combine(data, "terrdata", "korea"))
     End Sub
 
     Private Function Chars(ByVal s As String) As Char()

@@ -15,7 +15,8 @@ Partial Public Class fclsTerrainElevation
     ''' area's list chosen by the Locations radio buttons, or with Direct Elevation sets the height
     ''' cells to the set elevation. Trees, water map, coastline and global alpha change the cells
     ''' held in memory, written to their files when the view moves or the form closes. Water height
-    ''' is written cell by cell at once, so it is painted on clicks only, not while dragging.
+    ''' is written cell by cell at once, so it is painted on clicks only, not while dragging, and
+    ''' only with a water height map.
     ''' </summary>
     Private Sub PaintOnTerrain(ByVal e As MouseEventArgs)
         If e.Button = Windows.Forms.MouseButtons.None Then Exit Sub
@@ -42,7 +43,9 @@ Partial Public Class fclsTerrainElevation
         Dim intRawCol As Integer = CInt(Math.Floor(e.X * Grid * 32 / picTerrainElevation.Width))
         Dim intRawRow As Integer = CInt(Math.Floor(e.Y * Grid * 32 / picTerrainElevation.Width))
 
-        If rbnWaterMode.Checked And e.Clicks = 0 Then Exit Sub
+        If rbnWaterMode.Checked And (e.Clicks = 0 Or WaterRows <= 0) Then Exit Sub
+        ' Trees are painted only where a forest map was read (the cells are written back into it).
+        If rbnTreeMode.Checked And ForestRows <= 0 Then Exit Sub
 
         For dr As Integer = -(intBrush - 1) \ 2 To intBrush \ 2
             For dc As Integer = -(intBrush - 1) \ 2 To intBrush \ 2

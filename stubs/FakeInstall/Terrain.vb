@@ -9,6 +9,7 @@
 '                                             water, 25 inland, 45 sea, 65 coast
 '   NewTerrain\Heightmaps\coastline.raw       one byte per cell at twice the resolution, >0 coast
 '   NewTerrain\GroundTypes\TexID.raw          Int16 tile id per cell (set * 16 + image)
+'   NewTerrain\GroundTypes\GlobalAlpha_Red.raw one byte of tile blending per cell (255 none)
 
 Public Module Terrain
 
@@ -27,6 +28,7 @@ Public Module Terrain
         WriteGrid(Path.Combine(hm, "watermap.raw"), TERRAIN_ROWS * 2, 1, Function(r, c) If(c < SEA_COLUMNS * 2, 45, 0))
         WriteGrid(Path.Combine(hm, "coastline.raw"), TERRAIN_ROWS * 2, 1, Function(r, c) If(c = SEA_COLUMNS * 2, 255, 0))
         WriteGrid(Path.Combine(gt, "TexID.raw"), TERRAIN_ROWS, 2, Function(r, c) If(c < SEA_COLUMNS, 0, 16 + (r + c) Mod 16))
+        WriteGrid(Path.Combine(gt, "GlobalAlpha_Red.raw"), TERRAIN_ROWS, 1, Function(r, c) If(c >= 500 And c < 520, 150, 255))
     End Sub
 
     ''' <summary>Height in feet of a cell: 0 in the sea, hills of 100 to 700 ft on land.</summary>

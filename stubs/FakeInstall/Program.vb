@@ -3,7 +3,8 @@
 ' files), theater.lst with one .tdf, the class table Falcon4.ct and the data files beside it (a
 ' few aircraft, a ground unit, a ship, weapons, an airbase and a few other objectives, written
 ' through BMSUtils.F4Database), the model header KoreaObj.hdr, the unit icon bundles of the art
-' folder, and the install's registry key (Mono keeps the registry in a file).
+' folder, the training mission te_new.tac of the campaign folder (TeMission.vb), and the install's
+' registry key (Mono keeps the registry in a file).
 ' Usage: FakeInstall.exe <folder> [registry key, default 4.33]
 
 Imports System.Text
@@ -52,6 +53,7 @@ Public Module Program
                           "artdir art" & vbCrLf)
         WriteDatabase(objDir)
         WriteIcons(Path.Combine(data, "art", "resource"))
+        TeMission.WriteTeNew(Path.Combine(data, "Campaign", "Save"))
     End Sub
 
     Private Function Chars(ByVal s As String) As Char()

@@ -156,7 +156,7 @@ Public Module TeMission
         callsigns(0).Usage = 1
         Dim pol(0) As S.PrimaryObjective
         pol(0).id = bridge.id
-        pol(0).priority = New Byte() {0, 80, 60, 0, 0, 0, 0, 0}
+        pol(0).priority = New Short() {-1, 80, 60, -1, -1, -1, -1, -1}
         Dim events As CampEvent() = {New CampEvent With {.id = 1, .status = 0}}
 
         ' The embedded files, in index order. .cmp: packed size, unpacked size, packed data.

@@ -90,5 +90,41 @@ Partial Public Class fclsMain
         Return CLng(Math.Floor(X / MSA_CELL_FEET)) * 100000L + CLng(Math.Floor(Y / MSA_CELL_FEET))
     End Function
 
+    ''' <summary>
+    ''' The chart picked in fclsCreateChartSelection: pSizeW x pSizeH pixels over AreaW x AreaH feet
+    ''' around km cell CenterX, CenterY (moved by the location shifts in nm), north up, heights in
+    ''' the map colours, the airbase marked with its 25 nm MSA circle and its name, and the highest
+    ''' elevation found (HighElev, over 100000 when a building) marked at HighElvLoc.
+    ''' </summary>
+    Public Function CreateChart(ByVal frmChart As fclsCreateChartSelection) As Bitmap
+        Dim bmp As New Bitmap(frmChart.pSizeW, frmChart.pSizeH)
+        Dim sngFactor As Single = CSng(Math.Max(frmChart.AreaW / frmChart.pSizeW, frmChart.AreaH / frmChart.pSizeH))
+        Dim sngCentreX As Single = (frmChart.CenterX + 0.5F) * clsPhyconst.KM_TO_FT
+        Dim sngCentreY As Single = (frmChart.CenterY + 0.5F) * clsPhyconst.KM_TO_FT
+        Dim sngWest As Single = sngCentreX - frmChart.AreaW / 2.0F - frmChart.LocShiftHorz * clsPhyconst.NM_TO_FT
+        Dim sngNorth As Single = sngCentreY - frmChart.AreaH / 2.0F + frmChart.LocShiftVert * clsPhyconst.NM_TO_FT + frmChart.pSizeH * sngFactor
+        Dim E As ElevationData = DefaultElevationData()
+        For py As Integer = 0 To frmChart.pSizeH - 1
+            For px As Integer = 0 To frmChart.pSizeW - 1
+                bmp.SetPixel(px, py, HeightColor(ReadNewTerrainElvLoc(sngNorth - py * sngFactor, sngWest + px * sngFactor), E, 0))
+            Next
+        Next
+        Using g As Graphics = Graphics.FromImage(bmp)
+            Dim ptBase As New PointF((sngCentreX - sngWest) / sngFactor, (sngNorth - sngCentreY) / sngFactor)
+            Dim sngMsa As Single = 25 * clsPhyconst.NM_TO_FT / sngFactor
+            g.DrawEllipse(New Pen(Color.Magenta, 3), ptBase.X - 12, ptBase.Y - 12, 24, 24)
+            g.DrawEllipse(New Pen(Color.FromArgb(160, Color.Magenta), 2), ptBase.X - sngMsa, ptBase.Y - sngMsa, 2 * sngMsa, 2 * sngMsa)
+            Dim strHigh As String = CStr(Math.Round(frmChart.HighElev Mod 100000)) & "'" & If(frmChart.HighElev > 100000, " /\", "")
+            Using f As New Font(FontFamily.GenericSansSerif, 20, FontStyle.Bold, GraphicsUnit.Pixel)
+                g.DrawString(frmChart.Airbase, f, Brushes.Black, 10, 10)
+                If frmChart.HighElev > 0 Then
+                    g.FillRectangle(Brushes.Red, frmChart.HighElvLoc.X - 4, frmChart.HighElvLoc.Y - 4, 8, 8)
+                    g.DrawString(strHigh, f, Brushes.Red, frmChart.HighElvLoc.X + 6, frmChart.HighElvLoc.Y - 10)
+                End If
+            End Using
+        End Using
+        Return bmp
+    End Function
+
 End Class
 End Namespace

@@ -704,7 +704,17 @@ Partial Public Class fclsObjective
         frm.Airbase = txtName.Text
         frm.CenterX = CInt(numX.Value)
         frm.CenterY = CInt(numY.Value)
-        frm.ShowDialog()
+        If frm.ShowDialog() = DialogResult.OK Then
+            Dim strDir As String = fclsMain.ProgramPath & "\Charts\"
+            Directory.CreateDirectory(strDir)
+            Dim strName As String = txtName.Text
+            For Each c As Char In Path.GetInvalidFileNameChars()
+                strName = strName.Replace(c, "_"c)
+            Next
+            Using bmp As Bitmap = fclsMain.CreateChart(frm)
+                bmp.Save(strDir & strName & ".png", Imaging.ImageFormat.Png)
+            End Using
+        End If
     End Sub
 
     Private Sub btnTerrainElevation_Click(sender As Object, e As EventArgs) Handles btnTerrainElevation.Click

@@ -7,8 +7,8 @@ Imports Flat = BMSUtils.BMSUtils.Terrain.Structs.FlatteningData.Flattening
 
 ''' <summary>
 ''' Terrain flattening tool: processing areas onto a height map, the area list's save and open,
-''' listing the airbases, painting area cells with the mouse, and the MSA building look-up of the
-''' charts. The tool runs on a 32 km theater with a height map of 16 samples per km, every sample
+''' listing the airbases, painting area cells with the mouse, the airbase chart and the MSA
+''' building look-up of the charts. The tool runs on a 32 km theater with a height map of 16 samples per km, every sample
 ''' 300 ft.
 ''' </summary>
 Public Class TerrainToolTests
@@ -187,6 +187,37 @@ Public Class TerrainToolTests
         Assert.Equal(9, CInt(dgv.Item(1, 1).Value))
         frm.Close()
         File.Delete(strFlat) : File.Delete(strMap)
+    End Sub
+
+    <Fact>
+    Public Sub CreateChart_DrawsTheChosenAreaWithWestOnTheLeft()
+        ' A 1024 km theater, one height per km: sea (0 ft) west of km 512, hills (3000 ft) east.
+        Dim f As New fclsMain()
+        Dim strDir As String = Path.Combine(Path.GetTempPath(), "L_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Path.Combine(strDir, "NewTerrain", "Heightmaps"))
+        f.terraindir = strDir & Path.DirectorySeparatorChar
+        Dim abytMap(1024 * 1024 * 2 - 1) As Byte
+        For r As Integer = 0 To 1023
+            For c As Integer = 512 To 1023
+                BitConverter.GetBytes(CShort(3000)).CopyTo(abytMap, (r * 1024 + c) * 2)
+            Next
+        Next
+        ' The height map's path as the program joins it, with and without backslash mapping.
+        File.WriteAllBytes(f.terraindir & "NewTerrain\Heightmaps\Heightmap.raw", abytMap)
+        File.WriteAllBytes(Path.Combine(strDir, "NewTerrain", "Heightmaps", "Heightmap.raw"), abytMap)
+
+        Dim frm As New fclsCreateChartSelection
+        frm.CenterX = 511 : frm.CenterY = 300 : frm.Airbase = "Alpha"
+        frm.pSizeW = 64 : frm.pSizeH = 48
+        frm.AreaW = CInt(20 * clsPhyconst.NM_TO_FT) : frm.AreaH = CInt(15 * clsPhyconst.NM_TO_FT)
+        Using bmp As Bitmap = f.CreateChart(frm)
+            Assert.Equal(New Size(64, 48), bmp.Size)
+            Dim intWater As Integer = f.DefaultElevationData().ColorWater.ToArgb()
+            Assert.Equal(intWater, bmp.GetPixel(4, 40).ToArgb())
+            Assert.NotEqual(intWater, bmp.GetPixel(60, 40).ToArgb())
+        End Using
+        frm.Dispose()
+        Directory.Delete(strDir, True)
     End Sub
 
     <Fact>

@@ -3,7 +3,9 @@
 ' files), theater.lst with one .tdf, the class table Falcon4.ct and the data files beside it (a
 ' few aircraft, a ground unit, a ship, weapons, an airbase and a few other objectives, written
 ' through BMSUtils.F4Database), the model header KoreaObj.hdr, the unit icon bundles of the art
-' folder, and the install's registry key (Mono keeps the registry in a file).
+' folder, the training mission te_new.tac of the campaign folder (TeMission.vb), the new terrain
+' files of the theater's terrain folder (Terrain.vb), and the install's registry key (Mono keeps
+' the registry in a file).
 ' Usage: FakeInstall.exe <folder> [registry key, default 4.32: the version the program takes for an
 ' install whose executable names none, as these empty files do]
 
@@ -53,6 +55,8 @@ Public Module Program
                           "artdir art" & vbCrLf)
         WriteDatabase(objDir)
         WriteIcons(Path.Combine(data, "art", "resource"))
+        TeMission.WriteTeNew(Path.Combine(data, "Campaign", "Save"))
+        Terrain.WriteTerrain(Path.Combine(data, "terrdata", "korea"))
         ' The program names these folders in other cases too ("Data\Terrdata\..." for theater.lst),
         ' which a Windows file system does not tell apart; on Linux links stand for them.
         If Environment.OSVersion.Platform = PlatformID.Unix Then

@@ -184,7 +184,8 @@ Partial Public Class fclsMain
                 Else
                     intKind = 2
                 End If
-                If intKind = intType Mod 3 Then intCount += .NumElements(slot)
+                ' The count is the high byte of NumElements, as the roster reads it.
+                If intKind = intType Mod 3 Then intCount += CInt(.NumElements(slot) / 256)
             Next
         End With
         Return intCount

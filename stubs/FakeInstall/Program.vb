@@ -86,7 +86,7 @@ Public Module Program
         Dim u As New S.UnitClassDataType
         u.Index = index
         u.Name = Chars(name)
-        u.NumElements = New Integer(15) {} : u.NumElements(0) = count
+        u.NumElements = New Integer(15) {} : u.NumElements(0) = count * 256   ' the count is the high byte
         u.VehicleType = New Short(15) {} : u.VehicleType(0) = vehicleCt
         u.ElementFlags = New Byte(15) {} : u.ElementFlags(0) = flags
         u.SpecialIndex = 0
@@ -117,24 +117,25 @@ Public Module Program
     End Function
 
     ''' <summary>
-    ''' Class table and data files. Class table entries: 0-3 vehicles (F-16C, MiG-29, T-72, FFG-7),
-    ''' 4-7 units (two squadrons, an armor battalion, a frigate task force), 8-10 weapons,
-    ''' 11-14 objectives (airbase, city, bridge, radar), 15-16 features (runway, hangar).
+    ''' Class table and data files. Class table entries: 0 none (a vehicle type 0 marks an empty
+    ''' roster slot), 1-3 vehicles (MiG-29, T-72, FFG-7), 4-7 units (two squadrons, an armor
+    ''' battalion, a frigate task force), 8-10 weapons, 11-14 objectives (airbase, city, bridge,
+    ''' radar), 15-16 features (runway, hangar), 17 the F-16C vehicle.
     ''' </summary>
     Public Sub WriteDatabase(ByVal objDir As String)
         Dim cts As New List(Of S.Falcon4EntityClassType) From {
-            Ct(2, 7, 1, 1, 0, 0), Ct(2, 7, 1, 1, 1, 1), Ct(3, 7, 3, 1, 2, 2), Ct(4, 7, 1, 5, 3, 3),
+            Ct(0, 0, 0, 0, 0, -1), Ct(2, 7, 1, 1, 1, 1), Ct(3, 7, 3, 1, 2, 2), Ct(4, 7, 1, 5, 3, 3),
             Ct(2, 6, 3, 1, 0, -1), Ct(2, 6, 3, 1, 1, -1), Ct(3, 6, 1, 5, 2, -1), Ct(4, 6, 1, 1, 3, -1),
             Ct(2, 8, 1, 1, 0, -1), Ct(2, 8, 1, 1, 1, -1), Ct(2, 8, 2, 1, 2, -1),
             Ct(3, 4, 1, 1, 0, -1), Ct(3, 4, 8, 1, 1, -1), Ct(3, 4, 6, 1, 2, -1), Ct(3, 4, 20, 1, 3, -1),
-            Ct(3, 2, 1, 1, 0, -1), Ct(3, 2, 2, 1, 1, -1)}
+            Ct(3, 2, 1, 1, 0, -1), Ct(3, 2, 2, 1, 1, -1), Ct(2, 7, 1, 1, 0, 0)}
         F4Database.WriteClassTable(Path.Combine(objDir, "Falcon4.ct"), cts.ToArray())
 
         F4Database.WriteUnitData(Path.Combine(objDir, "Falcon4.ucd"), {
-            Unit(4, "F-16C", 0, 24, 0), Unit(5, "MiG-29", 1, 24, 0),
+            Unit(4, "F-16C", 17, 24, 0), Unit(5, "MiG-29", 1, 24, 0),
             Unit(6, "Armor", 2, 40, 0), Unit(7, "Frigate", 3, 1, 1)})
         F4Database.WriteVehicleData(Path.Combine(objDir, "Falcon4.vcd"), {
-            Vehicle(0, "F-16C", "F16", {0, 1, 2}), Vehicle(1, "MiG-29", "MG29", {1}),
+            Vehicle(17, "F-16C", "F16", {0, 1, 2}), Vehicle(1, "MiG-29", "MG29", {1}),
             Vehicle(2, "T-72", "T72", {}), Vehicle(3, "FFG-7", "FFG7", {})})
         F4Database.WriteWeaponData(Path.Combine(objDir, "Falcon4.wcd"), {
             Weapon(8, "AIM-120C", 0, 335), Weapon(9, "AIM-9M", 1, 190), Weapon(10, "Mk-82", 2, 500)})

@@ -161,6 +161,20 @@ Public Class fclsSelectObj
 
     End Sub
 
+    'filling the DataGridView with the mission's objectives of the selected type (all for "ALL")
+    Private Sub FillDatagrid()
+        dgvObjectives.Rows.Clear()
+        For i As Integer = 0 To fclsMain.ObjectiveTable.Length - 1
+            Dim Obj As BMSUtils.Objective = fclsMain.ObjectiveTable(i)
+            Dim Ct As Integer = Obj.entityType - 100
+            If Ct < 0 Or Ct >= fclsMain.classTableEntries.Length Then Continue For
+            Dim cInfo = fclsMain.classTableEntries(Ct).vuClassData.classInfo_
+            If SelType > 0 And cInfo(2) <> SelType Then Continue For
+            dgvObjectives.Rows.Add(fclsMain.GetObjName(Obj.id), i, L.TypeToString(cInfo(0), cInfo(1), cInfo(2)),
+                                   Obj.id.num_ & "/" & Obj.id.creator_, Obj.x, Obj.y)
+        Next
+    End Sub
+
 #End Region
 
 End Class

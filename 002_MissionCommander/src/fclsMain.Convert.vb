@@ -342,8 +342,8 @@ Partial Public Class fclsMain
     Private Sub ShowTranslation(ByVal strWhat As String, ByVal Pairs As Dictionary(Of String, String))
         grpTranslate.Text = "Translate " & strWhat
         dgvTranslate.Rows.Clear()
-        For Each p In Pairs
-            dgvTranslate.Rows.Add(p.Key, p.Value)
+        For Each kv In Pairs
+            dgvTranslate.Rows.Add(kv.Key, kv.Value)
         Next
     End Sub
 
@@ -527,8 +527,8 @@ Partial Public Class fclsMain
     ''' </summary>
     Public Function TransWpn() As Boolean
         StopConvert = False
-        Dim NewLoad(UnitTable.Length - 1) As F4Structs.LoadoutStruct()
-        Dim NewStores(UnitTable.Length - 1) As Byte()
+        Dim NewLoad As F4Structs.LoadoutStruct()() = New F4Structs.LoadoutStruct(UnitTable.Length - 1)() {}
+        Dim NewStores As Byte()() = New Byte(UnitTable.Length - 1)() {}
         Dim Pairs As New Dictionary(Of String, String)
         For i As Integer = 0 To UnitTable.Length - 1
             If TypeOf prevUnitTable(i) Is Flight Then
@@ -704,8 +704,8 @@ Partial Public Class fclsMain
         For i As Integer = 0 To ObjectiveTable.Length - 1
             ObjectiveTable(i).entityType = CUShort(NewType(i) + ENTITY_TYPE_OFFSET)
         Next
-        For Each p In NewBase
-            p.Key.airbase_id = p.Value
+        For Each kv In NewBase
+            kv.Key.airbase_id = kv.Value
         Next
         ShowTranslation("Objectives", Pairs)
         blnConvDone(4) = True

@@ -212,7 +212,8 @@ Partial Public Class fclsMain
     ''' Opens the earlier mission with OpenMission while the earlier database stands in for the
     ''' current one, and keeps a second, untranslated copy of its objectives and units in
     ''' prevObjectiveTable and prevUnitTable (the translations read the earlier types from them).
-    ''' The converted file is to be saved in the current install's campaign folder.
+    ''' The converted file is to be saved in the current install's campaign folder; SaveTE takes
+    ''' the sections it does not rewrite from the earlier file (OrigFileName).
     ''' </summary>
     Public Function PrevLoadMission(ByVal strFile As String) As Boolean
         SwapPrevDatabase()
@@ -233,7 +234,6 @@ Partial Public Class fclsMain
         prevMissionPath = strFile
         prevMissionLoaded = True
         ConversionMode = True
-        OrigFileName = ""
         SaveFile = campaigndir & Path.GetFileName(strFile)
         lblPrevFileName.Text = strFile
         lblPrevFileVersion.Text = CStr(intFileVer)

@@ -1,12 +1,16 @@
 Imports System.Reflection
+Imports System.Windows.Forms
 Imports MissionCommander
+Imports DB = BMSUtils.F4Database
 Imports BMSUtils.F4Structs
 
 ''' <summary>
 ''' Convert Mission: the stored "Always" lists and the translations of an earlier mission's units
 ''' and objectives to the current database. Each test puts a small earlier and current database
 ''' and an earlier mission (its records as read, and the untranslated copy) into a main window;
-''' only paths that need no dialog are taken. They open a form, so they run under xvfb-run.
+''' only paths that need no dialog are taken. The last test converts the stand-in install's
+''' te_new.tac (stubs/FakeInstall) for a second install whose database is numbered differently.
+''' They open a form, so they run under xvfb-run.
 ''' </summary>
 Public Class ConvertTests
 
@@ -104,6 +108,7 @@ Public Class ConvertTests
             Assert.Equal(1, frm.arrAcConv.Length)
             Assert.Equal("F-16C", frm.arrAcConv(0).PrevName)
             Assert.Equal("F-16CM", frm.arrAcConv(0).NewName)
+            Directory.Delete(frm.ConvPath.Replace("\", "/"), True)
         End Using
     End Sub
 
@@ -121,6 +126,7 @@ Public Class ConvertTests
             Assert.Equal(8, frm.arrObjConv(0).NewCt)
             Assert.Equal("No Weapon", frm.arrWpnConv(0).NewName)
             Assert.Empty(frm.arrBatConv)
+            Directory.Delete(frm.ConvPath.Replace("\", "/"), True)
         End Using
     End Sub
 
@@ -232,6 +238,93 @@ Public Class ConvertTests
             Assert.True(frm.TransObj())
             Assert.Equal(108, CInt(obj.entityType))
         End Using
+    End Sub
+
+    ''' <summary>
+    ''' Shifts every class table entry of an install's database by one (a new entry in front), as a
+    ''' later database numbers the same types differently.
+    ''' </summary>
+    Private Shared Sub Renumber(ByVal objDir As String)
+        Dim f = Function(n As String) Path.Combine(objDir, n)
+        Dim ct = DB.ReadClassTable(f("Falcon4.ct")).ToList()
+        ct.Insert(0, ct(ct.Count - 1))
+        DB.WriteClassTable(f("Falcon4.ct"), ct.ToArray())
+        Dim ucd = DB.ReadUnitData(f("Falcon4.ucd"))
+        For i = 0 To ucd.Length - 1
+            ucd(i).Index += 1S
+            For s = 0 To ucd(i).VehicleType.Length - 1
+                If ucd(i).NumElements(s) > 0 Then ucd(i).VehicleType(s) += 1S
+            Next
+        Next
+        DB.WriteUnitData(f("Falcon4.ucd"), ucd)
+        Dim vcd = DB.ReadVehicleData(f("Falcon4.vcd"))
+        For i = 0 To vcd.Length - 1 : vcd(i).Index += 1S : Next
+        DB.WriteVehicleData(f("Falcon4.vcd"), vcd)
+        Dim wcd = DB.ReadWeaponData(f("Falcon4.wcd"))
+        For i = 0 To wcd.Length - 1 : wcd(i).Index += 1S : Next
+        DB.WriteWeaponData(f("Falcon4.wcd"), wcd)
+        Dim ocd = DB.ReadObjectData(f("Falcon4.ocd"))
+        For i = 0 To ocd.Length - 1 : ocd(i).Index += 1S : Next
+        DB.WriteObjectData(f("Falcon4.ocd"), ocd)
+    End Sub
+
+    ''' <summary>A main window with the database of the install in folder strDir loaded.</summary>
+    Private Shared Function InstallMain(ByVal strDir As String) As fclsMain
+        Dim frm As New fclsMain
+        frm.strFalconDir = strDir
+        frm.objectdir = strDir & "\Data\terrdata\objects\"
+        frm.artdir = strDir & "\Data\art\"
+        frm.campaigndir = strDir & "\Data\Campaign\Save\"
+        frm.LoadTheaterData()
+        Return frm
+    End Function
+
+    ''' <summary>Runs act while a timer closes the message boxes it shows.</summary>
+    Private Shared Sub CloseMessages(ByVal act As Action)
+        Using t As New Timer With {.Interval = 100}
+            AddHandler t.Tick, Sub()
+                                   For Each fm As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                                       If fm.Modal Then fm.Close()
+                                   Next
+                               End Sub
+            t.Start()
+            act()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EarlierMission_TranslatedSavedAndReadBack_UsesTheCurrentTypes()
+        Dim root As String = Path.Combine(Path.GetTempPath(), "conv_" & Guid.NewGuid().ToString("N"))
+        Try
+            Dim cur As String = Path.Combine(root, "cur"), prev As String = Path.Combine(root, "prev")
+            FakeInstall.Program.WriteInstall(cur)
+            FakeInstall.Program.WriteInstall(prev)
+            FakeInstall.TeMission.WriteTeNew(Path.Combine(prev, "Data", "Campaign", "Save"))
+            Renumber(Path.Combine(cur, "Data", "terrdata", "objects"))
+            Dim p As String = FakeInstall.Program.ProgramPathOf(prev)
+
+            Using frm As fclsMain = InstallMain(FakeInstall.Program.ProgramPathOf(cur))
+                frm.prevObjectdir = p & "\Data\terrdata\objects\"
+                GetType(fclsMain).GetMethod("PrevLoadDatabase", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, Nothing)
+                Dim ok As Boolean
+                CloseMessages(Sub() ok = frm.PrevLoadMission(p & "\Data\Campaign\Save\" & FakeInstall.TeMission.FILE_NAME))
+                Assert.True(ok)
+                Dim before As Integer() = frm.UnitTable.Select(Function(u) CInt(u.entityType)).ToArray()
+                Assert.True(frm.TransAc() AndAlso frm.TransWpn() AndAlso frm.TransBat() AndAlso frm.TransTF() AndAlso frm.TransObj())
+                Dim after As Integer() = frm.UnitTable.Select(Function(u) CInt(u.entityType)).ToArray()
+                Assert.Equal(before.Select(Function(x) x + 1), after)
+                Assert.Equal(before, frm.prevUnitTable.Select(Function(u) CInt(u.entityType)))
+                CloseMessages(Sub() frm.SaveTE())
+
+                Using frm2 As fclsMain = InstallMain(frm.strFalconDir)
+                    frm2.OpenMission(frm.SaveFile)
+                    Assert.Equal(after, frm2.UnitTable.Select(Function(u) CInt(u.entityType)))
+                    Assert.Equal(frm.ObjectiveTable.Select(Function(o) CInt(o.entityType)), frm2.ObjectiveTable.Select(Function(o) CInt(o.entityType)))
+                End Using
+            End Using
+        Finally
+            Directory.Delete(root, True)
+        End Try
     End Sub
 
 End Class

@@ -6,7 +6,6 @@ Namespace MissionCommander
 Partial Public Class fclsMain
   Inherits System.Windows.Forms.Form
 
-  Friend WithEvents lblTeNavalUnitDescription As System.Windows.Forms.Label
 
   Public VehicleDataEntries() As VehicleClassDataType
 
@@ -747,7 +746,7 @@ Partial Public Class fclsMain
 
 #End Region
 
-  Private Sub btnFltCommAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub btnFltCommAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFltCommAdd.Click
     AddRadio()
   End Sub
 

@@ -4,7 +4,7 @@
 ' few aircraft, a ground unit, a ship, weapons, an airbase and a few other objectives, written
 ' through BMSUtils.F4Database), the model header KoreaObj.hdr, the unit icon bundles of the art
 ' folder, and the install's registry key (Mono keeps the registry in a file).
-' Usage: FakeInstall.exe <folder> [registry key, default 4.33]
+' Usage: FakeInstall.exe <folder> [registry key, default 4.33] [renumbered: see Renumbered.vb]
 
 Imports System.Text
 Imports Microsoft.Win32
@@ -22,6 +22,7 @@ Public Module Program
         Dim strKey As String = If(args.Length > 1, args(1), "4.33")
         Dim root As String = Path.GetFullPath(args(0))
         WriteInstall(root)
+        If args.Length > 2 AndAlso args(2) = "renumbered" Then RenumberDatabase(Path.Combine(root, "Data", "terrdata", "objects"))
         WriteRegistry(root, strKey)
         Console.WriteLine("Install written to " & root & " (registry key " & strKey & ")")
         Return 0

@@ -1,7 +1,6 @@
 Imports System.Reflection
 Imports System.Windows.Forms
 Imports MissionCommander
-Imports DB = BMSUtils.F4Database
 Imports BMSUtils.F4Structs
 
 ''' <summary>
@@ -240,34 +239,6 @@ Public Class ConvertTests
         End Using
     End Sub
 
-    ''' <summary>
-    ''' Shifts every class table entry of an install's database by one (a new entry in front), as a
-    ''' later database numbers the same types differently.
-    ''' </summary>
-    Private Shared Sub Renumber(ByVal objDir As String)
-        Dim f = Function(n As String) Path.Combine(objDir, n)
-        Dim ct = DB.ReadClassTable(f("Falcon4.ct")).ToList()
-        ct.Insert(0, ct(ct.Count - 1))
-        DB.WriteClassTable(f("Falcon4.ct"), ct.ToArray())
-        Dim ucd = DB.ReadUnitData(f("Falcon4.ucd"))
-        For i = 0 To ucd.Length - 1
-            ucd(i).Index += 1S
-            For s = 0 To ucd(i).VehicleType.Length - 1
-                If ucd(i).NumElements(s) > 0 Then ucd(i).VehicleType(s) += 1S
-            Next
-        Next
-        DB.WriteUnitData(f("Falcon4.ucd"), ucd)
-        Dim vcd = DB.ReadVehicleData(f("Falcon4.vcd"))
-        For i = 0 To vcd.Length - 1 : vcd(i).Index += 1S : Next
-        DB.WriteVehicleData(f("Falcon4.vcd"), vcd)
-        Dim wcd = DB.ReadWeaponData(f("Falcon4.wcd"))
-        For i = 0 To wcd.Length - 1 : wcd(i).Index += 1S : Next
-        DB.WriteWeaponData(f("Falcon4.wcd"), wcd)
-        Dim ocd = DB.ReadObjectData(f("Falcon4.ocd"))
-        For i = 0 To ocd.Length - 1 : ocd(i).Index += 1S : Next
-        DB.WriteObjectData(f("Falcon4.ocd"), ocd)
-    End Sub
-
     ''' <summary>A main window with the database of the install in folder strDir loaded.</summary>
     Private Shared Function InstallMain(ByVal strDir As String) As fclsMain
         Dim frm As New fclsMain
@@ -300,7 +271,7 @@ Public Class ConvertTests
             FakeInstall.Program.WriteInstall(cur)
             FakeInstall.Program.WriteInstall(prev)
             FakeInstall.TeMission.WriteTeNew(Path.Combine(prev, "Data", "Campaign", "Save"))
-            Renumber(Path.Combine(cur, "Data", "terrdata", "objects"))
+            FakeInstall.Renumbered.RenumberDatabase(Path.Combine(cur, "Data", "terrdata", "objects"))
             Dim p As String = FakeInstall.Program.ProgramPathOf(prev)
 
             Using frm As fclsMain = InstallMain(FakeInstall.Program.ProgramPathOf(cur))

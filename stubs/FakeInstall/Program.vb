@@ -4,7 +4,7 @@
 ' few aircraft, a ground unit, a ship, weapons, an airbase and a few other objectives, written
 ' through BMSUtils.F4Database), the model header KoreaObj.hdr, the unit icon bundles of the art
 ' folder, and the install's registry key (Mono keeps the registry in a file).
-' Usage: FakeInstall.exe <folder> [registry key, default 4.33] [renumbered: see Renumbered.vb]
+' Usage: FakeInstall.exe <folder> [registry key, default 4.33]
 
 Imports System.Text
 Imports Microsoft.Win32

@@ -2,6 +2,7 @@
 ' same types differently. The class table gets one more entry in front, so every class table
 ' entry, and every reference to one in the data files, moves up by one. Two stand-in installs, one
 ' of them renumbered, are an earlier and a current install for the program's Convert Mission.
+' Usage: FakeInstall.exe <folder> <registry key> renumbered
 
 Imports System.Linq
 Imports DB = BMSUtils.F4Database

@@ -3,6 +3,10 @@ Imports System.Windows.Forms
 Imports MissionCommander
 Imports BMSUtils.F4Structs
 
+' The test classes of all areas open main windows; Windows Forms under Mono is not safe to use from
+' two threads at once, so the classes run one after another.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Convert Mission: the stored "Always" lists and the translations of an earlier mission's units
 ''' and objectives to the current database. Each test puts a small earlier and current database

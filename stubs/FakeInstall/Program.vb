@@ -23,7 +23,7 @@ Public Module Program
         Dim strKey As String = If(args.Length > 1, args(1), "4.33")
         Dim root As String = Path.GetFullPath(args(0))
         WriteInstall(root)
-        If args.Length > 2 AndAlso args(2) = "renumbered" Then RenumberDatabase(Path.Combine(root, "Data", "terrdata", "objects"))
+        If args.Length > 2 AndAlso args(2) = "renumbered" Then RenumberInstall(root)
         WriteRegistry(root, strKey)
         Console.WriteLine("Install written to " & root & " (registry key " & strKey & ")")
         Return 0

@@ -9,6 +9,15 @@ Imports DB = BMSUtils.F4Database
 
 Public Module Renumbered
 
+    ''' <summary>
+    ''' Renumbers the database of the install in root. Its te_new.tac goes: its records carry the
+    ''' earlier numbering (a converted mission is saved in its place).
+    ''' </summary>
+    Public Sub RenumberInstall(ByVal root As String)
+        RenumberDatabase(Path.Combine(root, "Data", "terrdata", "objects"))
+        File.Delete(Path.Combine(root, "Data", "Campaign", "Save", TeMission.FILE_NAME))
+    End Sub
+
     Public Sub RenumberDatabase(ByVal objDir As String)
         Dim f = Function(n As String) Path.Combine(objDir, n)
         Dim ct = DB.ReadClassTable(f("Falcon4.ct")).ToList()

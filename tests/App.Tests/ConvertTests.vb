@@ -274,8 +274,7 @@ Public Class ConvertTests
             Dim cur As String = Path.Combine(root, "cur"), prev As String = Path.Combine(root, "prev")
             FakeInstall.Program.WriteInstall(cur)
             FakeInstall.Program.WriteInstall(prev)
-            FakeInstall.TeMission.WriteTeNew(Path.Combine(prev, "Data", "Campaign", "Save"))
-            FakeInstall.Renumbered.RenumberDatabase(Path.Combine(cur, "Data", "terrdata", "objects"))
+            FakeInstall.Renumbered.RenumberInstall(cur)
             Dim p As String = FakeInstall.Program.ProgramPathOf(prev)
 
             Using frm As fclsMain = InstallMain(FakeInstall.Program.ProgramPathOf(cur))

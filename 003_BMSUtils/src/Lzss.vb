@@ -6,9 +6,7 @@ Namespace Lzss
     ''' items, read from its lowest bit: 1 = one literal byte, 0 = a match of two bytes, the low 8
     ''' bits of the window position in the first byte, its high 4 bits in the high half of the
     ''' second, and the length - 3 in its low half. The window starts filled with spaces and the
-    ''' first byte goes to window position 4096 - 18. The compressed data ends with PAD_SIZE zero
-    ''' bytes after the last group: a reader stops at the unpacked size it is given and never reads
-    ''' them, and the .obj section of the archive leaves them out (SaveTE drops the last 6 bytes).
+    ''' first byte goes to window position 4096 - 18. The compressed data ends with the last group.
     ''' </summary>
     Public Class Codec
         Private Const N As Integer = 4096
@@ -16,7 +14,6 @@ Namespace Lzss
         Private Const THRESHOLD As Integer = 2
         Private Const MAX_CHAIN As Integer = 256
         Private Const HASH_SIZE As Integer = 65536
-        Public Const PAD_SIZE As Integer = 6
 
         ''' <summary>
         ''' The compressed form of data.
@@ -90,14 +87,12 @@ Namespace Lzss
             End While
 
             If groupLen > 1 Then output.Write(group, 0, groupLen)
-            output.Write(New Byte(PAD_SIZE - 1) {}, 0, PAD_SIZE)
             Return output.ToArray()
         End Function
 
         ''' <summary>
         ''' The data coded in data. It stops after outLength bytes (the unpacked size the archive
-        ''' stores beside the data); with no outLength it decodes up to the end of data, so data
-        ''' must then be without the end padding.
+        ''' stores beside the data); with no outLength it decodes up to the end of data.
         ''' </summary>
         Public Shared Function Decompress(ByVal data As Byte(), Optional ByVal outLength As Integer = -1) As Byte()
             Dim output As New MemoryStream(If(outLength > 0, outLength, data.Length * 2))

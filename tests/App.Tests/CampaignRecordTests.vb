@@ -216,8 +216,7 @@ Public Class CampaignRecordTests
         For Each plain In {New Byte() {}, New Byte() {5}, System.Text.Encoding.ASCII.GetBytes("abcabcabcabcabcabcabcabcx"), mixed}
             Dim packed = Lzss.Codec.Compress(plain)
             Assert.Equal(plain, Lzss.Codec.Decompress(packed, plain.Length))
-            ' The .obj section stores the data without the 6 end bytes; it still decodes whole.
-            Assert.Equal(plain, Lzss.Codec.Decompress(packed.Take(packed.Length - 6).ToArray(), plain.Length))
+            Assert.Equal(plain, Lzss.Codec.Decompress(packed))
         Next
         Assert.True(Lzss.Codec.Compress(mixed).Length < mixed.Length * 0.75)
     End Sub

@@ -80,6 +80,7 @@ Public Class fclsFed
         Dim i As Integer
         Me.Cursor = Cursors.WaitCursor
         blnLoaded = False
+        fclsMain.ReadFedInfo()
         cboSize.SelectedIndex = 1
         ' Feet per pixel. Example: Grid 5 on a 4096 map gives 5 × FEET_PER_KM / 4096, so 1 km
         ' spans about 819 pixels.

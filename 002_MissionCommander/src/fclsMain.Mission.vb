@@ -247,6 +247,10 @@ Partial Public Class fclsMain
         strLastFile = strFileName
         IsTeNew = (Path.GetFileName(strFileName).ToLowerInvariant() = "te_new.tac")
         blnMissionLoaded = True
+        ' The objective buttons are for a saveX.cam or the te_new.tac, as lblObjButtonsInfo says.
+        btnAddObj.Enabled = IsTeNew Or Path.GetFileName(strFileName).ToLowerInvariant() Like "save*.cam"
+        btnDeleteObj.Enabled = btnAddObj.Enabled
+        btnDeleteAllObj.Enabled = btnAddObj.Enabled
 
         lblFileName.Text = strFileName
         lblFileVer.Text = "File Version: " & intFileVer

@@ -130,6 +130,12 @@ Partial Public Class fclsMain
     ''' </summary>
     Private Sub FillObjectives()
         blnFillingObjectives = True
+        objC.FALCON_ORIGIN_LAT = FALCON_ORIGIN_LAT
+        objC.FALCON_ORIGIN_LONG = FALCON_ORIGIN_LONG
+        objC.CampW = CampW
+        objC.CampH = CampH
+        objC.EnableNewTerrain = g_bEnableNewTerrain
+        objC.TransverseMercatorMeta = TransverseMercatorMeta
         dgvObjectives.Rows.Clear()
         cboObjectives.Items.Clear()
         For i As Integer = 0 To ObjectiveTable.Length - 1

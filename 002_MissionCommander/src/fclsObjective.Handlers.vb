@@ -56,6 +56,12 @@ Partial Public Class fclsObjective
             numX.Maximum = fclsMain.CampaignTable(0).TheaterSizeX
             numY.Maximum = fclsMain.CampaignTable(0).TheaterSizeY
         End If
+        objC.FALCON_ORIGIN_LAT = fclsMain.FALCON_ORIGIN_LAT
+        objC.FALCON_ORIGIN_LONG = fclsMain.FALCON_ORIGIN_LONG
+        objC.CampW = fclsMain.CampW
+        objC.CampH = fclsMain.CampH
+        objC.EnableNewTerrain = fclsMain.g_bEnableNewTerrain
+        objC.TransverseMercatorMeta = fclsMain.TransverseMercatorMeta
         FillOwners()
         FillTypes()
         FillNames()

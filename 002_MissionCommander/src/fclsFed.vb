@@ -1433,7 +1433,7 @@ Public Class fclsFed
     Private Function CreateHitbox(ByVal Center As Point, ByVal ParentNr As Integer) As Drawing2D.GraphicsPath
         Dim DrawingPath As New Drawing2D.GraphicsPath
         If fclsMain.HDRTable.Parents Is Nothing Then Return DrawingPath
-        If ParentNr > fclsMain.HDRTable.Parents.Length Then Return DrawingPath
+        If ParentNr >= fclsMain.HDRTable.Parents.Length Then Return DrawingPath
 
         Dim bb1x1, bb1y1, bb1x2, bb1y2 As Single
         Dim x1, y1, x2, y2 As Single

@@ -129,7 +129,7 @@ Public Module Program
             Ct(2, 6, 3, 1, 0, -1), Ct(2, 6, 3, 1, 1, -1), Ct(3, 6, 1, 5, 2, -1), Ct(4, 6, 1, 1, 3, -1),
             Ct(2, 8, 1, 1, 0, -1), Ct(2, 8, 1, 1, 1, -1), Ct(2, 8, 2, 1, 2, -1),
             Ct(3, 4, 1, 1, 0, -1), Ct(3, 4, 8, 1, 1, -1), Ct(3, 4, 6, 1, 2, -1), Ct(3, 4, 20, 1, 3, -1),
-            Ct(3, 2, 1, 1, 0, -1), Ct(3, 2, 2, 1, 1, -1), Ct(2, 7, 1, 1, 0, 0)}
+            Ct(3, 2, 1, 1, 0, 0), Ct(3, 2, 2, 1, 1, 1), Ct(2, 7, 1, 1, 0, 0)}
         F4Database.WriteClassTable(Path.Combine(objDir, "Falcon4.ct"), cts.ToArray())
 
         F4Database.WriteUnitData(Path.Combine(objDir, "Falcon4.ucd"), {

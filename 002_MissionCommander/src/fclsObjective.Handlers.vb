@@ -74,7 +74,7 @@ Partial Public Class fclsObjective
             thisObjective.y = CShort(SetY)
             thisObjective.owner = CByte(objOwner)
             thisObjective.first_owner = CByte(objOwner)
-            If SubTypeEntries.Count = 0 AndAlso cboType.Items.Count > 0 Then cboType.SelectedIndex = 0
+            If SubTypeEntries.Count = 0 AndAlso cboType.Items.Count > 0 Then FillSubTypes(CStr(cboType.Items(0)))
             If SubTypeEntries.Count > 0 Then thisObjective.entityType = CUShort(SubTypeEntries(0) + ENTITY_TYPE_OFFSET)
         Else
             If Nr = -1 Then Nr = fclsMain.GetObjNr(ID)

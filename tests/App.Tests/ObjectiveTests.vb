@@ -1,3 +1,5 @@
+Imports System.Reflection
+Imports System.Windows.Forms
 Imports BMSUtils
 Imports MissionCommander
 
@@ -154,6 +156,52 @@ Public Class ObjectiveTests
         Assert.Equal(2, f.ObjectiveTable.Length)
         Assert.Empty(f.ObjectiveTable(0).link_data)
         Assert.Equal(CByte(0), f.ObjectiveTable(0).links)
+    End Sub
+
+    ''' <summary>
+    ''' The feature view of the stand-in te_new.tac's second airbase, opened on the program's main
+    ''' form as the objective editor opens it: Set Destroyed on the hangar and Apply (which redraws
+    ''' the features through the FedInfo table and the model boxes) leave a delta with the damage.
+    ''' </summary>
+    <Fact>
+    Public Sub FeatureView_DestroyHangarThenApply_LeavesDamagedDelta()
+        Dim strRoot As String = Path.Combine(Path.GetTempPath(), "obj_" & Guid.NewGuid().ToString("N"))
+        FakeInstall.Program.WriteInstall(strRoot)
+        Try
+            Dim strDir As String = FakeInstall.Program.ProgramPathOf(strRoot)
+            Dim forms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+            Dim main As fclsMain = CType(forms.GetType().GetProperty("fclsMain").GetValue(forms), fclsMain)
+            main.strFalconDir = strDir
+            main.FalconVer = fclsMain.FalconType.BMS
+            main.objectdir = strDir & "\Data\terrdata\objects\"
+            main.artdir = strDir & "\Data\art\"
+            main.campaigndir = strDir & "\Data\Campaign\Save\"
+            main.LoadTheaterData()
+            main.OpenMission(main.campaigndir & FakeInstall.TeMission.FILE_NAME)
+            Dim Obj As Objective = main.ObjectiveTable(1)
+
+            Using frm As New fclsFed
+                frm.SelObjective = 1
+                frm.SelObj = main.classTableEntries(Obj.entityType - 100).dataType
+                frm.ObjectiveX = Obj.x
+                frm.ObjectiveY = Obj.y
+                ' Without the tiles, which need the game's DDS converter.
+                CType(frm.Controls.Find("chbTiles", True)(0), CheckBox).Checked = False
+                frm.Show()
+                Dim dgv As DataGridView = CType(frm.Controls.Find("dgvFed", True)(0), DataGridView)
+                dgv.Rows(0).Selected = False
+                dgv.Rows(1).Selected = True
+                Dim cms As ContextMenuStrip = CType(GetType(fclsFed).GetProperty("cmsFed", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), ContextMenuStrip)
+                Dim Item As ToolStripItem = cms.Items.Cast(Of ToolStripItem)().First(Function(it) it.Text = "Set Destroyed")
+                GetType(fclsFed).GetMethod("cmsFed_ItemClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, New Object() {cms, New ToolStripItemClickedEventArgs(Item)})
+                CType(frm.Controls.Find("btnApply", True)(0), Button).PerformClick()
+            End Using
+
+            Assert.NotEqual(-1, main.CheckForObjDelta(Obj.id))
+            Assert.True(main.ObjHasDamage(Obj.id))
+        Finally
+            Directory.Delete(strRoot, True)
+        End Try
     End Sub
 
 End Class

@@ -853,6 +853,36 @@ Partial Public Class fclsMain
         End If
     End Sub
 
+    ''' <summary>
+    ''' Loads the squadron patch bundle patches.idx (the same two places as LoadIconBrown) into
+    ''' PatchresourceBundleReader and names PatchList(i) by the resource ID of resource i.
+    ''' </summary>
+    Private Sub LoadPatches()
+
+        If blnLoaded Then
+
+            Dim strC As String = artdir
+            If Mid(strC, strC.Length, 1) <> "\" Then strC = strC & "\"
+
+            Dim strIdx As String = strC & "resource\patches.idx"
+
+            If Not File.Exists(strIdx) Then
+                strIdx = strFalconDir & "\data\art\resource\patches.idx"
+            End If
+
+            If File.Exists(strIdx) Then
+                PatchresourceBundleReader = New F4ResourceBundleReader
+                PatchresourceBundleReader.Load(strIdx)
+
+                ReDim PatchList(PatchresourceBundleReader.NumResources - 1)
+                For x As Integer = 0 To PatchList.Length - 1
+                    PatchList(x).pName = PatchresourceBundleReader.GetResourceID(x)
+                Next
+            End If
+
+        End If
+    End Sub
+
 #End Region
 
 End Class

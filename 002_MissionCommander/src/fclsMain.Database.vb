@@ -61,6 +61,7 @@ Partial Public Class fclsMain
         LoadIconBrown() : LoadIconGray() : LoadIconGreen() : LoadIconOrange() : LoadIconRed() : LoadIconWhite() : LoadIconYellow()
         LoadIconLiteBlue() : LoadIconLiteBrown() : LoadIconLiteGray() : LoadIconLiteGreen() : LoadIconLiteOrange()
         LoadIconLiteRed() : LoadIconLiteWhite() : LoadIconLiteYellow()
+        LoadPatches()
 
         If m_LoadErrors.Count > 0 Then
             MessageBox.Show("The database could not be read completely:" & vbNewLine & String.Join(vbNewLine, m_LoadErrors),

@@ -182,7 +182,8 @@ Public Module Program
 
     ''' <summary>
     ''' The unit icon bundles (.idx index and .rsc data, the layout BMSUtils.Resources reads): each
-    ''' colour set holds two 16 x 16 images of 16-bit 5-5-5 colour, a filled square and a frame.
+    ''' colour set holds two 16 x 16 images of 16-bit 5-5-5 colour, a filled square and a frame;
+    ''' patches.idx holds two such squadron patches.
     ''' </summary>
     Public Sub WriteIcons(ByVal resDir As String)
         Dim colours As New Dictionary(Of String, UShort) From {
@@ -193,11 +194,12 @@ Public Module Program
                 WriteBundle(Path.Combine(resDir, kv.Key & strSet), kv.Value)
             Next
         Next
+        WriteBundle(Path.Combine(resDir, "patches"), &H7E00, {"PATCH_TIGERS", "PATCH_EAGLES"})
     End Sub
 
-    Private Sub WriteBundle(ByVal strBase As String, ByVal colour As UShort)
+    Private Sub WriteBundle(ByVal strBase As String, ByVal colour As UShort, Optional ByVal ids() As String = Nothing)
         Const W As Integer = 16
-        Dim ids() As String = {"ICON_SQUARE", "ICON_FRAME"}
+        If ids Is Nothing Then ids = {"ICON_SQUARE", "ICON_FRAME"}
         Dim rsc As New MemoryStream
         Dim rw As New BinaryWriter(rsc)
         Dim idx As New MemoryStream

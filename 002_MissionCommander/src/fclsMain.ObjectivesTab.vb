@@ -281,9 +281,9 @@ Partial Public Class fclsMain
         ElseIf e.ClickedItem Is OwnerObj Then
             ChangeObjOwner(selObjective)
         ElseIf e.ClickedItem Is AddBattalionToolStripMenuItem Then
-            btnAddBattalion.PerformClick()
+            btnAddBattalion_Click(btnAddBattalion, EventArgs.Empty)
         ElseIf e.ClickedItem Is AddBrigadeToolStripMenuItem Then
-            btnAddBrigade.PerformClick()
+            btnAddBrigade_Click(btnAddBrigade, EventArgs.Empty)
         End If
     End Sub
 

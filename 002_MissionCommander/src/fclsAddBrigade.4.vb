@@ -171,9 +171,9 @@ Partial Public Class fclsAddBrigade
 
             Dim ParentID As F4Structs.VU_ID = fclsMain.BrigadeTable(m_NewBriNr).id
 
-            ' Index 0 in a battalion box means that slot has no battalion. The same steps repeat
+            ' Index 0 (blank) or no selection in a battalion box means that slot has no battalion. The same steps repeat
             ' for slots 2 to 5.
-            If cboBat1.SelectedIndex <> 0 Then
+            If cboBat1.SelectedIndex > 0 Then
                 NewType = getBatType(CStr(cboBat1.SelectedItem))
 
                 NewNameId = CInt(numBatName1.Value)
@@ -192,7 +192,7 @@ Partial Public Class fclsAddBrigade
                     fclsMain.BattalionTable(NewBatNr).division = CShort(m_Division)
                 End If
             End If
-            If cboBat2.SelectedIndex <> 0 Then
+            If cboBat2.SelectedIndex > 0 Then
                 NewType = getBatType(CStr(cboBat2.SelectedItem))
 
                 NewNameId = CInt(numBatName2.Value)
@@ -209,7 +209,7 @@ Partial Public Class fclsAddBrigade
                     fclsMain.BattalionTable(NewBatNr).division = CShort(m_Division)
                 End If
             End If
-            If cboBat3.SelectedIndex <> 0 Then
+            If cboBat3.SelectedIndex > 0 Then
                 NewType = getBatType(CStr(cboBat3.SelectedItem))
 
                 NewNameId = CInt(numBatName3.Value)
@@ -226,7 +226,7 @@ Partial Public Class fclsAddBrigade
                     fclsMain.BattalionTable(NewBatNr).division = CShort(m_Division)
                 End If
             End If
-            If cboBat4.SelectedIndex <> 0 Then
+            If cboBat4.SelectedIndex > 0 Then
                 NewType = getBatType(CStr(cboBat4.SelectedItem))
 
                 NewNameId = CInt(numBatName4.Value)
@@ -243,7 +243,7 @@ Partial Public Class fclsAddBrigade
                     fclsMain.BattalionTable(NewBatNr).division = CShort(m_Division)
                 End If
             End If
-            If cboBat5.SelectedIndex <> 0 Then
+            If cboBat5.SelectedIndex > 0 Then
                 NewType = getBatType(CStr(cboBat5.SelectedItem))
 
                 NewNameId = CInt(numBatName5.Value)

@@ -514,12 +514,11 @@ Partial Public Class fclsSquadron
         Dim idx As Integer
 
         idx = dgvPilots.CurrentRow.Index
-        dgvPilots.CurrentCell = dgvPilots.Item(0, idx)
-        SelPilot = dgvPilots.CurrentCell.Value
-        dgvPilots.CurrentCell = dgvPilots.Item(1, idx)
+        ' The cells are read without moving CurrentCell: a move raises SelectionChanged again.
+        SelPilot = dgvPilots.Item(0, idx).Value
         ' Pilot keeps the displayed name. SetPilotPic matches it against PilotsTable by name, so
         ' the first pilot with that name wins.
-        Pilot = dgvPilots.CurrentCell.Value
+        Pilot = dgvPilots.Item(1, idx).Value
 
         Try
             SetPilotPic()

@@ -56,6 +56,7 @@ Public Class StartupTests
             Assert.True(frm.GetModelData(1, 0, strModel, intParent, intLod, lngOffset, intSize, intTexSets))
             Assert.Equal({1, 1000L, 2}, {intParent, lngOffset, intTexSets})
             Assert.Equal(2, frm.IconsRed.Length)
+            Assert.Equal("PATCH_EAGLES", frm.PatchList(1).pName)
         End Using
     End Sub
 

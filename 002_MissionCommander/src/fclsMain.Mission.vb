@@ -253,6 +253,8 @@ Partial Public Class fclsMain
 
         If ForceDenyFile <> "" Then ReadForceDenyLink(True)
 
+        ReadObjStrings()
+        FillObjStrings()
         ReadObjectives()
         FillUnits()
         FillTeams()

@@ -56,19 +56,35 @@ Partial Public Class fclsMain
     ''' layout SaveTextStrings writes. Missing files leave both empty.
     ''' </summary>
     Private Sub ReadTextStrings()
-        ReDim StringIndex(-1)
-        ReDim StringText(-1)
-        If Not File.Exists(campaigndir & "strings.idx") Or Not File.Exists(campaigndir & "strings.wch") Then Exit Sub
-        Dim Idx As Byte() = File.ReadAllBytes(campaigndir & "strings.idx")
-        Dim Wch As Byte() = File.ReadAllBytes(campaigndir & "strings.wch")
+        ReadStringFiles("strings", StringIndex, StringText)
+    End Sub
+
+    ''' <summary>
+    ''' Reads the campaign's objects.idx and objects.wch into ObjectsIndex and ObjectsText (the
+    ''' objective names by nameId), the layout SaveObjStrings writes.
+    ''' </summary>
+    Public Sub ReadObjStrings()
+        ReadStringFiles("objects", ObjectsIndex, ObjectsText)
+    End Sub
+
+    ''' <summary>
+    ''' Reads the pair name.idx (count, then the start of each text and the end of the last, UInt16
+    ''' each) and name.wch (the texts one after the other). Missing files leave both empty.
+    ''' </summary>
+    Private Sub ReadStringFiles(ByVal strName As String, ByRef Index As UInt16(), ByRef Texts As String())
+        ReDim Index(-1)
+        ReDim Texts(-1)
+        If Not File.Exists(campaigndir & strName & ".idx") Or Not File.Exists(campaigndir & strName & ".wch") Then Exit Sub
+        Dim Idx As Byte() = File.ReadAllBytes(campaigndir & strName & ".idx")
+        Dim Wch As Byte() = File.ReadAllBytes(campaigndir & strName & ".wch")
         Dim intCount As Integer = BitConverter.ToUInt16(Idx, 0)
-        ReDim StringIndex(intCount)
-        ReDim StringText(intCount - 1)
+        ReDim Index(intCount)
+        ReDim Texts(intCount - 1)
         For i As Integer = 0 To intCount
-            StringIndex(i) = BitConverter.ToUInt16(Idx, 2 + 2 * i)
+            Index(i) = BitConverter.ToUInt16(Idx, 2 + 2 * i)
         Next
         For i As Integer = 0 To intCount - 1
-            StringText(i) = System.Text.Encoding.Default.GetString(Wch, StringIndex(i), StringIndex(i + 1) - StringIndex(i))
+            Texts(i) = System.Text.Encoding.Default.GetString(Wch, Index(i), Index(i + 1) - Index(i))
         Next
     End Sub
 

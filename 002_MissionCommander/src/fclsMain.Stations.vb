@@ -321,6 +321,7 @@ Partial Public Class fclsMain
         Dim classnr As Integer = classTableEntries(etype).vuClassData.classInfo_(2)
         If classnr <> 1 And classnr <> 2 Then Return Rwys
         Dim ptDataIdx As Integer = ObjectDataEntries(classTableEntries(etype).dataType).PtDataIndex
+        If ptDataIdx < 0 Then Return Rwys
 
         For Pass As Integer = 1 To 2
             For i As Integer = ptDataIdx To Math.Min(ptDataIdx + 10, PtHeaderDataEntries.Length - 1)

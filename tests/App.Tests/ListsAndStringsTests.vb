@@ -170,4 +170,24 @@ Public Class ListsAndStringsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub OpenMission_ReadsObjStringsAndAnAirbaseWithoutPointsHasNoRunways()
+        Dim strRoot As String = Path.Combine(m_Dir, "install")
+        FakeInstall.Program.WriteInstall(strRoot)
+        Dim strDir As String = FakeInstall.Program.ProgramPathOf(strRoot)
+        Using f As New fclsMain
+            f.strFalconDir = strDir
+            f.FalconVer = fclsMain.FalconType.BMS
+            f.objectdir = strDir & "\Data\terrdata\objects\"
+            f.artdir = strDir & "\Data\art\"
+            f.campaigndir = strDir & "\Data\Campaign\Save\"
+            f.LoadTheaterData()
+            f.OpenMission(f.campaigndir & FakeInstall.TeMission.FILE_NAME)
+            Assert.Equal("Alpha Airbase", f.ObjectsText(1))
+            Assert.Equal(6, Ctl(Of DataGridView)(f, "dgvObjText").Rows.Count)
+            ' The stand-in's airbase has runway class but PtDataIndex -1: no runways, no fault.
+            Assert.Empty(f.GetRwys(4))
+        End Using
+    End Sub
+
 End Class

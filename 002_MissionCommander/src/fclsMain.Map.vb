@@ -94,6 +94,10 @@ Partial Public Class fclsMain
     ''' </summary>
     Public MapDrawn As Bitmap = Nothing
     ''' <summary>
+    ''' Theater the map picture was loaded for.
+    ''' </summary>
+    Private MapTheater As String = Nothing
+    ''' <summary>
     ''' Ruler end points in theater km.
     ''' </summary>
     Private RulerPoint1 As Point
@@ -343,7 +347,12 @@ Partial Public Class fclsMain
     ''' through, the highlighted objective and the selection box.
     ''' </summary>
     Public Sub Draw()
-        If Map Is Nothing Then Exit Sub
+        ' A mission of another theater (or the first one) brings its own map picture.
+        If Map Is Nothing OrElse MapTheater <> CampaignTable(0).TheaterName Then
+            If Not blnMissionLoaded Then Exit Sub
+            LoadMap()
+            FillFilterTypes()
+        End If
         Dim bmp As New Bitmap(Map)
         Dim blnNames As Boolean = chbNames.Checked
 

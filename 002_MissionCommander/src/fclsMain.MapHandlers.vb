@@ -438,17 +438,20 @@ Partial Public Class fclsMain
         Me.Invoke(New MethodInvoker(AddressOf MapLoaded))
     End Sub
 
-    ''' <summary>
-    ''' With the class table loaded, the type combos are filled from it, then the map is drawn
-    ''' once.
-    ''' </summary>
     Private Sub MapLoaded()
+        FillFilterTypes()
+        Draw()
+    End Sub
+
+    ''' <summary>
+    ''' Fills the type combos from the loaded class table without redrawing for each.
+    ''' </summary>
+    Private Sub FillFilterTypes()
         blnFillingFilters = True
         FillAdTypes()
         FillCombatTypes()
         FillSupportTypes()
         blnFillingFilters = False
-        Draw()
     End Sub
 
     ''' <summary>

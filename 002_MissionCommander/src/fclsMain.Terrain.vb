@@ -272,6 +272,7 @@ Partial Public Class fclsMain
         TexIdRowsMain = 0
         picMapW = bmp.Width
         picMapH = bmp.Height
+        MapTheater = CampaignTable(0).TheaterName
         Map = bmp
     End Sub
 

@@ -93,6 +93,71 @@ Public Class MapTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Runs act while a timer closes the message boxes it shows.
+    ''' </summary>
+    Private Shared Sub CloseMessages(ByVal act As Action)
+        Using t As New Timer With {.Interval = 100}
+            AddHandler t.Tick, Sub()
+                                   For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                                       If frm.Modal Then frm.Close()
+                                   Next
+                               End Sub
+            t.Start()
+            act()
+        End Using
+    End Sub
+
+    Private Shared ReadOnly ObjectiveBoxes() As String = {"chbAirports", "chbHighwayStrips", "chbArmyBase", "chbBeach", _
+        "chbBorder", "chbBridge", "chbMaritimePatrol", "chbChemical", "chbCity", "chbCCC", "chbDepot", "chbFactory", _
+        "chbFortification", "chbHilltop", "chbIntersection", "chbVorTac", "chbNuclearPlant", "chbPort", "chbPowerPlant", _
+        "chbRadar", "chbRadioTower", "chbRefinery", "chbTown", "chbVillage", "chbHarts", "chbAirDefence"}
+
+    ''' <summary>
+    ''' The stand-in install's te_new.tac open: the map shows its airbases while only Airbase is
+    ''' checked, none once it is cleared, and a click on an airbase selects it.
+    ''' </summary>
+    <Fact>
+    Public Sub StandInMission_MapDrawsFiltersAndSelectsObjectives()
+        Dim Root As String = Path.Combine(Path.GetTempPath(), "map_" & Guid.NewGuid().ToString("N"))
+        FakeInstall.Program.WriteInstall(Root)
+        Dim Dir As String = FakeInstall.Program.ProgramPathOf(Root)
+        Using f As New fclsMain
+            f.strFalconDir = Dir
+            f.FalconVer = fclsMain.FalconType.BMS
+            f.objectdir = Dir & "\Data\terrdata\objects\"
+            f.artdir = Dir & "\Data\art\"
+            f.campaigndir = Dir & "\Data\Campaign\Save\"
+            CloseMessages(Sub()
+                              f.LoadTheaterData()
+                              f.OpenMission(f.campaigndir & FakeInstall.TeMission.FILE_NAME)
+                          End Sub)
+            Assert.True(f.blnMissionLoaded)
+            Assert.NotNull(f.MapDrawn)
+
+            Dim Airbases As New List(Of Integer)
+            For i As Integer = 0 To f.ObjectiveTable.Length - 1
+                If f.classTableEntries(f.ObjectiveTable(i).entityType - 100).vuClassData.classInfo_(2) = 1 Then Airbases.Add(i)
+            Next
+            Assert.NotEmpty(Airbases)
+
+            Ctl(Of CheckBox)(f, "chbAllObjectives").Checked = False
+            For Each strName As String In ObjectiveBoxes
+                Ctl(Of CheckBox)(f, strName).Checked = (strName = "chbAirports")
+            Next
+            f.Draw()
+            Assert.Equal(Airbases.Count, f.TotalMapObjCount)
+            Ctl(Of CheckBox)(f, "chbAirports").Checked = False
+            f.Draw()
+            Assert.Equal(0, f.TotalMapObjCount)
+
+            f.MapClick = New Point(f.ObjectiveTable(Airbases(0)).x, f.ObjectiveTable(Airbases(0)).y)
+            f.ClickItemOnMap()
+            Assert.Equal(f.MapClick, New Point(f.ObjectiveTable(f.selObjective).x, f.ObjectiveTable(f.selObjective).y))
+        End Using
+        Directory.Delete(Root, True)
+    End Sub
+
     <Fact>
     Public Sub ComboCt_ReadsTheClassIndexOfTheItem()
         Using f As fclsMain = NewMain()

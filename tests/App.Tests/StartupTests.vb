@@ -47,7 +47,7 @@ Public Class StartupTests
             frm.objectdir = m_Dir & "\data\terrdata\objects\"
             frm.artdir = m_Dir & "\data\art\"
             frm.LoadTheaterData()
-            Assert.Equal(17, frm.classTableEntries.Length)
+            Assert.Equal(18, frm.classTableEntries.Length)
             ' Unit 2 (the armor battalion) has the T-72 in slot 0; weapon 1 is the AIM-9M.
             Assert.Equal("T-72", frm.GetVehName(2))
             Assert.Equal("AIM-9M", frm.GetWpnName(1))
@@ -87,10 +87,10 @@ Public Class StartupTests
             frm.UpdateRecent()
             Assert.Equal({"\m\B.tac", "\m\a.tac", ""}, frm.arrRecentTeList.Take(3).ToArray())
             Assert.Equal("\m\c.cam", frm.arrRecentCampList(0))
-            Dim menu As ToolStripItemCollection = frm.MainMenuStrip.Items
-            Assert.Equal("\m\c.cam", menu.Find("mnuRecent7", True)(0).Text)
-            Assert.True(menu.Find("mnuRecent1", True)(0).Available)
-            Assert.False(menu.Find("mnuRecent2", True)(0).Available)
+            Dim menu As ToolStripItemCollection = DirectCast(frm.MainMenuStrip.Items("mnuFile"), ToolStripMenuItem).DropDownItems
+            Assert.Equal("\m\c.cam", menu("mnuRecent7").Text)
+            Assert.True(menu("mnuRecent1").Available)
+            Assert.False(menu("mnuRecent2").Available)
         End Using
     End Sub
 

@@ -56,6 +56,12 @@ Partial Public Class fclsObjective
             numX.Maximum = fclsMain.CampaignTable(0).TheaterSizeX
             numY.Maximum = fclsMain.CampaignTable(0).TheaterSizeY
         End If
+        objC.FALCON_ORIGIN_LAT = fclsMain.FALCON_ORIGIN_LAT
+        objC.FALCON_ORIGIN_LONG = fclsMain.FALCON_ORIGIN_LONG
+        objC.CampW = fclsMain.CampW
+        objC.CampH = fclsMain.CampH
+        objC.EnableNewTerrain = fclsMain.g_bEnableNewTerrain
+        objC.TransverseMercatorMeta = fclsMain.TransverseMercatorMeta
         FillOwners()
         FillTypes()
         FillNames()
@@ -68,7 +74,7 @@ Partial Public Class fclsObjective
             thisObjective.y = CShort(SetY)
             thisObjective.owner = CByte(objOwner)
             thisObjective.first_owner = CByte(objOwner)
-            If SubTypeEntries.Count = 0 AndAlso cboType.Items.Count > 0 Then cboType.SelectedIndex = 0
+            If SubTypeEntries.Count = 0 AndAlso cboType.Items.Count > 0 Then FillSubTypes(CStr(cboType.Items(0)))
             If SubTypeEntries.Count > 0 Then thisObjective.entityType = CUShort(SubTypeEntries(0) + ENTITY_TYPE_OFFSET)
         Else
             If Nr = -1 Then Nr = fclsMain.GetObjNr(ID)

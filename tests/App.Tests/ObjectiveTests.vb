@@ -167,9 +167,9 @@ Public Class ObjectiveTests
     Public Sub FeatureView_DestroyHangarThenApply_LeavesDamagedDelta()
         Dim strRoot As String = Path.Combine(Path.GetTempPath(), "obj_" & Guid.NewGuid().ToString("N"))
         FakeInstall.Program.WriteInstall(strRoot)
+        Dim forms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
         Try
             Dim strDir As String = FakeInstall.Program.ProgramPathOf(strRoot)
-            Dim forms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
             Dim main As fclsMain = CType(forms.GetType().GetProperty("fclsMain").GetValue(forms), fclsMain)
             main.strFalconDir = strDir
             main.FalconVer = fclsMain.FalconType.BMS
@@ -200,6 +200,8 @@ Public Class ObjectiveTests
             Assert.NotEqual(-1, main.CheckForObjDelta(Obj.id))
             Assert.True(main.ObjHasDamage(Obj.id))
         Finally
+            ' The other tests get a fresh main form.
+            forms.GetType().GetProperty("fclsMain").SetValue(forms, Nothing)
             Directory.Delete(strRoot, True)
         End Try
     End Sub

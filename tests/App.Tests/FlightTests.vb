@@ -201,10 +201,13 @@ Public Class FlightTests
         wpts(1).GridX = 50 : wpts(2).GridX = 100
         wpts(0).Depart = 3600000 : wpts(1).Depart = 7200000 : wpts(2).Depart = 9000000
         Dim frm As New fclsWaypoints With {.Waypoints = wpts, .SelWpt = 1, .FileVer = VER}
+        Dim edited As Boolean = False
         AddHandler frm.Shown, Sub()
+                                  If edited Then Return
+                                  edited = True
                                   ' Minutes are the field numArrive edits first: 02:00 becomes 02:40.
-                                  CType(frm.Controls.Find("numArrive", True)(0), NumericUpDown).Value = 40
-                                  CType(frm.Controls.Find("btnApply", True)(0), Button).PerformClick()
+                                  CType(FormControl(frm, "numArrive"), NumericUpDown).Value = 40
+                                  CType(FormControl(frm, "btnApply"), Button).PerformClick()
                               End Sub
         Assert.Equal(DialogResult.OK, frm.ShowDialog())
         Assert.Equal(9600000UI, wpts(1).Arrive)
@@ -213,4 +216,8 @@ Public Class FlightTests
         Assert.InRange(CLng(wpts(2).Arrive), 11390000L, 11410000L)
         frm.Dispose()
     End Sub
+
+    Private Shared Function FormControl(frm As Form, name As String) As Control
+        Return CType(frm.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(frm), Control)
+    End Function
 End Class

@@ -1,6 +1,4 @@
-Imports System.Drawing
 Imports System.Drawing.Imaging
-Imports System.IO
 Imports System.Runtime.InteropServices
 Imports System.Text
 

@@ -1,5 +1,3 @@
-Imports System.Drawing
-Imports System.IO
 Imports System.Text
 
 Namespace BMSUtils.Terrain.Structs

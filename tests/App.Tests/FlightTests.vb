@@ -202,13 +202,14 @@ Public Class FlightTests
         wpts(0).Depart = 3600000 : wpts(1).Depart = 7200000 : wpts(2).Depart = 9000000
         Dim frm As New fclsWaypoints With {.Waypoints = wpts, .SelWpt = 1, .FileVer = VER}
         Dim edited As Boolean = False
-        AddHandler frm.Shown, Sub()
-                                  If edited Then Return
-                                  edited = True
-                                  ' Minutes are the field numArrive edits first: 02:00 becomes 02:40.
-                                  CType(FormControl(frm, "numArrive"), NumericUpDown).Value = 40
-                                  CType(FormControl(frm, "btnApply"), Button).PerformClick()
-                              End Sub
+        ' The edit runs from the dialog's own message loop, once it has started.
+        AddHandler frm.Shown, Sub() frm.BeginInvoke(New Action(Sub()
+                                                                     If edited Then Return
+                                                                     edited = True
+                                                                     ' Minutes are the field numArrive edits first: 02:00 becomes 02:40.
+                                                                     CType(FormControl(frm, "numArrive"), NumericUpDown).Value = 40
+                                                                     CType(FormControl(frm, "btnApply"), Button).PerformClick()
+                                                                 End Sub))
         Assert.Equal(DialogResult.OK, frm.ShowDialog())
         Assert.Equal(9600000UI, wpts(1).Arrive)
         Assert.Equal(0, wpts(1).Flags)

@@ -438,7 +438,8 @@ Partial Public Class fclsMain
     ''' <summary>
     ''' Gives every squadron and flight the current unit type for its aircraft: the stored answer
     ''' for the earlier aircraft name, else the aircraft of the same name, else the user's choice
-    ''' in fclsSelectAc. Cancelling returns False and changes nothing.
+    ''' in fclsSelectAc; a package (no aircraft) takes the current package of the same name.
+    ''' Cancelling returns False and changes nothing.
     ''' </summary>
     Public Function TransAc() As Boolean
         StopConvert = False
@@ -448,7 +449,8 @@ Partial Public Class fclsMain
             NewType(i) = -1
             Dim ct As Integer = prevUnitTable(i).entityType - ENTITY_TYPE_OFFSET
             Dim intType As Integer = prevClassTableEntries(ct).vuClassData.classInfo_(2)
-            If prevClassTableEntries(ct).vuClassData.classInfo_(0) <> 2 Or intType = 2 Then Continue For
+            If prevClassTableEntries(ct).vuClassData.classInfo_(0) <> 2 Then Continue For
+            If intType = 2 Then NewType(i) = UnitCtByName(PrevUnitName(ct), 2, 2) : Continue For
             Dim strPrev As String = PrevUnitVehName(ct)
             Dim strNew As String = FindConv(arrAcConv, strPrev)
             If strNew = "" Then strNew = strPrev

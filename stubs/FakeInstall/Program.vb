@@ -122,7 +122,8 @@ Public Module Program
     ''' roster slot), 1-3 vehicles (MiG-29, T-72, FFG-7), 4-7 units (two squadrons, an armor
     ''' battalion, a frigate task force), 8-10 weapons, 11-14 objectives (airbase, city, bridge,
     ''' radar), 15-16 features (runway, hangar), 17 the F-16C vehicle, 18-19 two brigades of armor
-    ''' battalions, 20-21 a SAM and an AAA battalion (element flags 2 launcher, 4 gun).
+    ''' battalions, 20-21 a SAM and an AAA battalion (element flags 2 launcher, 4 gun), 22 an F-16C
+    ''' flight and 23 a package.
     ''' </summary>
     Public Sub WriteDatabase(ByVal objDir As String)
         Dim cts As New List(Of S.Falcon4EntityClassType) From {
@@ -131,14 +132,16 @@ Public Module Program
             Ct(2, 8, 1, 1, 0, -1), Ct(2, 8, 1, 1, 1, -1), Ct(2, 8, 2, 1, 2, -1),
             Ct(3, 4, 1, 1, 0, -1), Ct(3, 4, 8, 1, 1, -1), Ct(3, 4, 6, 1, 2, -1), Ct(3, 4, 20, 1, 3, -1),
             Ct(3, 2, 1, 1, 0, 0), Ct(3, 2, 2, 1, 1, 1), Ct(2, 7, 1, 1, 0, 0),
-            Ct(3, 6, 2, 1, 4, -1), Ct(3, 6, 2, 2, 5, -1), Ct(3, 6, 1, 1, 6, -1), Ct(3, 6, 1, 1, 7, -1)}
+            Ct(3, 6, 2, 1, 4, -1), Ct(3, 6, 2, 2, 5, -1), Ct(3, 6, 1, 1, 6, -1), Ct(3, 6, 1, 1, 7, -1),
+            Ct(2, 6, 1, 1, 8, -1), Ct(2, 6, 2, 1, 9, -1)}
         F4Database.WriteClassTable(Path.Combine(objDir, "Falcon4.ct"), cts.ToArray())
 
         F4Database.WriteUnitData(Path.Combine(objDir, "Falcon4.ucd"), {
             Unit(4, "F-16C", 17, 24, 0), Unit(5, "MiG-29", 1, 24, 0),
             Unit(6, "Armor", 2, 40, 0), Unit(7, "Frigate", 3, 1, 1),
             Unit(18, "Armor Brigade", 6, 3, 0), Unit(19, "Mech Brigade", 6, 2, 0),
-            Unit(20, "SAM", 2, 6, 2), Unit(21, "AAA", 2, 4, 4)})
+            Unit(20, "SAM", 2, 6, 2), Unit(21, "AAA", 2, 4, 4),
+            Unit(22, "F-16C", 17, 4, 0), Unit(23, "Package", 0, 0, 0)})
         F4Database.WriteVehicleData(Path.Combine(objDir, "Falcon4.vcd"), {
             Vehicle(17, "F-16C", "F16", {0, 1, 2}), Vehicle(1, "MiG-29", "MG29", {1}),
             Vehicle(2, "T-72", "T72", {}), Vehicle(3, "FFG-7", "FFG7", {})})

@@ -23,6 +23,8 @@ Public Module TeMission
     Private Const CT_CITY As Integer = 12
     Private Const CT_BRIDGE As Integer = 13
     Private Const CT_RADAR As Integer = 14
+    Private Const CT_FLIGHT_F16 As Integer = 22
+    Private Const CT_PACKAGE As Integer = 23
 
     Private Function Id(ByVal num As UInteger) As S.VU_ID
         Dim v As New S.VU_ID
@@ -81,6 +83,17 @@ Public Module TeMission
         Return sq
     End Function
 
+    ''' <summary>A waypoint at x, y, altitude alt (feet), with its action, arrival and departure (ms).</summary>
+    Private Function NewWaypoint(ByVal x As Short, ByVal y As Short, ByVal alt As Integer, ByVal action As Byte, ByVal arrive As UInteger, ByVal depart As UInteger) As BMSUtils.Waypoint
+        Dim wp As New BMSUtils.Waypoint(New Byte(100) {}, 0, FILE_VERSION)
+        wp.haves = BMSUtils.Waypoint.WP_HAVE_DEPTIME
+        wp.GridX = x : wp.GridY = y : wp.GridZ = CShort(alt \ 10)
+        wp.Action = action : wp.RouteAction = action
+        wp.Arrive = arrive : wp.Depart = depart
+        wp.Speed = 450
+        Return wp
+    End Function
+
     Private Function NewTeam(ByVal nr As Integer, ByVal name As String, ByVal flag As Byte, ByVal color As Byte) As BMSUtils.Team
         Dim t As New BMSUtils.Team
         t.id = Id(CUInt(nr + 1))
@@ -97,7 +110,8 @@ Public Module TeMission
     ''' <summary>
     ''' Writes te_new.tac into campaignDir: two teams of eight in use, five objectives (two airbases,
     ''' a city, a bridge, a radar), two squadrons, an armor battalion and a frigate task force,
-    ''' eight pilots, four callsigns, one primary objective and one event.
+    ''' one package holding a two-ship F-16C strike flight of the first squadron on the bridge, eight
+    ''' pilots, four callsigns, one primary objective and one event.
     ''' </summary>
     Public Sub WriteTeNew(ByVal campaignDir As String)
         Dim v As Integer = FILE_VERSION
@@ -132,6 +146,33 @@ Public Module TeMission
         SetUnit(bat, 8007, CT_BATTALION, 520, 540, 2, 12)
         Dim tf As New BMSUtils.TaskForce(New Byte(1300) {}, 0, v)
         SetUnit(tf, 8008, CT_TASKFORCE, 200, 300, 1, 3)
+
+        ' The package (8009) and its flight (8010): takeoff 08:10, steerpoint 08:25, strike on the
+        ' bridge 08:40, landing 09:10 (waypoint actions 1 takeoff, 17 strike, 7 land; mission 15 strike).
+        Const T0 As UInteger = 28800000UI, MIN As UInteger = 60000UI
+        Dim pkg As New BMSUtils.Package(New Byte(1300) {}, 0, v)
+        SetUnit(pkg, 8009, CT_PACKAGE, alpha.x, alpha.y, 1, 1)
+        Dim fl As New BMSUtils.Flight(New Byte(1300) {}, 0, v)
+        SetUnit(fl, 8010, CT_FLIGHT_F16, alpha.x, alpha.y, 1, 0)
+        fl.waypoints = {NewWaypoint(alpha.x, alpha.y, 0, 1, T0 + 10 * MIN, T0 + 10 * MIN),
+                        NewWaypoint(420, 470, 20000, 0, T0 + 25 * MIN, T0 + 25 * MIN),
+                        NewWaypoint(bridge.x, bridge.y, 15000, 17, T0 + 40 * MIN, T0 + 40 * MIN),
+                        NewWaypoint(alpha.x, alpha.y, 0, 7, T0 + 70 * MIN, T0 + 70 * MIN)}
+        fl.waypoints(2).haves = CByte(fl.waypoints(2).haves Or BMSUtils.Waypoint.WP_HAVE_TARGET)
+        fl.waypoints(2).TargetID = bridge.id
+        fl.numWaypoints = 4 : fl.current_wp = 1
+        fl.mission = 15 : fl.priority = 50
+        fl.mission_target = bridge.id : fl.time_on_target = T0 + 40 * MIN : fl.mission_over_time = T0 + 70 * MIN
+        fl.package = pkg.id : fl.squadron = sq1.id
+        fl.slots = New Byte() {0, 1, 255, 255}
+        fl.pilots = New Byte() {0, 1, 255, 255}
+        fl.plane_stats = New Byte() {1, 1, 0, 0}
+        fl.player_slots = New Byte() {255, 255, 255, 255}
+        fl.last_player_slot = 255
+        fl.callsign_id = 0 : fl.callsign_num = 1
+        pkg.elements = 1 : pkg.element = {fl.id}
+        pkg.takeoff = T0 + 10 * MIN : pkg.tot = T0 + 40 * MIN : pkg.land_time = T0 + 70 * MIN
+        pkg.tpx = bridge.x : pkg.tpy = bridge.y
 
         Dim campaign(0) As S.CampaignClassDataType
         With campaign(0)
@@ -181,7 +222,9 @@ Public Module TeMission
         uniData.AddRange(w.Squadron(sq2, v, False))
         uniData.AddRange(w.Battalion(bat, v))
         uniData.AddRange(w.TaskForce(tf, v))
-        files.Add(New KeyValuePair(Of String, Byte())(".uni", Packed(uniData.ToArray(), 4S, False)))
+        uniData.AddRange(w.Package(pkg, v))
+        uniData.AddRange(w.Flight(fl, v))
+        files.Add(New KeyValuePair(Of String, Byte())(".uni", Packed(uniData.ToArray(), 6S, False)))
 
         files.Add(New KeyValuePair(Of String, Byte())(".tea", w.Team(teams, v, Nothing, Nothing, Nothing)))
         files.Add(New KeyValuePair(Of String, Byte())(".evt", w.EventFile(events)))

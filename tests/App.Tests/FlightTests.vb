@@ -190,9 +190,11 @@ Public Class FlightTests
             Assert.StartsWith("Viper2 - F-16C", pack.Nodes(1).Text)
         End Using
     End Sub
-    <Fact(Skip:="Under Mono the modal dialog's Shown event can come before its window handle exists or after it is gone, so this run through the dialog fails at random.")>
+    <Fact>
     Public Sub WaypointEditor_ArrivalEditKeepsTheTimeAndMovesTheNextLeg()
         Dim MyForms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+        ' A fresh main form: the objectives other tests leave in it would be taken for the target.
+        MyForms.GetType().GetProperty("fclsMain").SetValue(MyForms, Nothing)
         Dim main As fclsMain = CType(MyForms.GetType().GetProperty("fclsMain").GetValue(MyForms), fclsMain)
         main.CampaignTable(0).TheaterSizeX = 1024
         main.CampaignTable(0).TheaterSizeY = 1024
@@ -200,22 +202,17 @@ Public Class FlightTests
         Dim wpts = {Wpt(3600000, 0), Wpt(7200000, 0), Wpt(9000000, 0)}
         wpts(1).GridX = 50 : wpts(2).GridX = 100
         wpts(0).Depart = 3600000 : wpts(1).Depart = 7200000 : wpts(2).Depart = 9000000
+        ' Shown without a modal run (its Load fills it), then edited and applied as a user does.
         Dim frm As New fclsWaypoints With {.Waypoints = wpts, .SelWpt = 1, .FileVer = VER}
-        Dim edited As Boolean = False
-        ' The edit runs from the dialog's own message loop, once it has started.
-        AddHandler frm.Shown, Sub() frm.BeginInvoke(New Action(Sub()
-                                                                     If edited Then Return
-                                                                     edited = True
-                                                                     ' Minutes are the field numArrive edits first: 02:00 becomes 02:40.
-                                                                     CType(FormControl(frm, "numArrive"), NumericUpDown).Value = 40
-                                                                     CType(FormControl(frm, "btnApply"), Button).PerformClick()
-                                                                 End Sub))
-        Assert.Equal(DialogResult.OK, frm.ShowDialog())
+        frm.Show()
+        ' Minutes are the field numArrive edits first: 02:00 becomes 02:40.
+        CType(FormControl(frm, "numArrive"), NumericUpDown).Value = 40
+        CType(FormControl(frm, "btnApply"), Button).PerformClick()
+        Assert.True(frm.IsDisposed)
         Assert.Equal(9600000UI, wpts(1).Arrive)
         Assert.Equal(0, wpts(1).Flags)
         ' The next leg keeps its 30 minutes (to the rounding of its speed).
         Assert.InRange(CLng(wpts(2).Arrive), 11390000L, 11410000L)
-        frm.Dispose()
     End Sub
 
     Private Shared Function FormControl(frm As Form, name As String) As Control

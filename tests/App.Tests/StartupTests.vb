@@ -47,7 +47,7 @@ Public Class StartupTests
             frm.objectdir = m_Dir & "\data\terrdata\objects\"
             frm.artdir = m_Dir & "\data\art\"
             frm.LoadTheaterData()
-            Assert.Equal(22, frm.classTableEntries.Length)
+            Assert.Equal(24, frm.classTableEntries.Length)
             ' Unit 2 (the armor battalion) has the T-72 in slot 0; weapon 1 is the AIM-9M.
             Assert.Equal("T-72", frm.GetVehName(2))
             Assert.Equal("AIM-9M", frm.GetWpnName(1))

@@ -62,7 +62,8 @@ Partial Public Class fclsMain
         End If
 
         If OFD.ShowDialog = Windows.Forms.DialogResult.OK Then
-            prevFalconLoc = OFD.FileName
+            ' A dialog that answers with slashes (Mono) gets backslashes, as every path the program holds has.
+            prevFalconLoc = OFD.FileName.Replace("/", "\")
 
             ' Check to see if a directory has been chosen.
             ' Directory only?
@@ -190,7 +191,8 @@ Partial Public Class fclsMain
             PrevMinorPart = "4.32"
         End If
 
-        If File.Exists(versionPath) Then
+        ' An executable without version information keeps the defaults above.
+        If File.Exists(versionPath) AndAlso FileVersionInfo.GetVersionInfo(versionPath).ProductMajorPart > 0 Then
             PrevVer = FileVersionInfo.GetVersionInfo(versionPath).ProductVersion
             PrevMajorPart = FileVersionInfo.GetVersionInfo(versionPath).ProductMajorPart
             PrevMinorPart = FileVersionInfo.GetVersionInfo(versionPath).ProductMinorPart

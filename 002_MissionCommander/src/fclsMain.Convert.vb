@@ -238,6 +238,7 @@ Partial Public Class fclsMain
         lblPrevFileName.Text = strFile
         lblPrevFileVersion.Text = CStr(intFileVer)
         blnConvDone = New Boolean(4) {}
+        dgvTranslate.Rows.Clear()
         Return True
     End Function
 
@@ -610,9 +611,10 @@ Partial Public Class fclsMain
     ''' <summary>
     ''' Gives every taskforce the current naval unit type of the stored answer or of the same
     ''' name. There is no dialog for taskforces: one without a match is reported and stops the
-    ''' translation, changing nothing.
+    ''' translation, changing nothing; the list is read again, so an answer the user adds there counts.
     ''' </summary>
     Public Function TransTF() As Boolean
+        LoadConvTF()
         Dim NewType(UnitTable.Length - 1) As Integer
         Dim Pairs As New Dictionary(Of String, String)
         For i As Integer = 0 To UnitTable.Length - 1

@@ -168,11 +168,11 @@ Public Class fclsSelectBat
         ' entityType minus 100 is the class table index. An index of 0, below 0 or past the table
         ' end gives "Unknown" with an empty name part, so the label then reads " Unknown
         ' Battalion". UnitNr set here is overwritten once Load changes the combo selection.
-        If l_iUnitNr > 0 And l_iUnitNr < fclsMain.classTableEntries.Length Then
-            UnitNr = fclsMain.classTableEntries(l_iUnitNr).dataType
+        If l_iUnitNr > 0 And l_iUnitNr < fclsMain.prevClassTableEntries.Length Then
+            UnitNr = fclsMain.prevClassTableEntries(l_iUnitNr).dataType
             l_sUnitName = CStr(fclsMain.BattalionTable(PrevBatNr).name_id) & L.GetNumExt(fclsMain.BattalionTable(PrevBatNr).name_id)
-            If UnitNr < fclsMain.UnitDataEntries.Length Then
-                l_sUnit = L.FixName(New String(fclsMain.UnitDataEntries(UnitNr).Name))
+            If UnitNr < fclsMain.prevUnitDataEntries.Length Then
+                l_sUnit = L.FixName(New String(fclsMain.prevUnitDataEntries(UnitNr).Name))
             Else
                 l_sUnit = "Unknown"
             End If

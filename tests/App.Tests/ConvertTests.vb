@@ -54,8 +54,8 @@ Public Class ConvertTests
     ''' it, CT 4 "F-16C" (vehicle 1) with CT 5 its squadron, CT 6 battalion "Armor Bn", CT 7
     ''' taskforce "Naval Group", CT 8 object "Airbase"; weapons 1 "Mk-82", 2 "AIM-9M".
     ''' </summary>
-    Private Shared Function NewMain() As fclsMain
-        Dim frm As New fclsMain
+    Private Shared Function NewMain(Optional ByVal frm As fclsMain = Nothing) As fclsMain
+        If frm Is Nothing Then frm = New fclsMain
         frm.prevClassTableEntries = {Cls({0, 0, 0, 0}, 0), Cls({2, 6, 3, 0}, 0), Cls({2, 6, 1, 0}, 1), Cls({2, 1, 1, 0}, 0),
                                      Cls({3, 6, 1, 0}, 2), Cls({4, 6, 1, 0}, 3), Cls({3, 4, 1, 0}, 0)}
         frm.prevUnitDataEntries = {UnitData(1, "F-16C Sq", 3), UnitData(2, "F-16C Fl", 3), UnitData(4, "Armor Bn", 0), UnitData(5, "Naval Group", 0)}
@@ -146,6 +146,37 @@ Public Class ConvertTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The mapping dialogs read and flag the default main form (fclsMain.StopConvert), so this
+    ''' test converts on it. A timer presses the aircraft dialog's Cancel.
+    ''' </summary>
+    <Fact>
+    Public Sub TransAc_CancelledDialogStopsAndLeavesTheMissionUnchanged()
+        Dim forms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        Try
+            Dim frm As fclsMain = NewMain(CType(forms.GetType().GetProperty("fclsMain").GetValue(forms), fclsMain))
+            Dim sq As BMSUtils.Squadron = Nothing, prevSq As BMSUtils.Squadron = Nothing
+            AddUnit(frm, AddressOf NewSquadron, 1, sq, prevSq)
+            ' No current aircraft has the earlier name and none is stored: the dialog asks.
+            frm.prevVehicleDataEntries(0).Name = "F-4E".ToCharArray()
+            frm.VehicleDataEntries(0).Index = 1 ' the dialog lists the current aircraft
+            Using t As New Timer With {.Interval = 100}
+                AddHandler t.Tick, Sub()
+                                       For Each dlg As fclsSelectAc In Application.OpenForms.OfType(Of fclsSelectAc)().Where(Function(f) f.Visible).ToArray()
+                                           CType(dlg.Controls.Find("btnCancel", True)(0), Button).PerformClick()
+                                       Next
+                                   End Sub
+                t.Start()
+                Assert.False(frm.TransAc())
+            End Using
+            Assert.True(frm.StopConvert)
+            Assert.Equal(101, CInt(sq.entityType))
+            Assert.False(File.Exists(frm.ConvPath & "Korea\Aircraft.txt"))
+        Finally
+            forms.GetType().GetProperty("fclsMain").SetValue(forms, Nothing)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub TransAc_WithoutStoredAnswerTakesTheAircraftOfTheSameNameAndTheFlightType()
         Using frm As fclsMain = NewMain()
@@ -224,6 +255,29 @@ Public Class ConvertTests
             Assert.True(frm.TransTF())
             Assert.Equal(106, CInt(bat.entityType))
             Assert.Equal(107, CInt(tf.entityType))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' A taskforce has no dialog: the user adds the answer to the stored list, as the message
+    ''' says, and the next TransTF takes it.
+    ''' </summary>
+    <Fact>
+    Public Sub TransTF_TakesTheAnswerAddedToTheStoredList()
+        Using frm As fclsMain = NewMain()
+            Dim tf = New BMSUtils.TaskForce(New Byte(8191) {}, 0, 109)
+            Dim prevTf = New BMSUtils.TaskForce(New Byte(8191) {}, 0, 109)
+            tf.entityType = 105 : prevTf.entityType = 105
+            frm.UnitTable = {tf}
+            frm.prevUnitTable = {prevTf}
+            frm.prevUnitDataEntries(3).Name = "Old Group".ToCharArray()
+            Directory.CreateDirectory(frm.ConvPath & "Korea")
+            File.WriteAllLines(frm.ConvPath & "Korea\Taskforces.txt", {"Old Group" & vbTab & "Naval Group"})
+            Dim ok As Boolean
+            CloseMessages(Sub() ok = frm.TransTF())
+            Assert.True(ok)
+            Assert.Equal(107, CInt(tf.entityType))
+            Directory.Delete(frm.ConvPath.Replace("\", "/"), True)
         End Using
     End Sub
 

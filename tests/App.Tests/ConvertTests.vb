@@ -265,11 +265,8 @@ Public Class ConvertTests
     <Fact>
     Public Sub TransTF_TakesTheAnswerAddedToTheStoredList()
         Using frm As fclsMain = NewMain()
-            Dim tf = New BMSUtils.TaskForce(New Byte(8191) {}, 0, 109)
-            Dim prevTf = New BMSUtils.TaskForce(New Byte(8191) {}, 0, 109)
-            tf.entityType = 105 : prevTf.entityType = 105
-            frm.UnitTable = {tf}
-            frm.prevUnitTable = {prevTf}
+            Dim tf As BMSUtils.TaskForce = Nothing, prevTf As BMSUtils.TaskForce = Nothing
+            AddUnit(frm, Function() New BMSUtils.TaskForce(New Byte(8191) {}, 0, 109), 5, tf, prevTf)
             frm.prevUnitDataEntries(3).Name = "Old Group".ToCharArray()
             Directory.CreateDirectory(frm.ConvPath & "Korea")
             File.WriteAllLines(frm.ConvPath & "Korea\Taskforces.txt", {"Old Group" & vbTab & "Naval Group"})

@@ -1855,13 +1855,13 @@ Public Class fclsFed
         ' Older files pack two bits per feature.
         If fclsMain.intFileVer >= 107 Then
             ' When a feature's Flags has bit value 2 set, destroyed or repaired is also passed to
-            ' its neighbours f-1 and f+1. Damaged and no damage stay on the one feature.
+            ' its neighbours f-1 and f+1, those the objective has. Damaged and no damage stay on the one feature.
             If n = 3 OrElse n = 1 Then      'New  Approach, when destroyed or repaired then maybe check true value
-                If (fclsMain.FeatureEntryDataTable(fclsMain.ObjectDataEntries(SelObj).FirstFeature + f).Flags And 2) Then
+                If f > 0 AndAlso (fclsMain.FeatureEntryDataTable(fclsMain.ObjectDataEntries(SelObj).FirstFeature + f).Flags And 2) Then
                     fclsMain.ObjectiveDeltaTable(ObjDeltaRow).fStatus(f - 1) = CByte(n)
                 End If
 
-                If (fclsMain.FeatureEntryDataTable(fclsMain.ObjectDataEntries(SelObj).FirstFeature + f).Flags And 2) Then
+                If f + 1 < fclsMain.ObjectiveDeltaTable(ObjDeltaRow).fStatus.Length AndAlso (fclsMain.FeatureEntryDataTable(fclsMain.ObjectDataEntries(SelObj).FirstFeature + f).Flags And 2) Then
                     fclsMain.ObjectiveDeltaTable(ObjDeltaRow).fStatus(f + 1) = CByte(n)
                 End If
             End If

@@ -312,6 +312,47 @@ Partial Public Class fclsMain
     End Sub
 
     ''' <summary>
+    ''' Reads campaigndir\CampObjData.XML as SaveCampObjDataXml writes it (PositionX holding the
+    ''' entry's PositionY and the other way round) into ObjData, and gives each objective the sim
+    ''' position (feet), heading and name of the entry with its CampId. An objective without one
+    ''' is placed at the centre of its km cell. A missing file leaves ObjData empty.
+    ''' </summary>
+    Public Sub ReadCampObjDataXml()
+        Dim ObjDataFile As String = campaigndir & "\CampObjData.XML"
+        Dim Entries As New List(Of BMSUtils.F4Structs.CampObjData)
+        If File.Exists(ObjDataFile) Then
+            Dim Doc As New XmlDocument()
+            Doc.Load(ObjDataFile)
+            For Each Node As XmlElement In Doc.SelectNodes("/CampObjData/CampObj")
+                Dim Entry As New BMSUtils.F4Structs.CampObjData
+                Entry.CampId = Short.Parse(Node.GetAttribute("CampId"), CultureInfo.InvariantCulture)
+                If Node("CampName") IsNot Nothing Then Entry.CampName = Node("CampName").InnerText
+                If Node("OcdIndex") IsNot Nothing Then Entry.OcdIndex = Short.Parse(Node("OcdIndex").InnerText, CultureInfo.InvariantCulture)
+                Entry.Heading = Single.Parse(Node("Heading").InnerText, CultureInfo.InvariantCulture)
+                Entry.PositionY = Single.Parse(Node("PositionX").InnerText, CultureInfo.InvariantCulture)
+                Entry.PositionX = Single.Parse(Node("PositionY").InnerText, CultureInfo.InvariantCulture)
+                Entry.PositionZ = Single.Parse(Node("PositionZ").InnerText, CultureInfo.InvariantCulture)
+                Entries.Add(Entry)
+            Next
+        End If
+        ObjData = Entries.ToArray()
+
+        For Each Obj As Objective In ObjectiveTable
+            Dim i As Integer = Entries.FindIndex(Function(d) d.CampId = Obj.campId)
+            If i = -1 Then
+                Obj.simPostion.x = CSng((Obj.x + 0.5) * L.FEET_PER_KM)
+                Obj.simPostion.y = CSng((Obj.y + 0.5) * L.FEET_PER_KM)
+                Continue For
+            End If
+            Obj.simPostion.x = Entries(i).PositionX
+            Obj.simPostion.y = Entries(i).PositionY
+            Obj.simPostion.z = Entries(i).PositionZ
+            Obj.simHeaing = Entries(i).Heading
+            If Entries(i).CampName IsNot Nothing Then Obj.CampName = Entries(i).CampName.ToCharArray()
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Returns True to cancel the save. Each failed check asks the user: Yes cancels at once, No
     ''' goes on to the next check.
     ''' </summary>

@@ -224,6 +224,7 @@ Partial Public Class fclsMain
         CampaignTable = Mission.Campaign
         TeamBasicInfoTable = Mission.TeamBasicInfo
         ObjectiveTable = Mission.Objectives
+        ReadCampObjDataXml()
         ObjectiveDeltaTable = Mission.ObjectiveDeltas
         UnitTable = Mission.Units.ToArray()
         SquadronTable = Mission.Squadrons.ToArray()

@@ -166,10 +166,12 @@ Partial Public Class fclsMain
     End Function
 
     ''' <summary>
-    ''' Fills the Objective Delta grid. A row whose owner is no team of the mission is red.
+    ''' Fills the Objective Delta grid and its count. A row whose owner is no team of the mission is
+    ''' red.
     ''' </summary>
     Private Sub FillObjDeltas()
         dgvObjDeltas.Rows.Clear()
+        lblDeltaTotal.Text = ObjectiveDeltaTable.Length & " Objective Deltas"
         For i As Integer = 0 To ObjectiveDeltaTable.Length - 1
             Dim Delta As ObjectiveDeltas = ObjectiveDeltaTable(i)
             Dim strStatus As String = ""

@@ -261,7 +261,8 @@ Partial Public Class fclsObjective
     End Sub
 
     ''' <summary>
-    ''' One line per feature of the objective's class: its number, name and damage state.
+    ''' The features of the objective's class one after the other in the one-line box: number, name
+    ''' and damage state.
     ''' </summary>
     Private Sub ShowFeatures()
         txtFeatures.Clear()
@@ -279,9 +280,9 @@ Partial Public Class fclsObjective
             End If
             sb.Append(f & ": " & strName)
             If p <> -1 Then sb.Append(" (" & fclsMain.GetFeatureStatus(p, f) & ")")
-            sb.AppendLine()
+            sb.Append("; ")
         Next
-        txtFeatures.Text = sb.ToString()
+        txtFeatures.Text = sb.ToString().TrimEnd(";"c, " "c)
     End Sub
 
     ''' <summary>
@@ -290,6 +291,11 @@ Partial Public Class fclsObjective
     ''' </summary>
     Private Sub btnApply_Click(sender As Object, e As EventArgs) Handles btnApply.Click
         Dim Obj As Objective = thisObjective
+        ' A new or moved objective gets the centre of its km cell as its sim position.
+        If AddObj Or Obj.x <> numX.Value Or Obj.y <> numY.Value Then
+            Obj.simPostion.x = CSng((numX.Value + 0.5D) * CDec(P.KM_TO_FT))
+            Obj.simPostion.y = CSng((numY.Value + 0.5D) * CDec(P.KM_TO_FT))
+        End If
         Obj.x = CShort(numX.Value)
         Obj.y = CShort(numY.Value)
         Obj.z = CSng(numZ.Value)
@@ -746,8 +752,9 @@ Partial Public Class fclsObjective
     End Sub
 
     ''' <summary>
-    ''' Create CampObjData writes the objective's entry of CampObjData.XML (position, heading,
-    ''' name, class) and saves the file; Import takes heading and position back from it.
+    ''' Create CampObjData writes the objective's entry of CampObjData.XML (position in feet, the
+    ''' centre of the X/Y km cell; heading, name, class) and saves the file; Import takes heading and
+    ''' position back from it.
     ''' </summary>
     Private Sub btnUpdateObjData_Click(sender As Object, e As EventArgs) Handles btnUpdateObjData.Click
         Dim i As Integer = FindObjData()
@@ -759,8 +766,8 @@ Partial Public Class fclsObjective
         fclsMain.ObjData(i).CampName = txtName.Text
         fclsMain.ObjData(i).OcdIndex = CShort(ObjDataNr)
         fclsMain.ObjData(i).Heading = CSng(numHeading.Value)
-        fclsMain.ObjData(i).PositionX = CSng(numX.Value)
-        fclsMain.ObjData(i).PositionY = CSng(numY.Value)
+        fclsMain.ObjData(i).PositionX = CSng((numX.Value + 0.5D) * CDec(P.KM_TO_FT))
+        fclsMain.ObjData(i).PositionY = CSng((numY.Value + 0.5D) * CDec(P.KM_TO_FT))
         fclsMain.ObjData(i).PositionZ = CSng(numZ.Value)
         fclsMain.SaveCampObjDataXml()
     End Sub

@@ -159,9 +159,37 @@ Public Class ObjectiveTests
     End Sub
 
     ''' <summary>
+    ''' CampObjData.XML as Create CampObjData writes it gives the objective of its CampId its sim
+    ''' position and heading; an objective without an entry gets the centre of its km cell.
+    ''' </summary>
+    <Fact>
+    Public Sub ReadCampObjDataXml_TakesTheCampIdsEntryElseTheCellCentre()
+        Dim f As fclsMain = NewMain()
+        f.ObjectiveTable(0).campId = 7
+        f.campaigndir = Path.Combine(Path.GetTempPath(), "cod_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(f.campaigndir)
+        Try
+            Dim Entry As New F4Structs.CampObjData With {.CampId = 7, .Heading = 45.5F, .PositionX = 1000.25F, .PositionY = 2000.5F}
+            f.ObjData = New F4Structs.CampObjData() {Entry}
+            f.SaveCampObjDataXml()
+            f.ObjData = New F4Structs.CampObjData() {}
+            f.ReadCampObjDataXml()
+        Finally
+            File.Delete(f.campaigndir & "\CampObjData.XML")
+            Directory.Delete(f.campaigndir, True)
+        End Try
+        Assert.Single(f.ObjData)
+        Assert.Equal(1000.25F, f.ObjectiveTable(0).simPostion.x)
+        Assert.Equal(2000.5F, f.ObjectiveTable(0).simPostion.y)
+        Assert.Equal(45.5F, f.ObjectiveTable(0).simHeaing)
+        Assert.Equal(CSng(20.5 * CampLib.FEET_PER_KM), f.ObjectiveTable(1).simPostion.x)
+    End Sub
+
+    ''' <summary>
     ''' The feature view of the stand-in te_new.tac's second airbase, opened on the program's main
-    ''' form as the objective editor opens it: Set Destroyed on the hangar and Apply (which redraws
-    ''' the features through the FedInfo table and the model boxes) leave a delta with the damage.
+    ''' form as the objective editor opens it: Set Destroyed on the hangar and on the runway before it
+    ''' and Apply (which redraws the features through the FedInfo table and the model boxes) leave a
+    ''' delta with the damage.
     ''' </summary>
     <Fact>
     Public Sub FeatureView_DestroyHangarThenApply_LeavesDamagedDelta()
@@ -193,6 +221,10 @@ Public Class ObjectiveTests
                 dgv.Rows(1).Selected = True
                 Dim cms As ContextMenuStrip = CType(GetType(fclsFed).GetProperty("cmsFed", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), ContextMenuStrip)
                 Dim Item As ToolStripItem = cms.Items.Cast(Of ToolStripItem)().First(Function(it) it.Text = "Set Destroyed")
+                GetType(fclsFed).GetMethod("cmsFed_ItemClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, New Object() {cms, New ToolStripItemClickedEventArgs(Item)})
+                ' The runway, the first feature, passes its damage on: only to the hangar after it.
+                dgv.Rows(1).Selected = False
+                dgv.Rows(0).Selected = True
                 GetType(fclsFed).GetMethod("cmsFed_ItemClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, New Object() {cms, New ToolStripItemClickedEventArgs(Item)})
                 CType(frm.Controls.Find("btnApply", True)(0), Button).PerformClick()
             End Using

@@ -171,7 +171,7 @@ Partial Public Class fclsMain
             lblElv.Text = CStr(ReadNewTerrainElvLoc(FeetY, FeetX)) & " ft"
         End If
         If blnGotMagVar Then
-            lblVar.Text = Format(GetMagVar(New PointF(FeetX, FeetY)), "0.0")
+            lblMagVar.Text = Format(GetMagVar(New PointF(FeetX, FeetY)), "0.0")
         End If
         lblMapZoom.Text = Format(MapZoom, "0.00")
     End Sub
@@ -236,9 +236,9 @@ Partial Public Class fclsMain
         If .classInfo_(1) <> 6 Then Return False
 
         Select Case .classInfo_(0)
-            Case 2 ' air: squadrons (type 3), flights and packages
-                If .classInfo_(2) = 3 Then Return chbSquadrons.Checked
-                Return chbFlights.Checked
+            Case 2 ' air: squadrons (type 3), flights and packages, each also by its role
+                If .classInfo_(2) = 3 Then Return chbSquadrons.Checked And AirRoleShown(Ct)
+                Return chbFlights.Checked And AirRoleShown(Ct)
             Case 3 ' land: brigades (type 2) and battalions (type 1)
                 If .classInfo_(2) = 2 Then Return chbBrigade.Checked
                 If Not chbBattalion.Checked Then Return False
@@ -270,7 +270,8 @@ Partial Public Class fclsMain
                 If strName.Contains("patrol") Then Return chbSeaPatrol.Checked
                 If strName.Contains("tanker") Then Return chbSeaTanker.Checked
                 If strName.Contains("amphib") Then Return chbSeaAmphibious.Checked
-                If strName.Contains("supply") Or strName.Contains("transport") Then Return chbSeaSupply.Checked
+                If strName.Contains("supply") Then Return chbSeaSupply.Checked
+                If strName.Contains("transport") Then Return chbSeaTransport.Checked
                 Return chbAllSea.Checked
         End Select
         End With
@@ -278,13 +279,41 @@ Partial Public Class fclsMain
     End Function
 
     ''' <summary>
+    ''' The air role boxes by the Role of the unit's data (the air roles of CampLib.RoleAirToString):
+    ''' a unit whose first vehicle is a helicopter (vehicle classInfo_ 2 = 5) follows Attack Heli
+    ''' for the attack roles and Heli for the others; a unit without a role is always shown.
+    ''' </summary>
+    Public Function AirRoleShown(ByVal Ct As Integer) As Boolean
+        Dim Ucd As BMSUtils.F4Structs.UnitClassDataType = UnitDataEntries(classTableEntries(Ct).dataType)
+        Dim blnAttack As Boolean = Array.IndexOf(New Integer() {3, 4, 6, 10, 12}, CInt(Ucd.Role)) >= 0
+        Dim Veh As Integer = Ucd.VehicleType(0)
+        If Veh > 0 And Veh < classTableEntries.Length AndAlso classTableEntries(Veh).vuClassData.classInfo_(2) = 5 Then
+            Return If(blnAttack, chbAttackHeli.Checked, chbHeli.Checked)
+        End If
+        If blnAttack Then Return chbAttack.Checked
+        Select Case Ucd.Role
+            Case 1 : Return chbFighter.Checked
+            Case 2, 13 : Return chbTransport.Checked
+            Case 5 : Return chbBomber.Checked
+            Case 7 : Return chbRecon.Checked
+            Case 8, 9, 15 : Return chbAwacsJstarEcm.Checked
+            Case 11 : Return chbAsw.Checked
+            Case 14 : Return chbTanker.Checked
+        End Select
+        Return True
+    End Function
+
+    ''' <summary>
     ''' The state boxes on top of the kind: SAM Cap flag keeps the air-defence sites that can take
-    ''' a SAM, No Links the objectives without links.
+    ''' a SAM, No Links the objectives without links; the line boxes keep the objectives flagged
+    ''' on one of the checked lines, and Priority those of at least its value.
     ''' </summary>
     Private Function ObjectiveStateShown(ByVal i As Integer, ByVal ObjType As Integer) As Boolean
         If chbSamCapOnly.Checked AndAlso ObjType = 31 AndAlso Not ObjSamCap(ObjectiveTable(i).obj_flags) Then Return False
         If chbNoObjLinks.Checked AndAlso ObjectiveTable(i).link_data IsNot Nothing AndAlso ObjectiveTable(i).link_data.Length > 0 Then Return False
-        Return True
+        Dim Lines As UInteger = If(chbFrontLine.Checked, OBJ_FRONTLINE, 0UI) Or If(chbSecLine.Checked, OBJ_SECONDLINE, 0UI) Or If(chbThdLine.Checked, OBJ_THIRDLINE, 0UI)
+        If Lines <> 0 AndAlso (ObjectiveTable(i).obj_flags And Lines) = 0 Then Return False
+        Return ObjectiveTable(i).priority >= trbPriority.Value
     End Function
 
     ''' <summary>
@@ -353,6 +382,8 @@ Partial Public Class fclsMain
             LoadMap()
             FillFilterTypes()
         End If
+        ' Create Map and Highest Elv work on the height map, so they are open only with one.
+        btnHeightMap.Enabled = NewTerrainElvLoaded : btnGetHighestElv.Enabled = NewTerrainElvLoaded
         Dim bmp As New Bitmap(Map)
         Dim blnNames As Boolean = chbNames.Checked
 
@@ -368,6 +399,8 @@ Partial Public Class fclsMain
                 End If
             End If
         Next
+
+        lblTotalObjShown.Text = "Total Obj Shown: " & CStr(TotalMapObjCount)
 
         For i As Integer = 0 To UnitTable.Length - 1
             Dim Ct As Integer = UnitTable(i).entityType - 100

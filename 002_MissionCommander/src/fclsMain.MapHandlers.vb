@@ -27,7 +27,9 @@ Partial Public Class fclsMain
         chbSeaTanker.Click, chbFilterUnitsMoving.Click, chbShowInactiveOnly.Click, _
         chbAllObjectives.Click, chbBeach.Click, chbCity.Click, chbTown.Click, chbVillage.Click, chbRefinery.Click, _
         chbVorTac.Click, chbNoName.Click, chbSquadrons.Click, chbFlights.Click, chbBrigade.Click, chbBattalion.Click, _
-        chbLandSam.Click, chbLandAAA.Click, chbLandSupport.Click, chbSeaCarrier.Click, chbSeaSupply.Click
+        chbLandSam.Click, chbLandAAA.Click, chbLandSupport.Click, chbSeaCarrier.Click, chbSeaSupply.Click, _
+        chbFighter.Click, chbAttack.Click, chbBomber.Click, chbAwacsJstarEcm.Click, chbTanker.Click, chbTransport.Click, _
+        chbRecon.Click, chbAsw.Click, chbAttackHeli.Click, chbHeli.Click, chbSeaTransport.Click
         Draw()
     End Sub
 
@@ -65,12 +67,12 @@ Partial Public Class fclsMain
 
     Private Function SeaBoxes() As CheckBox()
         Return New CheckBox() {chbSeaAmphibious, chbSeaCarrier, chbSeaCruiser, chbSeaDestroyer, chbSeaFrigate, chbSeaPatrol, _
-            chbSeaSupply, chbSeaTanker}
+            chbSeaSupply, chbSeaTanker, chbSeaTransport}
     End Function
 
     Private Function AirBoxes() As CheckBox()
         Return New CheckBox() {chbSquadrons, chbFlights, chbFighter, chbAttack, chbBomber, chbAwacsJstarEcm, chbTanker, _
-            chbTransport, chbRecon, chbAsw, chbAttackHeli}
+            chbTransport, chbRecon, chbAsw, chbAttackHeli, chbHeli}
     End Function
 
     ''' <summary>
@@ -118,11 +120,13 @@ Partial Public Class fclsMain
             Case "pnlIconSeaCruiser" : Return chbSeaCruiser
             Case "pnlIconSeaFrigate" : Return chbSeaFrigate
             Case "pnlIconSeaPatrol" : Return chbSeaPatrol
-            Case "pnlIconSeaSupply", "pnlIconSeaTransport" : Return chbSeaSupply
+            Case "pnlIconSeaSupply" : Return chbSeaSupply
+            Case "pnlIconSeaTransport" : Return chbSeaTransport
             Case "pnlIconSeaTanker" : Return chbSeaTanker
             Case "pnlIconAirAntiSub" : Return chbAsw
             Case "pnlIconAirAttack" : Return chbAttack
-            Case "pnlIconAirAttackHeli", "pnlIconAirHeli" : Return chbAttackHeli
+            Case "pnlIconAirAttackHeli" : Return chbAttackHeli
+            Case "pnlIconAirHeli" : Return chbHeli
             Case "pnlIconAirAwacs" : Return chbAwacsJstarEcm
             Case "pnlIconAirBomber" : Return chbBomber
             Case "pnlIconAirFighter" : Return chbFighter

@@ -83,9 +83,10 @@ Public Module Program
         Return e
     End Function
 
-    Private Function Unit(ByVal index As Short, ByVal name As String, ByVal vehicleCt As Short, ByVal count As Integer, ByVal flags As Byte) As S.UnitClassDataType
+    Private Function Unit(ByVal index As Short, ByVal name As String, ByVal vehicleCt As Short, ByVal count As Integer, ByVal flags As Byte, Optional ByVal role As Byte = 0) As S.UnitClassDataType
         Dim u As New S.UnitClassDataType
         u.Index = index
+        u.Role = role
         u.Name = Chars(name)
         u.NumElements = New Integer(15) {} : u.NumElements(0) = count * 256   ' the count is the high byte
         u.VehicleType = New Short(15) {} : u.VehicleType(0) = vehicleCt
@@ -119,10 +120,11 @@ Public Module Program
 
     ''' <summary>
     ''' Class table and data files. Class table entries: 0 none (a vehicle type 0 marks an empty
-    ''' roster slot), 1-3 vehicles (MiG-29, T-72, FFG-7), 4-7 units (two squadrons, an armor
-    ''' battalion, a frigate task force), 8-10 weapons, 11-14 objectives (airbase, city, bridge,
-    ''' radar), 15-16 features (runway, hangar), 17 the F-16C vehicle, 18-19 two brigades of armor
-    ''' battalions, 20-21 a SAM and an AAA battalion (element flags 2 launcher, 4 gun).
+    ''' roster slot), 1-3 vehicles (MiG-29, T-72, FFG-7), 4-7 units (two squadrons, of the air roles
+    ''' Ground Attack (F-16C) and Counter Air (MiG-29), an armor battalion, a frigate task force),
+    ''' 8-10 weapons, 11-14 objectives (airbase, city, bridge, radar), 15-16 features (runway,
+    ''' hangar), 17 the F-16C vehicle, 18-19 two brigades of armor battalions, 20-21 a SAM and an
+    ''' AAA battalion (element flags 2 launcher, 4 gun).
     ''' </summary>
     Public Sub WriteDatabase(ByVal objDir As String)
         Dim cts As New List(Of S.Falcon4EntityClassType) From {
@@ -135,7 +137,7 @@ Public Module Program
         F4Database.WriteClassTable(Path.Combine(objDir, "Falcon4.ct"), cts.ToArray())
 
         F4Database.WriteUnitData(Path.Combine(objDir, "Falcon4.ucd"), {
-            Unit(4, "F-16C", 17, 24, 0), Unit(5, "MiG-29", 1, 24, 0),
+            Unit(4, "F-16C", 17, 24, 0, 4), Unit(5, "MiG-29", 1, 24, 0, 1),
             Unit(6, "Armor", 2, 40, 0), Unit(7, "Frigate", 3, 1, 1),
             Unit(18, "Armor Brigade", 6, 3, 0), Unit(19, "Mech Brigade", 6, 2, 0),
             Unit(20, "SAM", 2, 6, 2), Unit(21, "AAA", 2, 4, 4)})

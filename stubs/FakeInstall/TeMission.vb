@@ -123,6 +123,9 @@ Public Module TeMission
         Dim bridge = NewObjective(7, CT_BRIDGE, 500, 520, 2, 4, 0)
         Dim radar = NewObjective(8, CT_RADAR, 680, 600, 2, 5, 0)
         Link(alpha, city) : Link(city, bridge) : Link(bridge, radar) : Link(radar, bravo)
+        ' The bridge lies on the front line (obj_flags bit 1) at priority 80, the radar on the
+        ' second line (bit 2).
+        bridge.obj_flags = 1 : bridge.priority = 80 : radar.obj_flags = 2
         Dim objectives As BMSUtils.Objective() = {alpha, bravo, city, bridge, radar}
 
         ' Units, ids from 8005 on.

@@ -289,11 +289,31 @@ Partial Public Class fclsMain
     Public Sub SaveMapPicture(ByVal fName As String)
         Dim bmp As Bitmap = If(TempMap, MapDrawn)
         Select Case LCase(Path.GetExtension(fName))
-            Case ".jpg", ".jpeg" : bmp.Save(fName, Imaging.ImageFormat.Jpeg)
-            Case ".bmp" : bmp.Save(fName, Imaging.ImageFormat.Bmp)
-            Case Else : bmp.Save(fName, Imaging.ImageFormat.Png)
+            Case ".jpg", ".jpeg" : SavePicture(bmp, fName, Imaging.ImageFormat.Jpeg)
+            Case ".bmp" : SavePicture(bmp, fName, Imaging.ImageFormat.Bmp)
+            Case Else : SavePicture(bmp, fName, Imaging.ImageFormat.Png)
         End Select
     End Sub
+
+    ''' <summary>
+    ''' Writes a picture through a file stream: the picture writer takes its path as it is given,
+    ''' a file stream takes the program's backslash paths as its other file reads and writes do.
+    ''' </summary>
+    Public Shared Sub SavePicture(ByVal bmp As Image, ByVal fName As String, ByVal Format As Imaging.ImageFormat)
+        Using fs As New FileStream(fName, FileMode.Create)
+            bmp.Save(fs, Format)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Reads a picture file into a bitmap of its own (the file stays free), by way of the file
+    ''' reader for the same reason as SavePicture.
+    ''' </summary>
+    Public Shared Function LoadPicture(ByVal fName As String) As Bitmap
+        Using ms As New MemoryStream(File.ReadAllBytes(fName)), img As Image = Image.FromStream(ms)
+            Return New Bitmap(img)
+        End Using
+    End Function
 
     Private Sub btnTextColor_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnTextColor.Click
         Dim CD As New ColorDialog
@@ -355,7 +375,7 @@ Partial Public Class fclsMain
         Dim n As Integer = Math.Max(1, Res \ 4096)
         If n = 1 Then
             Using bmp As Bitmap = CreateHeightMap(ElvData, Options, Res, WaterLim)
-                bmp.Save(fName & ".png", Imaging.ImageFormat.Png)
+                SavePicture(bmp, fName & ".png", Imaging.ImageFormat.Png)
             End Using
             Exit Sub
         End If
@@ -364,13 +384,13 @@ Partial Public Class fclsMain
             Using g As Graphics = Graphics.FromImage(Overview)
                 For Tile As Integer = 0 To n * n - 1
                     Using bmp As Bitmap = CreateHeightMap(ElvData, Options, Res, WaterLim, n * n, Tile)
-                        bmp.Save(fName & "_" & CStr(Tile) & ".png", Imaging.ImageFormat.Png)
+                        SavePicture(bmp, fName & "_" & CStr(Tile) & ".png", Imaging.ImageFormat.Png)
                         ' Tile \ n is the column from the west, Tile Mod n the row from the south.
                         g.DrawImage(bmp, (Tile \ n) * Part, (n - 1 - Tile Mod n) * Part, Part, Part)
                     End Using
                 Next
             End Using
-            Overview.Save(fName & ".png", Imaging.ImageFormat.Png)
+            SavePicture(Overview, fName & ".png", Imaging.ImageFormat.Png)
         End Using
     End Sub
 
@@ -395,7 +415,7 @@ Partial Public Class fclsMain
             For Each c As Char In Path.GetInvalidFileNameChars()
                 strName = strName.Replace(c, "_"c)
             Next
-            bmp.Save(strDir & strName & ".png", Imaging.ImageFormat.Png)
+            SavePicture(bmp, strDir & strName & ".png", Imaging.ImageFormat.Png)
             bmp.Dispose()
             Count += 1
         Next

@@ -254,9 +254,9 @@ Partial Public Class fclsMain
         Dim strMade As String = ProgramPath & "\TerrainMap\" & CampaignTable(0).TheaterName & ".png"
 
         If LastUsedOwnMap <> "" AndAlso File.Exists(LastUsedOwnMap) Then
-            bmp = New Bitmap(Image.FromFile(LastUsedOwnMap))
+            bmp = LoadPicture(LastUsedOwnMap)
         ElseIf File.Exists(strMade) Then
-            bmp = New Bitmap(Image.FromFile(strMade))
+            bmp = LoadPicture(strMade)
         Else
             NewTerrainElvLoaded = File.Exists(HeightmapFileName())
             If NewTerrainElvLoaded Then bmp = CreateHeightMap(DefaultElevationData(), 0, 2048, 0)
@@ -334,8 +334,8 @@ Partial Public Class fclsMain
         Dim bmp As Bitmap = ReadDDS(Source)
         If bmp Is Nothing Then Exit Sub
         If Size > 0 AndAlso (bmp.Width <> Size Or bmp.Height <> Size) Then bmp = New Bitmap(bmp, Size, Size)
-        Directory.CreateDirectory(Path.GetDirectoryName(Target))
-        bmp.Save(Target, Imaging.ImageFormat.Jpeg)
+        Directory.CreateDirectory(Target.Substring(0, Target.LastIndexOf("\"c)))
+        SavePicture(bmp, Target, Imaging.ImageFormat.Jpeg)
         bmp.Dispose()
     End Sub
 

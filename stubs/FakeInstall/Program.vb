@@ -129,9 +129,9 @@ Public Module Program
     Public Sub WriteDatabase(ByVal objDir As String)
         Dim cts As New List(Of S.Falcon4EntityClassType) From {
             Ct(0, 0, 0, 0, 0, -1), Ct(2, 7, 1, 1, 1, 1), Ct(3, 7, 3, 1, 2, 2), Ct(4, 7, 1, 5, 3, 3),
-            Ct(2, 6, 3, 1, 0, -1), Ct(2, 6, 3, 1, 1, -1), Ct(3, 6, 1, 5, 2, -1), Ct(4, 6, 1, 1, 3, -1),
+            Ct(2, 6, 3, 1, 0, -1), Ct(2, 6, 3, 1, 1, -1), Ct(3, 6, 1, 3, 2, -1), Ct(4, 6, 1, 1, 3, -1),
             Ct(2, 8, 1, 1, 0, -1), Ct(2, 8, 1, 1, 1, -1), Ct(2, 8, 2, 1, 2, -1),
-            Ct(3, 4, 1, 1, 0, -1), Ct(3, 4, 8, 1, 1, -1), Ct(3, 4, 6, 1, 2, -1), Ct(3, 4, 20, 1, 3, -1),
+            Ct(3, 4, 1, 1, 0, -1), Ct(3, 4, 8, 1, 1, -1), Ct(3, 4, 6, 1, 2, -1), Ct(3, 4, 21, 1, 3, -1),
             Ct(3, 2, 1, 1, 0, 0), Ct(3, 2, 2, 1, 1, 1), Ct(2, 7, 1, 1, 0, 0),
             Ct(3, 6, 2, 1, 4, -1), Ct(3, 6, 2, 2, 5, -1), Ct(3, 6, 1, 1, 6, -1), Ct(3, 6, 1, 1, 7, -1)}
         F4Database.WriteClassTable(Path.Combine(objDir, "Falcon4.ct"), cts.ToArray())

@@ -154,6 +154,24 @@ Public Class MapTests
             f.MapClick = New Point(f.ObjectiveTable(Airbases(0)).x, f.ObjectiveTable(Airbases(0)).y)
             f.ClickItemOnMap()
             Assert.Equal(f.MapClick, New Point(f.ObjectiveTable(f.selObjective).x, f.ObjectiveTable(f.selObjective).y))
+
+            ' Of all objectives, Front Line keeps the bridge alone (obj_flags bit 1), and so does a
+            ' priority of 60 (the bridge 80, the others 50).
+            Ctl(Of CheckBox)(f, "chbAllObjectives").Checked = True
+            Ctl(Of CheckBox)(f, "chbFrontLine").Checked = True
+            f.Draw()
+            Assert.Equal(1, f.TotalMapObjCount)
+            Ctl(Of CheckBox)(f, "chbFrontLine").Checked = False
+            Ctl(Of TrackBar)(f, "trbPriority").Value = 60
+            f.Draw()
+            Assert.Equal(1, f.TotalMapObjCount)
+
+            ' Squadrons by role: Fighter shows the Counter Air MiG-29s, not the Ground Attack F-16s.
+            Ctl(Of CheckBox)(f, "chbSquadrons").Checked = True
+            Ctl(Of CheckBox)(f, "chbFighter").Checked = True
+            Ctl(Of CheckBox)(f, "chbAttack").Checked = False
+            Assert.True(f.UnitShown(5))
+            Assert.False(f.UnitShown(4))
         End Using
         Directory.Delete(Root, True)
     End Sub

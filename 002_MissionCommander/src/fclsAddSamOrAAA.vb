@@ -415,6 +415,8 @@ Public Class fclsAddSamOrAAA
 
                                 ' Create Bat. (byteType, byteCountry, shortName, shortObject, longX, longY, blnHasForces)
                                 Battalion = fclsMain.CreateBattalion(BatType, Country, NameId, fclsMain.ObjectiveTable(index).id, X, Y, False)
+                                ' -1: no type chosen, nothing is added; the message tells how many were.
+                                If Battalion = -1 Then Exit For
 
                                 'set the order point mission
                                 fclsMain.BattalionTable(Battalion).orders = 9
@@ -471,6 +473,7 @@ Public Class fclsAddSamOrAAA
 
                                 ' Create Bat. (byteType, byteCountry, shortName, shortObject, longX, longY, blnHasForces)
                                 Battalion = fclsMain.CreateBattalion(BatType, Country, NameId, fclsMain.ObjectiveTable(index).id, X, Y, False)
+                                If Battalion = -1 Then Exit For
 
                                 'set the order point mission
                                 fclsMain.BattalionTable(Battalion).orders = 9

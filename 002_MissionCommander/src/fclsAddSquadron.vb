@@ -364,9 +364,11 @@ Partial Public Class fclsAddSquadron
     ''' to 1234.
     ''' </summary>
     Private Sub mxtName_TextChanged(sender As Object, e As EventArgs) Handles mxtName.TextChanged
-        If IsNumeric(mxtName.Text) Then
-            lblNameInfo.Text = L.GetNumExt(CInt(mxtName.Text))
-            SquadNameId = CShort(mxtName.Text)
+        ' Under Mono, Text still holds the prompt characters ("1___") while TextChanged runs.
+        Dim strName As String = mxtName.Text.Replace(mxtName.PromptChar, "")
+        If IsNumeric(strName) Then
+            lblNameInfo.Text = L.GetNumExt(CInt(strName))
+            SquadNameId = CShort(strName)
         Else
             lblNameInfo.Text = ""
             SquadNameId = 1234

@@ -796,10 +796,12 @@ Public Class fclsAddTaskforce
         Return blnInTime
     End Function
     Private Sub mxtName_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles mxtName.TextChanged
-        If IsNumeric(mxtName.Text) Then
-            lblNameInfo.Text = L.GetNumExt(CInt(mxtName.Text))
+        ' Under Mono, Text still holds the prompt characters ("1___") while TextChanged runs.
+        Dim strName As String = mxtName.Text.Replace(mxtName.PromptChar, "")
+        If IsNumeric(strName) Then
+            lblNameInfo.Text = L.GetNumExt(CInt(strName))
             ' The "0000" mask limits input to four digits, so CShort cannot overflow here.
-            m_NameId = CShort(mxtName.Text)
+            m_NameId = CShort(strName)
         Else
             lblNameInfo.Text = ""
             ' Empty input falls back to 1234, the same default Load uses.

@@ -314,7 +314,7 @@ Partial Public Class fclsMain
                                              .VehicleDataEntries = VehicleDataEntries, .ObjectiveTable = ObjectiveTable, _
                                              .TaskForceTable = TaskForceTable, .OffMapAbList = OffMapAbList, _
                                              .YearOn = blnYearOn, .YearSelected = YearSelected}
-        If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
+        If ShowAddDialog(frm) = Windows.Forms.DialogResult.OK Then
             blnYearOn = frm.YearOn
             YearSelected = frm.YearSelected
             CreateSquadron(frm.Type, frm.Country, frm.SquadNameId, frm.SquadPatch, frm.Airbase, frm.X, frm.Y)
@@ -328,7 +328,8 @@ Partial Public Class fclsMain
         Dim frm As New fclsAddBattalion With {.classTableEntries = classTableEntries, .UnitDataEntries = UnitDataEntries, _
                                               .VehicleDataEntries = VehicleDataEntries, .ObjectiveTable = ObjectiveTable, _
                                               .YearOn = blnYearOn, .YearSelected = YearSelected}
-        If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
+        AtSelectedObjective(frm)
+        If ShowAddDialog(frm) = Windows.Forms.DialogResult.OK Then
             blnYearOn = frm.YearOn
             YearSelected = frm.YearSelected
             Dim Nr As Integer = CreateBattalion(frm.Type, frm.Country, CShort(frm.NameId), frm.Objective, frm.X, frm.Y, False)
@@ -346,7 +347,8 @@ Partial Public Class fclsMain
     Private Sub btnAddBrigade_Click(sender As Object, e As EventArgs) Handles btnAddBrigade.Click
         ' The dialog creates the brigade and its battalions itself when OK is pressed.
         Dim frm As New fclsAddBrigade With {.YearOn = blnYearOn, .YearSelected = YearSelected}
-        If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
+        AtSelectedObjective(frm)
+        If ShowAddDialog(frm) = Windows.Forms.DialogResult.OK Then
             blnYearOn = frm.YearOn
             YearSelected = frm.YearSelected
             BuildDivisionData()
@@ -356,11 +358,32 @@ Partial Public Class fclsMain
         frm.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' Shows an add dialog. While it is open its own map takes the map clicks: the main window's
+    ''' Deactivate, which clears MainMapFocused, does not come where no window manager runs.
+    ''' </summary>
+    Private Function ShowAddDialog(ByVal frm As Form) As DialogResult
+        MainMapFocused = False
+        ShowAddDialog = frm.ShowDialog()
+        MainMapFocused = True
+    End Function
+
+    ''' <summary>
+    ''' An add dialog opened from the objective menu starts at the objective picked there
+    ''' (selObjective): its ByMap mode takes the objective, its owner and its place.
+    ''' </summary>
+    Private Sub AtSelectedObjective(ByVal frm As Object)
+        If selObjective < 0 Or selObjective >= ObjectiveTable.Length Then Exit Sub
+        frm.ByMap = 1
+        frm.Objective = ObjectiveTable(selObjective).id
+    End Sub
+
     Private Sub btnAddTaskforce_Click(sender As Object, e As EventArgs) Handles btnAddTaskforce.Click
         Dim frm As New fclsAddTaskforce With {.classTableEntries = classTableEntries, .UnitDataEntries = UnitDataEntries, _
                                               .VehicleDataEntries = VehicleDataEntries, .ObjectiveTable = ObjectiveTable, _
-                                              .TaskForceTable = TaskForceTable, .YearOn = blnYearOn, .YearSelected = YearSelected}
-        If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                                              .TaskForceTable = TaskForceTable, .YearOn = blnYearOn, .YearSelected = YearSelected, _
+                                              .NameId = CInt(FreeTaskForceName(1))}
+        If ShowAddDialog(frm) = Windows.Forms.DialogResult.OK Then
             blnYearOn = frm.YearOn
             YearSelected = frm.YearSelected
             CreateTaskForce(frm.Type, frm.Country, CShort(frm.NameId), frm.X, frm.Y)

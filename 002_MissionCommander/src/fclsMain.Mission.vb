@@ -247,8 +247,10 @@ Partial Public Class fclsMain
         strLastFile = strFileName
         IsTeNew = (Path.GetFileName(strFileName).ToLowerInvariant() = "te_new.tac")
         blnMissionLoaded = True
-        ' The objective buttons are for a saveX.cam or the te_new.tac, as lblObjButtonsInfo says.
-        btnAddObj.Enabled = IsTeNew Or Path.GetFileName(strFileName).ToLowerInvariant() Like "save*.cam"
+        ' A saveX.cam or the te_new.tac is a scenario; the objective buttons are for these, as
+        ' lblObjButtonsInfo says.
+        IsScenario = IsTeNew Or Path.GetFileName(strFileName).ToLowerInvariant() Like "save*.cam"
+        btnAddObj.Enabled = IsScenario
         btnDeleteObj.Enabled = btnAddObj.Enabled
         btnDeleteAllObj.Enabled = btnAddObj.Enabled
 
@@ -629,6 +631,7 @@ Partial Public Class fclsMain
         ReDim CallsignTable(-1)
         OrigFileName = ""
         IsTeNew = False
+        IsScenario = False
         blnMissionLoaded = False
     End Sub
 

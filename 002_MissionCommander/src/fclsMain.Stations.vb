@@ -1,4 +1,5 @@
 Imports BMSUtils.F4Structs
+Imports System.IO
 
 Namespace MissionCommander
 Partial Public Class fclsMain
@@ -93,6 +94,68 @@ Partial Public Class fclsMain
             StationIls = Station.StatlionsIls
             FillStations34()
         End If
+    End Sub
+
+    ''' <summary>
+    ''' The stations are read when their tab is first shown.
+    ''' </summary>
+    Private Sub tabStationIls_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabStationIls.Enter
+        If StationIls.Length = 0 Then ReadStations(campaigndir & "Station+Ils.dat")
+        FillStations34()
+    End Sub
+
+    Private Sub btnSaveStations_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSaveStations.Click
+        StationComments = txtStationComments.Text
+        SaveStations(campaigndir & "Station+Ils.dat")
+        MessageBox.Show(campaigndir & "Station+Ils.dat Saved OK", "Message", MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    ''' <summary>
+    ''' Reads the station file into StationIls: the "#" lines before the first station are the
+    ''' file's comments (StationComments); a station line holds CampId, TACAN channel, band,
+    ''' callsign, range and type, UHF, VHF, GND, APP, LSO, OPS and ATIS in kHz, ILS 1 to 4 in
+    ''' 10 kHz and the tower, ground, approach and ATIS sound fragments, split by tabs or spaces,
+    ''' then "#" Comment1 and "#" Comment2. Lines with fewer fields are skipped.
+    ''' </summary>
+    Public Sub ReadStations(ByVal fName As String)
+        ReDim StationIls(-1)
+        StationComments = ""
+        If Not File.Exists(fName) Then Exit Sub
+        For Each strLine As String In File.ReadAllLines(fName)
+            Dim Parts As String() = strLine.Split("#"c)
+            Dim v As String() = Parts(0).Split(New Char() {" "c, CChar(vbTab)}, StringSplitOptions.RemoveEmptyEntries)
+            If v.Length = 0 And StationIls.Length = 0 And Parts.Length > 1 Then
+                StationComments = StationComments & strLine & vbCrLf
+            ElseIf v.Length >= 21 Then
+                Dim f As Integer() = Array.ConvertAll(v, Function(x) If(IsNumeric(x), CInt(x), 0))
+                Dim S As Stations
+                S.CampId = f(0) : S.TCN_Channel = f(1) : S.TCN_Band = v(2) : S.TCN_Callsign = f(3) : S.TCN_Range = f(4) : S.TCN_Type = f(5)
+                S.UHF = f(6) : S.VHF = f(7) : S.GroundUHF = f(8) : S.ApproachUHF = f(9) : S.LsoUHF = f(10) : S.OpsUHF = f(11) : S.ATIS_freq_VHF = f(12)
+                S.ILS_1 = f(13) : S.ILS_2 = f(14) : S.ILS_3 = f(15) : S.ILS_4 = f(16)
+                S.towerFrag = f(17) : S.groundFrag = f(18) : S.approachFrag = f(19) : S.atisFrag = f(20)
+                S.Comment1 = If(Parts.Length > 1, Parts(1).Trim(), "")
+                S.Comment2 = If(Parts.Length > 2, Parts(2).Trim(), "")
+                Array.Resize(StationIls, StationIls.Length + 1)
+                StationIls(StationIls.Length - 1) = S
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Writes StationComments (each line as a "#" line) and StationIls in the layout ReadStations
+    ''' reads, one station a line.
+    ''' </summary>
+    Public Sub SaveStations(ByVal fName As String)
+        Dim Lines As New List(Of String)
+        For Each strLine As String In If(StationComments, "").Split(New String() {vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries)
+            Lines.Add(If(strLine.TrimStart().StartsWith("#"), strLine, "# " & strLine))
+        Next
+        For Each S As Stations In StationIls
+            Lines.Add(String.Join(vbTab, New Object() {S.CampId, S.TCN_Channel, S.TCN_Band, S.TCN_Callsign, S.TCN_Range, S.TCN_Type,
+                      S.UHF, S.VHF, S.GroundUHF, S.ApproachUHF, S.LsoUHF, S.OpsUHF, S.ATIS_freq_VHF, S.ILS_1, S.ILS_2, S.ILS_3, S.ILS_4,
+                      S.towerFrag, S.groundFrag, S.approachFrag, S.atisFrag}) & vbTab & "# " & S.Comment1 & vbTab & "# " & S.Comment2)
+        Next
+        File.WriteAllLines(fName, Lines)
     End Sub
 
     Private Sub btnShowDoubleReport_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnShowDoubleReport.Click

@@ -7,6 +7,14 @@ Partial Public Class fclsMain
 #Region "Stats checks"
 
     ''' <summary>
+    ''' GO shows the statistics checks (Hide Me group), in front of the statistics tabs it overlaps.
+    ''' </summary>
+    Private Sub btnStatGo_Click(sender As Object, e As EventArgs) Handles btnStatGo.Click
+        grpExtraHide.Visible = True
+        grpExtraHide.BringToFront()
+    End Sub
+
+    ''' <summary>
     ''' The round trip of btnUniCt for the vehicles: a vehicle's Index picks a class-table row, that
     ''' row's dataType names a vehicle, and that vehicle's Index should lead back to the row.
     ''' </summary>

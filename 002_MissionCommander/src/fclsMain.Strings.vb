@@ -36,6 +36,42 @@ Partial Public Class fclsMain
         End If
     End Sub
 
+    ''' <summary>
+    ''' Adds a string at the end of the list; an empty answer (or Cancel) adds nothing.
+    ''' </summary>
+    Private Sub btnAddStrings_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAddStrings.Click
+        Dim strText As String = InputBox("Text of string " & StringText.Length, "Add")
+        If strText = "" Then Exit Sub
+        Array.Resize(StringText, StringText.Length + 1)
+        StringText(StringText.Length - 1) = strText
+        FillTextStrings()
+        dgvText.CurrentCell = dgvText(0, StringText.Length - 1)
+    End Sub
+
+    ''' <summary>
+    ''' Edits the selected string; an empty answer (or Cancel) keeps it.
+    ''' </summary>
+    Private Sub btnEditTextStrings_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEditTextStrings.Click
+        If dgvText.CurrentCell Is Nothing Then Exit Sub
+        Dim Nr As Integer = dgvText.CurrentCell.RowIndex
+        Dim strText As String = InputBox("Text of string " & Nr, "Edit", StringText(Nr))
+        If strText = "" Then Exit Sub
+        StringText(Nr) = strText
+        FillTextStrings()
+        dgvText.CurrentCell = dgvText(0, Nr)
+    End Sub
+
+    ''' <summary>
+    ''' Deletes the selected string; the strings after it move up one place.
+    ''' </summary>
+    Private Sub btnDeleteStrings_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDeleteStrings.Click
+        If dgvText.CurrentCell Is Nothing Then Exit Sub
+        Dim Texts As New List(Of String)(StringText)
+        Texts.RemoveAt(dgvText.CurrentCell.RowIndex)
+        StringText = Texts.ToArray()
+        FillTextStrings()
+    End Sub
+
     Private Sub btnSaveTextStrings_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSaveTextStrings.Click
         SaveTextStrings()
     End Sub

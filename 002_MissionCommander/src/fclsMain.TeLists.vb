@@ -292,6 +292,130 @@ Partial Public Class fclsMain
     ''' </summary>
     Public TextIds(-1) As TextId
 
+    ''' <summary>
+    ''' The TE planes list is read when its tab is first shown.
+    ''' </summary>
+    Private Sub tabTePlanes_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabTePlanes.Enter
+        If TePlanes.Length = 0 Then TePlanes = ReadTePlanes(campaigndir & "TePlanes.lst")
+        FillTePlanes()
+    End Sub
+
+    Private Sub btnReloadTePlanes_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnReloadTePlanes.Click
+        TePlanes = ReadTePlanes(campaigndir & "TePlanes.lst")
+        FillTePlanes()
+    End Sub
+
+    Private Sub btnSaveTePlanes_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSaveTePlanes.Click
+        SaveTePlanes(campaigndir & "TePlanes.lst")
+        MessageBox.Show(campaigndir & "TePlanes.lst Saved OK", "Message", MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    Private Sub btnAddTePlane_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAddTePlane.Click, ToolStripMenuItem9.Click
+        OpenTePlane(True, -1)
+    End Sub
+
+    Private Sub ToolStripMenuItem8_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem8.Click
+        If dgvTePlanes.CurrentCell IsNot Nothing Then OpenTePlane(False, dgvTePlanes.CurrentCell.RowIndex)
+    End Sub
+
+    Private Sub btnDeleteTePlane_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDeleteTePlane.Click, ToolStripMenuItem10.Click
+        If dgvTePlanes.CurrentCell Is Nothing Then Exit Sub
+        Dim Planes As New List(Of BMSUtils.F4Structs.TePlanes)(TePlanes)
+        Planes.RemoveAt(dgvTePlanes.CurrentCell.RowIndex)
+        TePlanes = Planes.ToArray()
+        FillTePlanes()
+    End Sub
+
+    Private Sub dgvTePlanes_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgvTePlanes.MouseDoubleClick
+        Dim Row As Integer = dgvTePlanes.HitTest(e.X, e.Y).RowIndex
+        If Row <> -1 Then OpenTePlane(False, Row)
+    End Sub
+
+    ''' <summary>
+    ''' A right click on a row selects it and opens the TE planes menu (Open, Add, Delete).
+    ''' </summary>
+    Private Sub dgvTePlanes_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgvTePlanes.MouseClick
+        Dim Row As Integer = dgvTePlanes.HitTest(e.X, e.Y).RowIndex
+        If e.Button <> Windows.Forms.MouseButtons.Right Or Row = -1 Then Exit Sub
+        dgvTePlanes.CurrentCell = dgvTePlanes(0, Row)
+        cmsTePlanes.Show(dgvTePlanes, e.Location)
+    End Sub
+
+    ''' <summary>
+    ''' Opens fclsChangeTePlane on entry Nr, or on a new entry with the next free id when blnAdd,
+    ''' and takes the list back after OK.
+    ''' </summary>
+    Private Sub OpenTePlane(ByVal blnAdd As Boolean, ByVal Nr As Integer)
+        Dim frm As New fclsChangeTePlane
+        frm.AddNew = blnAdd
+        frm.Nr = Nr
+        frm.Ct = -1
+        frm.FreeId = GetTePlanesFreeId
+        frm.TePlanes = TePlanes
+        frm.classTableEntries = classTableEntries
+        frm.UnitDataEntries = UnitDataEntries
+        frm.VehicleDataEntries = VehicleDataEntries
+        If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            TePlanes = frm.TePlanes
+            FillTePlanes()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Reads a TE planes list: one plane a line as "Type SubType Specific UnitSubType ID TextId
+    ''' UnitIcon // Name", split by tabs or spaces, the form SaveTePlanes writes. Lines without
+    ''' seven numbers are skipped.
+    ''' </summary>
+    Public Function ReadTePlanes(ByVal fName As String) As BMSUtils.F4Structs.TePlanes()
+        Dim Planes As New List(Of BMSUtils.F4Structs.TePlanes)
+        lblTePlaneFile.Text = fName
+        If Not File.Exists(fName) Then Return Planes.ToArray()
+        For Each strLine As String In File.ReadAllLines(fName)
+            Dim intComment As Integer = strLine.IndexOf("//")
+            Dim v As String() = If(intComment >= 0, strLine.Substring(0, intComment), strLine).Split(New Char() {" "c, CChar(vbTab)}, StringSplitOptions.RemoveEmptyEntries)
+            If v.Length >= 7 AndAlso v.Take(7).All(Function(x) IsNumeric(x)) Then
+                Dim P As BMSUtils.F4Structs.TePlanes
+                P.Type = CByte(v(0)) : P.SubType = CByte(v(1)) : P.Specific = CByte(v(2)) : P.UnitSubType = CByte(v(3))
+                P.ID = CInt(v(4)) : P.textId = CInt(v(5)) : P.UnitIcon = CInt(v(6))
+                P.Name = If(intComment >= 0, strLine.Substring(intComment + 2).Trim(), "")
+                Planes.Add(P)
+            End If
+        Next
+        Return Planes.ToArray()
+    End Function
+
+    ''' <summary>
+    ''' Writes TePlanes to fName in the layout ReadTePlanes reads.
+    ''' </summary>
+    Public Sub SaveTePlanes(ByVal fName As String)
+        Dim Lines As New List(Of String) From {"// Type SubType Specific UnitSubType ID TextId UnitIcon // Name"}
+        For Each P As BMSUtils.F4Structs.TePlanes In TePlanes
+            Lines.Add(String.Join(vbTab, New Object() {P.Type, P.SubType, P.Specific, P.UnitSubType, P.ID, P.textId, P.UnitIcon}) & vbTab & "// " & P.Name)
+        Next
+        File.WriteAllLines(fName, Lines)
+    End Sub
+
+    ''' <summary>
+    ''' Lists TePlanes in dgvTePlanes: number, name, class bytes, the aircraft the database has for
+    ''' them, unit sub type, id, text name and the unit icon.
+    ''' </summary>
+    Private Sub FillTePlanes()
+        dgvTePlanes.Rows.Clear()
+        For i As Integer = 0 To TePlanes.Length - 1
+            Dim P As BMSUtils.F4Structs.TePlanes = TePlanes(i)
+            Dim strVeh As String = ""
+            For ct As Integer = 0 To If(classTableEntries Is Nothing, -1, classTableEntries.Length - 1)
+                Dim c As Byte() = classTableEntries(ct).vuClassData.classInfo_
+                Dim VehIdx As Integer = classTableEntries(ct).dataType
+                If c(0) = 2 And c(1) = 7 And c(2) = P.Type And c(3) = P.SubType And c(4) = P.Specific And VehIdx >= 0 And VehIdx < VehicleDataEntries.Length Then
+                    strVeh = L.FixName(New String(VehicleDataEntries(VehIdx).Name))
+                    Exit For
+                End If
+            Next
+            dgvTePlanes.Rows.Add(i, P.Name, P.Type, P.SubType, P.Specific, strVeh, P.UnitSubType, P.ID, GetTextName(P.textId), P.UnitIcon, GetPlaneIcon(P.UnitIcon, 2, 0))
+        Next
+    End Sub
+
     Private Sub btnNextFreeId_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNextFreeId.Click
         MessageBox.Show("Next free ID: " & GetTePlanesFreeId, "Message", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub

@@ -812,7 +812,7 @@ Public Class fclsStation
                                     FirstItem = m_PtHeaderDataEntries(i).first
                                     NofItems = m_PtHeaderDataEntries(i).count
 
-                                    For n = FirstItem To FirstItem + NofItems
+                                    For n = FirstItem To FirstItem + NofItems - 1
                                         If m_PtDataEntriesExtended(n).type = 8 AndAlso RwyPtNr < 4 Then
                                             Rwys(k).RwyPt(RwyPtNr).FeetX = m_PtDataEntriesExtended(n).xOffset
                                             Rwys(k).RwyPt(RwyPtNr).FeetY = m_PtDataEntriesExtended(n).yOffset

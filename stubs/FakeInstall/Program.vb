@@ -3,7 +3,8 @@
 ' files), theater.lst with one .tdf, the class table Falcon4.ct and the data files beside it (a
 ' few aircraft, a ground unit, a ship, weapons, an airbase and a few other objectives, written
 ' through BMSUtils.F4Database), the model header KoreaObj.hdr, the unit icon bundles of the art
-' folder, the training mission te_new.tac of the campaign folder (TeMission.vb), the new terrain
+' folder, the training mission te_new.tac and the station, TE unit and TE planes lists of the
+' campaign folder (TeMission.vb, WriteLists), the new terrain
 ' files of the theater's terrain folder (Terrain.vb), and the install's registry key (Mono keeps
 ' the registry in a file).
 ' Usage: FakeInstall.exe <folder> [registry key, default 4.32: the version the program takes for an
@@ -57,6 +58,7 @@ Public Module Program
         WriteDatabase(objDir)
         WriteIcons(Path.Combine(data, "art", "resource"))
         TeMission.WriteTeNew(Path.Combine(data, "Campaign", "Save"))
+        WriteLists(Path.Combine(data, "Campaign", "Save"))
         Terrain.WriteTerrain(Path.Combine(data, "terrdata", "korea"))
         ' The program names these folders in other cases too ("Data\Terrdata\..." for theater.lst),
         ' which a Windows file system does not tell apart; on Linux links stand for them.
@@ -154,8 +156,10 @@ Public Module Program
         For i As Integer = 3 To 63 : wl.WeaponID(i) = -1 : Next
         F4Database.WriteWeaponListData(Path.Combine(objDir, "Falcon4.wld"), {wl})
 
+        Dim airbase As S.ObjClassDataType = Objective(11, "Airbase", 0, 2)
+        airbase.PtDataIndex = 0
         F4Database.WriteObjectData(Path.Combine(objDir, "Falcon4.ocd"), {
-            Objective(11, "Airbase", 0, 2), Objective(12, "City", 2, 0), Objective(13, "Bridge", 2, 0), Objective(14, "Radar Station", 2, 0)})
+            airbase, Objective(12, "City", 2, 0), Objective(13, "Bridge", 2, 0), Objective(14, "Radar Station", 2, 0)})
         F4Database.WriteFeatureData(Path.Combine(objDir, "Falcon4.fcd"), {
             New S.FeatureClassDataType With {.Index = 15, .Name = Chars("Runway"), .HitPoints = 500},
             New S.FeatureClassDataType With {.Index = 16, .Name = Chars("Hangar"), .HitPoints = 200}})
@@ -167,9 +171,7 @@ Public Module Program
         Dim ssd(999) As Byte
         For i As Integer = 0 To 2 : ssd(i) = 40 : Next
         F4Database.WriteSquadronStores(Path.Combine(objDir, "Falcon4.ssd"), {ssd})
-        F4Database.WritePtHeaders(Path.Combine(objDir, "Falcon4.phd"), New S.PtHeaderDataType() {})
-        F4Database.WritePtData(Path.Combine(objDir, "Falcon4.pd"), New S.PtDataType() {})
-        F4Database.WritePtDataExtended(Path.Combine(objDir, "Falcon4.pdx"), New S.PtDataTypeExtended() {})
+        WritePoints(objDir)
 
         ' One model per vehicle, each with one LOD in KoreaObj.lod.
         Dim hdr As New S.HDR With {.Version = 1}
@@ -182,6 +184,53 @@ Public Module Program
         Next
         F4Database.WriteHDR(Path.Combine(objDir, "KoreaObj.hdr"), hdr)
         File.WriteAllBytes(Path.Combine(objDir, "KoreaObj.lod"), New Byte(3999) {})
+    End Sub
+
+    ''' <summary>
+    ''' The airbase's point data (its PtDataIndex is 0): one runway, Prio 0, as two runway headers
+    ''' (type 1, heading 45 and 225, each with a touch-down and a take-off point) and a corner
+    ''' header (type 8, four corners), the last with nextHeader 0.
+    ''' </summary>
+    Private Sub WritePoints(ByVal objDir As String)
+        Dim hdr(2) As S.PtHeaderDataType
+        For i As Integer = 0 To 2
+            hdr(i).features = New Byte(4) {}
+            hdr(i).type = CByte(If(i = 2, 8, 1))
+            hdr(i).count = CByte(If(i = 2, 4, 2))
+            hdr(i).first = CShort(2 * i)
+            hdr(i).data = CShort(If(i = 1, 225, 45))
+            hdr(i).nextHeader = CShort(If(i = 2, 0, i + 1))
+        Next
+        Dim pts(7) As S.PtDataTypeExtended
+        For i As Integer = 0 To 7
+            Dim x As Single = If(i < 4, If(i Mod 4 < 2, -3000, 3000), If(i < 6, -4000, 4000))
+            pts(i).xOffset = x : pts(i).yOffset = If(i >= 4 And i Mod 2 = 1, 150, -150) + x
+            pts(i).type = If(i < 4, 1 + i Mod 2, 8)
+        Next
+        F4Database.WritePtHeaders(Path.Combine(objDir, "Falcon4.phd"), hdr)
+        F4Database.WritePtData(Path.Combine(objDir, "Falcon4.pd"), Array.ConvertAll(pts, Function(p) New S.PtDataType With {.xOffset = p.xOffset, .yOffset = p.yOffset, .type = CByte(p.type)}))
+        F4Database.WritePtDataExtended(Path.Combine(objDir, "Falcon4.pdx"), pts)
+    End Sub
+
+    ''' <summary>
+    ''' The campaign folder's lists: the station file Station+Ils.dat (the two airbases of
+    ''' te_new.tac, CampId 4 and 5), the TE ground and naval unit lists, the TE planes list and a
+    ''' mission data file (a default team and team 1), in the layouts the program reads.
+    ''' </summary>
+    Public Sub WriteLists(ByVal campaignDir As String)
+        File.WriteAllLines(Path.Combine(campaignDir, "Station+Ils.dat"), {
+            "# Stations of the stand-in theater",
+            "4" & vbTab & "22" & vbTab & "X" & vbTab & "0" & vbTab & "150" & vbTab & "0" & vbTab & "292300" & vbTab & "126200" & vbTab & "275800" & vbTab &
+            "0" & vbTab & "0" & vbTab & "0" & vbTab & "0" & vbTab & "10990" & vbTab & "10990" & vbTab & "0" & vbTab & "0" & vbTab & "0" & vbTab & "0" & vbTab & "0" & vbTab & "0" & vbTab & "# Alpha Airbase" & vbTab & "# ",
+            "5" & vbTab & "44" & vbTab & "Y" & vbTab & "0" & vbTab & "150" & vbTab & "0" & vbTab & "308400" & vbTab & "127400" & vbTab & "0" & vbTab &
+            "0" & vbTab & "0" & vbTab & "0" & vbTab & "0" & vbTab & "11030" & vbTab & "0" & vbTab & "0" & vbTab & "0" & vbTab & "0" & vbTab & "0" & vbTab & "0" & vbTab & "0" & vbTab & "# Bravo Airbase" & vbTab & "# "})
+        File.WriteAllLines(Path.Combine(campaignDir, "teunits.lst"), {"// Side SubType Specific", "3" & vbTab & "5" & vbTab & "1", "4" & vbTab & "1" & vbTab & "1"})
+        File.WriteAllLines(Path.Combine(campaignDir, "tenavalunits.lst"), {"// Side SubType Specific", "5" & vbTab & "1" & vbTab & "1"})
+        File.WriteAllLines(Path.Combine(campaignDir, "TePlanes.lst"), {"// Type SubType Specific UnitSubType ID TextId UnitIcon // Name",
+            "1" & vbTab & "1" & vbTab & "1" & vbTab & "1" & vbTab & "1" & vbTab & "1" & vbTab & "10065" & vbTab & "// MiG-29"})
+        File.WriteAllText(Path.Combine(campaignDir, "MissionData.xml"),
+            "<MissionData><Team Num=""-1""><AMIS_BARCAP><LoiterTime>30</LoiterTime><MisStrength>2</MisStrength></AMIS_BARCAP></Team>" &
+            "<Team Num=""1""><AMIS_BARCAP><LoiterTime>10</LoiterTime><MisStrength>4</MisStrength></AMIS_BARCAP></Team></MissionData>")
     End Sub
 
     ''' <summary>

@@ -171,7 +171,7 @@ Public Class ListsAndStringsTests
     End Sub
 
     <Fact>
-    Public Sub OpenMission_ReadsObjStringsAndAnAirbaseWithoutPointsHasNoRunways()
+    Public Sub OpenMission_ReadsObjStringsRunwaysAndTheStationFile()
         Dim strRoot As String = Path.Combine(m_Dir, "install")
         FakeInstall.Program.WriteInstall(strRoot)
         Dim strDir As String = FakeInstall.Program.ProgramPathOf(strRoot)
@@ -185,8 +185,17 @@ Public Class ListsAndStringsTests
             f.OpenMission(f.campaigndir & FakeInstall.TeMission.FILE_NAME)
             Assert.Equal("Alpha Airbase", f.ObjectsText(1))
             Assert.Equal(6, Ctl(Of DataGridView)(f, "dgvObjText").Rows.Count)
-            ' The stand-in's airbase has runway class but PtDataIndex -1: no runways, no fault.
-            Assert.Empty(f.GetRwys(4))
+            ' The stand-in's airbase: one runway as two ends, headings 45 and 225.
+            Assert.Equal({"05", "23"}, f.GetRwys(4).Select(Function(r) f.GetRwyName(r.Heading, r.LtRt)).ToArray())
+            ' The station file reads back what SaveStations writes.
+            f.ReadStations(f.campaigndir & "Station+Ils.dat")
+            Assert.Equal({4, 5}, f.StationIls.Select(Function(x) x.CampId).ToArray())
+            Assert.Equal({292300, 10990, 11030}, {f.StationIls(0).UHF, f.StationIls(0).ILS_2, f.StationIls(1).ILS_1})
+            Assert.Equal("Alpha Airbase", f.StationIls(0).Comment1)
+            Dim Read As fclsMain.Stations() = f.StationIls
+            f.SaveStations(m_Dir & "st.dat")
+            f.ReadStations(m_Dir & "st.dat")
+            Assert.Equal(Read, f.StationIls)
         End Using
     End Sub
 

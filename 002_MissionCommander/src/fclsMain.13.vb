@@ -360,7 +360,7 @@ Partial Public Class fclsMain
       UnitNr = GetTeUnitNr(UnitCategory, Domain, TeNavalUnits(i).SubType, TeNavalUnits(i).Specific)
       ' If the lookup fails, the stored Name is kept and the description cell is left empty.
       If UnitNr >= 0 And UnitNr < UnitDataEntries.Length Then
-        TeNavalUnits(i).Name = New String(UnitDataEntries(UnitNr).Name) & " - " & GetTeUnitVehName(UnitNr)
+        TeNavalUnits(i).Name = L.FixName(New String(UnitDataEntries(UnitNr).Name)) & " - " & GetTeUnitVehName(UnitNr)
         UnitDesc = UnitDataEntries(UnitNr).Description
       End If
       dgvTeNavalUnits.Rows.Add(i, Unit, TeNavalUnits(i).SubType, TeNavalUnits(i).Specific, UnitNr, TeNavalUnits(i).Name, UnitDesc)

@@ -126,7 +126,7 @@ Partial Public Class fclsMain
             Dim UnitDesc As String = ""
             Dim UnitNr As Integer = GetTeUnitNr(3, 1, TeUnits(i).SubType, TeUnits(i).Specific)
             If UnitNr >= 0 And UnitNr < UnitDataEntries.Length Then
-                Name = New String(UnitDataEntries(UnitNr).Name) & " - " & GetTeUnitVehName(UnitNr)
+                Name = L.FixName(New String(UnitDataEntries(UnitNr).Name)) & " - " & GetTeUnitVehName(UnitNr)
                 InService = GetUnitInServiceDate(UnitDataEntries(UnitNr).Index)
                 UnitDesc = UnitDataEntries(UnitNr).Description
             End If
@@ -293,9 +293,10 @@ Partial Public Class fclsMain
     Public TextIds(-1) As TextId
 
     ''' <summary>
-    ''' The TE planes list is read when its tab is first shown.
+    ''' The TE planes list (the first page of the Units / Planes tab) is read when the tab is first
+    ''' shown.
     ''' </summary>
-    Private Sub tabTePlanes_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabTePlanes.Enter
+    Private Sub tabPlanes_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabPlanes.Enter
         If TePlanes.Length = 0 Then TePlanes = ReadTePlanes(campaigndir & "TePlanes.lst")
         FillTePlanes()
     End Sub

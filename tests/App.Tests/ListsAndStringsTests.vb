@@ -112,6 +112,17 @@ Public Class ListsAndStringsTests
     End Sub
 
     <Fact>
+    Public Sub TePlanes_SavedListReadsBack()
+        Using f As New fclsMain
+            ReDim f.TePlanes(0)
+            f.TePlanes(0) = New BMSUtils.F4Structs.TePlanes With {.ID = 7, .Name = "F-16C Block 50", .Type = 1, .SubType = 2, .Specific = 3, .textId = 40, .UnitIcon = 10070, .UnitSubType = 8}
+            f.SaveTePlanes(m_Dir & "TePlanes.lst")
+            File.AppendAllText(m_Dir & "TePlanes.lst", "1 2 x 4 5 6 7 // not a plane" & vbNewLine)
+            Assert.Equal(f.TePlanes, f.ReadTePlanes(m_Dir & "TePlanes.lst"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TextStrings_TxtExportImportAndIdxWchRoundTrip()
         Using f As New fclsMain
             f.campaigndir = m_Dir

@@ -98,6 +98,7 @@ Partial Public Class fclsWaypoints
     ''' </summary>
     Public Sub New()
         InitializeComponent()
+        m_Editor = New FlightWaypointEditor(Me)
     End Sub
 
 #End Region

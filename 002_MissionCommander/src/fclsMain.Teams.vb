@@ -703,26 +703,16 @@ Partial Public Class fclsMain
 
 #Region "Ground action start time"
     Private Sub lblGndStartTimeDay_Click(sender As Object, e As EventArgs) Handles lblGndStartTimeDay.Click
-        lblGndStartTimeDay.ForeColor = TimeColor
-        lblGndStartTimeHour.ForeColor = Color.Black
-        lblGndStartTimeMin.ForeColor = Color.Black
-        lblGndStartTimeSec.ForeColor = Color.Black
-        numGndStartTime.Minimum = 1
-        numGndStartTime.Maximum = 15
-        numGndStartTime.Value = lblGndStartTimeDay.Text
-        numGndStartTime.Focus()
+        SelectTimeField(lblGndStartTimeDay, GndStartTimeFields(), TimeColor, numGndStartTime, 1, 15)
     End Sub
 
     Private Sub lblGndStartTimeHour_Click(sender As Object, e As EventArgs) Handles lblGndStartTimeHour.Click
-        lblGndStartTimeDay.ForeColor = Color.Black
-        lblGndStartTimeHour.ForeColor = TimeColor
-        lblGndStartTimeMin.ForeColor = Color.Black
-        lblGndStartTimeSec.ForeColor = Color.Black
-        numGndStartTime.Minimum = -1
-        numGndStartTime.Maximum = 24
-        numGndStartTime.Value = lblGndStartTimeHour.Text
-        numGndStartTime.Focus()
+        SelectTimeField(lblGndStartTimeHour, GndStartTimeFields(), TimeColor, numGndStartTime, -1, 24)
     End Sub
+
+    Private Function GndStartTimeFields() As Label()
+        Return New Label() {lblGndStartTimeDay, lblGndStartTimeHour, lblGndStartTimeMin, lblGndStartTimeSec}
+    End Function
 #End Region
 
 End Class

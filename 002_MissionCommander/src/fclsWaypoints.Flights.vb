@@ -117,18 +117,11 @@ Partial Public Class fclsWaypoints
     End Sub
 
     ''' <summary>
-    ''' Marks departure field Field as the one numDepart edits; as for the arrival, the range runs one
-    ''' past each end so that stepping past a limit wraps.
+    ''' Shows numDepart editing departure field Field.
     ''' </summary>
     Private Sub SelectDepartField(ByVal Field As Label, ByVal Min As Integer, ByVal Max As Integer)
-        For Each lbl As Label In New Label() {lblDepartDay, lblDepartHour, lblDepartMin, lblDepartSec}
-            lbl.ForeColor = If(lbl Is Field, fclsMain.TimeColor, Color.Black)
-        Next
-        numDepart.Minimum = Min
-        numDepart.Maximum = Max
-        numDepart.Value = CInt(Field.Text)
         numDepart.Visible = True
-        numDepart.Focus()
+        SelectTimeField(Field, New Label() {lblDepartDay, lblDepartHour, lblDepartMin, lblDepartSec}, fclsMain.TimeColor, numDepart, Min, Max)
     End Sub
 
     Private Sub lblDepartDay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblDepartDay.Click

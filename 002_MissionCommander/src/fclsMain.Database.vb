@@ -221,10 +221,7 @@ Partial Public Class fclsMain
     ''' -1 when the mission has none.
     ''' </summary>
     Public Function GetUnitNrinUnitTable(ByVal id As BMSUtils.F4Structs.VU_ID) As Integer
-        For i As Integer = 0 To UnitTable.Length - 1
-            If UnitTable(i).id.num_ = id.num_ Then Return i
-        Next
-        Return -1
+        Return IndexOfId(UnitTable, id)
     End Function
 
     ''' <summary>Description of the unit of class table entry ct.</summary>

@@ -526,33 +526,34 @@ Partial Public Class fclsMain
     End Function
 
     ''' <summary>
+    ''' Index in Table of the unit with this id (matched by num_), or -1.
+    ''' </summary>
+    Friend Function IndexOfId(Of T As BMSUtils.CampaignBase)(ByVal Table() As T, ByVal id As BMSUtils.F4Structs.VU_ID) As Integer
+        For i As Integer = 0 To Table.Length - 1
+            If Table(i).id.num_ = id.num_ Then Return i
+        Next
+        Return -1
+    End Function
+
+    ''' <summary>
     ''' Index in SquadronTable of the squadron with this id, or -1.
     ''' </summary>
     Public Function GetSquadNr(ByVal id As BMSUtils.F4Structs.VU_ID) As Integer
-        For i As Integer = 0 To SquadronTable.Length - 1
-            If SquadronTable(i).id.num_ = id.num_ Then Return i
-        Next
-        Return -1
+        Return IndexOfId(SquadronTable, id)
     End Function
 
     ''' <summary>
     ''' Index in FlightTable of the flight with this id, or -1.
     ''' </summary>
     Public Function GetFlightNr(ByVal id As BMSUtils.F4Structs.VU_ID) As Integer
-        For i As Integer = 0 To FlightTable.Length - 1
-            If FlightTable(i).id.num_ = id.num_ Then Return i
-        Next
-        Return -1
+        Return IndexOfId(FlightTable, id)
     End Function
 
     ''' <summary>
     ''' Index in PackageTable of the package with this id, or -1.
     ''' </summary>
     Public Function GetPackageNr(ByVal id As BMSUtils.F4Structs.VU_ID) As Integer
-        For i As Integer = 0 To PackageTable.Length - 1
-            If PackageTable(i).id.num_ = id.num_ Then Return i
-        Next
-        Return -1
+        Return IndexOfId(PackageTable, id)
     End Function
 
     ''' <summary>

@@ -7,39 +7,38 @@ Partial Public Class fclsMain
 #Region "Stats checks"
 
     ''' <summary>
-    ''' The round trip of btnUniCt for the vehicles: a vehicle's Index picks a class-table row, that
-    ''' row's dataType names a vehicle, and that vehicle's Index should lead back to the row.
+    ''' The round trip of btnUniCt for the vehicles.
     ''' </summary>
     Private Sub btnVclCt_Click(sender As Object, e As EventArgs) Handles btnVclCt.Click
-        Dim s As String = ""
-        For u As Integer = 0 To VehicleDataEntries.Length - 1
-            Dim CTndx As Integer = VehicleDataEntries(u).Index
-            Dim CTdataType As Integer = classTableEntries(CTndx).dataType
-            Dim VehIndex As Integer = VehicleDataEntries(CTdataType).Index
-            If CTndx <> VehIndex Then
-                s = s & "No match: Vcl: " & u & " " & L.FixName(New String(VehicleDataEntries(u).Name)) & " CT: " & CTndx & " --- CT is Vcl: " &
-                    CTdataType & " " & L.FixName(New String(VehicleDataEntries(CTdataType).Name)) & " with CT: " & VehIndex & vbCrLf
-            End If
-        Next
-        txtCheckResults.Text = s
+        txtCheckResults.Text = CtRoundTrip("Vcl", VehicleDataEntries.Length, Function(u) VehicleDataEntries(u).Index, Function(u) New String(VehicleDataEntries(u).Name))
     End Sub
 
     ''' <summary>
     ''' The same round trip through the weapons.
     ''' </summary>
     Private Sub btnWpnCt_Click(sender As Object, e As EventArgs) Handles btnWpnCt.Click
+        txtCheckResults.Text = CtRoundTrip("Wpn", WeaponDataEntries.Length, Function(u) WeaponDataEntries(u).Index, Function(u) New String(WeaponDataEntries(u).Name))
+    End Sub
+
+    ''' <summary>
+    ''' The round trip of btnUniCt over Count records of one Kind: record u's Index (IndexAt) picks
+    ''' a class-table row, that row's dataType names a record, and that record's Index should lead
+    ''' back to the row. Returns a line for each record where it does not.
+    ''' </summary>
+    Private Function CtRoundTrip(ByVal Kind As String, ByVal Count As Integer, ByVal IndexAt As Func(Of Integer, Integer),
+                                 ByVal NameAt As Func(Of Integer, String)) As String
         Dim s As String = ""
-        For u As Integer = 0 To WeaponDataEntries.Length - 1
-            Dim CTndx As Integer = WeaponDataEntries(u).Index
+        For u As Integer = 0 To Count - 1
+            Dim CTndx As Integer = IndexAt(u)
             Dim CTdataType As Integer = classTableEntries(CTndx).dataType
-            Dim WpnIndex As Integer = WeaponDataEntries(CTdataType).Index
-            If CTndx <> WpnIndex Then
-                s = s & "No match: Wpn: " & u & " " & L.FixName(New String(WeaponDataEntries(u).Name)) & " CT: " & CTndx & " --- CT is Wpn: " &
-                    CTdataType & " " & L.FixName(New String(WeaponDataEntries(CTdataType).Name)) & " with CT: " & WpnIndex & vbCrLf
+            Dim BackIndex As Integer = IndexAt(CTdataType)
+            If CTndx <> BackIndex Then
+                s = s & "No match: " & Kind & ": " & u & " " & L.FixName(NameAt(u)) & " CT: " & CTndx & " --- CT is " & Kind & ": " &
+                    CTdataType & " " & L.FixName(NameAt(CTdataType)) & " with CT: " & BackIndex & vbCrLf
             End If
         Next
-        txtCheckResults.Text = s
-    End Sub
+        Return s
+    End Function
 
     ''' <summary>
     ''' Lists the textures of the model header (KoreaObj.hdr) that have no file KoreaObj\n.dds in

@@ -129,6 +129,15 @@ Friend Class CampRecordWriter
     End Sub
 
     ''' <summary>
+    ''' Writes the count of bytes in b (one byte), then b (Nothing counts as none).
+    ''' </summary>
+    Public Sub WriteCountedBytes(ByVal b As Byte())
+        Dim bytes As Byte() = If(b, New Byte() {})
+        WriteByte(CByte(bytes.Length))
+        WriteBytes(bytes)
+    End Sub
+
+    ''' <summary>
     ''' Writes exactly count bytes: b padded with zeros or cut to fit (Nothing gives zeros).
     ''' </summary>
     Public Sub WriteFixed(ByVal b As Byte(), ByVal count As Integer)

@@ -112,9 +112,7 @@ Public Class Battalion
         w.WriteByte(heading)
         w.WriteByte(final_heading)
         w.WriteByte(position)
-        Dim p As Byte() = If(path, New Byte() {})
-        w.WriteByte(CByte(p.Length))
-        w.WriteBytes(p)
+        w.WriteCountedBytes(path)
         Return w.ToArray()
     End Function
 End Class

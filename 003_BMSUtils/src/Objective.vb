@@ -97,9 +97,7 @@ Public Class Objective
         w.WriteByte(supply)
         w.WriteByte(fuel)
         w.WriteByte(losses)
-        Dim st As Byte() = If(fStatus, New Byte() {})
-        w.WriteByte(CByte(st.Length))
-        w.WriteBytes(st)
+        w.WriteCountedBytes(fStatus)
         w.WriteByte(priority)
         w.WriteInt16(nameId)
         w.WriteVuId(parent)
@@ -170,9 +168,7 @@ Public Structure ObjectiveDeltas
         w.WriteByte(supply)
         w.WriteByte(fuel)
         w.WriteByte(losses)
-        Dim st As Byte() = If(fStatus, New Byte() {})
-        w.WriteByte(CByte(st.Length))
-        w.WriteBytes(st)
+        w.WriteCountedBytes(fStatus)
         Return w.ToArray()
     End Function
 End Structure

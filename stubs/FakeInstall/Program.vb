@@ -174,7 +174,10 @@ Public Module Program
         WritePoints(objDir)
 
         ' One model per vehicle, each with one LOD in KoreaObj.lod.
-        Dim hdr As New S.HDR With {.Version = 1}
+        ' Two textures, of which only KoreaObj\0.dds is there.
+        Dim hdr As New S.HDR With {.Version = 1, .nTextures = 2}
+        Directory.CreateDirectory(Path.Combine(objDir, "KoreaObj"))
+        File.WriteAllBytes(Path.Combine(objDir, "KoreaObj", "0.dds"), New Byte() {})
         ReDim hdr.Lods(3) : ReDim hdr.Parents(3)
         For i As Integer = 0 To 3
             hdr.Lods(i).fileoffset = i * 1000 : hdr.Lods(i).filesize = 1000

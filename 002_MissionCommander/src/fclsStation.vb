@@ -397,7 +397,7 @@ Public Class fclsStation
                     Else
                         HdgConvertedToStr = Format(Math.Round(Rwys(RwyPrio).Heading, 1), "#0.0")
                         MagVarPointE = RwyHdg
-                        lblRwyHdg1.Text = "Heading " & FixHeading(Rwys(RwyPrio).Heading) & "°"
+                        lblRwyHdg1.Text = "Heading " & FixHeading(Rwys(RwyPrio).Heading)
                     End If
 
                     ' Rwy1Hdg keeps the true heading rounded to one decimal for the
@@ -452,7 +452,7 @@ Public Class fclsStation
                     Else
                         HdgConvertedToStr = Format(Math.Round(Rwys(RwyPrio).Heading, 1), "#0.0")
                         MagVarPointE = RwyHdg
-                        lblRwyHdg2.Text = "Heading " & FixHeading(Rwys(RwyPrio).Heading) & "°"
+                        lblRwyHdg2.Text = "Heading " & FixHeading(Rwys(RwyPrio).Heading)
                     End If
 
                     If fclsMain.MinorPart >= 37 And fclsMain.Build >= 24571 Then
@@ -518,7 +518,7 @@ Public Class fclsStation
                         Else
                             HdgConvertedToStr = Format(Math.Round(Rwys(RwyPrio).Heading, 1), "#0.0")
                             MagVarPointE = RwyHdg
-                            lblRwyHdg3.Text = "Heading " & FixHeading(Rwys(RwyPrio).Heading) & "°"
+                            lblRwyHdg3.Text = "Heading " & FixHeading(Rwys(RwyPrio).Heading)
                         End If
 
                         Rwy3Hdg = RwyHdg
@@ -563,7 +563,7 @@ Public Class fclsStation
                         Else
                             HdgConvertedToStr = Format(Math.Round(Rwys(RwyPrio).Heading, 1), "#0.0")
                             MagVarPointE = RwyHdg
-                            lblRwyHdg4.Text = "Heading " & FixHeading(Rwys(RwyPrio).Heading) & "°"
+                            lblRwyHdg4.Text = "Heading " & FixHeading(Rwys(RwyPrio).Heading)
                         End If
 
                         If fclsMain.MinorPart >= 37 And fclsMain.Build >= 24571 Then

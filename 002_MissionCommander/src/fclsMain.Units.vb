@@ -594,9 +594,14 @@ Partial Public Class fclsMain
         TaskForceNR = TaskForceTable.Length
     End Sub
 
-    ''' <summary>Deletes battalion Nr of BattalionTable, from UnitTable too.</summary>
+    ''' <summary>Deletes battalion Nr of BattalionTable, from UnitTable and its brigade too.</summary>
     Public Sub DeleteBattalion(ByVal Nr As Integer)
         If Nr < 0 Or Nr >= BattalionTable.Length Then Exit Sub
+        Dim BriNr As Integer = GetBrigadeNr(BattalionTable(Nr).parent_id)
+        If BriNr <> -1 Then
+            RemoveAt(BrigadeTable(BriNr).element, Array.IndexOf(BrigadeTable(BriNr).element, BattalionTable(Nr).id))
+            BrigadeTable(BriNr).elements = CByte(BrigadeTable(BriNr).element.Length)
+        End If
         RemoveUnit(BattalionTable(Nr).id)
         RemoveAt(BattalionTable, Nr)
     End Sub
@@ -608,8 +613,10 @@ Partial Public Class fclsMain
     Public Sub DeleteBrigade(ByVal Nr As Integer, Optional ByVal blnInclBat As Boolean = False)
         If Nr < 0 Or Nr >= BrigadeTable.Length Then Exit Sub
         Dim Bri As Brigade = BrigadeTable(Nr)
-        For i As Integer = 0 To Bri.element.Length - 1
-            Dim BatNr As Integer = GetBattalionNr(Bri.element(i))
+        ' DeleteBattalion shortens Bri.element; the loop keeps the list it started with.
+        Dim Elements() As VU_ID = Bri.element
+        For i As Integer = 0 To Elements.Length - 1
+            Dim BatNr As Integer = GetBattalionNr(Elements(i))
             If BatNr <> -1 Then
                 If blnInclBat Then
                     DeleteBattalion(BatNr)

@@ -142,19 +142,25 @@ Public Class UnitsTabTests
     End Sub
 
     <Fact>
-    Public Sub DeleteBattalion_RemovesItFromBothTablesOnly()
+    Public Sub DeleteBattalion_RemovesItFromBothTablesAndItsBrigade()
         Using frm As fclsMain = NewMain()
             Dim a As Integer = AddBat(frm, CT_BAT, 1, 1)
             Dim b As Integer = AddBat(frm, CT_BAT, 1, 2)
             Dim keep As VU_ID = frm.BattalionTable(b).id
             Dim gone As VU_ID = frm.BattalionTable(a).id
+            Dim bri As Integer = frm.CreateBrigade(3, 1, 1, Id(0), 1, 1)
+            frm.BattalionTable(a).parent_id = frm.BrigadeTable(bri).id
+            frm.BrigadeTable(bri).element = {gone, keep}
+            frm.BrigadeTable(bri).elements = 2
 
             frm.DeleteBattalion(a)
 
             Assert.Equal(-1, frm.GetBattalionNr(gone))
             Assert.Equal(-1, frm.GetUnitNrinUnitTable(gone))
             Assert.Equal(0, frm.GetBattalionNr(keep))
-            Assert.Single(frm.UnitTable)
+            Assert.Equal(2, frm.UnitTable.Length)
+            Assert.Equal({keep}, frm.BrigadeTable(bri).element)
+            Assert.Equal(1, CInt(frm.BrigadeTable(bri).elements))
         End Using
     End Sub
 
@@ -165,9 +171,11 @@ Public Class UnitsTabTests
                 Dim bri As Integer = frm.CreateBrigade(3, 1, 1, Id(0), 1, 1)
                 Dim bat As Integer = AddBat(frm, CT_BAT, 1, 1)
                 Dim batId As VU_ID = frm.BattalionTable(bat).id
+                Dim bat2 As Integer = AddBat(frm, CT_BAT, 1, 2)
                 frm.BattalionTable(bat).parent_id = frm.BrigadeTable(bri).id
-                frm.BrigadeTable(bri).element = {batId}
-                frm.BrigadeTable(bri).elements = 1
+                frm.BattalionTable(bat2).parent_id = frm.BrigadeTable(bri).id
+                frm.BrigadeTable(bri).element = {batId, frm.BattalionTable(bat2).id}
+                frm.BrigadeTable(bri).elements = 2
 
                 frm.DeleteBrigade(bri, inclBat)
 
@@ -178,7 +186,7 @@ Public Class UnitsTabTests
                     Assert.Equal(0UI, frm.BattalionTable(frm.GetBattalionNr(batId)).parent_id.num_)
                 End If
             Next
-            Assert.Single(frm.UnitTable)
+            Assert.Equal(2, frm.UnitTable.Length)
         End Using
     End Sub
 

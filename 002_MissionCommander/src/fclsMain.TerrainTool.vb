@@ -49,6 +49,32 @@ Partial Public Class fclsMain
     Public terrainLoaded As Boolean
 
     ''' <summary>
+    ''' Reads the theater's texture list terraindir\texture\texture.bin into textureSet and sets
+    ''' terrainLoaded; without the file there are no sets. Layout (little-endian): Int32 number of
+    ''' sets, then per set Int32 number of tiles, a terrain type byte and an Int32 colour, then per
+    ''' tile its 20-byte NUL-padded file name, Int32 numbers of areas and of paths, and the areas
+    ''' (20 bytes: type, size, x, y, radius) and paths (24 bytes: type, size, x1, y1, x2, y2).
+    ''' </summary>
+    Public Sub LoadTextureSets()
+        Dim fName As String = terraindir & "texture\texture.bin"
+        terrainLoaded = IO.File.Exists(fName)
+        textureSet = New TextureSetData() {}
+        If Not terrainLoaded Then Exit Sub
+        Using br As New IO.BinaryReader(IO.File.OpenRead(fName))
+            ReDim textureSet(br.ReadInt32() - 1)
+            For s As Integer = 0 To textureSet.Length - 1
+                ReDim textureSet(s).Tiles(br.ReadInt32() - 1)
+                br.ReadBytes(5)
+                For t As Integer = 0 To textureSet(s).Tiles.Length - 1
+                    textureSet(s).Tiles(t).tName = System.Text.Encoding.ASCII.GetString(br.ReadBytes(20)).Split(Chr(0))(0)
+                    Dim intAreas As Integer = br.ReadInt32()
+                    br.ReadBytes(intAreas * 20 + br.ReadInt32() * 24)
+                Next
+            Next
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' Side in feet of the squares the MSA building index keeps the highest feature of.
     ''' </summary>
     Private Const MSA_CELL_FEET As Single = 1000.0F

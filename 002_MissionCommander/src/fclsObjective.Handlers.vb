@@ -717,8 +717,10 @@ Partial Public Class fclsObjective
             For Each c As Char In Path.GetInvalidFileNameChars()
                 strName = strName.Replace(c, "_"c)
             Next
-            Using bmp As Bitmap = fclsMain.CreateChart(frm)
-                bmp.Save(strDir & strName & ".png", Imaging.ImageFormat.Png)
+            ' Written through a file stream, which takes the program's backslash path as the file
+            ' functions do.
+            Using bmp As Bitmap = fclsMain.CreateChart(frm), fs As New FileStream(strDir & strName & ".png", FileMode.Create)
+                bmp.Save(fs, Imaging.ImageFormat.Png)
             End Using
         End If
     End Sub
@@ -731,13 +733,22 @@ Partial Public Class fclsObjective
         frm.ClassTableEntries = fclsMain.classTableEntries
         frm.ObjectDataEntries = fclsMain.ObjectDataEntries
         frm.FeatureEntryDataTable = fclsMain.FeatureEntryDataTable
+        ' The tool places objectives by their sim position (CampObjData); one without it stands
+        ' at its km cell's centre.
+        For Each obj As Objective In fclsMain.ObjectiveTable
+            If obj.simPostion.x = 0 And obj.simPostion.y = 0 Then
+                obj.simPostion.x = (obj.x + 0.5F) * clsPhyconst.KM_TO_FT
+                obj.simPostion.y = (obj.y + 0.5F) * clsPhyconst.KM_TO_FT
+            End If
+        Next
         frm.ObjectiveTable = fclsMain.ObjectiveTable
         frm.HDRTable = fclsMain.HDRTable
         frm.TheaterSize = fclsMain.CampaignTable(0).TheaterSizeX
         frm.ObjNr = Nr
         frm.Hdg = CSng(numHeading.Value)
         frm.CampH = CInt(fclsMain.CampH)
-        frm.TerrainFlatFile = fclsMain.TerrainFlatFile
+        ' Without a file named yet, the area list takes the tool's default name (as its Open does).
+        frm.TerrainFlatFile = If(fclsMain.TerrainFlatFile <> "", fclsMain.TerrainFlatFile, fclsMain.terraindir & "NewTerrain\Heightmaps\" & fclsMain.CampaignTable(0).TheaterName & ".aef")
         frm.HeightmapFile = fclsMain.terraindir & "NewTerrain\Heightmaps\Heightmap.raw"
         frm.WaterHeightmapFile = fclsMain.terraindir & "NewTerrain\Heightmaps\WaterHeightmap.raw"
         frm.ForestmapFile = fclsMain.terraindir & "NewTerrain\Heightmaps\Forestmap.raw"

@@ -4,8 +4,8 @@
 ' few aircraft, a ground unit, a ship, weapons, an airbase and a few other objectives, written
 ' through BMSUtils.F4Database), the model header KoreaObj.hdr, the unit icon bundles of the art
 ' folder, the training mission te_new.tac of the campaign folder (TeMission.vb), the new terrain
-' files of the theater's terrain folder (Terrain.vb), and the install's registry key (Mono keeps
-' the registry in a file).
+' files and texture sets of the theater's terrain folder (Terrain.vb), and the install's registry
+' key (Mono keeps the registry in a file).
 ' Usage: FakeInstall.exe <folder> [registry key, default 4.32: the version the program takes for an
 ' install whose executable names none, as these empty files do]
 

@@ -10,6 +10,9 @@
 '   NewTerrain\Heightmaps\coastline.raw       one byte per cell at twice the resolution, >0 coast
 '   NewTerrain\GroundTypes\TexID.raw          Int16 tile id per cell (set * 16 + image)
 '   NewTerrain\GroundTypes\GlobalAlpha_Red.raw one byte of tile blending per cell (255 none)
+'   texture\texture.bin                       the texture sets: Int32 sets, per set Int32 tiles,
+'                                             a type byte and an Int32 colour, per tile a 20-byte
+'                                             name and Int32 counts of areas and paths (none here)
 
 Public Module Terrain
 
@@ -29,6 +32,27 @@ Public Module Terrain
         WriteGrid(Path.Combine(hm, "coastline.raw"), TERRAIN_ROWS * 2, 1, Function(r, c) If(c = SEA_COLUMNS * 2, 255, 0))
         WriteGrid(Path.Combine(gt, "TexID.raw"), TERRAIN_ROWS, 2, Function(r, c) If(c < SEA_COLUMNS, 0, 16 + (r + c) Mod 16))
         WriteGrid(Path.Combine(gt, "GlobalAlpha_Red.raw"), TERRAIN_ROWS, 1, Function(r, c) If(c >= 500 And c < 520, 150, 255))
+        WriteTextureSets(Path.Combine(terrainDir, "texture"))
+    End Sub
+
+    ''' <summary>Two texture sets of 16 tiles, as TexID.raw numbers them: set 0 sea, set 1 land.</summary>
+    Private Sub WriteTextureSets(ByVal textureDir As String)
+        Directory.CreateDirectory(textureDir)
+        Using bw As New BinaryWriter(File.Create(Path.Combine(textureDir, "texture.bin")))
+            bw.Write(2)
+            For s As Integer = 0 To 1
+                bw.Write(16)
+                bw.Write(CByte(If(s = 0, 1, 2)))
+                bw.Write(If(s = 0, &HFF0000, &H8000))
+                For t As Integer = 0 To 15
+                    Dim name(19) As Byte
+                    Text.Encoding.ASCII.GetBytes("H" & s.ToString("000") & t.ToString("00") & ".PCX").CopyTo(name, 0)
+                    bw.Write(name)
+                    bw.Write(0)
+                    bw.Write(0)
+                Next
+            Next
+        End Using
     End Sub
 
     ''' <summary>Height in feet of a cell: 0 in the sea, hills of 100 to 700 ft on land.</summary>

@@ -7,8 +7,8 @@ Imports Flat = BMSUtils.BMSUtils.Terrain.Structs.FlatteningData.Flattening
 
 ''' <summary>
 ''' Terrain flattening tool: processing areas onto a height map, the area list's save and open,
-''' listing the airbases, painting area cells with the mouse, the airbase chart and the MSA
-''' building look-up of the charts. The tool runs on a 32 km theater with a height map of 16 samples per km, every sample
+''' listing the airbases, painting area cells with the mouse, the airbase chart, the MSA
+''' building look-up of the charts and the texture sets of the theater. The tool runs on a 32 km theater with a height map of 16 samples per km, every sample
 ''' 300 ft.
 ''' </summary>
 Public Class TerrainToolTests
@@ -218,6 +218,22 @@ Public Class TerrainToolTests
         End Using
         frm.Dispose()
         Directory.Delete(strDir, True)
+    End Sub
+
+    <Fact>
+    Public Sub SetTheater_LoadsTheTextureSetsOfTheTheatersTerrain()
+        Dim strRoot As String = Path.Combine(Path.GetTempPath(), "L_" & Guid.NewGuid().ToString("N"))
+        FakeInstall.Program.WriteInstall(strRoot)
+        Using f As New fclsMain()
+            f.strFalconDir = FakeInstall.Program.ProgramPathOf(strRoot)
+            f.FalconVer = fclsMain.FalconType.BMS
+            f.CurTheater = FakeInstall.Program.THEATER_NAME
+            f.SetTheater(False)
+            Assert.True(f.terrainLoaded)
+            Assert.Equal(2, f.textureSet.Length)
+            Assert.Equal("H00103.PCX", f.textureSet(1).Tiles(3).tName)
+        End Using
+        Directory.Delete(strRoot, True)
     End Sub
 
     <Fact>

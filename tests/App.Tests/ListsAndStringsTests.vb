@@ -112,6 +112,17 @@ Public Class ListsAndStringsTests
     End Sub
 
     <Fact>
+    Public Sub TePlanes_SavedListReadsBack()
+        Using f As New fclsMain
+            ReDim f.TePlanes(0)
+            f.TePlanes(0) = New BMSUtils.F4Structs.TePlanes With {.ID = 7, .Name = "F-16C Block 50", .Type = 1, .SubType = 2, .Specific = 3, .textId = 40, .UnitIcon = 10070, .UnitSubType = 8}
+            f.SaveTePlanes(m_Dir & "TePlanes.lst")
+            File.AppendAllText(m_Dir & "TePlanes.lst", "1 2 x 4 5 6 7 // not a plane" & vbNewLine)
+            Assert.Equal(f.TePlanes, f.ReadTePlanes(m_Dir & "TePlanes.lst"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TextStrings_TxtExportImportAndIdxWchRoundTrip()
         Using f As New fclsMain
             f.campaigndir = m_Dir
@@ -171,7 +182,7 @@ Public Class ListsAndStringsTests
     End Sub
 
     <Fact>
-    Public Sub OpenMission_ReadsObjStringsAndAnAirbaseWithoutPointsHasNoRunways()
+    Public Sub OpenMission_ReadsObjStringsRunwaysAndTheStationFile()
         Dim strRoot As String = Path.Combine(m_Dir, "install")
         FakeInstall.Program.WriteInstall(strRoot)
         Dim strDir As String = FakeInstall.Program.ProgramPathOf(strRoot)
@@ -185,8 +196,17 @@ Public Class ListsAndStringsTests
             f.OpenMission(f.campaigndir & FakeInstall.TeMission.FILE_NAME)
             Assert.Equal("Alpha Airbase", f.ObjectsText(1))
             Assert.Equal(6, Ctl(Of DataGridView)(f, "dgvObjText").Rows.Count)
-            ' The stand-in's airbase has runway class but PtDataIndex -1: no runways, no fault.
-            Assert.Empty(f.GetRwys(4))
+            ' The stand-in's airbase: one runway as two ends, headings 45 and 225.
+            Assert.Equal({"05", "23"}, f.GetRwys(4).Select(Function(r) f.GetRwyName(r.Heading, r.LtRt)).ToArray())
+            ' The station file reads back what SaveStations writes.
+            f.ReadStations(f.campaigndir & "Station+Ils.dat")
+            Assert.Equal({4, 5}, f.StationIls.Select(Function(x) x.CampId).ToArray())
+            Assert.Equal({292300, 10990, 11030}, {f.StationIls(0).UHF, f.StationIls(0).ILS_2, f.StationIls(1).ILS_1})
+            Assert.Equal("Alpha Airbase", f.StationIls(0).Comment1)
+            Dim Read As fclsMain.Stations() = f.StationIls
+            f.SaveStations(m_Dir & "st.dat")
+            f.ReadStations(m_Dir & "st.dat")
+            Assert.Equal(Read, f.StationIls)
         End Using
     End Sub
 

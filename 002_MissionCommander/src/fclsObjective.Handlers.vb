@@ -723,8 +723,10 @@ Partial Public Class fclsObjective
             For Each c As Char In Path.GetInvalidFileNameChars()
                 strName = strName.Replace(c, "_"c)
             Next
-            Using bmp As Bitmap = fclsMain.CreateChart(frm)
-                bmp.Save(strDir & strName & ".png", Imaging.ImageFormat.Png)
+            ' Written through a file stream, which takes the program's backslash path as the file
+            ' functions do.
+            Using bmp As Bitmap = fclsMain.CreateChart(frm), fs As New FileStream(strDir & strName & ".png", FileMode.Create)
+                bmp.Save(fs, Imaging.ImageFormat.Png)
             End Using
         End If
     End Sub
@@ -743,7 +745,8 @@ Partial Public Class fclsObjective
         frm.ObjNr = Nr
         frm.Hdg = CSng(numHeading.Value)
         frm.CampH = CInt(fclsMain.CampH)
-        frm.TerrainFlatFile = fclsMain.TerrainFlatFile
+        ' Without a file named yet, the area list takes the tool's default name (as its Open does).
+        frm.TerrainFlatFile = If(fclsMain.TerrainFlatFile <> "", fclsMain.TerrainFlatFile, fclsMain.terraindir & "NewTerrain\Heightmaps\" & fclsMain.CampaignTable(0).TheaterName & ".aef")
         frm.HeightmapFile = fclsMain.terraindir & "NewTerrain\Heightmaps\Heightmap.raw"
         frm.WaterHeightmapFile = fclsMain.terraindir & "NewTerrain\Heightmaps\WaterHeightmap.raw"
         frm.ForestmapFile = fclsMain.terraindir & "NewTerrain\Heightmaps\Forestmap.raw"

@@ -224,6 +224,7 @@ Partial Public Class fclsMain
         CampaignTable = Mission.Campaign
         TeamBasicInfoTable = Mission.TeamBasicInfo
         ObjectiveTable = Mission.Objectives
+        ReadCampObjDataXml()
         ObjectiveDeltaTable = Mission.ObjectiveDeltas
         UnitTable = Mission.Units.ToArray()
         SquadronTable = Mission.Squadrons.ToArray()
@@ -247,8 +248,10 @@ Partial Public Class fclsMain
         strLastFile = strFileName
         IsTeNew = (Path.GetFileName(strFileName).ToLowerInvariant() = "te_new.tac")
         blnMissionLoaded = True
-        ' The objective buttons are for a saveX.cam or the te_new.tac, as lblObjButtonsInfo says.
-        btnAddObj.Enabled = IsTeNew Or Path.GetFileName(strFileName).ToLowerInvariant() Like "save*.cam"
+        ' A saveX.cam or the te_new.tac is a scenario; the objective buttons are for these, as
+        ' lblObjButtonsInfo says.
+        IsScenario = IsTeNew Or Path.GetFileName(strFileName).ToLowerInvariant() Like "save*.cam"
+        btnAddObj.Enabled = IsScenario
         btnDeleteObj.Enabled = btnAddObj.Enabled
         btnDeleteAllObj.Enabled = btnAddObj.Enabled
 
@@ -526,33 +529,34 @@ Partial Public Class fclsMain
     End Function
 
     ''' <summary>
+    ''' Index in Table of the unit with this id (matched by num_), or -1.
+    ''' </summary>
+    Friend Function IndexOfId(Of T As BMSUtils.CampaignBase)(ByVal Table() As T, ByVal id As BMSUtils.F4Structs.VU_ID) As Integer
+        For i As Integer = 0 To Table.Length - 1
+            If Table(i).id.num_ = id.num_ Then Return i
+        Next
+        Return -1
+    End Function
+
+    ''' <summary>
     ''' Index in SquadronTable of the squadron with this id, or -1.
     ''' </summary>
     Public Function GetSquadNr(ByVal id As BMSUtils.F4Structs.VU_ID) As Integer
-        For i As Integer = 0 To SquadronTable.Length - 1
-            If SquadronTable(i).id.num_ = id.num_ Then Return i
-        Next
-        Return -1
+        Return IndexOfId(SquadronTable, id)
     End Function
 
     ''' <summary>
     ''' Index in FlightTable of the flight with this id, or -1.
     ''' </summary>
     Public Function GetFlightNr(ByVal id As BMSUtils.F4Structs.VU_ID) As Integer
-        For i As Integer = 0 To FlightTable.Length - 1
-            If FlightTable(i).id.num_ = id.num_ Then Return i
-        Next
-        Return -1
+        Return IndexOfId(FlightTable, id)
     End Function
 
     ''' <summary>
     ''' Index in PackageTable of the package with this id, or -1.
     ''' </summary>
     Public Function GetPackageNr(ByVal id As BMSUtils.F4Structs.VU_ID) As Integer
-        For i As Integer = 0 To PackageTable.Length - 1
-            If PackageTable(i).id.num_ = id.num_ Then Return i
-        Next
-        Return -1
+        Return IndexOfId(PackageTable, id)
     End Function
 
     ''' <summary>
@@ -629,6 +633,7 @@ Partial Public Class fclsMain
         ReDim CallsignTable(-1)
         OrigFileName = ""
         IsTeNew = False
+        IsScenario = False
         blnMissionLoaded = False
     End Sub
 

@@ -113,8 +113,8 @@ Friend Class WaypointEditor
         ' Maximum is set before Value, because a Value above Maximum throws.
         numWpt.Maximum = m_Waypoints.Length
         blnLoaded = True
-        ' This assignment reaches SetWpt only through numWpt_ValueChanged, which is why blnLoaded
-        ' is set just before it.
+        ' ShowSelWpt reaches SetWpt only through numWpt_ValueChanged, which is why blnLoaded is
+        ' set just before it.
         Call ShowSelWpt()
         blnAllowRecalc = True
 

@@ -27,7 +27,9 @@ Partial Public Class fclsMain
         chbSeaTanker.Click, chbFilterUnitsMoving.Click, chbShowInactiveOnly.Click, _
         chbAllObjectives.Click, chbBeach.Click, chbCity.Click, chbTown.Click, chbVillage.Click, chbRefinery.Click, _
         chbVorTac.Click, chbNoName.Click, chbSquadrons.Click, chbFlights.Click, chbBrigade.Click, chbBattalion.Click, _
-        chbLandSam.Click, chbLandAAA.Click, chbLandSupport.Click, chbSeaCarrier.Click, chbSeaSupply.Click
+        chbLandSam.Click, chbLandAAA.Click, chbLandSupport.Click, chbSeaCarrier.Click, chbSeaSupply.Click, _
+        chbFighter.Click, chbAttack.Click, chbBomber.Click, chbAwacsJstarEcm.Click, chbTanker.Click, chbTransport.Click, _
+        chbRecon.Click, chbAsw.Click, chbAttackHeli.Click, chbHeli.Click, chbSeaTransport.Click
         Draw()
     End Sub
 
@@ -65,12 +67,12 @@ Partial Public Class fclsMain
 
     Private Function SeaBoxes() As CheckBox()
         Return New CheckBox() {chbSeaAmphibious, chbSeaCarrier, chbSeaCruiser, chbSeaDestroyer, chbSeaFrigate, chbSeaPatrol, _
-            chbSeaSupply, chbSeaTanker}
+            chbSeaSupply, chbSeaTanker, chbSeaTransport}
     End Function
 
     Private Function AirBoxes() As CheckBox()
         Return New CheckBox() {chbSquadrons, chbFlights, chbFighter, chbAttack, chbBomber, chbAwacsJstarEcm, chbTanker, _
-            chbTransport, chbRecon, chbAsw, chbAttackHeli}
+            chbTransport, chbRecon, chbAsw, chbAttackHeli, chbHeli}
     End Function
 
     ''' <summary>
@@ -118,11 +120,13 @@ Partial Public Class fclsMain
             Case "pnlIconSeaCruiser" : Return chbSeaCruiser
             Case "pnlIconSeaFrigate" : Return chbSeaFrigate
             Case "pnlIconSeaPatrol" : Return chbSeaPatrol
-            Case "pnlIconSeaSupply", "pnlIconSeaTransport" : Return chbSeaSupply
+            Case "pnlIconSeaSupply" : Return chbSeaSupply
+            Case "pnlIconSeaTransport" : Return chbSeaTransport
             Case "pnlIconSeaTanker" : Return chbSeaTanker
             Case "pnlIconAirAntiSub" : Return chbAsw
             Case "pnlIconAirAttack" : Return chbAttack
-            Case "pnlIconAirAttackHeli", "pnlIconAirHeli" : Return chbAttackHeli
+            Case "pnlIconAirAttackHeli" : Return chbAttackHeli
+            Case "pnlIconAirHeli" : Return chbHeli
             Case "pnlIconAirAwacs" : Return chbAwacsJstarEcm
             Case "pnlIconAirBomber" : Return chbBomber
             Case "pnlIconAirFighter" : Return chbFighter
@@ -285,11 +289,31 @@ Partial Public Class fclsMain
     Public Sub SaveMapPicture(ByVal fName As String)
         Dim bmp As Bitmap = If(TempMap, MapDrawn)
         Select Case LCase(Path.GetExtension(fName))
-            Case ".jpg", ".jpeg" : bmp.Save(fName, Imaging.ImageFormat.Jpeg)
-            Case ".bmp" : bmp.Save(fName, Imaging.ImageFormat.Bmp)
-            Case Else : bmp.Save(fName, Imaging.ImageFormat.Png)
+            Case ".jpg", ".jpeg" : SavePicture(bmp, fName, Imaging.ImageFormat.Jpeg)
+            Case ".bmp" : SavePicture(bmp, fName, Imaging.ImageFormat.Bmp)
+            Case Else : SavePicture(bmp, fName, Imaging.ImageFormat.Png)
         End Select
     End Sub
+
+    ''' <summary>
+    ''' Writes a picture through a file stream: the picture writer takes its path as it is given,
+    ''' a file stream takes the program's backslash paths as its other file reads and writes do.
+    ''' </summary>
+    Public Shared Sub SavePicture(ByVal bmp As Image, ByVal fName As String, ByVal Format As Imaging.ImageFormat)
+        Using fs As New FileStream(fName, FileMode.Create)
+            bmp.Save(fs, Format)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Reads a picture file into a bitmap of its own (the file stays free), by way of the file
+    ''' reader for the same reason as SavePicture.
+    ''' </summary>
+    Public Shared Function LoadPicture(ByVal fName As String) As Bitmap
+        Using ms As New MemoryStream(File.ReadAllBytes(fName)), img As Image = Image.FromStream(ms)
+            Return New Bitmap(img)
+        End Using
+    End Function
 
     Private Sub btnTextColor_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnTextColor.Click
         Dim CD As New ColorDialog
@@ -351,7 +375,7 @@ Partial Public Class fclsMain
         Dim n As Integer = Math.Max(1, Res \ 4096)
         If n = 1 Then
             Using bmp As Bitmap = CreateHeightMap(ElvData, Options, Res, WaterLim)
-                bmp.Save(fName & ".png", Imaging.ImageFormat.Png)
+                SavePicture(bmp, fName & ".png", Imaging.ImageFormat.Png)
             End Using
             Exit Sub
         End If
@@ -360,13 +384,13 @@ Partial Public Class fclsMain
             Using g As Graphics = Graphics.FromImage(Overview)
                 For Tile As Integer = 0 To n * n - 1
                     Using bmp As Bitmap = CreateHeightMap(ElvData, Options, Res, WaterLim, n * n, Tile)
-                        bmp.Save(fName & "_" & CStr(Tile) & ".png", Imaging.ImageFormat.Png)
+                        SavePicture(bmp, fName & "_" & CStr(Tile) & ".png", Imaging.ImageFormat.Png)
                         ' Tile \ n is the column from the west, Tile Mod n the row from the south.
                         g.DrawImage(bmp, (Tile \ n) * Part, (n - 1 - Tile Mod n) * Part, Part, Part)
                     End Using
                 Next
             End Using
-            Overview.Save(fName & ".png", Imaging.ImageFormat.Png)
+            SavePicture(Overview, fName & ".png", Imaging.ImageFormat.Png)
         End Using
     End Sub
 
@@ -391,7 +415,7 @@ Partial Public Class fclsMain
             For Each c As Char In Path.GetInvalidFileNameChars()
                 strName = strName.Replace(c, "_"c)
             Next
-            bmp.Save(strDir & strName & ".png", Imaging.ImageFormat.Png)
+            SavePicture(bmp, strDir & strName & ".png", Imaging.ImageFormat.Png)
             bmp.Dispose()
             Count += 1
         Next

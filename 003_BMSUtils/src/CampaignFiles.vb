@@ -325,13 +325,15 @@ Partial Public Class ReadByteArray
     End Function
 
     ''' <summary>
-    ''' The pilots of a .plt file, and its callsigns into callsigns.
+    ''' The pilots of a .plt file, and its callsigns into callsigns. Their names are not in the
+    ''' file: they start empty until the program fills them in.
     ''' </summary>
     Public Function PilotsFile(ByVal data As Byte(), ByRef callsigns As CallsignInfo()) As PilotInfo()
         Dim r As New CampRecordReader(data, 0)
         Dim n As Integer = r.ReadInt16()
         Dim pilots(Math.Max(n, 0) - 1) As PilotInfo
         For i As Integer = 0 To n - 1
+            pilots(i).Name = ""
             pilots(i).Usage = r.ReadInt16()
             pilots(i).Voice = r.ReadByte()
             pilots(i).Photo = r.ReadByte()
@@ -339,6 +341,7 @@ Partial Public Class ReadByteArray
         n = r.ReadInt16()
         callsigns = New CallsignInfo(Math.Max(n, 0) - 1) {}
         For i As Integer = 0 To n - 1
+            callsigns(i).Name = ""
             callsigns(i).Usage = r.ReadByte()
         Next
         Return pilots

@@ -13,7 +13,9 @@ Public Class WaypointEditorTests
     ''' its Load does, and sets the arrival minutes (the field numArrive edits first) to 40.
     ''' </summary>
     Private Shared Function EditArrival(ByVal frm As Form) As BMSUtils.Waypoint()
+        ' A fresh main form (the default instance the dialogs read as fclsMain), dropped afterwards.
         Dim MyForms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+        MyForms.GetType().GetProperty("fclsMain").SetValue(MyForms, Nothing)
         Dim main As fclsMain = CType(MyForms.GetType().GetProperty("fclsMain").GetValue(MyForms), fclsMain)
         main.CampaignTable(0).TheaterSizeX = 1024
         main.CampaignTable(0).TheaterSizeY = 1024
@@ -27,9 +29,13 @@ Public Class WaypointEditorTests
         Next
         frm.GetType().GetProperty("Waypoints").SetValue(frm, wpts)
         frm.GetType().GetProperty("SelWpt").SetValue(frm, 1)
-        GetType(Form).GetMethod("OnLoad", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, New Object() {EventArgs.Empty})
-        CType(frm.Controls.Find("numArrive", True)(0), NumericUpDown).Value = 40
-        frm.Dispose()
+        Try
+            GetType(Form).GetMethod("OnLoad", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, New Object() {EventArgs.Empty})
+            CType(frm.Controls.Find("numArrive", True)(0), NumericUpDown).Value = 40
+        Finally
+            frm.Dispose()
+            MyForms.GetType().GetProperty("fclsMain").SetValue(MyForms, Nothing)
+        End Try
         Return wpts
     End Function
 

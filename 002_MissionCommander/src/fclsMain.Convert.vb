@@ -524,17 +524,19 @@ Partial Public Class fclsMain
 
     ''' <summary>
     ''' Translates the flights' loadouts (asking where a weapon is missing or does not fit the
-    ''' translated aircraft's hardpoint) and the squadrons' stores (by stored answer or name; stores
-    ''' of weapons the current database lacks are dropped). Cancelling returns False and changes
-    ''' nothing.
+    ''' translated aircraft's hardpoint) and the squadrons' stores (by the answer given for a
+    ''' loadout, the stored answer or the name; stores of weapons the current database lacks are
+    ''' dropped). Cancelling returns False and changes nothing.
     ''' </summary>
     Public Function TransWpn() As Boolean
         StopConvert = False
         Dim NewLoad As F4Structs.LoadoutStruct()() = New F4Structs.LoadoutStruct(UnitTable.Length - 1)() {}
         Dim NewStores As Byte()() = New Byte(UnitTable.Length - 1)() {}
         Dim Pairs As New Dictionary(Of String, String)
+        ' Flights first, then squadrons: the stores take the answers given for the loadouts.
+        For pass As Integer = 0 To 1
         For i As Integer = 0 To UnitTable.Length - 1
-            If TypeOf prevUnitTable(i) Is Flight Then
+            If pass = 0 AndAlso TypeOf prevUnitTable(i) Is Flight Then
                 Dim Fl As Flight = CType(prevUnitTable(i), Flight)
                 Dim AcNr As Integer = UnitVehNr(UnitTable(i).entityType - ENTITY_TYPE_OFFSET)
                 NewLoad(i) = New F4Structs.LoadoutStruct(Fl.loadout.Length - 1) {}
@@ -549,13 +551,13 @@ Partial Public Class fclsMain
                         If NewId = 0 Then NewLoad(i)(l).WeaponCount(h) = 0
                     Next
                 Next
-            ElseIf TypeOf prevUnitTable(i) Is Squadron Then
+            ElseIf pass = 1 AndAlso TypeOf prevUnitTable(i) Is Squadron Then
                 Dim Stores As Byte() = CType(prevUnitTable(i), Squadron).stores
                 NewStores(i) = New Byte(Stores.Length - 1) {}
                 For w As Integer = 1 To Stores.Length - 1
                     If Stores(w) = 0 Then Continue For
                     Dim strPrev As String = PrevGetWpnName(w)
-                    Dim strNew As String = strPrev
+                    Dim strNew As String = If(Pairs.ContainsKey(strPrev), Pairs(strPrev), strPrev)
                     For Each c As ConvWpn In arrWpnConv
                         If c.PrevName = strPrev Then strNew = c.NewName
                     Next
@@ -563,6 +565,7 @@ Partial Public Class fclsMain
                     If NewId > 0 And NewId < NewStores(i).Length Then NewStores(i)(NewId) = CByte(Math.Min(255, NewStores(i)(NewId) + CInt(Stores(w))))
                 Next
             End If
+        Next
         Next
         For i As Integer = 0 To UnitTable.Length - 1
             If NewLoad(i) IsNot Nothing Then CType(UnitTable(i), Flight).loadout = NewLoad(i)

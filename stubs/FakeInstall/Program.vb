@@ -80,7 +80,8 @@ Public Module Program
         Dim e As New S.Falcon4EntityClassType
         e.vuClassData.classInfo_ = New Byte() {domain, cls, type, stype, 1, 0, 0, 0}
         e.visType = New Short() {visType, visType, visType, visType, -1, -1, -1}
-        e.vehicleDataIndex = -1
+        ' A weapon's entry names its sim weapon record (Falcon4.swd), here of the same index as its weapon record.
+        e.vehicleDataIndex = If(cls = 8, CShort(dataIndex), -1S)
         e.dataType = dataIndex
         Return e
     End Function

@@ -147,34 +147,71 @@ Public Class ConvertTests
     End Sub
 
     ''' <summary>
-    ''' The mapping dialogs read and flag the default main form (fclsMain.StopConvert), so this
-    ''' test converts on it. A timer presses the aircraft dialog's Cancel.
+    ''' Runs test on the default main form (the one the mapping dialogs read and flag as fclsMain)
+    ''' set up as NewMain sets up a form; the later tests get a fresh one.
     ''' </summary>
-    <Fact>
-    Public Sub TransAc_CancelledDialogStopsAndLeavesTheMissionUnchanged()
+    Private Shared Sub OnDefaultMain(ByVal test As Action(Of fclsMain))
         Dim forms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
         Try
-            Dim frm As fclsMain = NewMain(CType(forms.GetType().GetProperty("fclsMain").GetValue(forms), fclsMain))
-            Dim sq As BMSUtils.Squadron = Nothing, prevSq As BMSUtils.Squadron = Nothing
-            AddUnit(frm, AddressOf NewSquadron, 1, sq, prevSq)
-            ' No current aircraft has the earlier name and none is stored: the dialog asks.
-            frm.prevVehicleDataEntries(0).Name = "F-4E".ToCharArray()
-            frm.VehicleDataEntries(0).Index = 1 ' the dialog lists the current aircraft
-            Using t As New Timer With {.Interval = 100}
-                AddHandler t.Tick, Sub()
-                                       For Each dlg As fclsSelectAc In Application.OpenForms.OfType(Of fclsSelectAc)().Where(Function(f) f.Visible).ToArray()
-                                           CType(dlg.Controls.Find("btnCancel", True)(0), Button).PerformClick()
-                                       Next
-                                   End Sub
-                t.Start()
-                Assert.False(frm.TransAc())
-            End Using
-            Assert.True(frm.StopConvert)
-            Assert.Equal(101, CInt(sq.entityType))
-            Assert.False(File.Exists(frm.ConvPath & "Korea\Aircraft.txt"))
+            test(NewMain(CType(forms.GetType().GetProperty("fclsMain").GetValue(forms), fclsMain)))
         Finally
             forms.GetType().GetProperty("fclsMain").SetValue(forms, Nothing)
         End Try
+    End Sub
+
+    ''' <summary>Runs act while a timer answers each dialog T it shows: "Always" cleared, then strButton pressed.</summary>
+    Private Shared Sub AnswerDialogs(Of T As Form)(ByVal strButton As String, ByVal act As Action)
+        Using tm As New Timer With {.Interval = 100}
+            AddHandler tm.Tick, Sub()
+                                    For Each dlg As T In Application.OpenForms.OfType(Of T)().Where(Function(f) f.Visible).ToArray()
+                                        CType(dlg.Controls.Find("chbAlways", True)(0), CheckBox).Checked = False
+                                        CType(dlg.Controls.Find(strButton, True)(0), Button).PerformClick()
+                                    Next
+                                End Sub
+            tm.Start()
+            act()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TransAc_CancelledDialogStopsAndLeavesTheMissionUnchanged()
+        OnDefaultMain(Sub(frm)
+                          Dim sq As BMSUtils.Squadron = Nothing, prevSq As BMSUtils.Squadron = Nothing
+                          AddUnit(frm, AddressOf NewSquadron, 1, sq, prevSq)
+                          ' No current aircraft has the earlier name and none is stored: the dialog asks.
+                          frm.prevVehicleDataEntries(0).Name = "F-4E".ToCharArray()
+                          frm.VehicleDataEntries(0).Index = 1 ' the dialog lists the current aircraft
+                          Dim ok As Boolean = True
+                          AnswerDialogs(Of fclsSelectAc)("btnCancel", Sub() ok = frm.TransAc())
+                          Assert.False(ok)
+                          Assert.True(frm.StopConvert)
+                          Assert.Equal(101, CInt(sq.entityType))
+                          Assert.False(File.Exists(frm.ConvPath & "Korea\Aircraft.txt"))
+                      End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TransWpn_SquadronStoresTakeTheAnswerGivenForAFlightsLoadout()
+        OnDefaultMain(Sub(frm)
+                          Dim sq = NewSquadron(), prevSq = NewSquadron(), fl = NewFlight(), prevFl = NewFlight()
+                          sq.entityType = 101 : prevSq.entityType = 101 : fl.entityType = 103 : prevFl.entityType = 102
+                          frm.UnitTable = {sq, fl}
+                          frm.prevUnitTable = {prevSq, prevFl}
+                          prevSq.stores(2) = 20
+                          Dim ld As New LoadoutStruct With {.WeaponID = New UShort(15) {}, .WeaponCount = New Byte(15) {}}
+                          ld.WeaponID(2) = 2 : ld.WeaponCount(2) = 4
+                          prevFl.loadout = {ld}
+                          ' The current Mk-82 has another name: the dialog asks, offering hardpoint 2's weapon.
+                          frm.WeaponDataEntries(1).Name = "Mk-82 LD".ToCharArray()
+                          frm.VehicleDataEntries(0).Weapon(2) = 1 : frm.VehicleDataEntries(0).Weapons(2) = 2
+                          frm.SimWeaponDataEntries = {New SimWeaponDataType}
+                          frm.prevSimWeaponDataEntries = {New SimWeaponDataType}
+                          Dim ok As Boolean
+                          AnswerDialogs(Of fclsSelectWpn)("btnApply", Sub() ok = frm.TransWpn())
+                          Assert.True(ok)
+                          Assert.Equal(1, CInt(fl.loadout(0).WeaponID(2)))
+                          Assert.Equal(20, CInt(sq.stores(1)))
+                      End Sub)
     End Sub
 
     <Fact>

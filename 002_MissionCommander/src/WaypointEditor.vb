@@ -1308,8 +1308,8 @@ Friend Class WaypointEditor
     Protected Overridable Sub recalculate_waypoint_list()
         If Not blnAllowRecalc Then Exit Sub
         If (m_Waypoints(m_SelWpt).Flags And &H4000) <> 0 Then
-            Call recalculate_leg(m_SelWpt - 1)
-            Call recalculate_leg(m_SelWpt + 1)
+            If m_SelWpt > 0 Then Call recalculate_leg(m_SelWpt - 1)
+            If m_SelWpt < m_Waypoints.Length - 1 Then Call recalculate_leg(m_SelWpt + 1)
         Else
             Call recalculate_waypoint(m_SelWpt)
         End If
@@ -1544,10 +1544,16 @@ Friend Class WaypointEditor
     End Sub
 
     ''' <summary>
-    ''' Puts the selected waypoint into numWpt, which loads it through numWpt_ValueChanged.
+    ''' Puts the selected waypoint into numWpt, which loads it through numWpt_ValueChanged. Setting
+    ''' Maximum may already have moved Value onto the selected waypoint (the last one), and then no
+    ''' change event comes: the handler is called here.
     ''' </summary>
-    Protected Overridable Sub ShowSelWpt()
-        numWpt.Value = m_SelWpt + 1
+    Protected Sub ShowSelWpt()
+        If numWpt.Value = m_SelWpt + 1 Then
+            numWpt_ValueChanged(numWpt, EventArgs.Empty)
+        Else
+            numWpt.Value = m_SelWpt + 1
+        End If
     End Sub
 
     ''' <summary>

@@ -153,18 +153,6 @@ Partial Public Class fclsWaypoints
             Dlg = Dialog
         End Sub
 
-        ''' <summary>
-        ''' Setting Maximum may already have moved Value onto the selected waypoint (the last one),
-        ''' and then no change event comes: the handler is called here.
-        ''' </summary>
-        Protected Overrides Sub ShowSelWpt()
-            If numWpt.Value = m_SelWpt + 1 Then
-                numWpt_ValueChanged(numWpt, EventArgs.Empty)
-            Else
-                numWpt.Value = m_SelWpt + 1
-            End If
-        End Sub
-
         Protected Overrides Sub FillAction()
             FillAllActions(cboAction)
         End Sub

@@ -110,8 +110,8 @@ Public Module TeMission
     ''' <summary>
     ''' Writes te_new.tac into campaignDir: two teams of eight in use, five objectives (two airbases,
     ''' a city, a bridge, a radar), two squadrons, an armor battalion and a frigate task force,
-    ''' one package holding a two-ship F-16C strike flight of the first squadron on the bridge, eight
-    ''' pilots, four callsigns, one primary objective and one event.
+    ''' one package holding a two-ship F-16C strike flight of the first squadron on the bridge (with
+    ''' Sidewinders and bombs), eight pilots, four callsigns, one primary objective and one event.
     ''' </summary>
     Public Sub WriteTeNew(ByVal campaignDir As String)
         Dim v As Integer = FILE_VERSION
@@ -167,6 +167,10 @@ Public Module TeMission
         fl.mission = 15 : fl.priority = 50
         fl.mission_target = bridge.id : fl.time_on_target = T0 + 40 * MIN : fl.mission_over_time = T0 + 70 * MIN
         fl.package = pkg.id : fl.squadron = sq1.id
+        ' One loadout for the whole flight: two AIM-9M on hardpoint 1, two Mk-82 on hardpoint 2.
+        Dim ld As New S.LoadoutStruct With {.WeaponID = New UShort(15) {}, .WeaponCount = New Byte(15) {}}
+        ld.WeaponID(1) = 1 : ld.WeaponCount(1) = 2 : ld.WeaponID(2) = 2 : ld.WeaponCount(2) = 2
+        fl.loadouts = 1 : fl.loadout = {ld}
         fl.slots = New Byte() {0, 1, 255, 255}
         fl.pilots = New Byte() {0, 1, 255, 255}
         fl.plane_stats = New Byte() {1, 1, 0, 0}

@@ -146,8 +146,10 @@ Public Module Program
             Unit(18, "Armor Brigade", 6, 3, 0), Unit(19, "Mech Brigade", 6, 2, 0),
             Unit(20, "SAM", 2, 6, 2), Unit(21, "AAA", 2, 4, 4),
             Unit(22, "F-16C", 17, 4, 0, 4), Unit(23, "Package", 0, 0, 0)})
+        Dim f16 As S.VehicleClassDataType = Vehicle(17, "F-16C", "F16", {0, 1, 1})
+        f16.Weapons(1) = 255 : f16.Weapons(2) = 255
         F4Database.WriteVehicleData(Path.Combine(objDir, "Falcon4.vcd"), {
-            Vehicle(17, "F-16C", "F16", {0, 1, 2}), Vehicle(1, "MiG-29", "MG29", {1}),
+            f16, Vehicle(1, "MiG-29", "MG29", {1}),
             Vehicle(2, "T-72", "T72", {}), Vehicle(3, "FFG-7", "FFG7", {})})
         F4Database.WriteWeaponData(Path.Combine(objDir, "Falcon4.wcd"), {
             Weapon(8, "AIM-120C", 0, 335), Weapon(9, "AIM-9M", 1, 190), Weapon(10, "Mk-82", 2, 500)})
@@ -159,7 +161,11 @@ Public Module Program
         Dim wl As New S.WeaponListDataType With {.Name = Chars("Airbase stores"), .WeaponID = New Short(63) {}, .Quantity = New Byte(63) {}}
         For i As Integer = 0 To 2 : wl.WeaponID(i) = CShort(i) : wl.Quantity(i) = 40 : Next
         For i As Integer = 3 To 63 : wl.WeaponID(i) = -1 : Next
-        F4Database.WriteWeaponListData(Path.Combine(objDir, "Falcon4.wld"), {wl})
+        ' List 1: the F-16C's wing stations (hardpoints 1 and 2) take two AIM-9M or three Mk-82.
+        Dim wing As New S.WeaponListDataType With {.Name = Chars("F-16 wing stations"), .WeaponID = New Short(63) {}, .Quantity = New Byte(63) {}}
+        wing.WeaponID(0) = 1 : wing.Quantity(0) = 2 : wing.WeaponID(1) = 2 : wing.Quantity(1) = 3
+        For i As Integer = 2 To 63 : wing.WeaponID(i) = -1 : Next
+        F4Database.WriteWeaponListData(Path.Combine(objDir, "Falcon4.wld"), {wl, wing})
 
         Dim airbase As S.ObjClassDataType = Objective(11, "Airbase", 0, 2)
         airbase.PtDataIndex = 0

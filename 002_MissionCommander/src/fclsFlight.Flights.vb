@@ -684,7 +684,6 @@ Partial Public Class fclsFlight
             Next
         End If
         fclsMain.FlightTable(FlightNr) = m_thisFlight
-        fclsMain.NeedToSave = True
         DialogResult = Windows.Forms.DialogResult.OK
         Close()
     End Sub
@@ -693,7 +692,6 @@ Partial Public Class fclsFlight
     Private Sub btnDelete_Click(sender As Object, e As EventArgs) Handles btnDelete.Click
         If MessageBox.Show("Are you sure you want to delete this flight?", "Warning", MessageBoxButtons.YesNo) <> Windows.Forms.DialogResult.Yes Then Exit Sub
         fclsMain.DeleteFlight(FlightNr)
-        fclsMain.NeedToSave = True
         DialogResult = Windows.Forms.DialogResult.OK
         Close()
     End Sub

@@ -240,6 +240,8 @@ Partial Public Class fclsMain
         EventsTable = Mission.Events
         PoliticalTable = Mission.Political
         PilotsTable = Mission.Pilots
+        tabTextStrings_Enter(tabTextStrings, EventArgs.Empty) ' the text strings hold the pilot names
+        ReloadPilots()
         CallsignTable = Mission.Callsigns
         PersistantTable = Mission.Persistant
 

@@ -283,11 +283,9 @@ Partial Public Class fclsMain
         Select Case frm.ShowDialog()
             Case Windows.Forms.DialogResult.No
                 CloneFlight(Nr, -1, frm.Callsign_ID, frm.Callsign_Num)
-                NeedToSave = True
             Case Windows.Forms.DialogResult.Yes
                 If GetPackageNr(frm.MoveToPack) <> -1 Then
                     CloneFlight(Nr, GetPackageNr(frm.MoveToPack), frm.Callsign_ID, frm.Callsign_Num)
-                    NeedToSave = True
                 End If
         End Select
         frm.Dispose()

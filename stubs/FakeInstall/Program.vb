@@ -142,10 +142,10 @@ Public Module Program
         F4Database.WriteClassTable(Path.Combine(objDir, "Falcon4.ct"), cts.ToArray())
 
         F4Database.WriteUnitData(Path.Combine(objDir, "Falcon4.ucd"), {
-            Unit(4, "F-16C", 17, 24, 0, 4), Unit(5, "MiG-29", 1, 24, 0, 1),
-            Unit(6, "Armor", 2, 40, 0), Unit(7, "Frigate", 3, 1, 1),
+            Unit(4, "F-16C", 17, 3, 0, 4), Unit(5, "MiG-29", 1, 3, 0, 1),
+            Unit(6, "Armor", 2, 3, 0), Unit(7, "Frigate", 3, 1, 1),
             Unit(18, "Armor Brigade", 6, 3, 0), Unit(19, "Mech Brigade", 6, 2, 0),
-            Unit(20, "SAM", 2, 6, 2), Unit(21, "AAA", 2, 4, 4),
+            Unit(20, "SAM", 2, 3, 2), Unit(21, "AAA", 2, 3, 4),
             Unit(22, "F-16C", 17, 4, 0, 4), Unit(23, "Package", 0, 0, 0)})
         Dim f16 As S.VehicleClassDataType = Vehicle(17, "F-16C", "F16", {0, 1, 1})
         f16.Weapons(1) = 255 : f16.Weapons(2) = 255

@@ -19,7 +19,7 @@ Partial Public Class fclsMain
     ''' Rows of the square height file; 0 until it is first read.
     ''' </summary>
     Private HeightmapRows As Integer = 0
-    Private HeightRaw() As Byte = Nothing
+    Friend HeightRaw() As Byte = Nothing
     Private TexIdRowsMain As Integer = 0
 
     ''' <summary>

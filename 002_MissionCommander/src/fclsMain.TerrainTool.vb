@@ -130,8 +130,6 @@ Partial Public Class fclsMain
         Dim sngWest As Single = sngCentreX - frmChart.AreaW / 2.0F - frmChart.LocShiftHorz * clsPhyconst.NM_TO_FT
         Dim sngNorth As Single = sngCentreY - frmChart.AreaH / 2.0F + frmChart.LocShiftVert * clsPhyconst.NM_TO_FT + frmChart.pSizeH * sngFactor
         Dim E As ElevationData = DefaultElevationData()
-        ' The heights are read again: the terrain tool may have flattened areas since.
-        HeightRaw = Nothing
         For py As Integer = 0 To frmChart.pSizeH - 1
             For px As Integer = 0 To frmChart.pSizeW - 1
                 bmp.SetPixel(px, py, HeightColor(ReadNewTerrainElvLoc(sngNorth - py * sngFactor, sngWest + px * sngFactor), E, 0))

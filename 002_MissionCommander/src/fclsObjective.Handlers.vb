@@ -752,6 +752,8 @@ Partial Public Class fclsObjective
         frm.ForestmapFile = fclsMain.terraindir & "NewTerrain\Heightmaps\Forestmap.raw"
         frm.ShowDialog()
         fclsMain.TerrainFlatFile = frm.TerrainFlatFile
+        ' The tool may have flattened areas into the height map: its heights are read again.
+        fclsMain.HeightRaw = Nothing
     End Sub
 
     ''' <summary>

@@ -403,8 +403,6 @@ Partial Public Class fclsMain
             MessageBox.Show("No height map found in " & HeightmapFileName(), "Create all Apt Charts", MessageBoxButtons.OK)
             Exit Sub
         End If
-        Dim strDir As String = ProgramPath & "\Charts\"
-        Directory.CreateDirectory(strDir)
         Dim Count As Integer = 0
         For i As Integer = 0 To ObjectiveTable.Length - 1
             Dim Ct As Integer = ObjectiveTable(i).entityType - 100
@@ -412,15 +410,25 @@ Partial Public Class fclsMain
             If classTableEntries(Ct).vuClassData.classInfo_(2) <> 1 Or IsCarrierObjective(i) Then Continue For
             Dim strName As String = GetObjName(ObjectiveTable(i).id)
             Dim bmp As Bitmap = CreateAptChart(ObjectiveTable(i).x, ObjectiveTable(i).y, strName)
-            For Each c As Char In Path.GetInvalidFileNameChars()
-                strName = strName.Replace(c, "_"c)
-            Next
-            SavePicture(bmp, strDir & strName & ".png", Imaging.ImageFormat.Png)
+            SavePicture(bmp, ChartFileName(strName), Imaging.ImageFormat.Png)
             bmp.Dispose()
             Count += 1
         Next
-        MessageBox.Show(CStr(Count) & " charts written to " & strDir, "Create all Apt Charts", MessageBoxButtons.OK)
+        MessageBox.Show(CStr(Count) & " charts written to " & ProgramPath & "\Charts\", "Create all Apt Charts", MessageBoxButtons.OK)
     End Sub
+
+    ''' <summary>
+    ''' The picture file of the chart of an airbase: ProgramPath\Charts\name.png, the folder made
+    ''' when missing and the characters a file name cannot hold replaced by "_".
+    ''' </summary>
+    Public Function ChartFileName(ByVal strName As String) As String
+        Dim strDir As String = ProgramPath & "\Charts\"
+        Directory.CreateDirectory(strDir)
+        For Each c As Char In Path.GetInvalidFileNameChars()
+            strName = strName.Replace(c, "_"c)
+        Next
+        Return strDir & strName & ".png"
+    End Function
 
     Private Const AptChartKm As Integer = 40
     Private Const AptChartRes As Integer = 1024

@@ -717,16 +717,8 @@ Partial Public Class fclsObjective
         frm.CenterX = CInt(numX.Value)
         frm.CenterY = CInt(numY.Value)
         If frm.ShowDialog() = DialogResult.OK Then
-            Dim strDir As String = fclsMain.ProgramPath & "\Charts\"
-            Directory.CreateDirectory(strDir)
-            Dim strName As String = txtName.Text
-            For Each c As Char In Path.GetInvalidFileNameChars()
-                strName = strName.Replace(c, "_"c)
-            Next
-            ' Written through a file stream, which takes the program's backslash path as the file
-            ' functions do.
-            Using bmp As Bitmap = fclsMain.CreateChart(frm), fs As New FileStream(strDir & strName & ".png", FileMode.Create)
-                bmp.Save(fs, Imaging.ImageFormat.Png)
+            Using bmp As Bitmap = fclsMain.CreateChart(frm)
+                fclsMain.SavePicture(bmp, fclsMain.ChartFileName(txtName.Text), Imaging.ImageFormat.Png)
             End Using
         End If
     End Sub

@@ -340,8 +340,8 @@ Partial Public Class fclsMain
         For Each Obj As Objective In ObjectiveTable
             Dim i As Integer = Entries.FindIndex(Function(d) d.CampId = Obj.campId)
             If i = -1 Then
-                Obj.simPostion.x = CSng((Obj.x + 0.5) * L.FEET_PER_KM)
-                Obj.simPostion.y = CSng((Obj.y + 0.5) * L.FEET_PER_KM)
+                Obj.simPostion.x = CellCentreFeet(Obj.x)
+                Obj.simPostion.y = CellCentreFeet(Obj.y)
                 Continue For
             End If
             Obj.simPostion.x = Entries(i).PositionX
@@ -351,6 +351,13 @@ Partial Public Class fclsMain
             If Entries(i).CampName IsNot Nothing Then Obj.CampName = Entries(i).CampName.ToCharArray()
         Next
     End Sub
+
+    ''' <summary>
+    ''' Sim position in feet of the centre of km cell Km.
+    ''' </summary>
+    Public Shared Function CellCentreFeet(ByVal Km As Double) As Single
+        Return CSng((Km + 0.5) * CampLib.FEET_PER_KM)
+    End Function
 
     ''' <summary>
     ''' Returns True to cancel the save. Each failed check asks the user: Yes cancels at once, No

@@ -226,8 +226,8 @@ Partial Public Class fclsObjective
     ''' Feet and coordinates of the position in numX/numY (x north, y east, in km).
     ''' </summary>
     Private Sub ShowPosition()
-        Dim FeetX As Single = CSng((numX.Value + 0.5D) * CDec(P.KM_TO_FT))
-        Dim FeetY As Single = CSng((numY.Value + 0.5D) * CDec(P.KM_TO_FT))
+        Dim FeetX As Single = fclsMain.CellCentreFeet(numX.Value)
+        Dim FeetY As Single = fclsMain.CellCentreFeet(numY.Value)
         lblFeetX.Text = Format(FeetX, "#0")
         lblFeetY.Text = Format(FeetY, "#0")
         Dim Result As String = objC.FeetToCoordsBoth(FeetY, FeetX)
@@ -293,8 +293,8 @@ Partial Public Class fclsObjective
         Dim Obj As Objective = thisObjective
         ' A new or moved objective gets the centre of its km cell as its sim position.
         If AddObj Or Obj.x <> numX.Value Or Obj.y <> numY.Value Then
-            Obj.simPostion.x = CSng((numX.Value + 0.5D) * CDec(P.KM_TO_FT))
-            Obj.simPostion.y = CSng((numY.Value + 0.5D) * CDec(P.KM_TO_FT))
+            Obj.simPostion.x = fclsMain.CellCentreFeet(numX.Value)
+            Obj.simPostion.y = fclsMain.CellCentreFeet(numY.Value)
         End If
         Obj.x = CShort(numX.Value)
         Obj.y = CShort(numY.Value)
@@ -550,8 +550,8 @@ Partial Public Class fclsObjective
     ''' objective's own ground.
     ''' </summary>
     Private Sub btnCalRad_Click(sender As Object, e As EventArgs) Handles btnCalRad.Click
-        Dim FeetX As Single = CSng((numX.Value + 0.5D) * CDec(P.KM_TO_FT))
-        Dim FeetY As Single = CSng((numY.Value + 0.5D) * CDec(P.KM_TO_FT))
+        Dim FeetX As Single = fclsMain.CellCentreFeet(numX.Value)
+        Dim FeetY As Single = fclsMain.CellCentreFeet(numY.Value)
         Dim Elv As Single = fclsMain.GetTerrainHeight(FeetX, FeetY)
         For i As Integer = 0 To 7
             Dim Bearing As Double = ((135 - 45 * i + 360) Mod 360 + 22.5) * Math.PI / 180
@@ -763,8 +763,8 @@ Partial Public Class fclsObjective
         fclsMain.ObjData(i).CampName = txtName.Text
         fclsMain.ObjData(i).OcdIndex = CShort(ObjDataNr)
         fclsMain.ObjData(i).Heading = CSng(numHeading.Value)
-        fclsMain.ObjData(i).PositionX = CSng((numX.Value + 0.5D) * CDec(P.KM_TO_FT))
-        fclsMain.ObjData(i).PositionY = CSng((numY.Value + 0.5D) * CDec(P.KM_TO_FT))
+        fclsMain.ObjData(i).PositionX = fclsMain.CellCentreFeet(numX.Value)
+        fclsMain.ObjData(i).PositionY = fclsMain.CellCentreFeet(numY.Value)
         fclsMain.ObjData(i).PositionZ = CSng(numZ.Value)
         fclsMain.SaveCampObjDataXml()
     End Sub

@@ -533,10 +533,8 @@ Partial Public Class fclsMain
         Dim NewLoad As F4Structs.LoadoutStruct()() = New F4Structs.LoadoutStruct(UnitTable.Length - 1)() {}
         Dim NewStores As Byte()() = New Byte(UnitTable.Length - 1)() {}
         Dim Pairs As New Dictionary(Of String, String)
-        ' Flights first, then squadrons: the stores take the answers given for the loadouts.
-        For pass As Integer = 0 To 1
         For i As Integer = 0 To UnitTable.Length - 1
-            If pass = 0 AndAlso TypeOf prevUnitTable(i) Is Flight Then
+            If TypeOf prevUnitTable(i) Is Flight Then
                 Dim Fl As Flight = CType(prevUnitTable(i), Flight)
                 Dim AcNr As Integer = UnitVehNr(UnitTable(i).entityType - ENTITY_TYPE_OFFSET)
                 NewLoad(i) = New F4Structs.LoadoutStruct(Fl.loadout.Length - 1) {}
@@ -551,7 +549,11 @@ Partial Public Class fclsMain
                         If NewId = 0 Then NewLoad(i)(l).WeaponCount(h) = 0
                     Next
                 Next
-            ElseIf pass = 1 AndAlso TypeOf prevUnitTable(i) Is Squadron Then
+            End If
+        Next
+        ' The squadrons after the flights: their stores take the answers given for the loadouts.
+        For i As Integer = 0 To UnitTable.Length - 1
+            If TypeOf prevUnitTable(i) Is Squadron Then
                 Dim Stores As Byte() = CType(prevUnitTable(i), Squadron).stores
                 NewStores(i) = New Byte(Stores.Length - 1) {}
                 For w As Integer = 1 To Stores.Length - 1
@@ -565,7 +567,6 @@ Partial Public Class fclsMain
                     If NewId > 0 And NewId < NewStores(i).Length Then NewStores(i)(NewId) = CByte(Math.Min(255, NewStores(i)(NewId) + CInt(Stores(w))))
                 Next
             End If
-        Next
         Next
         For i As Integer = 0 To UnitTable.Length - 1
             If NewLoad(i) IsNot Nothing Then CType(UnitTable(i), Flight).loadout = NewLoad(i)

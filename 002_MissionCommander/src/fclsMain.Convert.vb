@@ -556,7 +556,7 @@ Partial Public Class fclsMain
             If TypeOf prevUnitTable(i) Is Squadron Then
                 Dim Stores As Byte() = CType(prevUnitTable(i), Squadron).stores
                 NewStores(i) = New Byte(Stores.Length - 1) {}
-                For w As Integer = 1 To Stores.Length - 1
+                For w As Integer = 0 To Stores.Length - 1
                     If Stores(w) = 0 Then Continue For
                     Dim strPrev As String = PrevGetWpnName(w)
                     Dim strNew As String = If(Pairs.ContainsKey(strPrev), Pairs(strPrev), strPrev)
@@ -564,7 +564,7 @@ Partial Public Class fclsMain
                         If c.PrevName = strPrev Then strNew = c.NewName
                     Next
                     Dim NewId As Integer = GetWpnIdByName(strNew)
-                    If NewId > 0 And NewId < NewStores(i).Length Then NewStores(i)(NewId) = CByte(Math.Min(255, NewStores(i)(NewId) + CInt(Stores(w))))
+                    If NewId >= 0 And NewId < NewStores(i).Length Then NewStores(i)(NewId) = CByte(Math.Min(255, NewStores(i)(NewId) + CInt(Stores(w))))
                 Next
             End If
         Next
@@ -704,6 +704,7 @@ Partial Public Class fclsMain
             dlg.PrevName = "Airbase " & Sq.airbase_id.num_
             dlg.PrevX = Sq.x
             dlg.PrevY = Sq.y
+            dlg.NewType = NewType
             If dlg.ShowDialog() <> System.Windows.Forms.DialogResult.OK Or StopConvert Then Return False
             NewBase(Sq) = dlg.NewId
             If dlg.Always Then Always(Sq.airbase_id.num_) = dlg.NewId

@@ -18,6 +18,7 @@ Public Class fclsSelectObj
     Public NewName As String                    'new objective's name
     Public NewId As VU_ID                 'new objective's continente-ID
     Public Proposed As String                   'the last proposed objective
+    Public NewType As Integer()                 'the objectives' translated class table entries
     Private SelType As Integer
 
     Private Sub fclsSelectObj_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -161,12 +162,13 @@ Public Class fclsSelectObj
 
     End Sub
 
-    'filling the DataGridView with the mission's objectives of the selected type (all for "ALL")
+    'filling the DataGridView with the mission's objectives of the selected type (all for "ALL"),
+    'each with the type it is translated to
     Private Sub FillDatagrid()
         dgvObjectives.Rows.Clear()
         For i As Integer = 0 To fclsMain.ObjectiveTable.Length - 1
             Dim Obj As BMSUtils.Objective = fclsMain.ObjectiveTable(i)
-            Dim Ct As Integer = Obj.entityType - 100
+            Dim Ct As Integer = NewType(i)
             If Ct < 0 Or Ct >= fclsMain.classTableEntries.Length Then Continue For
             Dim cInfo = fclsMain.classTableEntries(Ct).vuClassData.classInfo_
             If SelType > 0 And cInfo(2) <> SelType Then Continue For

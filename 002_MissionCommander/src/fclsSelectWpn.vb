@@ -197,15 +197,15 @@ Ende:
         End If
 
         wpnTmp = fclsMain.VehicleDataEntries(AcNr).Weapon(Hpt)
-        ' When the count is 255, Weapon(Hpt) indexes WeaponListDataTable, and every non-zero id in
+        ' When the count is 255, Weapon(Hpt) indexes WeaponListDataTable, and every id above zero in
         ' that list is offered. Otherwise Weapon(Hpt) is a single weapon id.
         If fclsMain.VehicleDataEntries(AcNr).Weapons(Hpt) = 255 Then
             If wpnTmp < fclsMain.WeaponListDataTable.Length Then
                 For i = 0 To fclsMain.WeaponListDataTable(wpnTmp).WeaponID.Length - 1
                     j = fclsMain.WeaponListDataTable(wpnTmp).WeaponID(i)
 
-                    ' Id 0 is never offered. Duplicate names are not removed.
-                    If j = 0 Then
+                    ' Id 0 and empty slots (-1) are never offered. Duplicate names are not removed.
+                    If j <= 0 Then
                         Continue For
                     Else
                         sTmp = fclsMain.GetWpnName(j)

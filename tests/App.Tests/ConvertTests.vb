@@ -159,11 +159,15 @@ Public Class ConvertTests
         End Try
     End Sub
 
-    ''' <summary>Runs act while a timer answers each dialog T it shows: "Always" cleared, then strButton pressed.</summary>
-    Private Shared Sub AnswerDialogs(Of T As Form)(ByVal strButton As String, ByVal act As Action)
+    ''' <summary>
+    ''' Runs act while a timer answers each dialog T it shows: look reads it (when given), "Always"
+    ''' is cleared, then strButton pressed.
+    ''' </summary>
+    Private Shared Sub AnswerDialogs(Of T As Form)(ByVal strButton As String, ByVal act As Action, Optional ByVal look As Action(Of T) = Nothing)
         Using tm As New Timer With {.Interval = 100}
             AddHandler tm.Tick, Sub()
                                     For Each dlg As T In Application.OpenForms.OfType(Of T)().Where(Function(f) f.Visible).ToArray()
+                                        If look IsNot Nothing Then look(dlg)
                                         CType(dlg.Controls.Find("chbAlways", True)(0), CheckBox).Checked = False
                                         CType(dlg.Controls.Find(strButton, True)(0), Button).PerformClick()
                                     Next
@@ -264,6 +268,19 @@ Public Class ConvertTests
     End Sub
 
     <Fact>
+    Public Sub TransWpn_KeepsSquadronStoresOfWeaponIndexZero()
+        Using frm As fclsMain = NewMain()
+            Dim sq As BMSUtils.Squadron = Nothing, prevSq As BMSUtils.Squadron = Nothing
+            AddUnit(frm, AddressOf NewSquadron, 1, sq, prevSq)
+            frm.prevWeaponDataEntries(0).Name = "AIM-120C".ToCharArray()
+            frm.WeaponDataEntries(0).Name = "AIM-120C".ToCharArray()
+            prevSq.stores(0) = 40
+            Assert.True(frm.TransWpn())
+            Assert.Equal(40, CInt(sq.stores(0)))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub WpnCountOnHpt_IsTheListsQuantityOfTheWeapon()
         Using frm As fclsMain = NewMain()
             Dim wl As New WeaponListDataType
@@ -329,6 +346,31 @@ Public Class ConvertTests
             Assert.True(frm.TransObj())
             Assert.Equal(108, CInt(obj.entityType))
         End Using
+    End Sub
+
+    ''' <summary>
+    ''' The objective (earlier CT 6, the airbase) is still of the earlier numbering while
+    ''' Select Objective asks for a squadron's airbase; the dialog shows the type it gets (CT 8).
+    ''' </summary>
+    <Fact>
+    Public Sub TransObj_SelectObjectiveShowsTheTranslatedType()
+        OnDefaultMain(Sub(frm)
+                          Dim obj = New BMSUtils.Objective(New Byte(8191) {}, 0, 109)
+                          Dim prevObj = New BMSUtils.Objective(New Byte(8191) {}, 0, 109)
+                          obj.entityType = 106 : prevObj.entityType = 106
+                          frm.ObjectiveTable = {obj}
+                          frm.prevObjectiveTable = {prevObj}
+                          Dim sq = NewSquadron()
+                          sq.airbase_id = New VU_ID With {.num_ = 99}
+                          frm.SquadronTable = {sq}
+                          Dim shown As String = Nothing
+                          Dim ok As Boolean
+                          AnswerDialogs(Of fclsSelectObj)("btnApply", Sub() ok = frm.TransObj(),
+                                                           Sub(dlg) shown = CStr(CType(dlg.Controls.Find("dgvObjectives", True)(0), DataGridView)(2, 0).Value))
+                          Assert.True(ok)
+                          Assert.Equal("Airbase", shown)
+                          Assert.Equal(108, CInt(obj.entityType))
+                      End Sub)
     End Sub
 
     ''' <summary>A main window with the database of the install in folder strDir loaded.</summary>

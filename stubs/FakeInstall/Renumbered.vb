@@ -1,6 +1,7 @@
 ' Part of the stand-in for the game's install (see Program.vb): a later database that numbers the
-' same types differently. The class table gets one more entry in front, so every class table
-' entry, and every reference to one in the data files, moves up by one. Two stand-in installs, one
+' same types differently. The class table gets one more entry in front (a copy of the empty entry
+' 0, which empty roster slots still name), so every class table entry, and every reference to one
+' in the data files, moves up by one. Two stand-in installs, one
 ' of them renumbered, are an earlier and a current install for the program's Convert Mission.
 ' Usage: FakeInstall.exe <folder> <registry key> renumbered
 
@@ -21,7 +22,7 @@ Public Module Renumbered
     Public Sub RenumberDatabase(ByVal objDir As String)
         Dim f = Function(n As String) Path.Combine(objDir, n)
         Dim ct = DB.ReadClassTable(f("Falcon4.ct")).ToList()
-        ct.Insert(0, ct(ct.Count - 1))
+        ct.Insert(0, ct(0))
         DB.WriteClassTable(f("Falcon4.ct"), ct.ToArray())
         Dim ucd = DB.ReadUnitData(f("Falcon4.ucd"))
         For i As Integer = 0 To ucd.Length - 1

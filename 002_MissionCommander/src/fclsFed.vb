@@ -484,8 +484,8 @@ Public Class fclsFed
             fileName = saveFileDialog.FileName
             ext = Path.GetExtension(fileName)
 
-            ' Get the original picture.
-            Dim bm As Bitmap = CType(cntFedMap.Image, Bitmap)
+            ' Get the picture DrawRecon shows; it stays the board's own, so it is not disposed here.
+            Dim bm As Bitmap = CType(cntFedMap.BackgroundImage, Bitmap)
             Dim boundsF As New Rectangle(0, 0, bm.Width, bm.Height)
             Dim fmt As Imaging.PixelFormat = Imaging.PixelFormat.Format32bppPArgb
             Dim bmOut As Bitmap = bm.Clone(boundsF, fmt)
@@ -493,7 +493,6 @@ Public Class fclsFed
             Dim bmOut2 As New Bitmap(bmOut, bm.Width, bm.Height)
 
             ' Save the result.
-            bm.Dispose()
             bmOut.Dispose()
 
             ' The filter offers jpg and png. A .bmp or .tif typed by hand is also saved, and any

@@ -278,10 +278,11 @@ Partial Public Class fclsMain
 #Region "Persistent objects"
 
     ''' <summary>
-    ''' Fills the Persistant Object grid.
+    ''' Fills the Persistant Object grid and its count.
     ''' </summary>
     Private Sub FillPersistant()
         dgvPersistant.Rows.Clear()
+        lblPersTotal.Text = PersistantTable.Length & " Persistant Objects"
         For i As Integer = 0 To PersistantTable.Length - 1
             Dim Pst As F4Structs.PersistantObject = PersistantTable(i)
             Dim Result As String = objC.FeetToCoordsBoth(Pst.y, Pst.x)

@@ -205,6 +205,125 @@ Partial Public Class fclsMain
         FillObjectives()
     End Sub
 
+    ''' <summary>
+    ''' Advanced Options shows the tab's advanced tools (Add and Remove Thousand, Create all Apt
+    ''' Charts, Use TacEdit Naming) and enables Check for Free CampId and Repair All Objectives; a
+    ''' second click hides and disables them again.
+    ''' </summary>
+    Private Sub btnAdvObjOpt_Click(sender As Object, e As EventArgs) Handles btnAdvObjOpt.Click
+        Dim blnShow As Boolean = Not btnAddthousand.Visible
+        For Each c As Control In New Control() {btnAddthousand, btnRemoveThousand, btnCreateAptCharts, chbTacEditNaming}
+            c.Visible = blnShow
+        Next
+        btnFreeCampId.Enabled = blnShow
+        btnRepairAllObj.Enabled = blnShow
+    End Sub
+
+    ''' <summary>
+    ''' Objective Quick Settings: the area dialog over the whole theater, so its owner, priority,
+    ''' fuel, supply, losses and repair settings go to every objective the map shows.
+    ''' </summary>
+    Private Sub btnObjQuickSettings_Click(sender As Object, e As EventArgs) Handles btnObjQuickSettings.Click
+        Dim frm As New fclsSelArea
+        frm.EndX = CampaignTable(0).TheaterSizeX
+        frm.EndY = CampaignTable(0).TheaterSizeY
+        frm.ShowDialog(Me)
+    End Sub
+
+    ''' <summary>
+    ''' Up, Down, Top and Bottom move the objective of the selected row in ObjectiveTable, the order
+    ''' in which the objectives are listed and saved; its row stays selected.
+    ''' </summary>
+    Private Sub btnObjMove_Click(sender As Object, e As EventArgs) Handles btnObjUp.Click, btnObjDown.Click, btnObjTop.Click, btnObjBottom.Click
+        Dim intObj As Integer = SelectedObjRow()
+        If intObj = -1 Then Exit Sub
+        Dim intTo As Integer = 0
+        If sender Is btnObjUp Then intTo = intObj - 1
+        If sender Is btnObjDown Then intTo = intObj + 1
+        If sender Is btnObjBottom Then intTo = ObjectiveTable.Length - 1
+        intTo = MoveObjective(intObj, intTo)
+        FillObjectives()
+        For Each Row As DataGridViewRow In dgvObjectives.Rows
+            If CInt(Row.Cells(1).Value) = intTo Then
+                dgvObjectives.CurrentCell = Row.Cells(0)
+                Row.Selected = True
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Moves objective ObjNr to place NewNr of ObjectiveTable (kept inside the table) and returns
+    ''' its new place; the objectives between move up or down by one.
+    ''' </summary>
+    Public Function MoveObjective(ByVal ObjNr As Integer, ByVal NewNr As Integer) As Integer
+        NewNr = Math.Max(0, Math.Min(ObjectiveTable.Length - 1, NewNr))
+        Dim Objs As New List(Of Objective)(ObjectiveTable)
+        Dim Obj As Objective = Objs(ObjNr)
+        Objs.RemoveAt(ObjNr)
+        Objs.Insert(NewNr, Obj)
+        ObjectiveTable = Objs.ToArray()
+        selObjective = NewNr
+        Return NewNr
+    End Function
+
+    ''' <summary>
+    ''' Check for Free CampId: the lowest CampId from 1 up that no objective uses, shown in the
+    ''' status bar and in a message with the first one after the highest.
+    ''' </summary>
+    Private Sub btnFreeCampId_Click(sender As Object, e As EventArgs) Handles btnFreeCampId.Click
+        Dim Used As New HashSet(Of Integer)(ObjectiveTable.Select(Function(o) CInt(o.campId)))
+        Dim intFree As Integer = 1
+        Do While Used.Contains(intFree)
+            intFree += 1
+        Loop
+        Dim intNext As Integer = If(Used.Count = 0, 1, Used.Max() + 1)
+        lblCampIdCheck.Text = "Free CampId: " & intFree
+        MessageBox.Show("Lowest free CampId: " & intFree & vbCrLf & "Next CampId after the highest: " & intNext, "Check for Free CampId", MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    Private Sub btnRepairAllObj_Click(sender As Object, e As EventArgs) Handles btnRepairAllObj.Click
+        Dim intRepaired As Integer = RepairAllObjectives()
+        ReadObjectives()
+        Draw()
+        MessageBox.Show(intRepaired & " damaged or destroyed features repaired.", "Repair All Objectives", MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    ''' <summary>
+    ''' Sets every damaged or destroyed feature of the objectives and of their delta records to
+    ''' repaired and returns how many it set.
+    ''' </summary>
+    Public Function RepairAllObjectives() As Integer
+        Dim intRepaired As Integer = 0
+        For i As Integer = 0 To ObjectiveTable.Length - 1
+            intRepaired += RepairStatus(ObjectiveTable(i).fStatus)
+        Next
+        For i As Integer = 0 To ObjectiveDeltaTable.Length - 1
+            intRepaired += RepairStatus(ObjectiveDeltaTable(i).fStatus)
+        Next
+        Return intRepaired
+    End Function
+
+    ''' <summary>
+    ''' Repairs the damaged or destroyed features of one fStatus in place (one byte a feature from
+    ''' file version 107, else four to a byte, two bits each) and returns how many.
+    ''' </summary>
+    Private Function RepairStatus(ByVal Status() As Byte) As Integer
+        If Status Is Nothing Then Return 0
+        Dim intRepaired As Integer = 0
+        Dim intSlots As Integer = If(intFileVer >= 107, 1, 4)
+        For b As Integer = 0 To Status.Length - 1
+            For Slot As Integer = 0 To intSlots - 1
+                Dim Shift As Integer = Slot * 2
+                Dim Value As Integer = If(intSlots = 1, Status(b), (Status(b) >> Shift) And 3)
+                If Value = FEATURE_DAMAGED Or Value = FEATURE_DESTROYED Then
+                    Status(b) = CByte((Status(b) And Not (3 << Shift)) Or (FEATURE_REPAIRED << Shift))
+                    intRepaired += 1
+                End If
+            Next
+        Next
+        Return intRepaired
+    End Function
+
     Private Sub btnDeleteAllObj_Click(sender As Object, e As EventArgs) Handles btnDeleteAllObj.Click
         If MessageBox.Show("Delete all Objectives?", "Caution", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> Windows.Forms.DialogResult.Yes Then Exit Sub
         ObjectiveTable = New Objective() {}
@@ -324,6 +443,21 @@ Partial Public Class fclsMain
         End If
     End Sub
 
+    ''' <summary>
+    ''' Adv Obj Options (the Map tab's objectives panel, beside the link controls): the force/deny
+    ''' link list. A list file not yet named starts in the campaign folder. The list and file the
+    ''' dialog leaves are the program's; Save writes the list to that file with the mission.
+    ''' </summary>
+    Private Sub btnAdvObjOptions_Click(sender As Object, e As EventArgs) Handles btnAdvObjOptions.Click
+        Dim frm As New fclsLinkList
+        frm.ForceDenyFile = If(ForceDenyFile <> "", ForceDenyFile, campaigndir & "")
+        frm.ForceDenyList = CType(arrForceDenyLink.Clone(), ForceDenyLink())
+        frm.ShowDialog(Me)
+        arrForceDenyLink = frm.ForceDenyList
+        If frm.ForceDenyFile <> campaigndir & "" Then ForceDenyFile = frm.ForceDenyFile
+        MarkForceDenyForSave = True
+    End Sub
+
 #End Region
 
 #Region "Selected map area"
@@ -342,12 +476,16 @@ Partial Public Class fclsMain
 
     ''' <summary>
     ''' Indexes of the objectives inside the box LowX..HighX, LowY..HighY (theater km, edges
-    ''' included), carrier objectives left out.
+    ''' included) that the map's filter shows, carrier objectives left out.
     ''' </summary>
     Public Function ObjectivesInArea(ByVal LowX As Integer, ByVal LowY As Integer, ByVal HighX As Integer, ByVal HighY As Integer) As List(Of Integer)
         Dim Found As New List(Of Integer)
         For i As Integer = 0 To ObjectiveTable.Length - 1
             If ObjectiveTable(i).x >= LowX And ObjectiveTable(i).x <= HighX And ObjectiveTable(i).y >= LowY And ObjectiveTable(i).y <= HighY Then
+                Dim Ct As Integer = ObjClassEntry(i)
+                If Ct = -1 Then Continue For
+                Dim ObjType As Integer = classTableEntries(Ct).vuClassData.classInfo_(VU_TYPE)
+                If Not ObjectiveShown(ObjType, classTableEntries(Ct).vuClassData.classInfo_(VU_STYPE)) OrElse Not ObjectiveStateShown(i, ObjType) Then Continue For
                 If Not IsCarrierObjective(i) Then Found.Add(i)
             End If
         Next
@@ -379,40 +517,41 @@ Partial Public Class fclsMain
 
     ''' <summary>
     ''' Fuel, supply, losses and last repair are set in the objective and in its delta record when it
-    ''' has one, since the delta's values are the ones a running campaign reads.
+    ''' has one, since the delta's values are the ones a running campaign reads. A value beyond what
+    ''' the field holds (a byte; no negative last repair) is cut to its limit.
     ''' </summary>
     Public Sub SetFuelSelArea(ByVal LowX As Integer, ByVal LowY As Integer, ByVal HighX As Integer, ByVal HighY As Integer, ByVal Fuel As Integer)
         For Each i As Integer In ObjectivesInArea(LowX, LowY, HighX, HighY)
-            ObjectiveTable(i).fuel = CByte(Fuel)
+            ObjectiveTable(i).fuel = CByte(Math.Max(0, Math.Min(255, Fuel)))
             Dim p As Integer = CheckForObjDelta(ObjectiveTable(i).id)
-            If p <> -1 Then ObjectiveDeltaTable(p).fuel = CByte(Fuel)
+            If p <> -1 Then ObjectiveDeltaTable(p).fuel = ObjectiveTable(i).fuel
         Next
         ReadObjectives()
     End Sub
 
     Public Sub SetSupplySelArea(ByVal LowX As Integer, ByVal LowY As Integer, ByVal HighX As Integer, ByVal HighY As Integer, ByVal Supply As Integer)
         For Each i As Integer In ObjectivesInArea(LowX, LowY, HighX, HighY)
-            ObjectiveTable(i).supply = CByte(Supply)
+            ObjectiveTable(i).supply = CByte(Math.Max(0, Math.Min(255, Supply)))
             Dim p As Integer = CheckForObjDelta(ObjectiveTable(i).id)
-            If p <> -1 Then ObjectiveDeltaTable(p).supply = CByte(Supply)
+            If p <> -1 Then ObjectiveDeltaTable(p).supply = ObjectiveTable(i).supply
         Next
         ReadObjectives()
     End Sub
 
     Public Sub SetLossesSelArea(ByVal LowX As Integer, ByVal LowY As Integer, ByVal HighX As Integer, ByVal HighY As Integer, ByVal Losses As Integer)
         For Each i As Integer In ObjectivesInArea(LowX, LowY, HighX, HighY)
-            ObjectiveTable(i).losses = CByte(Losses)
+            ObjectiveTable(i).losses = CByte(Math.Max(0, Math.Min(255, Losses)))
             Dim p As Integer = CheckForObjDelta(ObjectiveTable(i).id)
-            If p <> -1 Then ObjectiveDeltaTable(p).losses = CByte(Losses)
+            If p <> -1 Then ObjectiveDeltaTable(p).losses = ObjectiveTable(i).losses
         Next
         ReadObjectives()
     End Sub
 
     Public Sub SetLastRepairSelArea(ByVal LowX As Integer, ByVal LowY As Integer, ByVal HighX As Integer, ByVal HighY As Integer, ByVal LastRepair As Integer)
         For Each i As Integer In ObjectivesInArea(LowX, LowY, HighX, HighY)
-            ObjectiveTable(i).last_repair = CUInt(LastRepair)
+            ObjectiveTable(i).last_repair = CUInt(Math.Max(0, LastRepair))
             Dim p As Integer = CheckForObjDelta(ObjectiveTable(i).id)
-            If p <> -1 Then ObjectiveDeltaTable(p).last_repair = CUInt(LastRepair)
+            If p <> -1 Then ObjectiveDeltaTable(p).last_repair = ObjectiveTable(i).last_repair
         Next
         ReadObjectives()
     End Sub

@@ -329,6 +329,8 @@ Partial Public Class fclsObjective
         For i As Integer = 0 To RadarBoxes.Length - 1
             If IsNumeric(RadarBoxes(i).Text) Then Obj.detect_ratio(i) = CSng(RadarBoxes(i).Text)
         Next
+        Dim Dropped As New List(Of Objective.LinkData)
+        If Obj.link_data IsNot Nothing Then Dropped.AddRange(Obj.link_data.Where(Function(l) Not ObjLinks.Exists(Function(k) k.id.num_ = l.id.num_)))
         Obj.link_data = ObjLinks.ToArray()
         Obj.links = CByte(ObjLinks.Count)
 
@@ -350,7 +352,23 @@ Partial Public Class fclsObjective
             fclsMain.CleanObjDeltas()
         End If
         WriteBackLinks()
+        DropBackLinks(Dropped)
         DialogResult = DialogResult.OK
+    End Sub
+
+    ''' <summary>
+    ''' A link deleted here is deleted both ways: each objective it led to loses its link back to
+    ''' this one.
+    ''' </summary>
+    Private Sub DropBackLinks(ByVal Dropped As List(Of Objective.LinkData))
+        For Each Link As Objective.LinkData In Dropped
+            Dim intOther As Integer = fclsMain.GetObjNr(Link.id)
+            If intOther = -1 Or intOther = Nr Then Continue For
+            Dim Others As New List(Of Objective.LinkData)(fclsMain.ObjectiveTable(intOther).link_data)
+            Others.RemoveAll(Function(l) l.id.num_ = thisObjective.id.num_)
+            fclsMain.ObjectiveTable(intOther).link_data = Others.ToArray()
+            fclsMain.ObjectiveTable(intOther).links = CByte(Others.Count)
+        Next
     End Sub
 
     ''' <summary>
@@ -647,6 +665,7 @@ Partial Public Class fclsObjective
 
     Private Sub btnDelAllLinks_Click(sender As Object, e As EventArgs) Handles btnDelAllLinks.Click
         ObjLinks.Clear()
+        BackLinks.Clear()
         FillLinks()
     End Sub
 
@@ -671,6 +690,7 @@ Partial Public Class fclsObjective
         If e.ClickedItem Is EditLinks Then
             EditLink(Index)
         ElseIf e.ClickedItem Is DeleteLinks Then
+            BackLinks.RemoveAll(Function(l) l.id.num_ = ObjLinks(Index).id.num_)
             ObjLinks.RemoveAt(Index)
             FillLinks()
         End If

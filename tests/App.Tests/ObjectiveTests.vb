@@ -16,21 +16,28 @@ Public Class ObjectiveTests
         Obj.y = y
         Obj.owner = owner
         Obj.fStatus = New Byte(3) {}
+        Obj.entityType = 100
         Return Obj
     End Function
 
     ''' <summary>
     ''' A main form holding three objectives of team 1 at (10,10), (20,20) and (30,30), file
-    ''' version 109, not a scenario, with an empty database.
+    ''' version 109, not a scenario, with a class table of an airbase and a city (entry 0 and 1)
+    ''' and no other database: two airbases and a city, the last, which the map's filter hides at
+    ''' its start (it shows airbases only).
     ''' </summary>
     Private Shared Function NewMain() As fclsMain
         Dim f As New fclsMain()
         f.intFileVer = 109
         f.IsScenario = False
         f.ObjectiveTable = New Objective() {NewObjective(1, 10, 10, 1), NewObjective(2, 20, 20, 1), NewObjective(3, 30, 30, 1)}
+        f.ObjectiveTable(2).entityType = 101
         f.ObjectiveDeltaTable = New ObjectiveDeltas() {}
-        ' An empty database, as loaded before a mission.
-        f.classTableEntries = New F4Structs.Falcon4EntityClassType() {}
+        Dim Airbase As New F4Structs.Falcon4EntityClassType
+        Airbase.vuClassData.classInfo_ = New Byte() {3, 4, 1, 1, 1, 0, 0, 0}
+        Dim City As New F4Structs.Falcon4EntityClassType
+        City.vuClassData.classInfo_ = New Byte() {3, 4, 8, 1, 1, 0, 0, 0}
+        f.classTableEntries = New F4Structs.Falcon4EntityClassType() {Airbase, City}
         f.VehicleDataEntries = New F4Structs.VehicleClassDataType() {}
         Return f
     End Function
@@ -144,6 +151,59 @@ Public Class ObjectiveTests
         Assert.Empty(f.ObjectiveDeltaTable)
     End Sub
 
+    ''' <summary>
+    ''' An area edit takes the objectives the map's filter shows: with airbases only, the city in
+    ''' the box keeps its priority; once cities are shown it takes the next one.
+    ''' </summary>
+    <Fact>
+    Public Sub SetPrioSelArea_TakesOnlyObjectivesTheMapShows()
+        Dim f As fclsMain = NewMain()
+        f.SetPrioSelArea(0, 0, 100, 100, 90)
+        Assert.Equal(CByte(90), f.ObjectiveTable(0).priority)
+        Assert.Equal(CByte(90), f.ObjectiveTable(1).priority)
+        Assert.Equal(CByte(0), f.ObjectiveTable(2).priority)
+
+        CType(f.Controls.Find("chbCity", True)(0), CheckBox).Checked = True
+        f.SetPrioSelArea(0, 0, 100, 100, 70)
+        Assert.Equal(CByte(70), f.ObjectiveTable(2).priority)
+    End Sub
+
+    ''' <summary>
+    ''' Fuel 300 typed in the area dialog is more than the byte holds: the objective and its delta
+    ''' take 255, and a negative supply takes 0, instead of an overflow that closed the program.
+    ''' </summary>
+    <Fact>
+    Public Sub SetFuelSelArea_BeyondAByte_StoresWhatTheFieldHolds()
+        Dim f As fclsMain = NewMain()
+        Dim p As Integer = f.CreateObjDelta(f.ObjectiveTable(0).id)
+        f.SetFuelSelArea(0, 0, 15, 15, 300)
+        f.SetSupplySelArea(0, 0, 15, 15, -5)
+        Assert.Equal(CByte(255), f.ObjectiveTable(0).fuel)
+        Assert.Equal(CByte(255), f.ObjectiveDeltaTable(p).fuel)
+        Assert.Equal(CByte(0), f.ObjectiveTable(0).supply)
+    End Sub
+
+    ''' <summary>
+    ''' Repair All sets damaged and destroyed features to repaired in both fStatus layouts and
+    ''' leaves the others.
+    ''' </summary>
+    <Fact>
+    Public Sub RepairAllObjectives_RepairsDamageInBothLayouts()
+        Dim f As fclsMain = NewMain()
+        Dim p As Integer = f.CreateObjDelta(f.ObjectiveTable(0).id)
+        f.ObjectiveDeltaTable(p).fStatus = New Byte() {0, 2, 3, 1}
+        Assert.Equal(2, f.RepairAllObjectives())
+        Assert.Equal(New Byte() {0, 1, 1, 1}, f.ObjectiveDeltaTable(p).fStatus)
+        ' Packed: features 0 to 3 no damage, destroyed, damaged, repaired.
+        f.intFileVer = 100
+        f.ObjectiveDeltaTable(p).fStatus = New Byte() {&H6C}
+        Assert.Equal(2, f.RepairAllObjectives())
+        Assert.Equal(fclsMain.FEATURE_NO_DAMAGE, f.GetFeatureStatus(p, 0))
+        Assert.Equal(fclsMain.FEATURE_REPAIRED, f.GetFeatureStatus(p, 1))
+        Assert.Equal(fclsMain.FEATURE_REPAIRED, f.GetFeatureStatus(p, 2))
+        Assert.Equal(fclsMain.FEATURE_REPAIRED, f.GetFeatureStatus(p, 3))
+    End Sub
+
     <Fact>
     Public Sub DeleteObjective_RemovesLinksToIt()
         Dim f As fclsMain = NewMain()
@@ -183,6 +243,108 @@ Public Class ObjectiveTests
         Assert.Equal(2000.5F, f.ObjectiveTable(0).simPostion.y)
         Assert.Equal(45.5F, f.ObjectiveTable(0).simHeaing)
         Assert.Equal(CSng(20.5 * CampLib.FEET_PER_KM), f.ObjectiveTable(1).simPostion.x)
+    End Sub
+
+    ''' <summary>
+    ''' Loads the stand-in install at strRoot into main and opens its te_new.tac (objectives 4 to 8:
+    ''' alpha, bravo, city, bridge, radar; the city linked both ways with alpha and the bridge).
+    ''' </summary>
+    Private Shared Sub OpenStandIn(ByVal main As fclsMain, ByVal strRoot As String)
+        Dim strDir As String = FakeInstall.Program.ProgramPathOf(strRoot)
+        main.strFalconDir = strDir
+        main.FalconVer = fclsMain.FalconType.BMS
+        main.objectdir = strDir & "\Data\terrdata\objects\"
+        main.artdir = strDir & "\Data\art\"
+        main.campaigndir = strDir & "\Data\Campaign\Save\"
+        main.LoadTheaterData()
+        main.OpenMission(main.campaigndir & FakeInstall.TeMission.FILE_NAME)
+    End Sub
+
+    ''' <summary>
+    ''' Saves the open mission of main as strFile, message boxes closed, and opens it again in a
+    ''' new main form.
+    ''' </summary>
+    Private Shared Function SaveAndReopen(ByVal main As fclsMain, ByVal strFile As String) As fclsMain
+        main.SaveFile = strFile
+        Using t As New Timer With {.Interval = 100}
+            AddHandler t.Tick, Sub()
+                                   For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                                       If frm.Modal Then frm.Close()
+                                   Next
+                               End Sub
+            t.Start()
+            main.SaveTE()
+        End Using
+        Dim Reopened As New fclsMain
+        Reopened.objectdir = main.objectdir
+        Reopened.artdir = main.artdir
+        Reopened.campaigndir = main.campaigndir
+        Reopened.strFalconDir = main.strFalconDir
+        Reopened.FalconVer = main.FalconVer
+        Reopened.LoadTheaterData()
+        Reopened.OpenMission(strFile)
+        Return Reopened
+    End Function
+
+    ''' <summary>
+    ''' Top, Down, Bottom and Up on the Objectives tab move the objective of the selected row, and
+    ''' the mission saved and opened again lists the objectives in that order.
+    ''' </summary>
+    <Fact>
+    Public Sub ObjectiveMoves_KeepTheirOrderAfterSaveAndReopen()
+        Dim strRoot As String = Path.Combine(Path.GetTempPath(), "obj_" & Guid.NewGuid().ToString("N"))
+        FakeInstall.Program.WriteInstall(strRoot)
+        Try
+            Using main As New fclsMain
+                OpenStandIn(main, strRoot)
+                Dim dgv As DataGridView = CType(main.Controls.Find("dgvObjectives", True)(0), DataGridView)
+                dgv.CurrentCell = dgv(0, 2)
+                Dim Move As MethodInfo = GetType(fclsMain).GetMethod("btnObjMove_Click", BindingFlags.NonPublic Or BindingFlags.Instance)
+                For Each strButton As String In {"btnObjTop", "btnObjDown", "btnObjBottom", "btnObjUp"}
+                    Move.Invoke(main, New Object() {main.Controls.Find(strButton, True)(0), EventArgs.Empty})
+                Next
+                Using Reopened As fclsMain = SaveAndReopen(main, main.campaigndir & "moved.tac")
+                    Assert.Equal(New UInteger() {4, 5, 7, 6, 8}, Reopened.ObjectiveTable.Select(Function(o) o.id.num_).ToArray())
+                End Using
+            End Using
+        Finally
+            Directory.Delete(strRoot, True)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Delete All Links in the objective editor of the city, then Apply: after Save and reopen
+    ''' neither the city nor alpha and the bridge, linked to it both ways, keep a link between them.
+    ''' </summary>
+    <Fact>
+    Public Sub DeleteAllLinks_RemovesThemFromBothObjectivesAfterSaveAndReopen()
+        Dim strRoot As String = Path.Combine(Path.GetTempPath(), "obj_" & Guid.NewGuid().ToString("N"))
+        FakeInstall.Program.WriteInstall(strRoot)
+        Dim forms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        Try
+            Dim main As fclsMain = CType(forms.GetType().GetProperty("fclsMain").GetValue(forms), fclsMain)
+            OpenStandIn(main, strRoot)
+            Assert.Equal(6UI, main.ObjectiveTable(2).id.num_)
+            Assert.Equal(2, main.ObjectiveTable(2).link_data.Length)
+            Using frm As New fclsObjective
+                frm.Nr = 2
+                frm.ID = main.ObjectiveTable(2).id
+                frm.Show()
+                CType(frm.Controls.Find("btnDelAllLinks", True)(0), Button).PerformClick()
+                CType(frm.Controls.Find("btnApply", True)(0), Button).PerformClick()
+            End Using
+            Using Reopened As fclsMain = SaveAndReopen(main, main.campaigndir & "unlinked.tac")
+                For Each Obj As Objective In Reopened.ObjectiveTable
+                    Dim Links As Objective.LinkData() = If(Obj.link_data, New Objective.LinkData() {})
+                    If Obj.id.num_ = 6 Then Assert.Empty(Links)
+                    Assert.DoesNotContain(Links, Function(l) l.id.num_ = 6UI)
+                Next
+            End Using
+        Finally
+            ' The other tests get a fresh main form.
+            forms.GetType().GetProperty("fclsMain").SetValue(forms, Nothing)
+            Directory.Delete(strRoot, True)
+        End Try
     End Sub
 
     ''' <summary>

@@ -941,7 +941,6 @@ Partial Class fclsMain
         '
         'btnObjBottom
         '
-        Me.btnObjBottom.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.btnObjBottom.BackColor = System.Drawing.SystemColors.Control
         Me.btnObjBottom.ForeColor = System.Drawing.Color.Black
         Me.btnObjBottom.Location = New System.Drawing.Point(1375, 189)
@@ -953,7 +952,6 @@ Partial Class fclsMain
         '
         'btnObjTop
         '
-        Me.btnObjTop.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.btnObjTop.BackColor = System.Drawing.SystemColors.Control
         Me.btnObjTop.ForeColor = System.Drawing.Color.Black
         Me.btnObjTop.Location = New System.Drawing.Point(1375, 78)
@@ -965,7 +963,6 @@ Partial Class fclsMain
         '
         'btnObjDown
         '
-        Me.btnObjDown.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.btnObjDown.BackColor = System.Drawing.SystemColors.Control
         Me.btnObjDown.ForeColor = System.Drawing.Color.Black
         Me.btnObjDown.Location = New System.Drawing.Point(1375, 147)
@@ -977,7 +974,6 @@ Partial Class fclsMain
         '
         'btnObjUp
         '
-        Me.btnObjUp.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.btnObjUp.BackColor = System.Drawing.SystemColors.Control
         Me.btnObjUp.ForeColor = System.Drawing.Color.Black
         Me.btnObjUp.Location = New System.Drawing.Point(1375, 118)

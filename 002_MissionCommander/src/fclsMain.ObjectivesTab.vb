@@ -445,10 +445,12 @@ Partial Public Class fclsMain
 
     ''' <summary>
     ''' Adv Obj Options (the Map tab's objectives panel, beside the link controls): the force/deny
-    ''' link list. A list file not yet named starts in the campaign folder. The list and file the
-    ''' dialog leaves are the program's; Save writes the list to that file with the mission.
+    ''' link list, which needs objectives to pick from. A list file not yet named starts in the
+    ''' campaign folder. The list and file the dialog leaves are the program's; Save writes the list
+    ''' to that file with the mission.
     ''' </summary>
     Private Sub btnAdvObjOptions_Click(sender As Object, e As EventArgs) Handles btnAdvObjOptions.Click
+        If ObjectiveTable.Length = 0 Then Exit Sub
         Dim frm As New fclsLinkList
         frm.ForceDenyFile = If(ForceDenyFile <> "", ForceDenyFile, campaigndir & "")
         frm.ForceDenyList = CType(arrForceDenyLink.Clone(), ForceDenyLink())

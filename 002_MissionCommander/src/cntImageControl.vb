@@ -369,6 +369,15 @@ Public Class cntImageControl
         End If
     End Sub
 
+    ''' <summary>
+    ''' The wheel has zoomed the board: the main window's MapZoom, which the mouse position and the
+    ''' next redraw read, and its zoom label take the board's zoom, as +/- set them.
+    ''' </summary>
+    Private Sub DrawingBoard1_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DrawingBoard1.MouseWheel
+        fclsMain.MapZoom = DrawingBoard1.ZoomFactor / fclsMain.ZoomLimit
+        fclsMain.lblMapZoom.Text = Format(fclsMain.MapZoom, "0.00")
+    End Sub
+
     Private Sub DrawingBoard1_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles DrawingBoard1.MouseHover
     End Sub
 

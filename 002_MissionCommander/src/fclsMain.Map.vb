@@ -7,6 +7,8 @@ Namespace MissionCommander
 ''' </summary>
 Public Enum MapMode
     mmNormal = 0
+    ''' <summary>Owner Mode: a click gives the objective the owner chosen in cboSetOwner.</summary>
+    mmOwner = 1
 End Enum
 
 Partial Public Class fclsMain
@@ -174,6 +176,20 @@ Partial Public Class fclsMain
             lblMagVar.Text = Format(GetMagVar(New PointF(FeetX, FeetY)), "0.0")
         End If
         lblMapZoom.Text = Format(MapZoom, "0.00")
+
+        ' Owner of the objective under the mouse, cover of the cell, its tile and the tile's
+        ' terrain type (the type of its texture set).
+        Dim Found As List(Of Integer) = ObjectivesAt(CurPos, ClickRadius())
+        lblOwner.Text = If(Found.Count > 0, GetTeamName(GetObjCurrentOwner(ObjectiveTable(Found(0)).id)), "")
+        lblCoverType.Text = CStr(GetCover(CurPos.X, CurPos.Y))
+        Dim TileIndex, TexSetNr, TexImageNr, RemTexNr As Integer
+        GetTileInfo(CInt(FeetY), CInt(FeetX), TileIndex, TexSetNr, TexImageNr, RemTexNr)
+        lblTileName.Text = CStr(TileIndex)
+        lblTileType.Text = ""
+        If TexSetNr < textureSet.Length AndAlso TexImageNr < textureSet(TexSetNr).Tiles.Length Then
+            lblTileName.Text = IO.Path.GetFileNameWithoutExtension(textureSet(TexSetNr).Tiles(TexImageNr).tName)
+            lblTileType.Text = CStr(textureSet(TexSetNr).TerrainType)
+        End If
     End Sub
 
 #End Region
@@ -334,6 +350,16 @@ Partial Public Class fclsMain
     End Function
 
     ''' <summary>
+    ''' Whether the filters let objective i be drawn: its kind and its state.
+    ''' </summary>
+    Public Function ObjectiveOnMap(ByVal i As Integer) As Boolean
+        Dim Ct As Integer = ObjectiveTable(i).entityType - 100
+        If Ct < 0 Or Ct >= classTableEntries.Length Then Return False
+        Dim ObjType As Integer = classTableEntries(Ct).vuClassData.classInfo_(2)
+        Return ObjectiveShown(ObjType, classTableEntries(Ct).vuClassData.classInfo_(3)) AndAlso ObjectiveStateShown(i, ObjType)
+    End Function
+
+    ''' <summary>
     ''' A type combo left on "- ALL -" (-1) matches every class entry.
     ''' </summary>
     Private Function TypeMatch(ByVal FilterCt As Integer, ByVal Ct As Integer) As Boolean
@@ -391,13 +417,7 @@ Partial Public Class fclsMain
         If chbShowLinks.Checked Then DrawLinks(bmp)
 
         For i As Integer = 0 To ObjectiveTable.Length - 1
-            Dim Ct As Integer = ObjectiveTable(i).entityType - 100
-            If Ct >= 0 And Ct < classTableEntries.Length Then
-                Dim ObjType As Integer = classTableEntries(Ct).vuClassData.classInfo_(2)
-                If ObjectiveShown(ObjType, classTableEntries(Ct).vuClassData.classInfo_(3)) AndAlso ObjectiveStateShown(i, ObjType) Then
-                    bmp = DrawObjective(bmp, i, blnNames)
-                End If
-            End If
+            If ObjectiveOnMap(i) Then bmp = DrawObjective(bmp, i, blnNames)
         Next
 
         lblTotalObjShown.Text = "Total Obj Shown: " & CStr(TotalMapObjCount)
@@ -639,7 +659,8 @@ Partial Public Class fclsMain
     ''' <summary>
     ''' A left click on the main map: the pending-selection flags the click set are cleared (no
     ''' dialog waits for them) and the nearest objective under the point is selected and
-    ''' highlighted.
+    ''' highlighted. In Owner Mode the click sets an owner, in Link Mode with Ctrl, Alt or Shift
+    ''' it edits links.
     ''' </summary>
     Public Sub ClickItemOnMap()
         SelectWpt = False
@@ -660,7 +681,110 @@ Partial Public Class fclsMain
             lblInfo0.Visible = True
             lblInfo0.BringToFront()
         End If
+        If SelMapMode = MapMode.mmOwner Then OwnerModeClick(Found)
+        If chbLinkMode.Checked And Found.Count > 0 Then LinkClick(Found(0), ModifierKeys)
         Draw()
+    End Sub
+
+    ''' <summary>
+    ''' Owner Mode: the nearest of the clicked objectives (with Use Filter, of those the filters
+    ''' show) takes the team chosen in cboSetOwner as its owner; without a team chosen nothing
+    ''' changes.
+    ''' </summary>
+    Public Sub OwnerModeClick(ByVal Found As List(Of Integer))
+        For Each i As Integer In Found
+            If chbUseFilter.Checked AndAlso Not ObjectiveOnMap(i) Then Continue For
+            SetObjOwner(i, cboSetOwner.SelectedIndex, -1)
+            CleanObjDeltas()
+            ReadObjectives()
+            Exit Sub
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Link Mode, as the map's label says: Ctrl-click on two objectives adds a link from the first
+    ''' to the second in fclsObjLinks, as the objective editor's Add Link does; Alt-click on two
+    ''' deletes the link between them; Shift-click deletes all links of the objective. The first
+    ''' objective of a pair waits in AddLinkClicked or DeleteLinkClicked.
+    ''' </summary>
+    Public Sub LinkClick(ByVal ObjNr As Integer, ByVal Modifiers As Keys)
+        Select Case Modifiers
+            Case Keys.Control
+                If AddLinkClicked = -1 Or AddLinkClicked = ObjNr Then
+                    AddLinkClicked = ObjNr
+                    Exit Sub
+                End If
+                AddObjLink(AddLinkClicked, ObjNr)
+                AddLinkClicked = -1
+            Case Keys.Alt
+                If DeleteLinkClicked = -1 Or DeleteLinkClicked = ObjNr Then
+                    DeleteLinkClicked = ObjNr
+                    Exit Sub
+                End If
+                RemoveObjLinks(DeleteLinkClicked, ObjectiveTable(ObjNr).id.num_)
+                RemoveObjLinks(ObjNr, ObjectiveTable(DeleteLinkClicked).id.num_)
+                DeleteLinkClicked = -1
+            Case Keys.Shift
+                For i As Integer = 0 To ObjectiveTable.Length - 1
+                    RemoveObjLinks(i, ObjectiveTable(ObjNr).id.num_)
+                Next
+                RemoveObjLinks(ObjNr, 0)
+            Case Else
+                Exit Sub
+        End Select
+        ReadObjectives()
+    End Sub
+
+    ''' <summary>
+    ''' Opens fclsObjLinks for a new link from objective FromNr to ToNr; on Apply the link (to the
+    ''' objective the dialog names) is written, and the link back when it is made both ways.
+    ''' </summary>
+    Private Sub AddObjLink(ByVal FromNr As Integer, ByVal ToNr As Integer)
+        Dim frm As New fclsObjLinks
+        frm.NewLink = True
+        frm.OrigObjX = ObjectiveTable(FromNr).x
+        frm.OrigObjY = ObjectiveTable(FromNr).y
+        frm.ID = ObjectiveTable(ToNr).id
+        If frm.ShowDialog() <> DialogResult.OK Then Exit Sub
+        ToNr = GetObjNr(frm.ID)
+        If ToNr = -1 Or ToNr = FromNr Then Exit Sub
+        Dim Link As New Objective.LinkData
+        Link.id = frm.ID
+        Link.costs = New Byte() {frm.Foot, frm.Wheeled, frm.Tracked, frm.LowAir, frm.Air, frm.Naval, frm.Rail}
+        SetObjLink(FromNr, Link)
+        If frm.LinkBoth Then
+            Dim Back As New Objective.LinkData
+            Back.id = ObjectiveTable(FromNr).id
+            Back.costs = CType(Link.costs.Clone(), Byte())
+            SetObjLink(ToNr, Back)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Gives objective ObjNr the link, replacing its link to the same objective, or adding it
+    ''' while it has fewer than eight.
+    ''' </summary>
+    Public Sub SetObjLink(ByVal ObjNr As Integer, ByVal Link As Objective.LinkData)
+        Dim Links As New List(Of Objective.LinkData)(ObjectiveTable(ObjNr).link_data)
+        Dim i As Integer = Links.FindIndex(Function(l) l.id.num_ = Link.id.num_)
+        If i <> -1 Then
+            Links(i) = Link
+        ElseIf Links.Count < 8 Then
+            Links.Add(Link)
+        End If
+        ObjectiveTable(ObjNr).link_data = Links.ToArray()
+        ObjectiveTable(ObjNr).links = CByte(Links.Count)
+    End Sub
+
+    ''' <summary>
+    ''' Takes the links to the objective with id number IdNum out of objective ObjNr; 0 takes them
+    ''' all out.
+    ''' </summary>
+    Private Sub RemoveObjLinks(ByVal ObjNr As Integer, ByVal IdNum As UInteger)
+        Dim Links As New List(Of Objective.LinkData)(ObjectiveTable(ObjNr).link_data)
+        Links.RemoveAll(Function(l) IdNum = 0 Or l.id.num_ = IdNum)
+        ObjectiveTable(ObjNr).link_data = Links.ToArray()
+        ObjectiveTable(ObjNr).links = CByte(Links.Count)
     End Sub
 
     ''' <summary>

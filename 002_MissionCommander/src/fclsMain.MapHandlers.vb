@@ -338,6 +338,15 @@ Partial Public Class fclsMain
         If CD.ShowDialog = Windows.Forms.DialogResult.OK Then RulerColor = CD.Color
     End Sub
 
+    ''' <summary>
+    ''' Owner Mode on and off: while on, a click on the map gives an objective the owner chosen in
+    ''' cboSetOwner.
+    ''' </summary>
+    Private Sub btnSetOwnerMode_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSetOwnerMode.Click
+        SelMapMode = If(SelMapMode = MapMode.mmOwner, MapMode.mmNormal, MapMode.mmOwner)
+        btnSetOwnerMode.ForeColor = If(SelMapMode = MapMode.mmOwner, Color.Red, Color.Black)
+    End Sub
+
     Private Sub btnZoomIn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnZoomIn.Click
         MapZoom = MapZoom * 2
         cntMap.ZoomFactor = MapZoom
@@ -499,8 +508,8 @@ Partial Public Class fclsMain
             Dim h As Short = BitConverter.ToInt16(Raw, i * 2)
             If h > Best Then Best = h : BestAt = i
         Next
-        Dim KmX As Integer = CInt((BestAt Mod Rows + 0.5) / Rows * CampW / L.FEET_PER_KM)
-        Dim KmY As Integer = CInt((Rows - BestAt \ Rows - 0.5) / Rows * CampH / L.FEET_PER_KM)
+        Dim KmX As Integer = CInt(Math.Floor((BestAt Mod Rows + 0.5) / Rows * CampW / L.FEET_PER_KM))
+        Dim KmY As Integer = CInt(Math.Floor((Rows - BestAt \ Rows - 0.5) / Rows * CampH / L.FEET_PER_KM))
         e.Result = New Point(KmX, KmY)
         Me.Invoke(New MethodInvoker(Sub() lblElevation.Text = CStr(Best) & " ft at " & CStr(KmX) & " / " & CStr(KmY)))
     End Sub

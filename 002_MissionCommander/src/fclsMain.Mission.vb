@@ -222,6 +222,11 @@ Partial Public Class fclsMain
         EmbeddedFileInfoTabel = Mission.Index
         numEmbeddedFiles = Mission.Index.Length
         CampaignTable = Mission.Campaign
+        ' A mission of another theater than the install's asks which theater to use; another
+        ' theater brings its own database.
+        Dim strOldTheater As String = Theater
+        If Theater <> "" Then SetTheater(True)
+        If Theater <> strOldTheater Then LoadTheaterData()
         TeamBasicInfoTable = Mission.TeamBasicInfo
         ObjectiveTable = Mission.Objectives
         ReadCampObjDataXml()

@@ -207,7 +207,7 @@ Partial Public Class fclsMain
     ''' selects SelTeam in cboCountry (which fills the Teams tab).
     ''' </summary>
     Private Sub FillTeamNames()
-        Dim lists As ComboBox() = {cboCountry, cboTeam_cTeam, cboPaintTeam, cboTeam}
+        Dim lists As ComboBox() = {cboCountry, cboTeam_cTeam, cboPaintTeam, cboTeam, cboSetOwner}
         ' Emptying cboTeam_cTeam would store "no team" as the selected team's cteam.
         RemoveHandler cboTeam_cTeam.SelectedIndexChanged, AddressOf cboTeam_cTeam_Click
         For Each cbo As ComboBox In lists

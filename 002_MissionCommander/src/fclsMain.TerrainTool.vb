@@ -22,10 +22,12 @@ Partial Public Class fclsMain
     End Structure
 
     ''' <summary>
-    ''' One texture set of the old terrain and its tiles (tName: the tile's image file name).
+    ''' One texture set of the old terrain, its tiles (tName: the tile's image file name) and their
+    ''' terrain type.
     ''' </summary>
     Public Structure TextureSetData
         Public Tiles() As TextureTileData
+        Public TerrainType As Byte
     End Structure
 
     Public Structure TextureTileData
@@ -64,7 +66,8 @@ Partial Public Class fclsMain
             ReDim textureSet(br.ReadInt32() - 1)
             For s As Integer = 0 To textureSet.Length - 1
                 ReDim textureSet(s).Tiles(br.ReadInt32() - 1)
-                br.ReadBytes(5)
+                textureSet(s).TerrainType = br.ReadByte()
+                br.ReadInt32()
                 For t As Integer = 0 To textureSet(s).Tiles.Length - 1
                     textureSet(s).Tiles(t).tName = System.Text.Encoding.ASCII.GetString(br.ReadBytes(20)).Split(Chr(0))(0)
                     Dim intAreas As Integer = br.ReadInt32()

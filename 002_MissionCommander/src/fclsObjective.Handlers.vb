@@ -364,15 +364,7 @@ Partial Public Class fclsObjective
             Dim Back As New Objective.LinkData
             Back.id = thisObjective.id
             Back.costs = CType(Link.costs.Clone(), Byte())
-            Dim Others As New List(Of Objective.LinkData)(fclsMain.ObjectiveTable(intOther).link_data)
-            Dim intBack As Integer = Others.FindIndex(Function(l) l.id.num_ = Back.id.num_)
-            If intBack <> -1 Then
-                Others(intBack) = Back
-            ElseIf Others.Count < 8 Then
-                Others.Add(Back)
-            End If
-            fclsMain.ObjectiveTable(intOther).link_data = Others.ToArray()
-            fclsMain.ObjectiveTable(intOther).links = CByte(Others.Count)
+            fclsMain.SetObjLink(intOther, Back)
         Next
     End Sub
 

@@ -28,6 +28,7 @@ Public Module Program
         WriteInstall(root)
         If args.Length > 2 AndAlso args(2) = "renumbered" Then RenumberInstall(root)
         WriteRegistry(root, strKey)
+        If args.Length > 2 AndAlso args(2) = "islands" Then WriteSecondTheater(root, strKey)
         Console.WriteLine("Install written to " & root & " (registry key " & strKey & ")")
         Return 0
     End Function

@@ -688,13 +688,13 @@ Partial Public Class fclsMain
 
     ''' <summary>
     ''' Owner Mode: the nearest of the clicked objectives (with Use Filter, of those the filters
-    ''' show) takes the team chosen in cboSetOwner as its owner; without a team chosen nothing
+    ''' show) takes the team named in cboSetOwner as its owner; without a team named nothing
     ''' changes.
     ''' </summary>
     Public Sub OwnerModeClick(ByVal Found As List(Of Integer))
         For Each i As Integer In Found
             If chbUseFilter.Checked AndAlso Not ObjectiveOnMap(i) Then Continue For
-            SetObjOwner(i, cboSetOwner.SelectedIndex, -1)
+            SetObjOwner(i, GetTeamNrByName(cboSetOwner.Text), -1)
             CleanObjDeltas()
             ReadObjectives()
             Exit Sub

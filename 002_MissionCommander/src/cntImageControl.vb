@@ -370,11 +370,13 @@ Public Class cntImageControl
     End Sub
 
     ''' <summary>
-    ''' The wheel has zoomed the board: the main window's MapZoom, which the mouse position and the
-    ''' next redraw read, and its zoom label take the board's zoom, as +/- set them.
+    ''' The wheel has zoomed the board about the mouse: the main window's MapZoom and MapPoint,
+    ''' which the mouse position and the next redraw read, and its zoom label take the board's
+    ''' zoom and origin, as +/- set them.
     ''' </summary>
     Private Sub DrawingBoard1_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DrawingBoard1.MouseWheel
         fclsMain.MapZoom = DrawingBoard1.ZoomFactor / fclsMain.ZoomLimit
+        fclsMain.MapPoint = DrawingBoard1.Origin
         fclsMain.lblMapZoom.Text = Format(fclsMain.MapZoom, "0.00")
     End Sub
 

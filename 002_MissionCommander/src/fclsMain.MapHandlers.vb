@@ -511,7 +511,7 @@ Partial Public Class fclsMain
         Dim KmX As Integer = CInt(Math.Floor((BestAt Mod Rows + 0.5) / Rows * CampW / L.FEET_PER_KM))
         Dim KmY As Integer = CInt(Math.Floor((Rows - BestAt \ Rows - 0.5) / Rows * CampH / L.FEET_PER_KM))
         e.Result = New Point(KmX, KmY)
-        Me.Invoke(New MethodInvoker(Sub() lblElevation.Text = CStr(Best) & " ft at " & CStr(KmX) & " / " & CStr(KmY)))
+        Me.Invoke(New MethodInvoker(Sub() MessageBox.Show(CStr(Best) & " ft at " & CStr(KmX) & " / " & CStr(KmY), "Highest Elv", MessageBoxButtons.OK)))
     End Sub
 
     Private Sub btnGetHighestElv_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnGetHighestElv.Click

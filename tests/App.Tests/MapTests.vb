@@ -117,21 +117,42 @@ Public Class MapTests
     ''' The stand-in install's te_new.tac open: the map shows its airbases while only Airbase is
     ''' checked, none once it is cleared, and a click on an airbase selects it.
     ''' </summary>
-    <Fact>
-    Public Sub StandInMission_MapDrawsFiltersAndSelectsObjectives()
+    ''' <summary>
+    ''' Writes the stand-in install into a new folder (its name returned) and opens its
+    ''' te_new.tac on f, as the program does with that install.
+    ''' </summary>
+    Private Shared Function OpenStandIn(ByVal f As fclsMain) As String
         Dim Root As String = Path.Combine(Path.GetTempPath(), "map_" & Guid.NewGuid().ToString("N"))
         FakeInstall.Program.WriteInstall(Root)
         Dim Dir As String = FakeInstall.Program.ProgramPathOf(Root)
+        f.strFalconDir = Dir
+        f.FalconVer = fclsMain.FalconType.BMS
+        f.objectdir = Dir & "\Data\terrdata\objects\"
+        f.artdir = Dir & "\Data\art\"
+        f.campaigndir = Dir & "\Data\Campaign\Save\"
+        f.terraindir = Dir & "\Data\terrdata\korea\"
+        CloseMessages(Sub()
+                          f.LoadTheaterData()
+                          f.OpenMission(f.campaigndir & FakeInstall.TeMission.FILE_NAME)
+                      End Sub)
+        Return Root
+    End Function
+
+    ''' <summary>
+    ''' Index of the objective of the stand-in mission with this name.
+    ''' </summary>
+    Private Shared Function ObjNamed(ByVal f As fclsMain, ByVal strName As String) As Integer
+        For i As Integer = 0 To f.ObjectiveTable.Length - 1
+            If f.GetObjName(f.ObjectiveTable(i).id) = strName Then Return i
+        Next
+        Return -1
+    End Function
+
+    <Fact>
+    Public Sub StandInMission_MapDrawsFiltersAndSelectsObjectives()
+        Dim Root As String
         Using f As New fclsMain
-            f.strFalconDir = Dir
-            f.FalconVer = fclsMain.FalconType.BMS
-            f.objectdir = Dir & "\Data\terrdata\objects\"
-            f.artdir = Dir & "\Data\art\"
-            f.campaigndir = Dir & "\Data\Campaign\Save\"
-            CloseMessages(Sub()
-                              f.LoadTheaterData()
-                              f.OpenMission(f.campaigndir & FakeInstall.TeMission.FILE_NAME)
-                          End Sub)
+            Root = OpenStandIn(f)
             Assert.True(f.blnMissionLoaded)
             Assert.NotNull(f.MapDrawn)
 
@@ -172,6 +193,118 @@ Public Class MapTests
             Ctl(Of CheckBox)(f, "chbAttack").Checked = False
             Assert.True(f.UnitShown(5))
             Assert.False(f.UnitShown(4))
+        End Using
+        Directory.Delete(Root, True)
+    End Sub
+
+    ''' <summary>
+    ''' Owner Mode with Red named: a click gives the clicked objective the owner Red (on the map and
+    ''' in the Objectives grid); with Use Filter only the objectives the filters show, so a city
+    ''' hidden while only airbases are shown keeps its owner until Use Filter is cleared.
+    ''' </summary>
+    <Fact>
+    Public Sub OwnerMode_ClickSetsTheOwner_WithUseFilterOnlyOfShownObjectives()
+        Dim Root As String
+        Using f As New fclsMain
+            Root = OpenStandIn(f)
+            Dim Alpha As Integer = ObjNamed(f, "Alpha Airbase"), City As Integer = ObjNamed(f, "Riverside")
+            Dim Red As Integer = f.GetTeamNrByName("Red")
+            Assert.NotEqual(Red, f.GetObjCurrentOwner(f.ObjectiveTable(Alpha).id))
+            Assert.NotEqual(Red, f.GetObjCurrentOwner(f.ObjectiveTable(City).id))
+
+            ' The button's handler (PerformClick needs a shown window).
+            Dim OwnerMode = Sub() GetType(fclsMain).GetMethod("btnSetOwnerMode_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, New Object() {Nothing, EventArgs.Empty})
+            Ctl(Of ComboBox)(f, "cboSetOwner").Text = "Red"
+            OwnerMode()
+            Ctl(Of CheckBox)(f, "chbAllObjectives").Checked = False
+            For Each strName As String In ObjectiveBoxes
+                Ctl(Of CheckBox)(f, strName).Checked = (strName = "chbAirports")
+            Next
+            Ctl(Of CheckBox)(f, "chbUseFilter").Checked = True
+            Dim Click = Sub(i As Integer)
+                            f.MapClick = New Point(f.ObjectiveTable(i).x, f.ObjectiveTable(i).y)
+                            f.ClickItemOnMap()
+                        End Sub
+            Click(City)
+            Assert.NotEqual(Red, f.GetObjCurrentOwner(f.ObjectiveTable(City).id))
+            Click(Alpha)
+            Assert.Equal(Red, f.GetObjCurrentOwner(f.ObjectiveTable(Alpha).id))
+            Assert.Equal("Red", CStr(Ctl(Of DataGridView)(f, "dgvObjectives").Rows(Alpha).Cells(10).Value))
+
+            Ctl(Of CheckBox)(f, "chbUseFilter").Checked = False
+            Click(City)
+            Assert.Equal(Red, f.GetObjCurrentOwner(f.ObjectiveTable(City).id))
+
+            ' A second click on the button leaves the mode: clicks only select again.
+            OwnerMode()
+            Ctl(Of ComboBox)(f, "cboSetOwner").Text = "Blue"
+            Click(City)
+            Assert.Equal(Red, f.GetObjCurrentOwner(f.ObjectiveTable(City).id))
+        End Using
+        Directory.Delete(Root, True)
+    End Sub
+
+    ''' <summary>
+    ''' Link Mode on the main window the link dialog reads: Ctrl on two objectives adds the link
+    ''' through fclsObjLinks (Apply, both ways), Alt on the two deletes it from both, Shift deletes
+    ''' every link of the objective, its own and those to it.
+    ''' </summary>
+    <Fact>
+    Public Sub LinkMode_CtrlAddsALink_AltDeletesIt_ShiftDeletesAllOfTheObjective()
+        Dim tProject As Type = GetType(fclsMain).Assembly.GetType("My.MyProject")
+        Dim Forms As Object = tProject.GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(Nothing, Nothing)
+        Dim f As fclsMain = DefaultMain()
+        Dim Root As String = OpenStandIn(f)
+        Try
+            Dim Alpha As Integer = ObjNamed(f, "Alpha Airbase"), Bridge As Integer = ObjNamed(f, "Long Bridge"), City As Integer = ObjNamed(f, "Riverside")
+            Dim Links = Function(i As Integer) f.ObjectiveTable(i).link_data.Select(Function(l) l.id.num_).ToList()
+            Dim IdOf = Function(i As Integer) f.ObjectiveTable(i).id.num_
+            Assert.DoesNotContain(IdOf(Bridge), Links(Alpha))
+
+            Using tm As New Timer With {.Interval = 100}
+                AddHandler tm.Tick, Sub()
+                                        For Each dlg As fclsObjLinks In Application.OpenForms.OfType(Of fclsObjLinks)().Where(Function(d) d.Visible).ToArray()
+                                            CType(dlg.Controls.Find("btnApply", True)(0), Button).PerformClick()
+                                        Next
+                                    End Sub
+                tm.Start()
+                f.LinkClick(Alpha, Keys.Control)
+                f.LinkClick(Bridge, Keys.Control)
+            End Using
+            Assert.Contains(IdOf(Bridge), Links(Alpha))
+            Assert.Contains(IdOf(Alpha), Links(Bridge))
+            Assert.Equal(Links(Alpha).Count, CInt(f.ObjectiveTable(Alpha).links))
+
+            f.LinkClick(Alpha, Keys.Alt)
+            f.LinkClick(Bridge, Keys.Alt)
+            Assert.DoesNotContain(IdOf(Bridge), Links(Alpha))
+            Assert.DoesNotContain(IdOf(Alpha), Links(Bridge))
+            Assert.NotEmpty(Links(Alpha))
+
+            f.LinkClick(City, Keys.Shift)
+            Assert.Empty(Links(City))
+            Assert.DoesNotContain(IdOf(City), Links(Alpha))
+            Assert.DoesNotContain(IdOf(City), Links(Bridge))
+        Finally
+            Forms.GetType().GetProperty("fclsMain").SetValue(Forms, Nothing)
+            Directory.Delete(Root, True)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Highest Elv names the km cell of the highest post: the stand-in's 700 ft lie in column 143 of
+    ''' the north row, km (143, 1023).
+    ''' </summary>
+    <Fact>
+    Public Sub HighestElv_NamesTheCellOfTheHighestPost()
+        Dim Root As String
+        Using f As New fclsMain
+            Root = OpenStandIn(f)
+            Dim h As IntPtr = f.Handle
+            Dim e As New System.ComponentModel.DoWorkEventArgs(Nothing)
+            Dim DoWork As MethodInfo = GetType(fclsMain).GetMethod("bgwGetHighElv_DoWork", BindingFlags.Instance Or BindingFlags.NonPublic)
+            CloseMessages(Sub() DoWork.Invoke(f, New Object() {Nothing, e}))
+            Assert.Equal(New Point(143, 1023), e.Result)
         End Using
         Directory.Delete(Root, True)
     End Sub

@@ -683,6 +683,8 @@ Partial Public Class fclsMain
         End If
         If SelMapMode = MapMode.mmOwner Then OwnerModeClick(Found)
         If chbLinkMode.Checked And Found.Count > 0 Then LinkClick(Found(0), ModifierKeys)
+        ' Link armed: the first objective of a pair waits for the second.
+        rbnLink.Checked = AddLinkClicked <> -1 Or DeleteLinkClicked <> -1
         Draw()
     End Sub
 

@@ -394,6 +394,11 @@ nextX:
                 ' the message text instead of a name.
                 If EntHas > 0 And EntHas <= 4096 Then
                     pic.Load(uiFile)
+                    ' The entry's picture is the occupation map's background.
+                    For i = 0 To pic.NumResources - 1
+                        If String.Equals(pic.GetResourceID(i), mapEntryName, StringComparison.OrdinalIgnoreCase) Then picCampMap.BackgroundImage = pic.GetImageResource(i)
+                    Next
+                    DrawCampMap()
                 Else
                     If Nr = -1 Then
                         Return "Default UI Map"
@@ -468,10 +473,13 @@ nextX:
         If IsNumeric(txtSituation.Text) Then CampaignTable(0).Situation = txtSituation.Text
         CampaignTable(0).StartTime = TimesToInteger(lblStartTimeDay.Text, lblStartTimeHour.Text, lblStartTimeMin.Text, lblStartTimeSec.Text)
         If IsNumeric(txtTeFlags.Text) Then CampaignTable(0).TE_flags = txtTeFlags.Text
-        ' These per-team arrays are indexed by cboTeam.SelectedIndex, so no selection (-1) throws.
-        If IsNumeric(txtNrAc.Text) Then CampaignTable(0).TE_number_aircraft(cboTeam.SelectedIndex) = txtNrAc.Text
-        If IsNumeric(txtNrF16.Text) Then CampaignTable(0).TE_number_f16s(cboTeam.SelectedIndex) = txtNrF16.Text
-        If IsNumeric(txtPoints.Text) Then CampaignTable(0).TE_team_pts(cboTeam.SelectedIndex) = txtPoints.Text
+        ' These per-team arrays are indexed by cboTeam.SelectedIndex; with no team selected (-1)
+        ' they, and the team data below, are left as they are.
+        If cboTeam.SelectedIndex >= 0 Then
+            If IsNumeric(txtNrAc.Text) Then CampaignTable(0).TE_number_aircraft(cboTeam.SelectedIndex) = txtNrAc.Text
+            If IsNumeric(txtNrF16.Text) Then CampaignTable(0).TE_number_f16s(cboTeam.SelectedIndex) = txtNrF16.Text
+            If IsNumeric(txtPoints.Text) Then CampaignTable(0).TE_team_pts(cboTeam.SelectedIndex) = txtPoints.Text
+        End If
         ' The stored type is the combo index plus one.
         CampaignTable(0).TE_Type = cboTeType.SelectedIndex + 1 'UserFlag
 
@@ -492,12 +500,14 @@ nextX:
         lblCurrentTimeMain.Text = "Current Time " & lblCurrTimeDay.Text & ", " & lblCurrTimeHour.Text & ":" & lblCurrTimeMin.Text & ":" & lblCurrTimeSec.Text
 
         'Set Team Data
-        If IsNumeric(txtFlag.Text) Then TeamBasicInfoTable(cboTeam.SelectedIndex).teamFlag = txtFlag.Text
-        If IsNumeric(txtColour.Text) Then TeamBasicInfoTable(cboTeam.SelectedIndex).teamColor = txtColour.Text
-        s = txtMotto.Text
-        ' The motto is cut to 200 characters.
-        If s.Length > 200 Then s = Mid(s, 1, 200)
-        TeamBasicInfoTable(cboTeam.SelectedIndex).teamMotto = s
+        If cboTeam.SelectedIndex >= 0 Then
+            If IsNumeric(txtFlag.Text) Then TeamBasicInfoTable(cboTeam.SelectedIndex).teamFlag = txtFlag.Text
+            If IsNumeric(txtColour.Text) Then TeamBasicInfoTable(cboTeam.SelectedIndex).teamColor = txtColour.Text
+            s = txtMotto.Text
+            ' The motto is cut to 200 characters.
+            If s.Length > 200 Then s = Mid(s, 1, 200)
+            TeamBasicInfoTable(cboTeam.SelectedIndex).teamMotto = s
+        End If
 
         ' CShort throws above 32767.
         CampaignTable(0).LastIndexNum = CShort(numLastInd.Value)

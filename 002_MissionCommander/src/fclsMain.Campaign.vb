@@ -62,6 +62,8 @@ Partial Public Class fclsMain
         txtCTime.Text = c.CreationTime
         txtRand.Text = c.CreationRand
         numLastInd.Value = Math.Max(numLastInd.Minimum, Math.Min(c.LastIndexNum, numLastInd.Maximum))
+        'Occupation Map
+        txtCampMap.Text = c.CampMapSize
         cboPlayerSquad.Items.Clear()
         For i As Integer = 0 To SquadronTable.Length - 1
             cboPlayerSquad.Items.Add(SquadText(i))
@@ -148,6 +150,17 @@ Partial Public Class fclsMain
         If m_blnFillingCamp Then Exit Sub
         lblUiMapName.Text = GetUiMapName(numLastInd.Value, False)
         blnMapLoading = True
+    End Sub
+
+    ''' <summary>
+    ''' View Large MAP: the occupation map picture at twice its size over the tab (which scrolls to
+    ''' it); a second click gives it its size again.
+    ''' </summary>
+    Private Sub btnPicSize_Click(sender As Object, e As EventArgs) Handles btnPicSize.Click
+        Static SmallSize As Size = picCampMap.Size
+        picCampMap.Size = If(picCampMap.Size = SmallSize, New Size(SmallSize.Width * 2, SmallSize.Height * 2), SmallSize)
+        picCampMap.BringToFront()
+        CampMap.AutoScroll = True
     End Sub
 
     ''' <summary>

@@ -268,6 +268,10 @@ Partial Public Class fclsMain
         FillUnits()
         FillTeams()
         FillPilots()
+        FillEvents()
+        FillPolitical()
+        FillCamoSkin()
+        lblUiMapName.Text = GetUiMapName(CampaignTable(0).LastIndexNum, False)
         Draw()
 
         UpdateRecent()

@@ -4,7 +4,8 @@
 ' few aircraft, a ground unit, a ship, weapons, an airbase and a few other objectives, written
 ' through BMSUtils.F4Database), the model header KoreaObj.hdr, the unit icon bundles of the art
 ' folder, the training mission te_new.tac and the station, TE unit and TE planes lists of the
-' campaign folder (TeMission.vb, WriteLists), the new terrain files and texture sets of the
+' campaign folder (TeMission.vb, WriteLists), the UI map picture and the camo and skin files
+' (CampaignTabs.vb), the new terrain files and texture sets of the
 ' theater's terrain folder (Terrain.vb), and the install's registry key (Mono keeps the registry
 ' in a file).
 ' Usage: FakeInstall.exe <folder> [registry key, default 4.32: the version the program takes for an
@@ -59,6 +60,7 @@ Public Module Program
         WriteIcons(Path.Combine(data, "art", "resource"))
         TeMission.WriteTeNew(Path.Combine(data, "Campaign", "Save"))
         WriteLists(Path.Combine(data, "Campaign", "Save"))
+        CampaignTabs.WriteCampaignTabs(Path.Combine(data, "art", "resource"), Path.Combine(data, "Campaign", "Save"))
         Terrain.WriteTerrain(Path.Combine(data, "terrdata", "korea"))
         ' The program names these folders in other cases too ("Data\Terrdata\..." for theater.lst),
         ' which a Windows file system does not tell apart; on Linux links stand for them.

@@ -187,6 +187,7 @@ Public Module TeMission
             .TE_Type = 1 : .TE_number_teams = 2 : .TE_team = 1
             .GroundRatio = 1 : .AirRatio = 1 : .AirDefenseRatio = 1 : .NavalRatio = 1
             .TheaterSizeX = 1024 : .TheaterSizeY = 1024
+            .CampMapSize = 14506 : .CampMap = New Byte(14505) {}   ' as Set CampMap Size makes it
             .ActiveTeams = 3
             .BullseyeX = 500 : .BullseyeY = 500
             .TheaterName = Program.THEATER_NAME

@@ -112,18 +112,19 @@ Partial Public Class fclsMain
     End Sub
 
     ''' <summary>
-    ''' Draws the PAK map into bitPakMap and shows it: each area in a grey of its number times the
-    ''' brightness, the clicked area magenta after Color Magenta, and with blnBorder white cells
-    ''' where the area changes.
+    ''' Draws the PAK map into bitPakMap and shows it: each area in a grey of its number, the last
+    ''' one brightest (from a third of white at brightness 1 to white at 5), the clicked area
+    ''' magenta after Color Magenta, and with blnBorder white cells where the area changes.
     ''' </summary>
     Private Sub DrawPakMap(ByVal blnMagenta As Boolean, ByVal blnBorder As Boolean)
         Dim Cols As Integer = PakCols(), Rows As Integer = PakRows()
         If PakMap.Length = 0 Or PakMap.Length <> Cols * Rows Then Exit Sub
         bitPakMap = New Bitmap(Cols, Rows)
+        Dim MaxV As Integer = Math.Max(1, CInt(PakMap.Max()))
         For Cell As Integer = 0 To PakMap.Length - 1
             Dim x As Integer = Cell Mod Cols, y As Integer = Rows - 1 - Cell \ Cols
             Dim v As Integer = PakMap(Cell)
-            Dim Level As Integer = Math.Min(255, v * 8 * trbPakBrt.Value)
+            Dim Level As Integer = Math.Min(255, v * 255 * (trbPakBrt.Value + 1) \ (6 * MaxV))
             Dim c As Color = Color.FromArgb(Level, Level, Level)
             If blnMagenta And v = m_intPakArea Then c = Color.Magenta
             If blnBorder AndAlso ((Cell Mod Cols > 0 AndAlso PakMap(Cell - 1) <> v) OrElse (Cell >= Cols AndAlso PakMap(Cell - Cols) <> v)) Then c = Color.White

@@ -191,14 +191,14 @@ Partial Public Class fclsMain
                                 ' nibble. Indexes outside CampMap, whose length SetCamMapSize
                                 ' sets, are skipped without notice.
                                 If AbsMC >= 0 And AbsMC < CampaignTable(0).CampMap.Length Then
-                                    CampaignTable(0).CampMap(AbsMC) = 0
+                                    CampaignTable(0).CampMap(AbsMC) = CampaignTable(0).CampMap(AbsMC) And Not (15 << MBIT)
                                     CampaignTable(0).CampMap(AbsMC) = CampaignTable(0).CampMap(AbsMC) Or (i98 << MBIT)
                                 End If
                             End If
 
                         Else
                             If AbsMC >= 0 And AbsMC < CampaignTable(0).CampMap.Length Then
-                                CampaignTable(0).CampMap(AbsMC) = 0
+                                CampaignTable(0).CampMap(AbsMC) = CampaignTable(0).CampMap(AbsMC) And Not (15 << MBIT)
                                 CampaignTable(0).CampMap(AbsMC) = CampaignTable(0).CampMap(AbsMC) Or (i98 << MBIT)
                             End If
                         End If

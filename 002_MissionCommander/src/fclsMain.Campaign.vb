@@ -153,14 +153,19 @@ Partial Public Class fclsMain
     End Sub
 
     ''' <summary>
-    ''' View Large MAP: the occupation map picture at twice its size over the tab (which scrolls to
-    ''' it); a second click gives it its size again.
+    ''' View Large MAP: the occupation map picture, with the occupation drawn over it, at twice its
+    ''' size in a window of its own.
     ''' </summary>
     Private Sub btnPicSize_Click(sender As Object, e As EventArgs) Handles btnPicSize.Click
-        Static SmallSize As Size = picCampMap.Size
-        picCampMap.Size = If(picCampMap.Size = SmallSize, New Size(SmallSize.Width * 2, SmallSize.Height * 2), SmallSize)
-        picCampMap.BringToFront()
-        CampMap.AutoScroll = True
+        If picCampMap.BackgroundImage Is Nothing Then Exit Sub
+        Dim bmp As New Bitmap(picCampMap.BackgroundImage, picCampMap.Width * 2, picCampMap.Height * 2)
+        Using g As Graphics = Graphics.FromImage(bmp)
+            If picCampMap.Image IsNot Nothing Then g.DrawImage(picCampMap.Image, 0, 0, bmp.Width, bmp.Height)
+        End Using
+        Using frm As New Form With {.Text = "Occupation Map", .ClientSize = bmp.Size, .StartPosition = FormStartPosition.CenterParent}
+            frm.Controls.Add(New PictureBox With {.Dock = DockStyle.Fill, .Image = bmp})
+            frm.ShowDialog(Me)
+        End Using
     End Sub
 
     ''' <summary>

@@ -165,4 +165,16 @@ Public Class CampaignTabsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ApplyChange_WithNoTeamSelected_LeavesTheTeamValues()
+        Using frm As fclsMain = OpenMission(TeNewFile)
+            Ctl(Of ComboBox)(frm, "cboTeam").SelectedIndex = -1
+            Ctl(Of TextBox)(frm, "txtNrAc").Text = "9"
+            Ctl(Of TextBox)(frm, "txtMotto").Text = "typed"
+            AnswerDialogs(Of fclsAddCamo)(Sub(dlg) dlg.Close(), Sub() Handler(frm, "btnApplyChange_Click", "btnApplyChange", EventArgs.Empty))
+            Assert.DoesNotContain(9, frm.CampaignTable(0).TE_number_aircraft)
+            Assert.DoesNotContain("typed", frm.TeamBasicInfoTable.Select(Function(t) t.teamMotto))
+        End Using
+    End Sub
+
 End Class

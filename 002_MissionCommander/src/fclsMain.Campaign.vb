@@ -62,6 +62,8 @@ Partial Public Class fclsMain
         txtCTime.Text = c.CreationTime
         txtRand.Text = c.CreationRand
         numLastInd.Value = Math.Max(numLastInd.Minimum, Math.Min(c.LastIndexNum, numLastInd.Maximum))
+        'Occupation Map
+        txtCampMap.Text = c.CampMapSize
         cboPlayerSquad.Items.Clear()
         For i As Integer = 0 To SquadronTable.Length - 1
             cboPlayerSquad.Items.Add(SquadText(i))
@@ -148,6 +150,22 @@ Partial Public Class fclsMain
         If m_blnFillingCamp Then Exit Sub
         lblUiMapName.Text = GetUiMapName(numLastInd.Value, False)
         blnMapLoading = True
+    End Sub
+
+    ''' <summary>
+    ''' View Large MAP: the occupation map picture, with the occupation drawn over it, at twice its
+    ''' size in a window of its own.
+    ''' </summary>
+    Private Sub btnPicSize_Click(sender As Object, e As EventArgs) Handles btnPicSize.Click
+        If picCampMap.BackgroundImage Is Nothing Then Exit Sub
+        Dim bmp As New Bitmap(picCampMap.BackgroundImage, picCampMap.Width * 2, picCampMap.Height * 2)
+        Using g As Graphics = Graphics.FromImage(bmp)
+            If picCampMap.Image IsNot Nothing Then g.DrawImage(picCampMap.Image, 0, 0, bmp.Width, bmp.Height)
+        End Using
+        Using frm As New Form With {.Text = "Occupation Map", .ClientSize = bmp.Size, .StartPosition = FormStartPosition.CenterParent}
+            frm.Controls.Add(New PictureBox With {.Dock = DockStyle.Fill, .Image = bmp})
+            frm.ShowDialog(Me)
+        End Using
     End Sub
 
     ''' <summary>

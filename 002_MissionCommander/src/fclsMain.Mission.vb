@@ -240,9 +240,9 @@ Partial Public Class fclsMain
         EventsTable = Mission.Events
         PoliticalTable = Mission.Political
         PilotsTable = Mission.Pilots
-        tabTextStrings_Enter(tabTextStrings, EventArgs.Empty) ' the text strings hold the pilot names
-        ReloadPilots()
         CallsignTable = Mission.Callsigns
+        tabTextStrings_Enter(tabTextStrings, EventArgs.Empty) ' the text strings hold the pilot and callsign names
+        ReloadPilots()
         PersistantTable = Mission.Persistant
 
         OrigFileName = strFileName

@@ -16,6 +16,75 @@ Partial Public Class fclsMain
     ''' Pilot names are the strings 2300 + pilot number of the text strings.
     ''' </summary>
     Private Const FIRST_PILOT_STRING As Integer = 2300
+    ''' <summary>
+    ''' Callsign names are the strings 2000 + callsign number of the text strings.
+    ''' </summary>
+    Private Const FIRST_CALLSIGN_STRING As Integer = 2000
+
+    ''' <summary>
+    ''' Writes the pilot list to a file the user picks, one pilot a line: number, name, usage,
+    ''' photo and voice, split by tabs (the columns of the grid).
+    ''' </summary>
+    Private Sub btnExportPilots_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExportPilots.Click
+        Dim sfd As New SaveFileDialog
+        sfd.InitialDirectory = ImpExpPath
+        sfd.FileName = "pilots.txt"
+        sfd.Filter = "txt|*.txt"
+        If sfd.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Dim Lines(PilotsTable.Length - 1) As String
+            For i As Integer = 0 To PilotsTable.Length - 1
+                Lines(i) = String.Join(vbTab, New Object() {i, PilotsTable(i).Name, PilotsTable(i).Usage, PilotsTable(i).Photo, PilotsTable(i).Voice})
+            Next
+            IO.File.WriteAllLines(sfd.FileName, Lines, System.Text.Encoding.Default)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Reads a file written by Export Pilots: each pilot takes the place its number names, with
+    ''' its usage, photo and voice; the names stay those of the text strings. Lines without five
+    ''' fields and numbers are skipped.
+    ''' </summary>
+    Private Sub btnImportPilots_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnImportPilots.Click
+        Dim ofd As New OpenFileDialog
+        ofd.InitialDirectory = ImpExpPath
+        ofd.Filter = "txt|*.txt"
+        If ofd.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            ReadPilots(ofd.FileName)
+            FillPilots()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Reads a file written by Export Pilots into PilotsTable, as Import Pilots says.
+    ''' </summary>
+    Private Sub ReadPilots(ByVal fName As String)
+        Dim Pilots(-1) As PilotInfo
+        For Each strLine As String In IO.File.ReadAllLines(fName, System.Text.Encoding.Default)
+            Dim v As String() = strLine.Split(CChar(vbTab))
+            If v.Length >= 5 AndAlso IsNumeric(v(0)) AndAlso IsNumeric(v(2)) AndAlso IsNumeric(v(3)) AndAlso IsNumeric(v(4)) Then
+                Dim Nr As Integer = CInt(v(0))
+                If Nr >= Pilots.Length Then ReDim Preserve Pilots(Nr)
+                Pilots(Nr).Usage = CShort(v(2))
+                Pilots(Nr).Photo = CByte(v(3))
+                Pilots(Nr).Voice = CByte(v(4))
+            End If
+        Next
+        For i As Integer = 0 To Pilots.Length - 1
+            Pilots(i).Name = GetPilotName(i)
+        Next
+        PilotsTable = Pilots
+    End Sub
+
+    ''' <summary>
+    ''' A double-click on a pilot opens fclsPilotEdit on it; after Apply the grid shows the changes.
+    ''' </summary>
+    Private Sub dgvPilots_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgvPilots.MouseDoubleClick
+        Dim Row As Integer = dgvPilots.HitTest(e.X, e.Y).RowIndex
+        If Row = -1 Then Exit Sub
+        Dim frm As New fclsPilotEdit
+        frm.PilotNr = CInt(dgvPilots(0, Row).Value)
+        If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then FillPilots()
+    End Sub
 
     Private Sub btnClearPilots_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClearPilots.Click
         For i As Integer = 0 To PilotsTable.Length - 1
@@ -95,11 +164,14 @@ Partial Public Class fclsMain
     End Sub
 
     ''' <summary>
-    ''' Takes the pilot names again from the text strings, after they were changed.
+    ''' Takes the pilot and callsign names again from the text strings, after they were changed.
     ''' </summary>
     Public Sub ReloadPilots()
         For i As Integer = 0 To PilotsTable.Length - 1
             PilotsTable(i).Name = GetPilotName(i)
+        Next
+        For i As Integer = 0 To CallsignTable.Length - 1
+            CallsignTable(i).Name = If(FIRST_CALLSIGN_STRING + i < StringText.Length, StringText(FIRST_CALLSIGN_STRING + i), "")
         Next
     End Sub
 

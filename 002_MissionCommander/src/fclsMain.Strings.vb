@@ -76,6 +76,71 @@ Partial Public Class fclsMain
         SaveTextStrings()
     End Sub
 
+    Private Sub btnMoveTextTop_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMoveTextTop.Click
+        MoveTextString(-StringText.Length)
+    End Sub
+
+    Private Sub btnMoveTextUp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMoveTextUp.Click
+        MoveTextString(-1)
+    End Sub
+
+    Private Sub btnMoveTextDown_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMoveTextDown.Click
+        MoveTextString(1)
+    End Sub
+
+    Private Sub btnMoveTextBottom_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMoveTextBottom.Click
+        MoveTextString(StringText.Length)
+    End Sub
+
+    Private Sub btnFindString_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnFindString.Click
+        FindString(dgvText, StringText, txtFindString.Text)
+    End Sub
+
+    ''' <summary>
+    ''' Moves the selected text string intSteps places (negative is up) within the list.
+    ''' </summary>
+    Private Sub MoveTextString(ByVal intSteps As Integer)
+        If dgvText.CurrentCell Is Nothing Then Exit Sub
+        Dim intTo As Integer = MoveString(StringText, dgvText.CurrentCell.RowIndex, intSteps)
+        If intTo < 0 Then Exit Sub
+        FillTextStrings()
+        dgvText.CurrentCell = dgvText(0, intTo)
+    End Sub
+
+    ''' <summary>
+    ''' Moves entry intFrom of Texts intSteps places (negative is up), kept within the list; the
+    ''' entries between shift one place the other way. Returns its new place, -1 when it stays.
+    ''' </summary>
+    Private Function MoveString(ByRef Texts As String(), ByVal intFrom As Integer, ByVal intSteps As Integer) As Integer
+        If intFrom < 0 Or intFrom >= Texts.Length Then Return -1
+        Dim intTo As Integer = Math.Max(0, Math.Min(Texts.Length - 1, intFrom + intSteps))
+        If intTo = intFrom Then Return -1
+        Dim List As New List(Of String)(Texts)
+        Dim strText As String = List(intFrom)
+        List.RemoveAt(intFrom)
+        List.Insert(intTo, strText)
+        Texts = List.ToArray()
+        Return intTo
+    End Function
+
+    ''' <summary>
+    ''' Selects the row of the next entry of Texts after the current row that holds strFind (case
+    ''' ignored), going on from the top after the last; a message when none does. The rows of dgv
+    ''' are the entries of Texts in their order.
+    ''' </summary>
+    Private Sub FindString(ByVal dgv As DataGridView, ByVal Texts As String(), ByVal strFind As String)
+        If strFind = "" Then Exit Sub
+        Dim intStart As Integer = If(dgv.CurrentCell Is Nothing, -1, dgv.CurrentCell.RowIndex)
+        For k As Integer = 1 To Texts.Length
+            Dim i As Integer = (intStart + k) Mod Texts.Length
+            If If(Texts(i), "").IndexOf(strFind, StringComparison.OrdinalIgnoreCase) >= 0 Then
+                dgv.CurrentCell = dgv(0, i)
+                Exit Sub
+            End If
+        Next
+        MessageBox.Show("'" & strFind & "' not found.", "Find", MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
     ''' <summary>
     ''' Lists StringText in dgvText: index and text.
     ''' </summary>
@@ -92,7 +157,7 @@ Partial Public Class fclsMain
     ''' layout SaveTextStrings writes. Missing files leave both empty.
     ''' </summary>
     Private Sub ReadTextStrings()
-        ReadStringFiles("strings", StringIndex, StringText)
+        ReadStringFiles(campaigndir & "strings", StringIndex, StringText)
     End Sub
 
     ''' <summary>
@@ -100,29 +165,40 @@ Partial Public Class fclsMain
     ''' objective names by nameId), the layout SaveObjStrings writes.
     ''' </summary>
     Public Sub ReadObjStrings()
-        ReadStringFiles("objects", ObjectsIndex, ObjectsText)
+        ReadStringFiles(campaigndir & "objects", ObjectsIndex, ObjectsText)
+        lblObjStringLocation.Text = campaigndir & "objects.wch"
     End Sub
 
     ''' <summary>
-    ''' Reads the pair name.idx (count, then the start of each text and the end of the last, UInt16
-    ''' each) and name.wch (the texts one after the other). Missing files leave both empty.
+    ''' Reads the pair strBase.idx (count, then the start of each text and the end of the last,
+    ''' UInt16 each) and strBase.wch (the texts one after the other). Missing files leave both empty.
     ''' </summary>
-    Private Sub ReadStringFiles(ByVal strName As String, ByRef Index As UInt16(), ByRef Texts As String())
+    Private Sub ReadStringFiles(ByVal strBase As String, ByRef Index As UInt16(), ByRef Texts As String())
         ReDim Index(-1)
         ReDim Texts(-1)
-        If Not File.Exists(campaigndir & strName & ".idx") Or Not File.Exists(campaigndir & strName & ".wch") Then Exit Sub
-        Dim Idx As Byte() = File.ReadAllBytes(campaigndir & strName & ".idx")
-        Dim Wch As Byte() = File.ReadAllBytes(campaigndir & strName & ".wch")
+        If Not File.Exists(strBase & ".idx") Or Not File.Exists(strBase & ".wch") Then Exit Sub
+        Dim Idx As Byte() = File.ReadAllBytes(strBase & ".idx")
         Dim intCount As Integer = BitConverter.ToUInt16(Idx, 0)
         ReDim Index(intCount)
-        ReDim Texts(intCount - 1)
         For i As Integer = 0 To intCount
             Index(i) = BitConverter.ToUInt16(Idx, 2 + 2 * i)
         Next
-        For i As Integer = 0 To intCount - 1
-            Texts(i) = System.Text.Encoding.Default.GetString(Wch, Index(i), Index(i + 1) - Index(i))
-        Next
+        Texts = GetStrings(File.ReadAllBytes(strBase & ".wch"), Index)
     End Sub
+
+    ''' <summary>
+    ''' The texts of a .wch file: text i runs from Index(i) to Index(i + 1), cut at the end of the
+    ''' data (an index set by hand may point past it).
+    ''' </summary>
+    Private Function GetStrings(ByVal Wch As Byte(), ByVal Index As UInt16()) As String()
+        Dim Texts(Index.Length - 2) As String
+        For i As Integer = 0 To Index.Length - 2
+            Dim intStart As Integer = Math.Min(CInt(Index(i)), Wch.Length)
+            Dim intEnd As Integer = Math.Min(CInt(Index(i + 1)), Wch.Length)
+            Texts(i) = System.Text.Encoding.Default.GetString(Wch, intStart, Math.Max(0, intEnd - intStart))
+        Next
+        Return Texts
+    End Function
 
     ''' <summary>
     ''' Writes StringText to the campaign's strings.wch, one text after the other, and their
@@ -158,9 +234,16 @@ Partial Public Class fclsMain
     ''' as \r and \n.
     ''' </summary>
     Private Sub WriteTextStringsTXT(ByVal fName As String)
-        Dim Lines(StringText.Length - 1) As String
-        For i As Integer = 0 To StringText.Length - 1
-            Lines(i) = i & vbTab & If(StringText(i), "").Replace(vbCr, "\r").Replace(vbLf, "\n")
+        WriteStringsTXT(fName, StringText)
+    End Sub
+
+    ''' <summary>
+    ''' Writes Texts to fName in that layout (the text strings' and the objective strings' export).
+    ''' </summary>
+    Private Sub WriteStringsTXT(ByVal fName As String, ByVal Texts As String())
+        Dim Lines(Texts.Length - 1) As String
+        For i As Integer = 0 To Texts.Length - 1
+            Lines(i) = i & vbTab & If(Texts(i), "").Replace(vbCr, "\r").Replace(vbLf, "\n")
         Next
         File.WriteAllLines(fName, Lines, System.Text.Encoding.Default)
     End Sub
@@ -211,28 +294,178 @@ Partial Public Class fclsMain
     ''' </summary>
     Private Sub MoveObjString(ByVal intSteps As Integer)
         If dgvObjText.CurrentCell Is Nothing Then Exit Sub
-        Dim intFrom As Integer = CInt(dgvObjText(0, dgvObjText.CurrentCell.RowIndex).Value)
-        If intFrom < 0 Or intFrom >= ObjectsText.Length Then Exit Sub
-        Dim intTo As Integer = Math.Max(0, Math.Min(ObjectsText.Length - 1, intFrom + intSteps))
-        If intTo = intFrom Then Exit Sub
-        Dim Texts As New List(Of String)(ObjectsText)
-        Dim strText As String = Texts(intFrom)
-        Texts.RemoveAt(intFrom)
-        Texts.Insert(intTo, strText)
-        ObjectsText = Texts.ToArray()
+        Dim intTo As Integer = MoveString(ObjectsText, CInt(dgvObjText(0, dgvObjText.CurrentCell.RowIndex).Value), intSteps)
+        If intTo < 0 Then Exit Sub
         NeedToSave = True
         FillObjStrings()
         dgvObjText.CurrentCell = dgvObjText(0, intTo)
     End Sub
 
     ''' <summary>
-    ''' Lists ObjectsText in dgvObjText: index and text.
+    ''' Lists ObjectsText in dgvObjText (index and text) and the .idx start of each string in
+    ''' dgvObjTextIndex.
     ''' </summary>
     Private Sub FillObjStrings()
         dgvObjText.Rows.Clear()
         For i As Integer = 0 To ObjectsText.Length - 1
             dgvObjText.Rows.Add(i, ObjectsText(i))
         Next
+        dgvObjTextIndex.Rows.Clear()
+        For i As Integer = 0 To ObjectsIndex.Length - 2
+            dgvObjTextIndex.Rows.Add(i, ObjectsIndex(i))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Reads the objective strings from another .wch file and the .idx beside it.
+    ''' </summary>
+    Private Sub btnBrowseObjStrings_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBrowseObjStrings.Click
+        Dim ofd As New OpenFileDialog
+        ofd.InitialDirectory = campaigndir
+        ofd.Filter = "wch|*.wch"
+        If ofd.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            ReadStringFiles(Path.ChangeExtension(ofd.FileName, Nothing), ObjectsIndex, ObjectsText)
+            lblObjStringLocation.Text = ofd.FileName
+            FillObjStrings()
+        End If
+    End Sub
+
+    Private Sub btnExport_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExport.Click
+        Dim sfd As New SaveFileDialog
+        sfd.InitialDirectory = ImpExpPath
+        sfd.FileName = "objects.txt"
+        sfd.Filter = "txt|*.txt"
+        If sfd.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            WriteStringsTXT(sfd.FileName, ObjectsText)
+        End If
+    End Sub
+
+    Private Sub btnImport_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnImport.Click
+        Dim ofd As New OpenFileDialog
+        ofd.InitialDirectory = ImpExpPath
+        ofd.Filter = "txt|*.txt"
+        If ofd.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            ObjectsText = ReadTextStringsTXT(ofd.FileName)
+            NeedToSave = True
+            FillObjStrings()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Adds a string at the end of the list; an empty answer (or Cancel) adds nothing.
+    ''' </summary>
+    Private Sub btnAddObjString_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAddObjString.Click
+        InsertObjString(ObjectsText.Length)
+    End Sub
+
+    ''' <summary>
+    ''' Inserts a string before the selected one; the strings from there on move down one place.
+    ''' </summary>
+    Private Sub btnInsert_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnInsert.Click
+        If dgvObjText.CurrentCell IsNot Nothing Then InsertObjString(dgvObjText.CurrentCell.RowIndex)
+    End Sub
+
+    ''' <summary>
+    ''' Asks for the text of a new objective string and puts it at place Nr; an empty answer (or
+    ''' Cancel) adds nothing.
+    ''' </summary>
+    Private Sub InsertObjString(ByVal Nr As Integer)
+        Dim strText As String = InputBox("Text of string " & Nr, "Add")
+        If strText = "" Then Exit Sub
+        Dim Texts As New List(Of String)(ObjectsText)
+        Texts.Insert(Nr, strText)
+        ObjectsText = Texts.ToArray()
+        NeedToSave = True
+        FillObjStrings()
+        dgvObjText.CurrentCell = dgvObjText(0, Nr)
+    End Sub
+
+    ''' <summary>
+    ''' Edits the selected string; an empty answer (or Cancel) keeps it.
+    ''' </summary>
+    Private Sub btnEditObjString_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEditObjString.Click
+        If dgvObjText.CurrentCell Is Nothing Then Exit Sub
+        Dim Nr As Integer = dgvObjText.CurrentCell.RowIndex
+        Dim strText As String = InputBox("Text of string " & Nr, "Edit", ObjectsText(Nr))
+        If strText = "" Then Exit Sub
+        ObjectsText(Nr) = strText
+        NeedToSave = True
+        FillObjStrings()
+        dgvObjText.CurrentCell = dgvObjText(0, Nr)
+    End Sub
+
+    ''' <summary>
+    ''' Deletes the selected string; the strings after it move up one place.
+    ''' </summary>
+    Private Sub btnDeleteObjString_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDeleteObjString.Click
+        If dgvObjText.CurrentCell Is Nothing Then Exit Sub
+        Dim Texts As New List(Of String)(ObjectsText)
+        Texts.RemoveAt(dgvObjText.CurrentCell.RowIndex)
+        ObjectsText = Texts.ToArray()
+        NeedToSave = True
+        FillObjStrings()
+    End Sub
+
+    Private Sub btnSaveObjString_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSaveObjString.Click
+        SaveObjStrings()
+        lblObjStringLocation.Text = campaigndir & "objects.wch"
+        FillObjStrings()
+    End Sub
+
+    ''' <summary>
+    ''' The selected strings get a capital first letter in each word and small letters after it.
+    ''' </summary>
+    Private Sub btnFirstLetterCapital_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnFirstLetterCapital.Click
+        Dim Rows As New List(Of Integer)
+        For Each Row As DataGridViewRow In dgvObjText.SelectedRows
+            Rows.Add(Row.Index)
+        Next
+        If Rows.Count = 0 Then Exit Sub
+        For Each Nr As Integer In Rows
+            ObjectsText(Nr) = StrConv(ObjectsText(Nr), VbStrConv.ProperCase)
+        Next
+        NeedToSave = True
+        FillObjStrings()
+        dgvObjText.CurrentCell = dgvObjText(0, Rows.Min())
+    End Sub
+
+    Private Sub btnObjStringFind_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnObjStringFind.Click
+        FindString(dgvObjText, ObjectsText, txtFindObjString.Text)
+    End Sub
+
+    ''' <summary>
+    ''' A double-click on a row of the index grid opens fclsObjStringIdx on that string's .idx start,
+    ''' with the preview read from the .wch file the strings came from.
+    ''' </summary>
+    Private Sub dgvObjTextIndex_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgvObjTextIndex.MouseDoubleClick
+        Dim Nr As Integer = dgvObjTextIndex.HitTest(e.X, e.Y).RowIndex
+        If Nr < 0 Or Nr >= ObjectsIndex.Length - 1 Or Not File.Exists(lblObjStringLocation.Text) Then Exit Sub
+        Dim frm As New fclsObjStringIdx
+        frm.Nr = Nr
+        frm.Idx = ObjectsIndex(Nr)
+        frm.PrevIdx = If(Nr > 0, ObjectsIndex(Nr - 1), 0)
+        frm.NextIdx = ObjectsIndex(Nr + 1)
+        frm.ObjectsWchFile = lblObjStringLocation.Text
+        If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            SetObjStringIdx(Nr, frm.Idx, frm.Shift)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Sets the .idx start of objective string Nr to intIdx (with blnShift the starts after it move
+    ''' by the same amount) and takes the texts again from the .wch file at those starts.
+    ''' </summary>
+    Private Sub SetObjStringIdx(ByVal Nr As Integer, ByVal intIdx As Integer, ByVal blnShift As Boolean)
+        Dim intDiff As Integer = intIdx - ObjectsIndex(Nr)
+        ObjectsIndex(Nr) = CUShort(intIdx)
+        If blnShift Then
+            For i As Integer = Nr + 1 To ObjectsIndex.Length - 1
+                ObjectsIndex(i) = CUShort(Math.Max(0, Math.Min(UInt16.MaxValue, ObjectsIndex(i) + intDiff)))
+            Next
+        End If
+        ObjectsText = GetStrings(File.ReadAllBytes(lblObjStringLocation.Text), ObjectsIndex)
+        NeedToSave = True
+        FillObjStrings()
     End Sub
 
 #End Region

@@ -319,6 +319,30 @@ Partial Public Class fclsMain
         If dgvTePlanes.CurrentCell IsNot Nothing Then OpenTePlane(False, dgvTePlanes.CurrentCell.RowIndex)
     End Sub
 
+    Private Sub btnMoveTePlaneUp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMoveTePlaneUp.Click
+        MoveTePlane(-1)
+    End Sub
+
+    Private Sub btnMoveTePlaneDown_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMoveTePlaneDown.Click
+        MoveTePlane(1)
+    End Sub
+
+    ''' <summary>
+    ''' Swaps the selected TE plane with its neighbour one place up (-1) or down (1); it stays
+    ''' selected.
+    ''' </summary>
+    Private Sub MoveTePlane(ByVal intStep As Integer)
+        If dgvTePlanes.CurrentCell Is Nothing Then Exit Sub
+        Dim intFrom As Integer = dgvTePlanes.CurrentCell.RowIndex
+        Dim intTo As Integer = intFrom + intStep
+        If intTo < 0 Or intTo >= TePlanes.Length Then Exit Sub
+        Dim P As BMSUtils.F4Structs.TePlanes = TePlanes(intTo)
+        TePlanes(intTo) = TePlanes(intFrom)
+        TePlanes(intFrom) = P
+        FillTePlanes()
+        dgvTePlanes.CurrentCell = dgvTePlanes(0, intTo)
+    End Sub
+
     Private Sub btnDeleteTePlane_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDeleteTePlane.Click, ToolStripMenuItem10.Click
         If dgvTePlanes.CurrentCell Is Nothing Then Exit Sub
         Dim Planes As New List(Of BMSUtils.F4Structs.TePlanes)(TePlanes)
@@ -514,19 +538,138 @@ Partial Public Class fclsMain
         Return Nothing
     End Function
 
+#End Region
+
+#Region "ValidAc"
+
     ''' <summary>
-    ''' Whether the first aircraft of unit data entry UnitNr is on the valid aircraft list
-    ''' (ValidPlanes, from ValidAc.act). With no list loaded every aircraft is valid.
+    ''' The valid aircraft list of the campaign folder.
+    ''' </summary>
+    Private ReadOnly Property ValidAcFile As String
+        Get
+            Return campaigndir & "ValidAc.act"
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Whether unit data entry UnitNr (a squadron type) is on the valid aircraft list: its class
+    ''' table entry has the Domain, eClass, Type, SubType and Specific of a ValidPlanes entry. The
+    ''' list is read from ValidAc.act while it is empty; with no list every aircraft is valid.
     ''' </summary>
     Public Function ValidAcCheck(ByVal UnitNr As Integer) As Boolean
+        If ValidPlanes.Length = 0 Then ValidPlanes = ReadValidAc(ValidAcFile)
         If ValidPlanes.Length = 0 Then Return True
-        If UnitNr < 0 Or UnitNr >= UnitDataEntries.Length Then Return False
-        Dim strName As String = Trim(GetVehName(UnitNr))
-        For i As Integer = 0 To ValidPlanes.Length - 1
-            If String.Equals(Trim(ValidPlanes(i).Name), strName, StringComparison.OrdinalIgnoreCase) Then Return True
+        For ct As Integer = 0 To classTableEntries.Length - 1
+            Dim c As Byte() = classTableEntries(ct).vuClassData.classInfo_
+            If c(1) = 6 And classTableEntries(ct).dataType = UnitNr Then
+                For i As Integer = 0 To ValidPlanes.Length - 1
+                    If ValidPlanes(i).ClassInfo.Take(5).SequenceEqual(c.Take(5)) Then Return True
+                Next
+            End If
         Next
         Return False
     End Function
+
+    ''' <summary>
+    ''' Reads a valid aircraft list: one entry per 8 bytes, the class bytes of a squadron type as
+    ''' the class table keeps them (Domain, eClass, Type, SubType, Specific, three extra bytes), the
+    ''' form SaveValidAc writes. Name is the aircraft of the class table entry with these first five
+    ''' bytes. A missing file gives an empty list.
+    ''' </summary>
+    Public Function ReadValidAc(ByVal fName As String) As BMSUtils.F4Structs.ValidPlane()
+        Dim Planes(-1) As BMSUtils.F4Structs.ValidPlane
+        If Not File.Exists(fName) Then Return Planes
+        Dim Buf As Byte() = File.ReadAllBytes(fName)
+        ReDim Planes(Buf.Length \ 8 - 1)
+        For i As Integer = 0 To Planes.Length - 1
+            Planes(i).ClassInfo = Buf.Skip(8 * i).Take(8).ToArray()
+            Planes(i).Name = ""
+            For ct As Integer = 0 To classTableEntries.Length - 1
+                If classTableEntries(ct).vuClassData.classInfo_.Take(5).SequenceEqual(Planes(i).ClassInfo.Take(5)) Then
+                    Planes(i).Name = GetVehName(classTableEntries(ct).dataType)
+                    Exit For
+                End If
+            Next
+        Next
+        Return Planes
+    End Function
+
+    ''' <summary>
+    ''' Writes ValidPlanes to fName in the layout ReadValidAc reads.
+    ''' </summary>
+    Public Sub SaveValidAc(ByVal fName As String)
+        File.WriteAllBytes(fName, ValidPlanes.SelectMany(Function(P) P.ClassInfo).ToArray())
+    End Sub
+
+    ''' <summary>
+    ''' The valid aircraft list is read when its page is first shown.
+    ''' </summary>
+    Private Sub tabValidAc_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabValidAc.Enter
+        If ValidPlanes.Length = 0 Then ValidPlanes = ReadValidAc(ValidAcFile)
+        FillValidAc()
+    End Sub
+
+    Private Sub btnReloadValidAc_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnReloadValidAc.Click
+        ValidPlanes = ReadValidAc(ValidAcFile)
+        FillValidAc()
+    End Sub
+
+    Private Sub btnSaveValidAc_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSaveValidAc.Click
+        SaveValidAc(ValidAcFile)
+        MessageBox.Show(ValidAcFile & " Saved OK", "Message", MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    Private Sub btnSelAll_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSelAll.Click
+        For Each Row As DataGridViewRow In dgvAvailSquads.Rows
+            Row.Cells(0).Value = True
+        Next
+    End Sub
+
+    Private Sub btnDeSelAll_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDeSelAll.Click
+        For Each Row As DataGridViewRow In dgvAvailSquads.Rows
+            Row.Cells(0).Value = False
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The squadron types checked as flyable become the valid aircraft list (saved by Save
+    ''' ValidAc.act).
+    ''' </summary>
+    Private Sub btnNewAcList_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNewAcList.Click
+        dgvAvailSquads.EndEdit()
+        Dim Planes As New List(Of BMSUtils.F4Structs.ValidPlane)
+        For Each Row As DataGridViewRow In dgvAvailSquads.Rows
+            If CBool(Row.Cells(0).Value) Then
+                Dim ct As Integer = CInt(Row.Cells(3).Value)
+                Planes.Add(New BMSUtils.F4Structs.ValidPlane With {.Name = CStr(Row.Cells(2).Value), .ClassInfo = CType(classTableEntries(ct).vuClassData.classInfo_.Clone(), Byte())})
+            End If
+        Next
+        ValidPlanes = Planes.ToArray()
+        FillValidAc()
+    End Sub
+
+    ''' <summary>
+    ''' Lists the squadron types of the database (class bytes 2, 6, 3) in dgvAvailSquads, checked
+    ''' when on the list, and ValidPlanes in dgvValidAc with their class bytes.
+    ''' </summary>
+    Private Sub FillValidAc()
+        lblValidAcFile.Text = ValidAcFile
+        dgvAvailSquads.Rows.Clear()
+        For ct As Integer = 0 To If(classTableEntries Is Nothing, -1, classTableEntries.Length - 1)
+            Dim c As Byte() = classTableEntries(ct).vuClassData.classInfo_
+            If c(0) = 2 And c(1) = 6 And c(2) = 3 Then
+                Dim blnValid As Boolean = ValidPlanes.Any(Function(P) P.ClassInfo.Take(5).SequenceEqual(c.Take(5)))
+                dgvAvailSquads.Rows.Add(blnValid, dgvAvailSquads.Rows.Count, GetVehName(classTableEntries(ct).dataType), ct, c(3), c(4))
+            End If
+        Next
+        dgvValidAc.Rows.Clear()
+        For i As Integer = 0 To ValidPlanes.Length - 1
+            Dim Row As New List(Of Object) From {i, ValidPlanes(i).Name}
+            Row.AddRange(ValidPlanes(i).ClassInfo.Cast(Of Object)())
+            dgvValidAc.Rows.Add(Row.ToArray())
+        Next
+        lblTotalAcVal.Text = CStr(ValidPlanes.Length)
+    End Sub
 
 #End Region
 

@@ -628,9 +628,14 @@ Public Class F4Structs
         Public UnitSubType As Byte
     End Structure
 
-    ''' <summary>An aircraft type on the valid aircraft list (ValidAc.act).</summary>
+    ''' <summary>
+    ''' A squadron type on the valid aircraft list (ValidAc.act): its 8 class bytes (Domain,
+    ''' eClass, Type, SubType, Specific and three extra bytes) as the class table keeps them, and
+    ''' Name, its aircraft's name, filled in by the program (not in the file).
+    ''' </summary>
     Public Structure ValidPlane
         Public Name As String
+        Public ClassInfo As Byte()
     End Structure
 
     ''' <summary>An aircraft type not on the valid aircraft list.</summary>

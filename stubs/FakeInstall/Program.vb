@@ -59,6 +59,7 @@ Public Module Program
         WriteIcons(Path.Combine(data, "art", "resource"))
         TeMission.WriteTeNew(Path.Combine(data, "Campaign", "Save"))
         WriteLists(Path.Combine(data, "Campaign", "Save"))
+        StandInStrings.WriteStrings(Path.Combine(data, "Campaign", "Save"))
         Terrain.WriteTerrain(Path.Combine(data, "terrdata", "korea"))
         ' The program names these folders in other cases too ("Data\Terrdata\..." for theater.lst),
         ' which a Windows file system does not tell apart; on Linux links stand for them.
@@ -139,6 +140,7 @@ Public Module Program
             Ct(3, 2, 1, 1, 0, 0), Ct(3, 2, 2, 1, 1, 1), Ct(2, 7, 1, 1, 0, 0),
             Ct(3, 6, 2, 1, 4, -1), Ct(3, 6, 2, 2, 5, -1), Ct(3, 6, 1, 1, 6, -1), Ct(3, 6, 1, 1, 7, -1),
             Ct(2, 6, 1, 1, 8, -1), Ct(2, 6, 2, 1, 9, -1)}
+        cts(5).vuClassData.classInfo_(4) = 2 ' the MiG-29 squadron type's own Specific (ValidAc.act tells the two apart)
         F4Database.WriteClassTable(Path.Combine(objDir, "Falcon4.ct"), cts.ToArray())
 
         F4Database.WriteUnitData(Path.Combine(objDir, "Falcon4.ucd"), {

@@ -181,6 +181,104 @@ Public Class ListsAndStringsTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Runs act while a timer answers each input box it shows with the next of Answers (OK).
+    ''' </summary>
+    Private Shared Sub AnswerInputs(ByVal act As Action, ParamArray Answers As String())
+        Dim intNext As Integer = 0
+        Using tm As New Timer With {.Interval = 100}
+            AddHandler tm.Tick, Sub()
+                                    For Each dlg As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso x.Modal).ToArray()
+                                        Dim tb As TextBox = GetTextBox(dlg)
+                                        tb.Text = Answers(intNext)
+                                        intNext += 1
+                                        dlg.AcceptButton.PerformClick()
+                                    Next
+                                End Sub
+            tm.Start()
+            act()
+        End Using
+    End Sub
+
+    Private Shared Function GetTextBox(ByVal c As Control) As TextBox
+        For Each child As Control In c.Controls
+            If TypeOf child Is TextBox Then Return CType(child, TextBox)
+            Dim tb As TextBox = GetTextBox(child)
+            If tb IsNot Nothing Then Return tb
+        Next
+        Return Nothing
+    End Function
+
+    <Fact>
+    Public Sub ObjStrings_AddEditDeleteCapitalFindSaveReadBack()
+        Using f As New fclsMain
+            f.campaigndir = m_Dir
+            f.ObjectsText = {"seoul", "KIMPO AIRBASE"}
+            Run(f, "FillObjStrings")
+            Dim dgv As DataGridView = Ctl(Of DataGridView)(f, "dgvObjText")
+            AnswerInputs(Sub() Run(f, "btnAddObjString_Click", Nothing, EventArgs.Empty), "Bridge")
+            dgv.CurrentCell = dgv(0, 0)
+            AnswerInputs(Sub() Run(f, "btnEditObjString_Click", Nothing, EventArgs.Empty), "seoul city")
+            AnswerInputs(Sub() Run(f, "btnInsert_Click", Nothing, EventArgs.Empty), "gone")
+            Run(f, "btnDeleteObjString_Click", Nothing, EventArgs.Empty)
+            Assert.True(f.NeedToSave)
+            dgv.ClearSelection()
+            dgv.Rows(0).Selected = True
+            dgv.Rows(1).Selected = True
+            Run(f, "btnFirstLetterCapital_Click", Nothing, EventArgs.Empty)
+            dgv.CurrentCell = dgv(0, 1)
+            Ctl(Of TextBox)(f, "txtFindObjString").Text = "SEOUL"
+            Run(f, "btnObjStringFind_Click", Nothing, EventArgs.Empty)
+            Assert.Equal(0, dgv.CurrentCell.RowIndex)
+            Run(f, "btnSaveObjString_Click", Nothing, EventArgs.Empty)
+            Assert.False(f.NeedToSave)
+        End Using
+        Using f As New fclsMain
+            f.campaigndir = m_Dir
+            f.ReadObjStrings()
+            Assert.Equal({"Seoul City", "Kimpo Airbase", "Bridge"}, f.ObjectsText)
+            Assert.Equal({0, 10, 23, 29}, f.ObjectsIndex.Select(Function(x) CInt(x)).ToArray())
+            ' The index dialog's answer: string 1 starts one byte later, and so do the ones after it.
+            Run(f, "SetObjStringIdx", 1, 11, True)
+            Assert.Equal({"Seoul CityK", "impo AirbaseB", "ridge"}, f.ObjectsText)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ValidAc_CheckAnswersFromTheListAndANewListSavesAndReadsBack()
+        Dim strRoot As String = Path.Combine(m_Dir, "install")
+        FakeInstall.Program.WriteInstall(strRoot)
+        Dim strDir As String = FakeInstall.Program.ProgramPathOf(strRoot)
+        Using f As New fclsMain
+            f.strFalconDir = strDir
+            f.objectdir = strDir & "\Data\terrdata\objects\"
+            f.artdir = strDir & "\Data\art\"
+            f.campaigndir = strDir & "\Data\Campaign\Save\"
+            f.LoadTheaterData()
+            ' The stand-in's list holds the F-16C squadron type (unit data 0), not the MiG-29 one (1).
+            Assert.Equal({True, False}, {f.ValidAcCheck(0), f.ValidAcCheck(1)})
+            Run(f, "tabValidAc_Enter", Nothing, EventArgs.Empty)
+            Dim dgv As DataGridView = Ctl(Of DataGridView)(f, "dgvAvailSquads")
+            Assert.Equal({True, False}, dgv.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CBool(r.Cells(0).Value)).ToArray())
+            Run(f, "btnSelAll_Click", Nothing, EventArgs.Empty)
+            Run(f, "btnNewAcList_Click", Nothing, EventArgs.Empty)
+            Assert.Equal(2, Ctl(Of DataGridView)(f, "dgvValidAc").Rows.Count)
+            f.SaveValidAc(m_Dir & "ValidAc.act")
+            Dim Read As BMSUtils.F4Structs.ValidPlane() = f.ReadValidAc(m_Dir & "ValidAc.act")
+            Assert.Equal({"F-16C", "MiG-29"}, Read.Select(Function(p) p.Name).ToArray())
+            Assert.Equal(New Byte() {2, 6, 3, 1, 2, 0, 0, 0}, Read(1).ClassInfo)
+            Assert.True(f.ValidAcCheck(1))
+            ' De-select all and a new list: the list is empty, read again from the campaign's file.
+            Run(f, "btnDeSelAll_Click", Nothing, EventArgs.Empty)
+            Run(f, "btnNewAcList_Click", Nothing, EventArgs.Empty)
+            Assert.False(f.ValidAcCheck(1))
+            ' No list at all: every aircraft is valid.
+            f.campaigndir = m_Dir & "none\"
+            f.ValidPlanes = New BMSUtils.F4Structs.ValidPlane() {}
+            Assert.True(f.ValidAcCheck(1))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub OpenMission_ReadsObjStringsRunwaysAndTheStationFile()
         Dim strRoot As String = Path.Combine(m_Dir, "install")

@@ -81,9 +81,10 @@ Partial Public Class fclsMain
     Private Sub dgvPilots_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgvPilots.MouseDoubleClick
         Dim Row As Integer = dgvPilots.HitTest(e.X, e.Y).RowIndex
         If Row = -1 Then Exit Sub
-        Dim frm As New fclsPilotEdit
-        frm.PilotNr = CInt(dgvPilots(0, Row).Value)
-        If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then FillPilots()
+        Using frm As New fclsPilotEdit
+            frm.PilotNr = CInt(dgvPilots(0, Row).Value)
+            If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then FillPilots()
+        End Using
     End Sub
 
     Private Sub btnClearPilots_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClearPilots.Click

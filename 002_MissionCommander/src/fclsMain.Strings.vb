@@ -440,15 +440,16 @@ Partial Public Class fclsMain
     Private Sub dgvObjTextIndex_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgvObjTextIndex.MouseDoubleClick
         Dim Nr As Integer = dgvObjTextIndex.HitTest(e.X, e.Y).RowIndex
         If Nr < 0 Or Nr >= ObjectsIndex.Length - 1 Or Not File.Exists(lblObjStringLocation.Text) Then Exit Sub
-        Dim frm As New fclsObjStringIdx
-        frm.Nr = Nr
-        frm.Idx = ObjectsIndex(Nr)
-        frm.PrevIdx = If(Nr > 0, ObjectsIndex(Nr - 1), 0)
-        frm.NextIdx = ObjectsIndex(Nr + 1)
-        frm.ObjectsWchFile = lblObjStringLocation.Text
-        If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            SetObjStringIdx(Nr, frm.Idx, frm.Shift)
-        End If
+        Using frm As New fclsObjStringIdx
+            frm.Nr = Nr
+            frm.Idx = ObjectsIndex(Nr)
+            frm.PrevIdx = If(Nr > 0, ObjectsIndex(Nr - 1), 0)
+            frm.NextIdx = ObjectsIndex(Nr + 1)
+            frm.ObjectsWchFile = lblObjStringLocation.Text
+            If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                SetObjStringIdx(Nr, frm.Idx, frm.Shift)
+            End If
+        End Using
     End Sub
 
     ''' <summary>

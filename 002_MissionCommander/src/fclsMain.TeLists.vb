@@ -602,9 +602,11 @@ Partial Public Class fclsMain
     End Sub
 
     ''' <summary>
-    ''' The valid aircraft list is read when its page is first shown.
+    ''' The valid aircraft list is read and listed when its page is first shown (not again when
+    ''' the focus comes back to it: the flyable boxes keep their checks).
     ''' </summary>
     Private Sub tabValidAc_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabValidAc.Enter
+        If dgvAvailSquads.Rows.Count > 0 Then Exit Sub
         If ValidPlanes.Length = 0 Then ValidPlanes = ReadValidAc(ValidAcFile)
         FillValidAc()
     End Sub

@@ -782,7 +782,7 @@ Partial Public Class fclsMain
     ''' Takes the links to the objective with id number IdNum out of objective ObjNr; 0 takes them
     ''' all out.
     ''' </summary>
-    Private Sub RemoveObjLinks(ByVal ObjNr As Integer, ByVal IdNum As UInteger)
+    Public Sub RemoveObjLinks(ByVal ObjNr As Integer, ByVal IdNum As UInteger)
         Dim Links As New List(Of Objective.LinkData)(ObjectiveTable(ObjNr).link_data)
         Links.RemoveAll(Function(l) IdNum = 0 Or l.id.num_ = IdNum)
         ObjectiveTable(ObjNr).link_data = Links.ToArray()

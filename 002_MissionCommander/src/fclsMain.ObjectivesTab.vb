@@ -363,12 +363,7 @@ Partial Public Class fclsMain
         Kept.RemoveAt(ObjNr)
         ObjectiveTable = Kept.ToArray()
         For i As Integer = 0 To ObjectiveTable.Length - 1
-            Dim Links As New List(Of Objective.LinkData)
-            For Each Link As Objective.LinkData In ObjectiveTable(i).link_data
-                If Link.id.num_ <> id.num_ Then Links.Add(Link)
-            Next
-            ObjectiveTable(i).link_data = Links.ToArray()
-            ObjectiveTable(i).links = CByte(Links.Count)
+            RemoveObjLinks(i, id.num_)
         Next
         If selObjective >= ObjectiveTable.Length Then selObjective = -1
     End Sub

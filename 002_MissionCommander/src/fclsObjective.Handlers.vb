@@ -364,10 +364,7 @@ Partial Public Class fclsObjective
         For Each Link As Objective.LinkData In Dropped
             Dim intOther As Integer = fclsMain.GetObjNr(Link.id)
             If intOther = -1 Or intOther = Nr Then Continue For
-            Dim Others As New List(Of Objective.LinkData)(fclsMain.ObjectiveTable(intOther).link_data)
-            Others.RemoveAll(Function(l) l.id.num_ = thisObjective.id.num_)
-            fclsMain.ObjectiveTable(intOther).link_data = Others.ToArray()
-            fclsMain.ObjectiveTable(intOther).links = CByte(Others.Count)
+            fclsMain.RemoveObjLinks(intOther, thisObjective.id.num_)
         Next
     End Sub
 

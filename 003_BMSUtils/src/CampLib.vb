@@ -163,7 +163,7 @@ Public Class CampLib
         "Bridge", "Chemical Plant", "City", "Command Control", "Depot", "Factory", "Ford", "Fortification", "Hill Top",
         "Junction", "Nuclear Plant", "Outpost", "Pass", "Port", "Power Plant", "Radar", "Radio Tower", "Rail Terminal",
         "Railroad", "Refinery", "Road", "Sea", "Town", "Village", "HARTS", "SAM Site"}
-    Private Shared ReadOnly m_AirUnitTypes As String() = {"", "Flight", "Squadron", "Package"}
+    Private Shared ReadOnly m_AirUnitTypes As String() = {"", "Flight", "Package", "Squadron"}
     Private Shared ReadOnly m_LandUnitTypes As String() = {"", "", "Brigade", "Battalion"}
     Private Shared ReadOnly m_SeaUnitTypes As String() = {"", "Taskforce"}
     Private Shared ReadOnly m_AirVehicleTypes As String() = {"", "Airplane", "Helicopter"}

@@ -35,7 +35,7 @@ Public Class LibraryHelperTests
         Next
         ' The battalion filter adds "All", which must select every sub type (-1).
         Assert.Equal(-1, CampLib.SubTypeToInteger(3, 6, 3, "UNIT All"))
-        Assert.Equal("Squadron", CampLib.TypeToString(2, 6, 2))
+        Assert.Equal("Squadron", CampLib.TypeToString(2, 6, 3))
     End Sub
 
     <Fact>

@@ -182,10 +182,12 @@ Public Class fclsMoveSquad
     Private Sub btnApply_Click(ByVal sender As System.Object, ByVal e As EventArgs) Handles btnApply.Click
 
         ' btnApply has DialogResult OK, so the form closes after this handler. The caller reads X
-        ' and Y back.
+        ' and Y back: the base's position SetAirbase set, or for an off-map base the off-map boxes.
         AbName = cboAirbase.Text
-        m_X = numX.Value
-        m_Y = numY.Value
+        If m_AirbaseID.num_ = 0 Then
+            m_X = numX.Value
+            m_Y = numY.Value
+        End If
     End Sub
 
 

@@ -147,8 +147,9 @@ Partial Public Class fclsSquadron
     End Sub
     Private Sub dgvStores_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvStores.CellValueChanged
         ' Filling the grid also raises CellValueChanged, so nothing is written back to the
-        ' squadron until the form has loaded.
-        If blnLoaded Then
+        ' squadron until the form has loaded, nor while FillStores or this handler changes the grid.
+        If blnLoaded And Not blnStoresBusy Then
+            blnStoresBusy = True
             Dim ScrollNr As Integer
             Dim RowNr As Integer
             Dim InventoryNr As Integer
@@ -182,11 +183,10 @@ Partial Public Class fclsSquadron
                         thisSquadron.stores(InventoryNr) = CByte(StoreNumber)
                     Else
                         ' A count above the maximum is saved as the maximum and written back into
-                        ' the cell. That write raises this event again, and the clamped value then
-                        ' passes.
+                        ' the cell.
                         If CDbl(StoreNumber) > MaxNr Then
                             thisSquadron.stores(InventoryNr) = CByte(MaxNr)
-                            dgvStores.CurrentCell.Value = MaxNr
+                            dgvStores.CurrentCell.Value = CStr(MaxNr)
                         Else
                             thisSquadron.stores(InventoryNr) = CByte(StoreNumber)
                         End If
@@ -194,12 +194,12 @@ Partial Public Class fclsSquadron
                     blnContSave = True
                 Else
                     MessageBox.Show("For " & WeaponName & " only values between 0 and 255", "Warning")
-                    dgvStores(2, RowNr).Value = thisSquadron.stores(InventoryNr)
+                    dgvStores(2, RowNr).Value = CStr(thisSquadron.stores(InventoryNr))
                     blnContSave = False
                 End If
             Else
                 MessageBox.Show("For " & WeaponName & " only values between 0 and 255", "Warning")
-                dgvStores(2, RowNr).Value = thisSquadron.stores(InventoryNr)
+                dgvStores(2, RowNr).Value = CStr(thisSquadron.stores(InventoryNr))
                 blnContSave = False
             End If
 
@@ -227,6 +227,7 @@ Partial Public Class fclsSquadron
             Catch ex As Exception
 
             End Try
+            blnStoresBusy = False
         End If
     End Sub
 

@@ -320,6 +320,7 @@ Partial Public Class fclsSquadron
         Dim Percent As Integer
         Dim bHasError As Boolean = False
 
+        blnStoresBusy = True
         ErrorList = ""
 
         Try
@@ -362,13 +363,15 @@ Partial Public Class fclsSquadron
 
             ' The over-stock check has already run, so a store hidden by Continue For can still
             ' make picStoresError visible.
+            ' The count goes in as text, as dgvStores_CellValueChanged reads it: a cell holding a number
+            ' takes only numbers (Mono), so a typed text would not reach the handler's message.
             Try
                 If chbStoresAll.CheckState = CheckState.Checked Then
-                    dgvStores.Rows.Add(x, WeaponName, CurrentValue, OriginalValue)
+                    dgvStores.Rows.Add(x, WeaponName, CStr(CurrentValue), OriginalValue)
                 ElseIf OriginalValue = 0 Then
                     Continue For
                 Else
-                    dgvStores.Rows.Add(x, WeaponName, CurrentValue, OriginalValue)
+                    dgvStores.Rows.Add(x, WeaponName, CStr(CurrentValue), OriginalValue)
                 End If
 
                 ' Celll that has to be selected with data and formatting
@@ -414,6 +417,7 @@ Partial Public Class fclsSquadron
         Catch ex As Exception
 
         End Try
+        blnStoresBusy = False
 
     End Sub
 

@@ -5,6 +5,13 @@ Namespace MissionCommander
 Partial Public Class fclsSquadron
 
     ''' <summary>
+    ''' True while FillStores fills the stores grid or dgvStores_CellValueChanged handles an edit,
+    ''' so the grid's own changes (rows added, CurrentCell moved, a count written back) do not
+    ''' run the handler again.
+    ''' </summary>
+    Private blnStoresBusy As Boolean
+
+    ''' <summary>
     ''' Moves the squadron to a base picked in the move dialog (an airbase, carrier or off-map
     ''' position): its airbase and position become the new base's.
     ''' </summary>

@@ -21,7 +21,11 @@ Partial Public Class fclsChangeBattalion
     ''' <summary>Class table index of the chosen type, -1 when none is chosen.</summary>
     Public Property CT As Integer = -1
 
-    Private blnLoading As Boolean
+    ''' <summary>
+    ''' True until Load has set the boxes: InitializeComponent's year range raises ValueChanged
+    ''' before the caller has set the tables.
+    ''' </summary>
+    Private blnLoading As Boolean = True
 
     Public Sub New()
         InitializeComponent()

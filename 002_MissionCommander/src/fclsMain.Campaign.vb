@@ -101,16 +101,22 @@ Partial Public Class fclsMain
     End Function
 
     ''' <summary>
-    ''' The campaign's squadron list (SquadInfo): one row each, No being its index in the list.
+    ''' The campaign's squadron list (SquadInfo): one row each, No being its index in the list, with
+    ''' the flag of its team and the patch of its squadron.
     ''' </summary>
     Private Sub FillAirbases()
         dgvAirbases.Rows.Clear()
         Dim SquadInfo As F4Structs.SquadUIInfo() = CampaignTable(0).SquadInfo
         If SquadInfo Is Nothing Then SquadInfo = New F4Structs.SquadUIInfo() {}
+        Dim Flags() As Image = {FlagImage0, FlagImage1, FlagImage2, FlagImage3, FlagImage4, FlagImage5, FlagImage6, FlagImage7, FlagImage8,
+                                FlagImage9, FlagImage10, FlagImage11, FlagImage12, FlagImage13, FlagImage14, FlagImage15, FlagImage16}
         For i As Integer = 0 To SquadInfo.Length - 1
             Dim s As F4Structs.SquadUIInfo = SquadInfo(i)
-            Dim Flag As String = If(s.country < TeamTable.Length, CStr(TeamTable(s.country).teamFlag), "")
-            dgvAirbases.Rows.Add(i, L.FixName(s.airbaseName), GetTeamName(s.country), Flag, s.id.num_ & "/" & s.id.creator_, s.airbaseIcon,
+            Dim Flag As Image = FlagBlank
+            If s.country < TeamTable.Length AndAlso TeamTable(s.country).teamFlag < Flags.Length Then Flag = If(Flags(TeamTable(s.country).teamFlag), FlagBlank)
+            Dim SqNr As Integer = GetSquadNr(s.id)
+            Dim Patch As Image = If(SqNr <> -1, GetSquadronPatch(SquadronTable(SqNr).squadron_patch), Nothing)
+            dgvAirbases.Rows.Add(i, L.FixName(s.airbaseName), GetTeamName(s.country), Flag, s.id.num_ & "/" & s.id.creator_, Patch,
                                  s.nameId & L.GetNumExt(s.nameId), GetUnitTypeText(s.descriptionIndex), s.x, s.y, s.specialty, s.currentStrength, "")
         Next
         lblTotalSqVal.Text = SquadInfo.Length
@@ -208,6 +214,15 @@ Partial Public Class fclsMain
             CampaignTable(0).SquadInfo = CampaignTable(0).SquadInfo.Where(Function(s, i) i <> InfoNr).ToArray()
         End If
         FillAirbases()
+    End Sub
+
+    ''' <summary>A right click on a squadron row selects it and opens the airbases menu (cmsCamp).</summary>
+    Private Sub dgvAirbases_MouseClick(sender As Object, e As MouseEventArgs) Handles dgvAirbases.MouseClick
+        If e.Button <> MouseButtons.Right Then Exit Sub
+        Dim Row As Integer = dgvAirbases.HitTest(e.X, e.Y).RowIndex
+        If Row = -1 Then Exit Sub
+        dgvAirbases.CurrentCell = dgvAirbases.Rows(Row).Cells(0)
+        cmsCamp.Show(dgvAirbases, e.Location)
     End Sub
 #End Region
 

@@ -261,6 +261,12 @@ Partial Public Class fclsMain
         frm.Dispose()
     End Sub
 
+    ''' <summary>View Unit error colors shows the colour legend (grpUnitColors) over the grid, or hides it again.</summary>
+    Private Sub btnViewUnitColors_Click(sender As Object, e As EventArgs) Handles btnViewUnitColors.Click
+        grpUnitColors.Visible = Not grpUnitColors.Visible
+        grpUnitColors.BringToFront()
+    End Sub
+
     Private Sub ToolStripMenuItem3_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem3.Click
         OpenSelectedUnit()
     End Sub

@@ -194,6 +194,7 @@ Public Module TeMission
             .SaveFile = "te_new"
             .UIName = "Training mission"
             .PlayerSquadronID = sq1.id
+            .SquadInfo = Units.SquadInfo(sq1, 0, alpha, "Alpha Airbase", 4)
         End With
 
         Dim pilots(7) As PilotInfo

@@ -19,7 +19,12 @@ Partial Public Class fclsSquadron
         Dim frm As New fclsMoveSquad With {.OwnerNr = thisSquadron.owner, .Category = Category, .AcType = Category, _
                                            .AirbaseID = thisSquadron.airbase_id, .X = thisSquadron.x, .Y = thisSquadron.y, _
                                            .OffMapAbList = m_OffMapAbList}
-        If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
+        ' While the dialog is open its own map takes the map clicks (the main window's Deactivate,
+        ' which clears MainMapFocused, does not come where no window manager runs).
+        fclsMain.MainMapFocused = False
+        Dim Result As DialogResult = frm.ShowDialog()
+        fclsMain.MainMapFocused = True
+        If Result = Windows.Forms.DialogResult.OK Then
             thisSquadron.airbase_id = frm.AirbaseID
             thisSquadron.x = frm.X
             thisSquadron.y = frm.Y

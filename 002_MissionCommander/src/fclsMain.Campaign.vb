@@ -212,6 +212,8 @@ Partial Public Class fclsMain
             If MessageBox.Show("Delete squadron " & dgvAirbases.CurrentRow.Cells(6).Value & "?", "Caution", MessageBoxButtons.YesNo) <> Windows.Forms.DialogResult.Yes Then Exit Sub
             If SqNr <> -1 Then DeleteSquadron(SqNr)
             CampaignTable(0).SquadInfo = CampaignTable(0).SquadInfo.Where(Function(s, i) i <> InfoNr).ToArray()
+            FillUnits()
+            Draw()
         End If
         FillAirbases()
     End Sub

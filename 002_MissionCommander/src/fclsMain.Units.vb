@@ -331,8 +331,9 @@ Partial Public Class fclsMain
     End Function
 
     ''' <summary>
-    ''' Adds a squadron to the campaign's squadron info table, at the position of its airbase
-    ''' objective when that is on the map.
+    ''' Adds a squadron to the campaign's squadron info table, with the name number, owner and type
+    ''' of its record in SquadronTable, at the position and name of its airbase objective when
+    ''' that is on the map.
     ''' </summary>
     Public Sub AddSquadToInfoTable(ByVal id As VU_ID, ByVal AirbaseId As VU_ID)
         Dim SquadInfo = CampaignTable(0).SquadInfo
@@ -340,10 +341,17 @@ Partial Public Class fclsMain
         If SquadInfo IsNot Nothing Then Nr = SquadInfo.Length
         ReDim Preserve CampaignTable(0).SquadInfo(Nr)
         CampaignTable(0).SquadInfo(Nr).id = id
+        Dim SqNr As Integer = GetSquadNr(id)
+        If SqNr <> -1 Then
+            CampaignTable(0).SquadInfo(Nr).nameId = SquadronTable(SqNr).name_id
+            CampaignTable(0).SquadInfo(Nr).country = SquadronTable(SqNr).owner
+            CampaignTable(0).SquadInfo(Nr).descriptionIndex = CShort(SquadronTable(SqNr).entityType - 100)
+        End If
         Dim ObjNr As Integer = GetObjNr(AirbaseId)
         If ObjNr <> -1 Then
             CampaignTable(0).SquadInfo(Nr).x = ObjectiveTable(ObjNr).x
             CampaignTable(0).SquadInfo(Nr).y = ObjectiveTable(ObjNr).y
+            CampaignTable(0).SquadInfo(Nr).airbaseName = GetObjName(AirbaseId)
         End If
     End Sub
 

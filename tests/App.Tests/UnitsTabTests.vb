@@ -322,4 +322,145 @@ Public Class UnitsTabTests
         End Using
     End Sub
 
+    ''' <summary>Runs test on a stand-in install written into a temporary folder (its program path).</summary>
+    Private Shared Sub WithInstall(ByVal test As Action(Of String))
+        Dim root As String = Path.Combine(Path.GetTempPath(), "units_" & Guid.NewGuid().ToString("N"))
+        Try
+            FakeInstall.Program.WriteInstall(root)
+            test(FakeInstall.Program.ProgramPathOf(root))
+        Finally
+            Directory.Delete(root, True)
+        End Try
+    End Sub
+
+    ''' <summary>frm with the database of the install in dir loaded and the mission file open.</summary>
+    Private Shared Function OpenMission(ByVal frm As fclsMain, ByVal dir As String, ByVal file As String) As fclsMain
+        frm.strFalconDir = dir
+        frm.FalconVer = fclsMain.FalconType.BMS
+        frm.objectdir = dir & "\Data\terrdata\objects\"
+        frm.artdir = dir & "\Data\art\"
+        frm.campaigndir = dir & "\Data\Campaign\Save\"
+        frm.LoadTheaterData()
+        frm.OpenMission(file)
+        Return frm
+    End Function
+
+    ''' <summary>
+    ''' Runs test on the default main form (the one the unit dialogs read as fclsMain) with te_new.tac
+    ''' of the install in dir open; the form is dropped afterwards.
+    ''' </summary>
+    Private Shared Sub OnInstallMain(ByVal dir As String, ByVal test As Action(Of fclsMain))
+        Dim forms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        Dim main As PropertyInfo = forms.GetType().GetProperty("fclsMain")
+        main.SetValue(forms, Nothing)
+        Try
+            test(OpenMission(CType(main.GetValue(forms), fclsMain), dir, dir & "\Data\Campaign\Save\" & FakeInstall.TeMission.FILE_NAME))
+        Finally
+            main.SetValue(forms, Nothing)
+        End Try
+    End Sub
+
+    ''' <summary>Runs act while a timer hands each modal window it shows (message boxes too) to answer.</summary>
+    Private Shared Sub Answer(ByVal answer As Action(Of Form), ByVal act As Action)
+        Using t As New Timer With {.Interval = 100}
+            AddHandler t.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                                       If f.Modal AndAlso f.Visible Then answer(f)
+                                   Next
+                               End Sub
+            t.Start()
+            act()
+        End Using
+    End Sub
+
+    Private Shared Function Ctl(Of T As Control)(ByVal frm As Form, ByVal name As String) As T
+        Return CType(frm.Controls.Find(name, True)(0), T)
+    End Function
+
+    ''' <summary>The editor of squadron nr, shown (not modal) with the tables the Units grid gives it.</summary>
+    Private Shared Function ShowSquadron(ByVal main As fclsMain, ByVal nr As Integer) As fclsSquadron
+        Dim frm As New fclsSquadron With {.SquadNr = nr, .OffMapAbList = main.OffMapAbList, .classTableEntries = main.classTableEntries,
+                                          .UnitDataEntries = main.UnitDataEntries, .WeaponDataEntries = main.WeaponDataEntries}
+        frm.Show()
+        Application.DoEvents()
+        Return frm
+    End Function
+
+    <Fact>
+    Public Sub AddSquadron_F16AtAlpha_IsSavedAndReadBackAsAnF16Squadron()
+        WithInstall(Sub(dir)
+                        Dim copy As String = dir & "\copy.tac"
+                        OnInstallMain(dir, Sub(main)
+                                               ' The dialog starts at the F-16C and Alpha; OK adds the squadron.
+                                               Answer(Sub(f)
+                                                          If TypeOf f Is fclsAddSquadron Then Ctl(Of Button)(f, "btnApply").PerformClick() Else f.Close()
+                                                      End Sub,
+                                                      Sub() GetType(fclsMain).GetMethod("btnAddSquadron_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, {main, EventArgs.Empty}))
+                                               main.SaveFile = copy
+                                               Answer(Sub(f) f.Close(), Sub() main.SaveTE())
+                                           End Sub)
+                        Using reopened As fclsMain = OpenMission(New fclsMain, dir, copy)
+                            Assert.Equal(3, reopened.SquadronTable.Length)
+                            Dim sq As BMSUtils.Squadron = reopened.SquadronTable.Single(Function(s) s.id.num_ > 8010)
+                            Dim info() As Byte = reopened.classTableEntries(sq.entityType - 100).vuClassData.classInfo_
+                            Assert.Equal("Squadron", BMSUtils.CampLib.TypeToString(info(0), info(1), info(2)))
+                            ' Class table entry 4, the F-16C squadron (not 23, the package), at Alpha (4).
+                            Assert.Equal(104, CInt(sq.entityType))
+                            Assert.Equal(4UI, sq.airbase_id.num_)
+                        End Using
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MoveToAirbase_TheSquadronTakesTheAirbasePosition()
+        WithInstall(Sub(dir) OnInstallMain(dir, Sub(main)
+                                                    ' The MiG-29 squadron of Red at Bravo (700/650) moves to Blue's Alpha (300/400).
+                                                    Using frm As fclsSquadron = ShowSquadron(main, 1)
+                                                        Answer(Sub(f)
+                                                                   If TypeOf f IsNot fclsMoveSquad Then
+                                                                       f.Close()
+                                                                       Exit Sub
+                                                                   End If
+                                                                   GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Ctl(Of CheckBox)(f, "chbAllTeams"), {EventArgs.Empty})
+                                                                   Dim cbo As ComboBox = Ctl(Of ComboBox)(f, "cboAirbase")
+                                                                   cbo.SelectedItem = cbo.Items.Cast(Of String)().Single(Function(s) s.EndsWith("(4)"))
+                                                                   Ctl(Of Button)(f, "btnApply").PerformClick()
+                                                               End Sub,
+                                                               Sub() Ctl(Of Button)(frm, "btnMoveSquad").PerformClick())
+                                                        Ctl(Of Button)(frm, "btnApply").PerformClick()
+                                                    End Using
+                                                    Dim sq As BMSUtils.Squadron = main.SquadronTable(1)
+                                                    Assert.Equal(4UI, sq.airbase_id.num_)
+                                                    Assert.Equal({300, 400}, {CInt(sq.x), CInt(sq.y)})
+                                                End Sub))
+    End Sub
+
+    <Fact>
+    Public Sub SquadronStores_AnEditedCountIsKeptAndATextGetsTheWarning()
+        WithInstall(Sub(dir) OnInstallMain(dir, Sub(main)
+                                                    Dim messages As New List(Of String)
+                                                    Using frm As fclsSquadron = ShowSquadron(main, 0)
+                                                        ' Rows 1 and 2 are the AIM-9M and the Mk-82, 40 of each.
+                                                        Dim dgvStores As DataGridView = Ctl(Of DataGridView)(frm, "dgvStores")
+                                                        Answer(Sub(f)
+                                                                   messages.Add(f.Text)
+                                                                   f.Close()
+                                                               End Sub,
+                                                               Sub()
+                                                                   For Each edit In {Tuple.Create(1, "25"), Tuple.Create(2, "abc")}
+                                                                       dgvStores.CurrentCell = dgvStores(2, edit.Item1)
+                                                                       dgvStores.BeginEdit(True)
+                                                                       dgvStores.EditingControl.Text = edit.Item2
+                                                                       dgvStores.EndEdit()
+                                                                   Next
+                                                               End Sub)
+                                                        Assert.Equal("40", CStr(dgvStores(2, 2).Value))
+                                                        Ctl(Of Button)(frm, "btnApply").PerformClick()
+                                                    End Using
+                                                    Assert.Equal({"Warning"}, messages)
+                                                    Assert.Equal(25, CInt(main.SquadronTable(0).stores(1)))
+                                                    Assert.Equal(40, CInt(main.SquadronTable(0).stores(2)))
+                                                End Sub))
+    End Sub
+
 End Class

@@ -5,6 +5,13 @@ Namespace MissionCommander
 Partial Public Class fclsSquadron
 
     ''' <summary>
+    ''' True while FillStores fills the stores grid or dgvStores_CellValueChanged handles an edit,
+    ''' so the grid's own changes (rows added, CurrentCell moved, a count written back) do not
+    ''' run the handler again.
+    ''' </summary>
+    Private blnStoresBusy As Boolean
+
+    ''' <summary>
     ''' Moves the squadron to a base picked in the move dialog (an airbase, carrier or off-map
     ''' position): its airbase and position become the new base's.
     ''' </summary>
@@ -12,7 +19,12 @@ Partial Public Class fclsSquadron
         Dim frm As New fclsMoveSquad With {.OwnerNr = thisSquadron.owner, .Category = Category, .AcType = Category, _
                                            .AirbaseID = thisSquadron.airbase_id, .X = thisSquadron.x, .Y = thisSquadron.y, _
                                            .OffMapAbList = m_OffMapAbList}
-        If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
+        ' While the dialog is open its own map takes the map clicks (the main window's Deactivate,
+        ' which clears MainMapFocused, does not come where no window manager runs).
+        fclsMain.MainMapFocused = False
+        Dim Result As DialogResult = frm.ShowDialog()
+        fclsMain.MainMapFocused = True
+        If Result = Windows.Forms.DialogResult.OK Then
             thisSquadron.airbase_id = frm.AirbaseID
             thisSquadron.x = frm.X
             thisSquadron.y = frm.Y

@@ -246,14 +246,14 @@ Public Class fclsChangeTeUnit
                             ' The "(CT n)" suffix must stay the last parenthesised part of the
                             ' text, because ChangeSelection reads the class table index back out
                             ' of it.
-                            extraUnit = New String(UnitDataEntries(index).Name) & " - " & VehName & " (CT " & entity & ")"
+                            extraUnit = L.FixName(New String(UnitDataEntries(index).Name)) & " - " & VehName & " (CT " & entity & ")"
                             Array.Resize(listUnit, listUnit.Length + 1)
                             listUnit(listUnit.Length - 1) = extraUnit
                         End If
                     ElseIf Domain = 4 Then
                         If Not CheckInNavalList(subType, specific) Then
                             VehName = GetTeUnitVehName(index)
-                            extraUnit = New String(UnitDataEntries(index).Name) & " - " & VehName & " (CT " & entity & ")"
+                            extraUnit = L.FixName(New String(UnitDataEntries(index).Name)) & " - " & VehName & " (CT " & entity & ")"
                             Array.Resize(listUnit, listUnit.Length + 1)
                             listUnit(listUnit.Length - 1) = extraUnit
                         End If

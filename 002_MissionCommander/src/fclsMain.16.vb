@@ -337,9 +337,9 @@ Partial Public Class fclsMain
             Next
 
             If SelectedRow >= 0 Then
-                ' Column 0 holds misIndex, which is passed to the dialog as the entry to edit.
+                ' The rows are the mission slots in order, so the row is the entry to edit.
                 Me.dgvMissionData.CurrentCell = dgvMissionData(0, SelectedRow)
-                LNr = Me.dgvMissionData.CurrentCell.Value
+                LNr = SelectedRow
 
                 Dim DataView As fclsMissionDataXml
 

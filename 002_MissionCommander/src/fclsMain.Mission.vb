@@ -253,6 +253,7 @@ Partial Public Class fclsMain
         ' A saveX.cam or the te_new.tac is a scenario; the objective buttons are for these, as
         ' lblObjButtonsInfo says.
         IsScenario = IsTeNew Or Path.GetFileName(strFileName).ToLowerInvariant() Like "save*.cam"
+        SetMissionDataEnable()
         btnAddObj.Enabled = IsScenario
         btnDeleteObj.Enabled = btnAddObj.Enabled
         btnDeleteAllObj.Enabled = btnAddObj.Enabled

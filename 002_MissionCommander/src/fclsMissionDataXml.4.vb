@@ -28,6 +28,7 @@ Partial Public Class fclsMissionDataXml
         m_arrMissionData(m_ThisTeam).MissionData(m_ThisAmis).tgtMinAlt = CShort(numTgtMinAlt.Value / 100)
         m_arrMissionData(m_ThisTeam).MissionData(m_ThisAmis).tgtMaxAlt = CShort(numTgtMaxAlt.Value / 100)
         m_arrMissionData(m_ThisTeam).MissionData(m_ThisAmis).misAltHighProfile = CShort(numMisAltHigh.Value / 100)
+        m_arrMissionData(m_ThisTeam).MissionData(m_ThisAmis).misAltLowProfile = CShort(numMisAltLow.Value / 100)
         ' These spin box values are stored without scaling. A value outside the Short range
         ' throws.
         m_arrMissionData(m_ThisTeam).MissionData(m_ThisAmis).separation = CShort(numSeparationTime.Value)

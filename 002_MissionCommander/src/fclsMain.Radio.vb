@@ -1,3 +1,5 @@
+Imports System.IO
+
 Namespace MissionCommander
 Partial Public Class fclsMain
     Inherits System.Windows.Forms.Form
@@ -51,6 +53,112 @@ Partial Public Class fclsMain
         For i As Integer = 0 To FltRadio.Length - 1
             dgvFltComm.Rows.Add(i, FltRadio(i).Callsign, FltRadio(i).Uhf, FltRadio(i).Vhf)
         Next
+    End Sub
+
+    ''' <summary>
+    ''' The radio map is read when its tab is first shown.
+    ''' </summary>
+    Private Sub tabFltComm_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabFltComm.Enter
+        If FltRadio.Length = 0 Then
+            ReadFltRadio(campaigndir & "FltRadio.map")
+            txtFltRadioComments.Text = String.Join(vbCrLf, FltRadioComments)
+        End If
+        FillFltRadio()
+    End Sub
+
+    ''' <summary>
+    ''' Reads the radio map into FltRadio: the "#" lines before the first entry are the file's
+    ''' comments (FltRadioComments); an entry line holds the callsign, its UHF and VHF in kHz
+    ''' ("NONE" for no frequency) and, from version 36 build 23140 on, the backup UHF, split by
+    ''' tabs or spaces. Lines with fewer fields are skipped.
+    ''' </summary>
+    Public Sub ReadFltRadio(ByVal fName As String)
+        ReDim FltRadio(-1)
+        ReDim FltRadioComments(-1)
+        If Not File.Exists(fName) Then Exit Sub
+        For Each strLine As String In File.ReadAllLines(fName)
+            Dim v As String() = strLine.Split("#"c)(0).Split(New Char() {" "c, CChar(vbTab)}, StringSplitOptions.RemoveEmptyEntries)
+            If v.Length = 0 And FltRadio.Length = 0 And strLine.Contains("#") Then
+                Array.Resize(FltRadioComments, FltRadioComments.Length + 1)
+                FltRadioComments(FltRadioComments.Length - 1) = strLine
+            ElseIf v.Length >= 3 Then
+                Dim R As FLtRad
+                R.Callsign = v(0) : R.Uhf = v(1) : R.Vhf = v(2) : R.UhfBackup = If(v.Length > 3, v(3), "NONE")
+                Array.Resize(FltRadio, FltRadio.Length + 1)
+                FltRadio(FltRadio.Length - 1) = R
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Writes FltRadioComments (each line as a "#" line) and FltRadio in the layout ReadFltRadio
+    ''' reads, one entry a line; the backup UHF only for the versions that have it.
+    ''' </summary>
+    Public Sub SaveFltRadio(ByVal fName As String)
+        Dim blnBackup As Boolean = MinorPart >= 36 And Build >= 23140
+        Dim Lines As New List(Of String)
+        For Each strLine As String In FltRadioComments
+            If strLine.Trim() <> "" Then Lines.Add(If(strLine.TrimStart().StartsWith("#"), strLine, "# " & strLine))
+        Next
+        For Each R As FLtRad In FltRadio
+            Lines.Add(R.Callsign & vbTab & R.Uhf & vbTab & R.Vhf & If(blnBackup, vbTab & R.UhfBackup, ""))
+        Next
+        File.WriteAllLines(fName, Lines)
+    End Sub
+
+    ''' <summary>
+    ''' A double click on an entry edits it in fclsRadio.
+    ''' </summary>
+    Private Sub dgvFltComm_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgvFltComm.MouseDoubleClick
+        Dim Row As Integer = dgvFltComm.HitTest(e.X, e.Y).RowIndex
+        If Row = -1 Then Exit Sub
+        Dim Radio As New fclsRadio
+        Radio.AddNew = False
+        Radio.Nr = CInt(dgvFltComm(0, Row).Value)
+        Radio.FltRadio = FltRadio
+        If Radio.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            FltRadio = Radio.FltRadio
+            FillFltRadio()
+            dgvFltComm.CurrentCell = dgvFltComm(0, Row)
+        End If
+    End Sub
+
+    Private Sub btnFltCommDelete_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnFltCommDelete.Click
+        If dgvFltComm.CurrentRow Is Nothing Then Exit Sub
+        Dim Row As Integer = dgvFltComm.CurrentRow.Index
+        RemoveAt(FltRadio, CInt(dgvFltComm(0, Row).Value))
+        FillFltRadio()
+        If dgvFltComm.Rows.Count > 0 Then dgvFltComm.CurrentCell = dgvFltComm(0, Math.Min(Row, dgvFltComm.Rows.Count - 1))
+    End Sub
+
+    Private Sub btnFltComMoveUp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnFltComMoveUp.Click
+        MoveFltRadio(-1)
+    End Sub
+
+    Private Sub btnFltComMoveDown_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnFltComMoveDown.Click
+        MoveFltRadio(1)
+    End Sub
+
+    ''' <summary>
+    ''' Swaps the selected entry with the one above (Offset -1) or below (+1); it stays selected.
+    ''' </summary>
+    Private Sub MoveFltRadio(ByVal Offset As Integer)
+        If dgvFltComm.CurrentRow Is Nothing Then Exit Sub
+        Dim n As Integer = CInt(dgvFltComm(0, dgvFltComm.CurrentRow.Index).Value)
+        If n + Offset < 0 Or n + Offset >= FltRadio.Length Then Exit Sub
+        Swap(FltRadio(n), FltRadio(n + Offset))
+        FillFltRadio()
+        dgvFltComm.CurrentCell = dgvFltComm(0, n + Offset)
+    End Sub
+
+    Private Sub btnFltCommSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnFltCommSave.Click
+        FltRadioComments = txtFltRadioComments.Lines
+        SaveFltRadio(campaigndir & "FltRadio.map")
+        MessageBox.Show(campaigndir & "FltRadio.map Saved OK", "Message", MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    Private Sub btnFltCommSaveTxt_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnFltCommSaveTxt.Click
+        SaveGridText(dgvFltComm, "FltRadio.txt")
     End Sub
 
 #End Region

@@ -170,6 +170,82 @@ Partial Public Class fclsMain
         MessageBox.Show(GetDistReport(2), "VHF distances", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
+    Private Sub btnCheckDistUhf_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCheckDistUhf.Click
+        MessageBox.Show(GetDistReport(1), "UHF distances", MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    ''' <summary>
+    ''' Delete (button and station menu) takes the selected station out of the list.
+    ''' </summary>
+    Private Sub btnDeleteStation_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDeleteStation.Click, ToolStripMenuItem7.Click
+        If dgvStationsNew.CurrentRow Is Nothing Then Exit Sub
+        RemoveAt(StationIls, CInt(dgvStationsNew(0, dgvStationsNew.CurrentRow.Index).Value))
+        selDatagridStationRow = Math.Min(dgvStationsNew.CurrentRow.Index, StationIls.Length - 1)
+        FillStations34()
+    End Sub
+
+    Private Sub btnMoveStationUp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMoveStationUp.Click
+        MoveStation(-1)
+    End Sub
+
+    Private Sub btnMoveStationDown_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMoveStationDown.Click
+        MoveStation(1)
+    End Sub
+
+    ''' <summary>
+    ''' Swaps the selected station with the one above (Offset -1) or below (+1); the row moved
+    ''' stays selected.
+    ''' </summary>
+    Private Sub MoveStation(ByVal Offset As Integer)
+        If dgvStationsNew.CurrentRow Is Nothing Then Exit Sub
+        Dim n As Integer = CInt(dgvStationsNew(0, dgvStationsNew.CurrentRow.Index).Value)
+        If n + Offset < 0 Or n + Offset >= StationIls.Length Then Exit Sub
+        Swap(StationIls(n), StationIls(n + Offset))
+        selDatagridStationRow = n + Offset
+        FillStations34()
+    End Sub
+
+    ''' <summary>
+    ''' Fill Empty GND gives every station without a ground frequency its tower UHF.
+    ''' </summary>
+    Private Sub btnFillEmptyGnd_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnFillEmptyGnd.Click
+        For n As Integer = 0 To StationIls.Length - 1
+            If StationIls(n).GroundUHF = 0 Then StationIls(n).GroundUHF = StationIls(n).UHF
+        Next
+        FillStations34()
+    End Sub
+
+    ''' <summary>
+    ''' Fill Empty APP gives every station without an approach frequency its tower UHF.
+    ''' </summary>
+    Private Sub btnFillEmptyApp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnFillEmptyApp.Click
+        For n As Integer = 0 To StationIls.Length - 1
+            If StationIls(n).ApproachUHF = 0 Then StationIls(n).ApproachUHF = StationIls(n).UHF
+        Next
+        FillStations34()
+    End Sub
+
+    Private Sub btnSaveTextStations_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSaveTextStations.Click
+        SaveGridText(dgvStationsNew, "Stations.txt")
+    End Sub
+
+    ''' <summary>
+    ''' Save TXT: writes a grid as it is shown, its column headers and then one line a row, the
+    ''' cells split by tabs, to a text file the user picks.
+    ''' </summary>
+    Private Sub SaveGridText(ByVal dgv As DataGridView, ByVal strFileName As String)
+        Dim FileDialog As New SaveFileDialog With {.InitialDirectory = ProgramPath, .FileName = strFileName, .Filter = "txt|*.txt"}
+        If FileDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Dim Lines As New List(Of String)
+            Lines.Add(String.Join(vbTab, dgv.Columns.Cast(Of DataGridViewColumn)().Select(Function(c) c.HeaderText)))
+            For Each Row As DataGridViewRow In dgv.Rows
+                Lines.Add(String.Join(vbTab, Row.Cells.Cast(Of DataGridViewCell)().Select(Function(c) Convert.ToString(c.Value))))
+            Next
+            File.WriteAllLines(FileDialog.FileName, Lines)
+        End If
+        FileDialog.Dispose()
+    End Sub
+
     ''' <summary>
     ''' Lists every station radio frequency that CheckDoubleUhf/CheckDoubleVhf find elsewhere:
     ''' one line per field with the station index, its CampId, the field and the frequency.
@@ -194,7 +270,7 @@ Partial Public Class fclsMain
     End Function
 
     ''' <summary>
-    ''' Lists the pairs of stations that share a VHF (intKind 2) or ILS (intKind 3) frequency with
+    ''' Lists the pairs of stations that share a UHF (intKind 1), VHF (2) or ILS (3) frequency with
     ''' the distance between their objectives in nm, nearest first within each frequency.
     ''' </summary>
     Private Function GetDistReport(ByVal intKind As Integer) As String
@@ -221,16 +297,25 @@ Partial Public Class fclsMain
     End Function
 
     ''' <summary>
-    ''' The non-zero VHF (intKind 2: tower and ATIS) or ILS (intKind 3) frequencies both stations use.
+    ''' The non-zero UHF (intKind 1: tower, ground, approach, LSO and OPS), VHF (intKind 2: tower
+    ''' and ATIS) or ILS (intKind 3) frequencies both stations use.
     ''' </summary>
     Private Function SharedFrequencies(ByVal intKind As Integer, ByVal A As Stations, ByVal B As Stations) As List(Of Integer)
-        Dim FreqA As Integer() = If(intKind = 3, {A.ILS_1, A.ILS_2, A.ILS_3, A.ILS_4}, {A.VHF, A.ATIS_freq_VHF})
-        Dim FreqB As Integer() = If(intKind = 3, {B.ILS_1, B.ILS_2, B.ILS_3, B.ILS_4}, {B.VHF, B.ATIS_freq_VHF})
+        Dim FreqA As Integer() = StationFrequencies(intKind, A)
+        Dim FreqB As Integer() = StationFrequencies(intKind, B)
         Dim Found As New List(Of Integer)
         For Each f As Integer In FreqA
             If f <> 0 AndAlso Array.IndexOf(FreqB, f) >= 0 AndAlso Not Found.Contains(f) Then Found.Add(f)
         Next
         Return Found
+    End Function
+
+    Private Function StationFrequencies(ByVal intKind As Integer, ByVal S As Stations) As Integer()
+        Select Case intKind
+            Case 1 : Return {S.UHF, S.GroundUHF, S.ApproachUHF, S.LsoUHF, S.OpsUHF}
+            Case 2 : Return {S.VHF, S.ATIS_freq_VHF}
+            Case Else : Return {S.ILS_1, S.ILS_2, S.ILS_3, S.ILS_4}
+        End Select
     End Function
 
     ''' <summary>

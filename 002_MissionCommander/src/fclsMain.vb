@@ -746,11 +746,8 @@ Partial Public Class fclsMain
     ' Structures For Falcon4 Mission File
     '***************************************
     ' Constants
-    Public FltRadio(0) As FLtRad        'Temperary array used in reading and writing.
-    ''' <summary>
-    ''' Like FltRadio above, this starts with one element, not empty.
-    ''' </summary>
-    Public FltRadioComments(0) As String  'Individual records from .tre files comments section.
+    Public FltRadio(-1) As FLtRad        'Temperary array used in reading and writing.
+    Public FltRadioComments(-1) As String  'The radio map's comment lines.
     ''' <summary>
     ''' Each of these starts as a 1 by 1 table. It must be ReDim'd to full size before any index
     ''' other than (0, 0) is used.

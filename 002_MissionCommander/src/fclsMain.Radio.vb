@@ -196,6 +196,112 @@ Partial Public Class fclsMain
         Public actionList() As Integer
     End Structure
 
+    ''' <summary>
+    ''' The tactics of the campaign folder's tactics file, in file order.
+    ''' </summary>
+    Public TacticTable(-1) As Tactic
+
+    ''' <summary>
+    ''' The tactics are read when their tab is first shown.
+    ''' </summary>
+    Private Sub tabTactics_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabTactics.Enter
+        If TacticTable.Length = 0 Then ReadTactics(campaigndir & "Tactics.dat")
+        FillTactics()
+    End Sub
+
+    ''' <summary>
+    ''' Reads the tactics file into TacticTable: one tactic a line, its fields split by tabs in the
+    ''' order of the tactics grids' columns: ID, name, team (255 any team), domain, unit type, min
+    ''' and max range to destination, distance to front, the action list (the actions split by
+    ''' commas), broken, engaged, combat, losses, retreating, owned, airborne, marine, min odds,
+    ''' role, fuel, weapons, priority, formation and special. "#" lines and lines with fewer
+    ''' fields are skipped.
+    ''' </summary>
+    Public Sub ReadTactics(ByVal fName As String)
+        ReDim TacticTable(-1)
+        If Not File.Exists(fName) Then Exit Sub
+        For Each strLine As String In File.ReadAllLines(fName)
+            Dim v As String() = strLine.Split(CChar(vbTab))
+            If strLine.TrimStart().StartsWith("#") Or v.Length < 24 Then Continue For
+            Dim f As Integer() = Array.ConvertAll(v, Function(x) CInt(Val(x)))
+            Dim T As Tactic
+            T.ID = f(0) : T.Name = v(1).Trim() : T.team = f(2) : T.domainType = f(3) : T.unitType = f(4)
+            T.minRangeToDest = f(5) : T.maxRangeToDest = f(6) : T.distToFront = f(7)
+            T.actionList = Array.ConvertAll(v(8).Split(New Char() {","c}, StringSplitOptions.RemoveEmptyEntries), Function(x) CInt(Val(x)))
+            T.broken = f(9) : T.engaged = f(10) : T.combat = f(11) : T.losses = f(12) : T.retreating = f(13)
+            T.owned = f(14) : T.airborne = f(15) : T.marine = f(16) : T.minOdds = f(17) : T.role = f(18)
+            T.fuel = f(19) : T.weapons = f(20) : T.priority = f(21) : T.formation = f(22) : T.special = f(23)
+            Array.Resize(TacticTable, TacticTable.Length + 1)
+            TacticTable(TacticTable.Length - 1) = T
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Writes TacticTable in the layout ReadTactics reads, one tactic a line.
+    ''' </summary>
+    Public Sub SaveTactics(ByVal fName As String)
+        Dim Lines As New List(Of String)
+        For Each T As Tactic In TacticTable
+            Lines.Add(String.Join(vbTab, TacticFields(T)))
+        Next
+        File.WriteAllLines(fName, Lines)
+    End Sub
+
+    ''' <summary>
+    ''' A tactic's fields in the file's and the grids' column order, the actions split by commas.
+    ''' </summary>
+    Private Function TacticFields(ByVal T As Tactic) As Object()
+        Return New Object() {T.ID, T.Name, T.team, T.domainType, T.unitType, T.minRangeToDest, T.maxRangeToDest, T.distToFront,
+            String.Join(",", If(T.actionList, New Integer() {})), T.broken, T.engaged, T.combat, T.losses, T.retreating, T.owned, T.airborne,
+            T.marine, T.minOdds, T.role, T.fuel, T.weapons, T.priority, T.formation, T.special}
+    End Function
+
+    ''' <summary>
+    ''' The grid a tactic is listed in: Naval for the sea domain (4), A-A for air (2) with the
+    ''' counter air role (1), A-G for the other air tactics, No Plan for the rest.
+    ''' </summary>
+    Private Function TacticGrid(ByVal T As Tactic) As DataGridView
+        If T.domainType = 4 Then Return dgvTacNaval
+        If T.domainType = 2 Then Return If(T.role = 1, dgvTacAA, dgvTacAG)
+        Return dgvTacNoPlan
+    End Function
+
+    ''' <summary>
+    ''' Lists TacticTable in the four tactics grids: the tactic's number in TacticTable, then its
+    ''' fields.
+    ''' </summary>
+    Private Sub FillTactics()
+        For Each dgv As DataGridView In {dgvTacAA, dgvTacAG, dgvTacNaval, dgvTacNoPlan}
+            dgv.Rows.Clear()
+        Next
+        For i As Integer = 0 To TacticTable.Length - 1
+            Dim Row As New List(Of Object) From {i}
+            Row.AddRange(TacticFields(TacticTable(i)))
+            TacticGrid(TacticTable(i)).Rows.Add(Row.ToArray())
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A double click on a tactic edits it in fclsTactics; after Apply the grids are filled again.
+    ''' </summary>
+    Private Sub dgvTac_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgvTacAA.MouseDoubleClick, dgvTacAG.MouseDoubleClick, dgvTacNaval.MouseDoubleClick, dgvTacNoPlan.MouseDoubleClick
+        Dim dgv As DataGridView = CType(sender, DataGridView)
+        Dim Row As Integer = dgv.HitTest(e.X, e.Y).RowIndex
+        If Row = -1 Then Exit Sub
+        Dim Nr As Integer = CInt(dgv(0, Row).Value)
+        Dim frmTactic As New fclsTactics
+        frmTactic.thisTactic = TacticTable(Nr)
+        If frmTactic.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            TacticTable(Nr) = frmTactic.thisTactic
+            FillTactics()
+        End If
+    End Sub
+
+    Private Sub btnSaveTac_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSaveTac.Click
+        SaveTactics(campaigndir & "Tactics.dat")
+        MessageBox.Show(campaigndir & "Tactics.dat Saved OK", "Message", MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
 #End Region
 
 End Class

@@ -81,5 +81,38 @@ Public Class fclsTactics
         Next
     End Sub
 
+    ''' <summary>
+    ''' Apply (DialogResult OK) takes the shown values back into thisTactic, Fill's fields in
+    ''' reverse: "Any Team" as 255, the actions from the Action column in row order.
+    ''' </summary>
+    Private Sub btnApply_Click(sender As Object, e As EventArgs) Handles btnApply.Click
+        Dim T As fclsMain.Tactic = thisTactic
+        T.ID = CInt(numID.Value)
+        T.Name = txtName.Text
+        T.team = If(cboTeam.SelectedIndex = 8, 255, cboTeam.SelectedIndex)
+        T.domainType = CInt(numDomain.Value)
+        T.unitType = CInt(numUnitType.Value)
+        T.minRangeToDest = CInt(numMinRangeToDest.Value)
+        T.maxRangeToDest = CInt(numMaxRangeToDest.Value)
+        T.distToFront = CInt(numDistToFront.Value)
+        T.broken = CInt(numBroken.Value)
+        T.engaged = CInt(numEngaged.Value)
+        T.combat = CInt(numCombat.Value)
+        T.losses = CInt(numLosses.Value)
+        T.retreating = CInt(numRetreating.Value)
+        T.owned = CInt(numOwned.Value)
+        T.airborne = CInt(numAirborne.Value)
+        T.marine = CInt(numMarine.Value)
+        T.minOdds = CInt(numMinOdds.Value)
+        T.role = CInt(numRole.Value)
+        T.fuel = CInt(numFuel.Value)
+        T.weapons = CInt(numWeapons.Value)
+        T.priority = CInt(numPriority.Value)
+        T.formation = CInt(numFormation.Value)
+        T.special = CInt(numSpecial.Value)
+        T.actionList = dgvTacAction.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CInt(Val(r.Cells(1).Value))).ToArray()
+        thisTactic = T
+    End Sub
+
 End Class
 End Namespace

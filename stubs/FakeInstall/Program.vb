@@ -59,6 +59,7 @@ Public Module Program
         WriteIcons(Path.Combine(data, "art", "resource"))
         TeMission.WriteTeNew(Path.Combine(data, "Campaign", "Save"))
         WriteLists(Path.Combine(data, "Campaign", "Save"))
+        Lists.WriteRadioAndTactics(Path.Combine(data, "Campaign", "Save"))
         Terrain.WriteTerrain(Path.Combine(data, "terrdata", "korea"))
         ' The program names these folders in other cases too ("Data\Terrdata\..." for theater.lst),
         ' which a Windows file system does not tell apart; on Linux links stand for them.

@@ -56,14 +56,15 @@ Partial Public Class fclsMain
     End Sub
 
     ''' <summary>
-    ''' The radio map is read when its tab is first shown.
+    ''' The radio map is read and listed when its tab is first shown (the grid keeps its selection
+    ''' when the focus comes back to the tab).
     ''' </summary>
     Private Sub tabFltComm_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabFltComm.Enter
         If FltRadio.Length = 0 Then
             ReadFltRadio(campaigndir & "FltRadio.map")
             txtFltRadioComments.Text = String.Join(vbCrLf, FltRadioComments)
+            FillFltRadio()
         End If
-        FillFltRadio()
     End Sub
 
     ''' <summary>
@@ -202,11 +203,13 @@ Partial Public Class fclsMain
     Public TacticTable(-1) As Tactic
 
     ''' <summary>
-    ''' The tactics are read when their tab is first shown.
+    ''' The tactics are read and listed when their tab is first shown.
     ''' </summary>
     Private Sub tabTactics_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabTactics.Enter
-        If TacticTable.Length = 0 Then ReadTactics(campaigndir & "Tactics.dat")
-        FillTactics()
+        If TacticTable.Length = 0 Then
+            ReadTactics(campaigndir & "Tactics.dat")
+            FillTactics()
+        End If
     End Sub
 
     ''' <summary>

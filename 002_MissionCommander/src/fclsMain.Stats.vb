@@ -17,6 +17,14 @@ Partial Public Class fclsMain
     End Sub
 
     ''' <summary>
+    ''' A click on the AIR, GROUND or SEA header brings the statistics back in front of the checks
+    ''' GO shows over their right side (their View Model buttons lie there).
+    ''' </summary>
+    Private Sub tabStatistics_Click(sender As Object, e As EventArgs) Handles tabStatistics.Click
+        tabStatistics.BringToFront()
+    End Sub
+
+    ''' <summary>
     ''' AIR grid column of each air vehicle sub type (CampLib's list, 1 to 14: fighter, fighter
     ''' bomber, attack, bomber, ECM, AWACS, recon, tanker, transport, JSTAR, ASW, attack, transport
     ''' and recon helicopter).

@@ -63,6 +63,7 @@ Public Module Program
         WriteLists(Path.Combine(data, "Campaign", "Save"))
         CampaignTabs.WriteCampaignTabs(Path.Combine(data, "art", "resource"), Path.Combine(data, "Campaign", "Save"))
         StandInStrings.WriteStrings(Path.Combine(data, "Campaign", "Save"))
+        Lists.WriteRadioAndTactics(Path.Combine(data, "Campaign", "Save"))
         Terrain.WriteTerrain(Path.Combine(data, "terrdata", "korea"))
         ' The program names these folders in other cases too ("Data\Terrdata\..." for theater.lst),
         ' which a Windows file system does not tell apart; on Linux links stand for them.

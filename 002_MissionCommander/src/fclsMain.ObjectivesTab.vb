@@ -256,12 +256,8 @@ Partial Public Class fclsMain
     ''' its new place; the objectives between move up or down by one.
     ''' </summary>
     Public Function MoveObjective(ByVal ObjNr As Integer, ByVal NewNr As Integer) As Integer
-        NewNr = Math.Max(0, Math.Min(ObjectiveTable.Length - 1, NewNr))
-        Dim Objs As New List(Of Objective)(ObjectiveTable)
-        Dim Obj As Objective = Objs(ObjNr)
-        Objs.RemoveAt(ObjNr)
-        Objs.Insert(NewNr, Obj)
-        ObjectiveTable = Objs.ToArray()
+        NewNr = MoveEntry(ObjectiveTable, ObjNr, NewNr - ObjNr)
+        If NewNr = -1 Then NewNr = ObjNr
         selObjective = NewNr
         Return NewNr
     End Function

@@ -101,25 +101,25 @@ Partial Public Class fclsMain
     ''' </summary>
     Private Sub MoveTextString(ByVal intSteps As Integer)
         If dgvText.CurrentCell Is Nothing Then Exit Sub
-        Dim intTo As Integer = MoveString(StringText, dgvText.CurrentCell.RowIndex, intSteps)
+        Dim intTo As Integer = MoveEntry(StringText, dgvText.CurrentCell.RowIndex, intSteps)
         If intTo < 0 Then Exit Sub
         FillTextStrings()
         dgvText.CurrentCell = dgvText(0, intTo)
     End Sub
 
     ''' <summary>
-    ''' Moves entry intFrom of Texts intSteps places (negative is up), kept within the list; the
+    ''' Moves entry intFrom of Entries intSteps places (negative is up), kept within the list; the
     ''' entries between shift one place the other way. Returns its new place, -1 when it stays.
     ''' </summary>
-    Private Function MoveString(ByRef Texts As String(), ByVal intFrom As Integer, ByVal intSteps As Integer) As Integer
-        If intFrom < 0 Or intFrom >= Texts.Length Then Return -1
-        Dim intTo As Integer = Math.Max(0, Math.Min(Texts.Length - 1, intFrom + intSteps))
+    Private Shared Function MoveEntry(Of T)(ByRef Entries As T(), ByVal intFrom As Integer, ByVal intSteps As Integer) As Integer
+        If intFrom < 0 Or intFrom >= Entries.Length Then Return -1
+        Dim intTo As Integer = Math.Max(0, Math.Min(Entries.Length - 1, intFrom + intSteps))
         If intTo = intFrom Then Return -1
-        Dim List As New List(Of String)(Texts)
-        Dim strText As String = List(intFrom)
+        Dim List As New List(Of T)(Entries)
+        Dim Entry As T = List(intFrom)
         List.RemoveAt(intFrom)
-        List.Insert(intTo, strText)
-        Texts = List.ToArray()
+        List.Insert(intTo, Entry)
+        Entries = List.ToArray()
         Return intTo
     End Function
 
@@ -294,7 +294,7 @@ Partial Public Class fclsMain
     ''' </summary>
     Private Sub MoveObjString(ByVal intSteps As Integer)
         If dgvObjText.CurrentCell Is Nothing Then Exit Sub
-        Dim intTo As Integer = MoveString(ObjectsText, CInt(dgvObjText(0, dgvObjText.CurrentCell.RowIndex).Value), intSteps)
+        Dim intTo As Integer = MoveEntry(ObjectsText, CInt(dgvObjText(0, dgvObjText.CurrentCell.RowIndex).Value), intSteps)
         If intTo < 0 Then Exit Sub
         NeedToSave = True
         FillObjStrings()

@@ -336,9 +336,7 @@ Partial Public Class fclsMain
         Dim intFrom As Integer = dgvTePlanes.CurrentCell.RowIndex
         Dim intTo As Integer = intFrom + intStep
         If intTo < 0 Or intTo >= TePlanes.Length Then Exit Sub
-        Dim P As BMSUtils.F4Structs.TePlanes = TePlanes(intTo)
-        TePlanes(intTo) = TePlanes(intFrom)
-        TePlanes(intFrom) = P
+        Swap(TePlanes(intFrom), TePlanes(intTo))
         FillTePlanes()
         dgvTePlanes.CurrentCell = dgvTePlanes(0, intTo)
     End Sub

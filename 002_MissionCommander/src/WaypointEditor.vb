@@ -32,6 +32,9 @@ Friend Class WaypointEditor
     Protected WithEvents ttpWpt As ToolTip
     Protected WithEvents cmsTarget As ContextMenuStrip
     Protected WithEvents btnApply, btnSpeedLock, btnTimeLock As Button
+    Protected WithEvents btnClearObj, btnCloseSecTgt, btnOtherObj, btnSecTgtSelect As Button
+    Protected WithEvents grpSecondaryTarget As GroupBox
+    Protected WithEvents dgvSecTgt As DataGridView
     Protected WithEvents chbAlternate, chbAssemble, chbBreakPoint, chbCP, chbDivert, chbFuelTiming As CheckBox
     Protected WithEvents chbHoldCurrent, chbIP, chbInPackage, chbLand, chbRefuelInfo, chbRepeat As CheckBox
     Protected WithEvents chbRepeatCont, chbReqHelp, chbSpeedLocked, chbTakeoff, chbTarget, chbTimeLocked As CheckBox
@@ -301,6 +304,46 @@ Friend Class WaypointEditor
         End If
         cmsTarget.Visible = False
         Call FillTargets()
+    End Sub
+
+    ''' <summary>
+    ''' Sel Other Obj: lists every objective in the secondary objective box, the nearest to the
+    ''' waypoint first (distance in nm), and brings the box in front of the target box.
+    ''' </summary>
+    Private Sub btnOtherObj_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOtherObj.Click
+        dgvSecTgt.Rows.Clear()
+        For i As Integer = 0 To fclsMain.ObjectiveTable.Length - 1
+            Dim Obj As BMSUtils.Objective = fclsMain.ObjectiveTable(i)
+            dgvSecTgt.Rows.Add(i, Obj.id.num_, Math.Round(Distance(m_Waypoints(m_SelWpt).GridX, m_Waypoints(m_SelWpt).GridY, Obj.x, Obj.y), 1), fclsMain.GetObjTName(Obj.id))
+        Next
+        dgvSecTgt.Sort(dgvSecTgt.Columns(2), System.ComponentModel.ListSortDirection.Ascending)
+        grpSecondaryTarget.BringToFront()
+    End Sub
+
+    ''' <summary>
+    ''' Select: the objective of the selected row becomes the waypoint's target (no building yet).
+    ''' </summary>
+    Private Sub btnSecTgtSelect_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSecTgtSelect.Click
+        If dgvSecTgt.CurrentRow Is Nothing Then Exit Sub
+        m_Waypoints(m_SelWpt).TargetID = fclsMain.ObjectiveTable(CInt(dgvSecTgt.CurrentRow.Cells(0).Value)).id
+        m_Waypoints(m_SelWpt).TargetBuilding = 255
+        m_Waypoints(m_SelWpt).haves = m_Waypoints(m_SelWpt).haves Or BMSUtils.Waypoint.WP_HAVE_TARGET
+        grpSecondaryTarget.SendToBack()
+        Call ShowSelWpt()
+    End Sub
+
+    Private Sub btnCloseSecTgt_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCloseSecTgt.Click
+        grpSecondaryTarget.SendToBack()
+    End Sub
+
+    ''' <summary>
+    ''' Clear Obj: the waypoint keeps no target objective or building.
+    ''' </summary>
+    Private Sub btnClearObj_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClearObj.Click
+        m_Waypoints(m_SelWpt).TargetID = New BMSUtils.F4Structs.VU_ID
+        m_Waypoints(m_SelWpt).TargetBuilding = 255
+        m_Waypoints(m_SelWpt).haves = m_Waypoints(m_SelWpt).haves And Not BMSUtils.Waypoint.WP_HAVE_TARGET
+        Call ShowSelWpt()
     End Sub
 
     Private Sub SetArriveTime()
@@ -723,6 +766,7 @@ Friend Class WaypointEditor
 
         Else
             lblTarget.Text = "Target: "
+            lblTargetVal.Text = ""
             lblTargetEntity.Text = "T_Extra: "
             lblTargetObj.Text = "numStatuses: "
 

@@ -660,7 +660,7 @@ Public Class fclsFed
 
         Selection = e.ClickedItem.Text
 
-        If Selection = "Select Object" Then
+        If Selection = "Select Object" Or Selection = "Set as Target" Then
             For i = 0 To fclsMain.ObjectDataEntries(SelObj).Features - 1
                 If CDbl(FedNr) = fclsMain.ObjectDataEntries(SelObj).FirstFeature + i Then
                     TgtBld = i

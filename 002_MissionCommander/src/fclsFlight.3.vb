@@ -73,22 +73,21 @@ Partial Public Class fclsFlight
     End Sub
 
     ''' <summary>
-    ''' Double click on the waypoint grid. Any button other than the right one opens the waypoint
-    ''' editor for the whole route.
+    ''' Double click on the waypoint grid. A right double-click on a steerpoint with a target
+    ''' objective opens the feature view on it, where "Set as Target" picks the target building.
+    ''' Any button other than the right one opens the waypoint editor for the whole route.
     ''' </summary>
-    Private Sub dgvSTPTs_CellMouseDoubleClick(sender As Object, e As MouseEventArgs) Handles dgvSTPTs.CellMouseDoubleClick
-        Dim tHT As DataGridView.HitTestInfo
-        tHT = sender.HitTest(e.X, e.Y)
-
-        Dim iCell As Integer = -1
+    Private Sub dgvSTPTs_CellMouseDoubleClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dgvSTPTs.CellMouseDoubleClick
+        ' The clicked row plus 1; 0 for the column header row.
+        Dim iCell As Integer = e.RowIndex + 1
         If e.Button = MouseButtons.Right Then
-            If tHT.Type = DataGridViewHitTestType.Cell Then
-                If dgvSTPTs.Rows(tHT.RowIndex).Selected = False Then
+            If iCell > 0 Then
+                If dgvSTPTs.Rows(e.RowIndex).Selected = False Then
                     dgvSTPTs.ClearSelection()
-                    dgvSTPTs.Rows(tHT.RowIndex).Selected = True
+                    dgvSTPTs.Rows(e.RowIndex).Selected = True
                 End If
             End If
-            If (iCell > -1) Then
+            If (iCell > 0) Then
                 Dim j As Integer
                 If m_thisFlight.waypoints(iCell - 1).TargetID.num_ <> 0 Then
                     j = fclsMain.GetObjCt(m_thisFlight.waypoints(iCell - 1).TargetID)

@@ -143,8 +143,16 @@ Public Class fclsSkins
         ' nonzero. Otherwise the division gives infinity and the conversion throws.
         TexPerModel = nText / TextSets
     End Sub
-    Private Sub LoadTexture(ByVal FileName As String)
+    ''' <summary>
+    ''' Shows the DDS texture FileName in Pic, scaled to the box. A missing or unreadable file
+    ''' leaves the box empty.
+    ''' </summary>
+    Private Sub LoadTexture(ByVal FileName As String, ByVal Pic As PictureBox)
         If IO.File.Exists(FileName) = False Then Exit Sub
+        Dim bmp As Bitmap = fclsMain.ReadDDS(FileName)
+        If bmp Is Nothing Then Exit Sub
+        Pic.Image = New Bitmap(bmp, Pic.ClientSize)
+        bmp.Dispose()
     End Sub
     Private Sub SkinList()
         Dim Cnt As Integer
@@ -189,7 +197,13 @@ Public Class fclsSkins
     Private Sub FillLabels()
         lblTotText.Text = nText
         lblTexPerSet.Text = TexPerModel
-
+        ' Each slot's picture is the texture file objectdir\KoreaObj\n.dds of its number.
+        Dim Pics() As PictureBox = {picText1, picText2, picText3, picText4, picText5, picText6, picText7, picText8, picText9, picText10,
+                                    picText11, picText12, picText13, picText14, picText15, picText16, picText17, picText18, picText19, picText120}
+        For Cnt As Integer = 0 To 19
+            Pics(Cnt).Image = Nothing
+            If Skins(Cnt) <> 0 Then LoadTexture(fclsMain.objectdir & "KoreaObj\" & Skins(Cnt) & ".dds", Pics(Cnt))
+        Next
 
         If TexPerModel = 0 Then
             Exit Sub

@@ -70,6 +70,7 @@ Partial Public Class fclsWaypoints
     ''' Lists the features of the waypoint's target objective (with Show All unchecked only those
     ''' with a value): their number in the objective, class table index, name and status. The
     ''' target building's row is light green, each aircraft's designated building has its colour.
+    ''' "Building:" names the target building.
     ''' </summary>
     Private Sub FillTargets()
         Dim Wpt As Waypoint = m_Waypoints(m_SelWpt)
@@ -79,6 +80,7 @@ Partial Public Class fclsWaypoints
             AcLabels(a).Text = "Target AC " & CStr(a + 1) & ": " & If(Wpt.DesignatedTargetBuilding(a) = 255, "", CStr(Wpt.DesignatedTargetBuilding(a)))
         Next
         dgvTarget.Rows.Clear()
+        lblBuildingVal.Text = ""
         TgtObjNr = fclsMain.GetObjNr(Wpt.TargetID)
         If TgtObjNr = -1 Or fclsMain.FeatureEntryDataTable Is Nothing Then Exit Sub
         Dim DataNr As Integer = fclsMain.classTableEntries(fclsMain.ObjectiveTable(TgtObjNr).entityType - 100).dataType
@@ -86,8 +88,10 @@ Partial Public Class fclsWaypoints
         For c As Integer = 0 To fclsMain.ObjectDataEntries(DataNr).Features - 1
             Dim f As Integer = fclsMain.ObjectDataEntries(DataNr).FirstFeature + c
             If f >= fclsMain.FeatureEntryDataTable.Length Then Exit For
-            If Not chbShowAllTargets.Checked AndAlso fclsMain.FeatureEntryDataTable(f).Value <= 0 Then Continue For
             Dim Ct As Integer = fclsMain.FeatureEntryDataTable(f).Index
+            Dim strName As String = L.FixName(New String(fclsMain.FeatureDataEntries(fclsMain.classTableEntries(Ct).dataType).Name))
+            If Wpt.TargetBuilding = c Then lblBuildingVal.Text = strName & " (" & CStr(c) & ")"
+            If Not chbShowAllTargets.Checked AndAlso fclsMain.FeatureEntryDataTable(f).Value <= 0 Then Continue For
             ' Status: one byte per feature from file version 107 on, two bits per feature before.
             Dim Status As Integer = -1
             If m_FileVer >= 107 Then
@@ -95,7 +99,7 @@ Partial Public Class fclsWaypoints
             ElseIf c \ 4 < St.Length Then
                 Status = (St(c \ 4) >> ((c Mod 4) * 2)) And 3
             End If
-            Dim Row As Integer = dgvTarget.Rows.Add(c, Ct, L.FixName(New String(fclsMain.FeatureDataEntries(fclsMain.classTableEntries(Ct).dataType).Name)), WaypointEditor.StatusText(Status))
+            Dim Row As Integer = dgvTarget.Rows.Add(c, Ct, strName, WaypointEditor.StatusText(Status))
             If Wpt.TargetBuilding = c Then dgvTarget.Rows(Row).DefaultCellStyle.BackColor = Color.LightGreen
             For a As Integer = 0 To 3
                 If Wpt.DesignatedTargetBuilding(a) = c Then dgvTarget.Rows(Row).DefaultCellStyle.BackColor = AcColors(a)

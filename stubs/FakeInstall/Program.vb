@@ -56,6 +56,7 @@ Public Module Program
                           "terraindir terrdata\korea" & vbCrLf &
                           "artdir art" & vbCrLf)
         WriteDatabase(objDir)
+        Flights.WriteFlights(objDir)
         WriteIcons(Path.Combine(data, "art", "resource"))
         TeMission.WriteTeNew(Path.Combine(data, "Campaign", "Save"))
         WriteLists(Path.Combine(data, "Campaign", "Save"))

@@ -28,8 +28,9 @@ Public Module Flights
         ' with the name and role of its squadron.
         For v As Integer = 0 To ct.Count - 1
             Dim info() As Byte = ct(v).vuClassData.classInfo_
-            If info(0) <> 2 OrElse info(1) <> 7 OrElse ucd.Any(Function(u) u.VehicleType(0) = v AndAlso isFlight(ct(u.Index))) Then Continue For
-            Dim sq As S.UnitClassDataType = ucd.First(Function(u) u.VehicleType(0) = v)
+            Dim veh As Integer = v
+            If info(0) <> 2 OrElse info(1) <> 7 OrElse ucd.Any(Function(u) u.VehicleType(0) = veh AndAlso isFlight(ct(u.Index))) Then Continue For
+            Dim sq As S.UnitClassDataType = ucd.First(Function(u) u.VehicleType(0) = veh)
             Dim e As S.Falcon4EntityClassType = ct(flightCt)
             e.dataType = ucd.Count
             ct.Add(e)

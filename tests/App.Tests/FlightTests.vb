@@ -215,6 +215,115 @@ Public Class FlightTests
         Assert.InRange(CLng(wpts(2).Arrive), 11390000L, 11410000L)
     End Sub
 
+    ''' <summary>
+    ''' A right double-click on the stand-in flight's strike steerpoint (on the bridge) opens the
+    ''' feature view on the bridge; its "Set as Target" on the bridge span, then Apply, the flight's
+    ''' Apply and Save make the span the steerpoint's target building, read back from the file.
+    ''' </summary>
+    <Fact>
+    Public Sub SteerpointFeatureView_SetAsTarget_KeptAfterSaveAndReopen()
+        Dim strRoot As String = IO.Path.Combine(IO.Path.GetTempPath(), "flt_" & Guid.NewGuid().ToString("N"))
+        FakeInstall.Program.WriteInstall(strRoot)
+        Dim MyForms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+        MyForms.GetType().GetProperty("fclsMain").SetValue(MyForms, Nothing)
+        Try
+            Dim main As fclsMain = CType(MyForms.GetType().GetProperty("fclsMain").GetValue(MyForms), fclsMain)
+            OpenStandIn(main, FakeInstall.Program.ProgramPathOf(strRoot))
+            Dim Nr As Integer = 0
+            Assert.Equal(255, CInt(main.FlightTable(Nr).waypoints(2).TargetBuilding))
+            Dim FedTitle As String = Nothing
+            Using frm As New fclsFlight With {.thisFlight = main.FlightTable(Nr), .Packages = main.PackageTable, .Squadrons = main.SquadronTable,
+                                              .FlightNr = Nr, .OffMapAbList = main.OffMapAbList, .classTableEntries = main.classTableEntries,
+                                              .UnitDataEntries = main.UnitDataEntries, .WeaponDataEntries = main.WeaponDataEntries, .FileVer = main.intFileVer}
+                frm.Show()
+                Using tm As New Timer With {.Interval = 200}
+                    AddHandler tm.Tick, Sub()
+                                            ' The feature view's tiles need the game's DDS converter: its message is
+                                            ' answered and the tiles are left out.
+                                            For Each fm As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso Not TypeOf f Is fclsFed).ToArray()
+                                                fm.Close()
+                                            Next
+                                            For Each Fed As fclsFed In Application.OpenForms.OfType(Of fclsFed)().Where(Function(f) f.Visible AndAlso f.Enabled).ToArray()
+                                                tm.Stop()
+                                                FedTitle = Fed.Text
+                                                CType(Fed.Controls.Find("chbTiles", True)(0), CheckBox).Checked = False
+                                                Dim dgv As DataGridView = CType(Fed.Controls.Find("dgvFed", True)(0), DataGridView)
+                                                dgv.Rows(0).Selected = True
+                                                Dim cms As ContextMenuStrip = CType(GetType(fclsFed).GetProperty("cmsFed", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Fed), ContextMenuStrip)
+                                                Dim Item As ToolStripItem = cms.Items.Cast(Of ToolStripItem)().First(Function(it) it.Text = "Set as Target")
+                                                GetType(fclsFed).GetMethod("cmsFed_ItemClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Fed, New Object() {cms, New ToolStripItemClickedEventArgs(Item)})
+                                                CType(Fed.Controls.Find("btnApply", True)(0), Button).PerformClick()
+                                            Next
+                                        End Sub
+                    tm.Start()
+                    Dim Click As New DataGridViewCellMouseEventArgs(1, 2, 5, 5, New MouseEventArgs(MouseButtons.Right, 2, 0, 0, 0))
+                    GetType(fclsFlight).GetMethod("dgvSTPTs_CellMouseDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, New Object() {FormControl(frm, "dgvSTPTs"), Click})
+                End Using
+                CType(FormControl(frm, "btnApply"), Button).PerformClick()
+            End Using
+            Assert.StartsWith("Long Bridge", FedTitle)
+            ' "Saved Ok" is answered.
+            Using tm As New Timer With {.Interval = 200}
+                AddHandler tm.Tick, Sub()
+                                        For Each fm As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToArray()
+                                            fm.Close()
+                                        Next
+                                    End Sub
+                tm.Start()
+                main.SaveTE()
+            End Using
+
+            Using main2 As New fclsMain
+                OpenStandIn(main2, main.strFalconDir)
+                Assert.Equal(0, CInt(main2.FlightTable(Nr).waypoints(2).TargetBuilding))
+                Assert.Equal(main.ObjectiveTable(3).id, main2.FlightTable(Nr).waypoints(2).TargetID)
+            End Using
+        Finally
+            MyForms.GetType().GetProperty("fclsMain").SetValue(MyForms, Nothing)
+            IO.Directory.Delete(strRoot, True)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Advanced Options show the flight's ids, destination, target, cargo and losses, and Apply
+    ''' writes what is typed there into the flight.
+    ''' </summary>
+    <Fact>
+    Public Sub AdvancedOptions_ShowAndApplyIdsDestinationTargetCargoAndLosses()
+        Dim MyForms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+        MyForms.GetType().GetProperty("fclsMain").SetValue(MyForms, Nothing)
+        Dim main As fclsMain = CType(MyForms.GetType().GetProperty("fclsMain").GetValue(MyForms), fclsMain)
+        main.classTableEntries = {}
+        Dim f As BMSUtils.Flight = NewFlight(12, 10)
+        f.dest_x = 40 : f.dest_y = 41 : f.losses = 2 : f.target_id = Id(77) : f.cargo_id.creator_ = 3
+        Try
+            Using frm As New fclsAdvFltOptions With {.FltNr = 0, .thisFlight = f}
+                frm.Show()
+                Dim Box = Function(n As String) CType(FormControl(frm, n), TextBox)
+                Assert.Equal({"12/0", "12", "40", "41", "77/0", "0/3", "2"},
+                             {"txtFlightId", "txtCampId", "txtDestX", "txtDestY", "txtTargetId", "txtCargoId", "txtLosses"}.Select(Function(n) Box(n).Text).ToArray())
+                Box("txtFlightId").Text = "13/1" : Box("txtCampId").Text = "4242" : Box("txtDestX").Text = "517" : Box("txtDestY").Text = "6"
+                Box("txtTargetId").Text = "78/2" : Box("txtCargoId").Text = "9/0" : Box("txtLosses").Text = "1"
+                CType(FormControl(frm, "btnApply"), Button).PerformClick()
+            End Using
+        Finally
+            MyForms.GetType().GetProperty("fclsMain").SetValue(MyForms, Nothing)
+        End Try
+        Assert.Equal({13UI, 1UI, 78UI, 2UI, 9UI, 0UI}, {f.id.num_, f.id.creator_, f.target_id.num_, f.target_id.creator_, f.cargo_id.num_, f.cargo_id.creator_})
+        Assert.Equal({4242, 517, 6, 1}, {CInt(f.campId), CInt(f.dest_x), CInt(f.dest_y), CInt(f.losses)})
+    End Sub
+
+    ''' <summary>Loads the database of the stand-in install in strDir on main and opens its te_new.tac.</summary>
+    Private Shared Sub OpenStandIn(ByVal main As fclsMain, ByVal strDir As String)
+        main.strFalconDir = strDir
+        main.FalconVer = fclsMain.FalconType.BMS
+        main.objectdir = strDir & "\Data\terrdata\objects\"
+        main.artdir = strDir & "\Data\art\"
+        main.campaigndir = strDir & "\Data\Campaign\Save\"
+        main.LoadTheaterData()
+        main.OpenMission(main.campaigndir & FakeInstall.TeMission.FILE_NAME)
+    End Sub
+
     Private Shared Function FormControl(frm As Form, name As String) As Control
         Return CType(frm.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(frm), Control)
     End Function

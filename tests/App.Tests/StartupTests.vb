@@ -47,11 +47,11 @@ Public Class StartupTests
             frm.objectdir = m_Dir & "\data\terrdata\objects\"
             frm.artdir = m_Dir & "\data\art\"
             frm.LoadTheaterData()
-            Assert.Equal(24, frm.classTableEntries.Length)
+            Assert.Equal(26, frm.classTableEntries.Length)
             ' Unit 2 (the armor battalion) has the T-72 in slot 0; weapon 1 is the AIM-9M.
             Assert.Equal("T-72", frm.GetVehName(2))
             Assert.Equal("AIM-9M", frm.GetWpnName(1))
-            Assert.Equal(2, frm.FeatureEntryDataTable.Length)
+            Assert.Equal(3, frm.FeatureEntryDataTable.Length)
             Dim strModel As String = "", intParent, intLod, intSize, intTexSets As Integer, lngOffset As Long
             Assert.True(frm.GetModelData(1, 0, strModel, intParent, intLod, lngOffset, intSize, intTexSets))
             Assert.Equal({1, 1000L, 2}, {intParent, lngOffset, intTexSets})

@@ -550,16 +550,17 @@ Partial Public Class fclsMain
     End Property
 
     ''' <summary>
-    ''' Whether unit data entry UnitNr (a squadron type) is on the valid aircraft list: its class
-    ''' table entry has the Domain, eClass, Type, SubType and Specific of a ValidPlanes entry. The
-    ''' list is read from ValidAc.act while it is empty; with no list every aircraft is valid.
+    ''' Whether the aircraft of unit data entry UnitNr (a squadron or a flight type) is on the valid
+    ''' aircraft list: a unit class table entry with the same first vehicle has the Domain, eClass,
+    ''' Type, SubType and Specific of a ValidPlanes entry. The list is read from ValidAc.act while
+    ''' it is empty; with no list every aircraft is valid.
     ''' </summary>
     Public Function ValidAcCheck(ByVal UnitNr As Integer) As Boolean
         If ValidPlanes.Length = 0 Then ValidPlanes = ReadValidAc(ValidAcFile)
         If ValidPlanes.Length = 0 Then Return True
         For ct As Integer = 0 To classTableEntries.Length - 1
             Dim c As Byte() = classTableEntries(ct).vuClassData.classInfo_
-            If c(1) = 6 And classTableEntries(ct).dataType = UnitNr Then
+            If c(1) = 6 AndAlso UnitDataEntries(classTableEntries(ct).dataType).VehicleType(0) = UnitDataEntries(UnitNr).VehicleType(0) Then
                 For i As Integer = 0 To ValidPlanes.Length - 1
                     If ValidPlanes(i).ClassInfo.Take(5).SequenceEqual(c.Take(5)) Then Return True
                 Next

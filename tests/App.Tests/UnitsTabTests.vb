@@ -412,6 +412,16 @@ Public Class UnitsTabTests
     End Sub
 
     <Fact>
+    Public Sub ValidAcCheck_ASquadronTypeAndItsFlightTypeGetOneAnswer()
+        WithInstall(Sub(dir)
+                        Using frm As fclsMain = OpenMission(New fclsMain, dir, dir & "\Data\Campaign\Save\" & FakeInstall.TeMission.FILE_NAME)
+                            ' Unit data 0 and 8: the F-16C squadron and flight types (listed); 1 and 10 the MiG-29's.
+                            Assert.Equal({True, True, False, False}, {frm.ValidAcCheck(0), frm.ValidAcCheck(8), frm.ValidAcCheck(1), frm.ValidAcCheck(10)})
+                        End Using
+                    End Sub)
+    End Sub
+
+    <Fact>
     Public Sub MoveToAirbase_TheSquadronTakesTheAirbasePosition()
         WithInstall(Sub(dir) OnInstallMain(dir, Sub(main)
                                                     ' The MiG-29 squadron of Red at Bravo (700/650) moves to Blue's Alpha (300/400).

@@ -35,22 +35,31 @@ Partial Public Class fclsAdvFltOptions
 
     ''' <summary>
     ''' Writes the flags, owner, ids ("num/creator"), destination, target, cargo and losses back to
-    ''' thisFlight.
+    ''' thisFlight. A number beyond what its field holds is cut to the field's limit; a text that is
+    ''' no number (or no "num/creator" id) leaves its field as it was.
     ''' </summary>
     Private Sub Apply()
-        If IsNumeric(txtBaseFlagVal.Text) Then m_thisFlight.baseFlags = CShort(txtBaseFlagVal.Text)
-        If IsNumeric(txtUnitFlags.Text) Then m_thisFlight.unit_flags = CInt(txtUnitFlags.Text)
+        If IsNumeric(txtBaseFlagVal.Text) Then m_thisFlight.baseFlags = CShort(Math.Max(Short.MinValue, Math.Min(Short.MaxValue, CDbl(txtBaseFlagVal.Text))))
+        If IsNumeric(txtUnitFlags.Text) Then m_thisFlight.unit_flags = CInt(Math.Max(Integer.MinValue, Math.Min(Integer.MaxValue, CDbl(txtUnitFlags.Text))))
         If cboOwner.SelectedIndex <> -1 Then m_thisFlight.owner = CByte(cboOwner.SelectedIndex)
-        m_thisFlight.id.num_ = fclsMain.GetIdFromString(txtFlightId.Text, True)
-        m_thisFlight.id.creator_ = fclsMain.GetIdFromString(txtFlightId.Text, False)
-        If IsNumeric(txtCampId.Text) Then m_thisFlight.campId = CShort(txtCampId.Text)
-        If IsNumeric(txtDestX.Text) Then m_thisFlight.dest_x = CShort(txtDestX.Text)
-        If IsNumeric(txtDestY.Text) Then m_thisFlight.dest_y = CShort(txtDestY.Text)
-        m_thisFlight.target_id.num_ = fclsMain.GetIdFromString(txtTargetId.Text, True)
-        m_thisFlight.target_id.creator_ = fclsMain.GetIdFromString(txtTargetId.Text, False)
-        m_thisFlight.cargo_id.num_ = fclsMain.GetIdFromString(txtCargoId.Text, True)
-        m_thisFlight.cargo_id.creator_ = fclsMain.GetIdFromString(txtCargoId.Text, False)
-        If IsNumeric(txtLosses.Text) Then m_thisFlight.losses = CByte(txtLosses.Text)
+        SetId(m_thisFlight.id, txtFlightId.Text)
+        If IsNumeric(txtCampId.Text) Then m_thisFlight.campId = CShort(Math.Max(Short.MinValue, Math.Min(Short.MaxValue, CDbl(txtCampId.Text))))
+        If IsNumeric(txtDestX.Text) Then m_thisFlight.dest_x = CShort(Math.Max(Short.MinValue, Math.Min(Short.MaxValue, CDbl(txtDestX.Text))))
+        If IsNumeric(txtDestY.Text) Then m_thisFlight.dest_y = CShort(Math.Max(Short.MinValue, Math.Min(Short.MaxValue, CDbl(txtDestY.Text))))
+        SetId(m_thisFlight.target_id, txtTargetId.Text)
+        SetId(m_thisFlight.cargo_id, txtCargoId.Text)
+        If IsNumeric(txtLosses.Text) Then m_thisFlight.losses = CByte(Math.Max(0, Math.Min(255, CDbl(txtLosses.Text))))
+    End Sub
+
+    ''' <summary>
+    ''' Sets Id from strId ("num/creator"); a text whose two parts are not both numbers is no id and
+    ''' leaves Id as it was.
+    ''' </summary>
+    Private Sub SetId(ByRef Id As F4Structs.VU_ID, ByVal strId As String)
+        Dim Parts() As String = strId.Split("/"c)
+        If Parts.Length <> 2 OrElse Not IsNumeric(Parts(0)) OrElse Not IsNumeric(Parts(1)) Then Exit Sub
+        Id.num_ = fclsMain.GetIdFromString(strId, True)
+        Id.creator_ = fclsMain.GetIdFromString(strId, False)
     End Sub
 
 End Class

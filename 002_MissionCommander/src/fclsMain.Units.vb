@@ -98,7 +98,7 @@ Partial Public Class fclsMain
             Return 0
         End If
         strPart = Trim(strPart)
-        If IsNumeric(strPart) AndAlso CDbl(strPart) >= 0 Then Return CUInt(strPart)
+        If IsNumeric(strPart) AndAlso CDbl(strPart) >= 0 Then Return CUInt(Math.Min(UInteger.MaxValue, CDbl(strPart)))
         Return 0
     End Function
 

@@ -313,6 +313,32 @@ Public Class FlightTests
         Assert.Equal({4242, 517, 6, 1}, {CInt(f.campId), CInt(f.dest_x), CInt(f.dest_y), CInt(f.losses)})
     End Sub
 
+    ''' <summary>
+    ''' Advanced Options Apply cuts a number beyond its field to the field's limit and leaves a field
+    ''' whose text is no number or no id as it was.
+    ''' </summary>
+    <Fact>
+    Public Sub AdvancedOptions_ApplyCutsNumbersBeyondTheFieldAndKeepsIdsForNoId()
+        Dim MyForms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+        MyForms.GetType().GetProperty("fclsMain").SetValue(MyForms, Nothing)
+        CType(MyForms.GetType().GetProperty("fclsMain").GetValue(MyForms), fclsMain).classTableEntries = {}
+        Dim f As BMSUtils.Flight = NewFlight(12, 10)
+        f.dest_y = 41 : f.target_id = Id(77) : f.cargo_id = Id(9)
+        Try
+            Using frm As New fclsAdvFltOptions With {.FltNr = 0, .thisFlight = f}
+                frm.Show()
+                Dim Box = Function(n As String) CType(FormControl(frm, n), TextBox)
+                Box("txtFlightId").Text = "1x/0" : Box("txtDestX").Text = "70000" : Box("txtDestY").Text = "4x6"
+                Box("txtTargetId").Text = "abc" : Box("txtCargoId").Text = "99999999999/1" : Box("txtLosses").Text = "300"
+                CType(FormControl(frm, "btnApply"), Button).PerformClick()
+            End Using
+        Finally
+            MyForms.GetType().GetProperty("fclsMain").SetValue(MyForms, Nothing)
+        End Try
+        Assert.Equal({12UI, 0UI, 77UI, 0UI, UInteger.MaxValue, 1UI}, {f.id.num_, f.id.creator_, f.target_id.num_, f.target_id.creator_, f.cargo_id.num_, f.cargo_id.creator_})
+        Assert.Equal({32767, 41, 255}, {CInt(f.dest_x), CInt(f.dest_y), CInt(f.losses)})
+    End Sub
+
     ''' <summary>Loads the database of the stand-in install in strDir on main and opens its te_new.tac.</summary>
     Private Shared Sub OpenStandIn(ByVal main As fclsMain, ByVal strDir As String)
         main.strFalconDir = strDir

@@ -123,6 +123,7 @@ Partial Class fclsLoadout
         DataGridViewCellStyle12.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle12.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.dgvLoadOut.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle12
+        Me.dgvLoadOut.ColumnHeadersHeight = 32
         Me.dgvLoadOut.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
         Me.dgvLoadOut.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.clmName, Me.QTY, Me.clm15, Me.clm14, Me.clm13, Me.clm12, Me.clm11, Me.clm10, Me.clm9, Me.clm8, Me.clm7, Me.clm6, Me.clm5, Me.clm4, Me.clm3, Me.clm2, Me.clm1, Me.Column10, Me.Column11})
         DataGridViewCellStyle13.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
@@ -151,6 +152,7 @@ Partial Class fclsLoadout
         DataGridViewCellStyle15.BackColor = System.Drawing.Color.White
         DataGridViewCellStyle15.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dgvLoadOut.RowsDefaultCellStyle = DataGridViewCellStyle15
+        Me.dgvLoadOut.RowTemplate.Height = 32
         Me.dgvLoadOut.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.dgvLoadOut.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
         Me.dgvLoadOut.Size = New System.Drawing.Size(1441, 637)

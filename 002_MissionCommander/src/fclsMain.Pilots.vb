@@ -42,7 +42,7 @@ Partial Public Class fclsMain
     ''' <summary>
     ''' Reads a file written by Export Pilots: each pilot takes the place its number names, with
     ''' its usage, photo and voice; the names stay those of the text strings. Lines without five
-    ''' fields and numbers are skipped.
+    ''' fields and numbers are skipped; a file without such a line leaves the list as it was.
     ''' </summary>
     Private Sub btnImportPilots_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnImportPilots.Click
         Dim ofd As New OpenFileDialog
@@ -69,6 +69,7 @@ Partial Public Class fclsMain
                 Pilots(Nr).Voice = CByte(v(4))
             End If
         Next
+        If Pilots.Length = 0 Then Exit Sub
         For i As Integer = 0 To Pilots.Length - 1
             Pilots(i).Name = GetPilotName(i)
         Next

@@ -31,7 +31,7 @@ Partial Public Class fclsMain
         ofd.InitialDirectory = ImpExpPath
         ofd.Filter = "txt|*.txt"
         If ofd.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            StringText = ReadTextStringsTXT(ofd.FileName)
+            StringText = ReadTextStringsTXT(ofd.FileName, StringText)
             FillTextStrings()
         End If
     End Sub
@@ -250,9 +250,9 @@ Partial Public Class fclsMain
 
     ''' <summary>
     ''' Reads a file written by WriteTextStringsTXT. A string takes the place its index names; lines
-    ''' without an index and a tab are skipped.
+    ''' without an index and a tab are skipped; a file without such a line gives Old back.
     ''' </summary>
-    Private Function ReadTextStringsTXT(ByVal fName As String) As String()
+    Private Function ReadTextStringsTXT(ByVal fName As String, ByVal Old As String()) As String()
         Dim Texts(-1) As String
         For Each strLine As String In File.ReadAllLines(fName, System.Text.Encoding.Default)
             Dim intTab As Integer = strLine.IndexOf(vbTab)
@@ -262,6 +262,7 @@ Partial Public Class fclsMain
                 Texts(Nr) = strLine.Substring(intTab + 1).Replace("\r", vbCr).Replace("\n", vbLf)
             End If
         Next
+        If Texts.Length = 0 Then Return Old
         For i As Integer = 0 To Texts.Length - 1
             If Texts(i) Is Nothing Then Texts(i) = ""
         Next
@@ -303,9 +304,10 @@ Partial Public Class fclsMain
 
     ''' <summary>
     ''' Lists ObjectsText in dgvObjText (index and text) and the .idx start of each string in
-    ''' dgvObjTextIndex.
+    ''' dgvObjTextIndex, as Save would write it.
     ''' </summary>
     Private Sub FillObjStrings()
+        GetObjStringsWch()
         dgvObjText.Rows.Clear()
         For i As Integer = 0 To ObjectsText.Length - 1
             dgvObjText.Rows.Add(i, ObjectsText(i))
@@ -345,7 +347,7 @@ Partial Public Class fclsMain
         ofd.InitialDirectory = ImpExpPath
         ofd.Filter = "txt|*.txt"
         If ofd.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            ObjectsText = ReadTextStringsTXT(ofd.FileName)
+            ObjectsText = ReadTextStringsTXT(ofd.FileName, ObjectsText)
             NeedToSave = True
             FillObjStrings()
         End If
@@ -435,17 +437,17 @@ Partial Public Class fclsMain
 
     ''' <summary>
     ''' A double-click on a row of the index grid opens fclsObjStringIdx on that string's .idx start,
-    ''' with the preview read from the .wch file the strings came from.
+    ''' with the preview read from the list being edited.
     ''' </summary>
     Private Sub dgvObjTextIndex_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgvObjTextIndex.MouseDoubleClick
         Dim Nr As Integer = dgvObjTextIndex.HitTest(e.X, e.Y).RowIndex
-        If Nr < 0 Or Nr >= ObjectsIndex.Length - 1 Or Not File.Exists(lblObjStringLocation.Text) Then Exit Sub
+        If Nr < 0 Or Nr >= ObjectsText.Length Then Exit Sub
         Using frm As New fclsObjStringIdx
+            frm.ObjectsWch = GetObjStringsWch()
             frm.Nr = Nr
             frm.Idx = ObjectsIndex(Nr)
             frm.PrevIdx = If(Nr > 0, ObjectsIndex(Nr - 1), 0)
             frm.NextIdx = ObjectsIndex(Nr + 1)
-            frm.ObjectsWchFile = lblObjStringLocation.Text
             If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 SetObjStringIdx(Nr, frm.Idx, frm.Shift)
             End If
@@ -454,9 +456,10 @@ Partial Public Class fclsMain
 
     ''' <summary>
     ''' Sets the .idx start of objective string Nr to intIdx (with blnShift the starts after it move
-    ''' by the same amount) and takes the texts again from the .wch file at those starts.
+    ''' by the same amount) and takes the texts again at those starts from the list being edited.
     ''' </summary>
     Private Sub SetObjStringIdx(ByVal Nr As Integer, ByVal intIdx As Integer, ByVal blnShift As Boolean)
+        Dim Wch As Byte() = GetObjStringsWch()
         Dim intDiff As Integer = intIdx - ObjectsIndex(Nr)
         ObjectsIndex(Nr) = CUShort(intIdx)
         If blnShift Then
@@ -464,10 +467,22 @@ Partial Public Class fclsMain
                 ObjectsIndex(i) = CUShort(Math.Max(0, Math.Min(UInt16.MaxValue, ObjectsIndex(i) + intDiff)))
             Next
         End If
-        ObjectsText = GetStrings(File.ReadAllBytes(lblObjStringLocation.Text), ObjectsIndex)
+        ObjectsText = GetStrings(Wch, ObjectsIndex)
         NeedToSave = True
         FillObjStrings()
     End Sub
+
+    ''' <summary>
+    ''' The .wch data of the list being edited, its texts one after the other; ObjectsIndex gets the
+    ''' start of each text and the end of the last, as SaveObjStrings writes them.
+    ''' </summary>
+    Private Function GetObjStringsWch() As Byte()
+        ReDim ObjectsIndex(ObjectsText.Length)
+        For i As Integer = 0 To ObjectsText.Length - 1
+            ObjectsIndex(i + 1) = CUShort(ObjectsIndex(i) + System.Text.Encoding.Default.GetByteCount(If(ObjectsText(i), "")))
+        Next
+        Return System.Text.Encoding.Default.GetBytes(String.Concat(ObjectsText))
+    End Function
 
 #End Region
 

@@ -52,13 +52,16 @@ Public Class fclsObjStringIdx
         End Set
     End Property
 
-    Private m_ObjectsWchFile As String
-    Public Property ObjectsWchFile() As String
+    Private m_ObjectsWch As Byte()
+    ''' <summary>
+    ''' The .wch data the preview shows: the objective strings one after the other.
+    ''' </summary>
+    Public Property ObjectsWch() As Byte()
         Get
-            Return Me.m_ObjectsWchFile
+            Return Me.m_ObjectsWch
         End Get
-        Set(ByVal Value As String)
-            Me.m_ObjectsWchFile = Value
+        Set(ByVal Value As Byte())
+            Me.m_ObjectsWch = Value
         End Set
     End Property
 
@@ -101,16 +104,7 @@ Public Class fclsObjStringIdx
     End Sub
 
     Private Function GetObjString(ByVal StartIdx As Integer, ByVal EndIdx As Integer) As String
-        If Not File.Exists(Me.m_ObjectsWchFile) Then  'Be shure we have no errors if this file is not present !
-            Return ""
-        End If
-        ' ReadWrite sharing lets the file open while another process writes it. The whole file is
-        ' read again on every call.
-        Dim Reader As New System.IO.FileStream(Me.m_ObjectsWchFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
-        Dim Data(Reader.Length) As Byte
-        Reader.Read(Data, 0, Reader.Length)
-        Reader.Close()
-        Reader.Dispose()
+        Dim Data As Byte() = Me.m_ObjectsWch
 
         Dim Laenge As Integer = EndIdx - StartIdx
         ' An end at or before the start gives an empty string, and a range past the data is cut at

@@ -128,7 +128,7 @@ Public Class ListsAndStringsTests
             f.campaigndir = m_Dir
             f.StringText = {"Alpha", "", "Two" & vbCrLf & "lines", "Tab" & vbTab & "in"}
             Run(f, "WriteTextStringsTXT", m_Dir & "strings.txt")
-            Assert.Equal(f.StringText, CType(Run(f, "ReadTextStringsTXT", m_Dir & "strings.txt"), String()))
+            Assert.Equal(f.StringText, CType(Run(f, "ReadTextStringsTXT", m_Dir & "strings.txt", Nothing), String()))
             f.SaveTextStrings()
             Dim Saved As String() = f.StringText
             f.StringText = New String() {}
@@ -178,6 +178,26 @@ Public Class ListsAndStringsTests
             Assert.Equal({"0", "0"}, {CStr(dgv(2, 1).Value), CStr(f.PilotsTable(1).Usage)})
             Run(f, "btnClearSpecificCallsigns_Click", Nothing, EventArgs.Empty)
             Assert.Equal(0, CInt(f.CallsignTable(0).Usage))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Pilots_ImportWithNoValidLineKeepsTheList()
+        File.WriteAllLines(m_Dir & "bad.txt", {"hello world", "0" & vbTab & "Alpha"})
+        Using f As New fclsMain
+            ReDim f.PilotsTable(1)
+            f.PilotsTable(1).Usage = 3
+            Run(f, "ReadPilots", m_Dir & "bad.txt")
+            Assert.Equal({2, 3}, {f.PilotsTable.Length, CInt(f.PilotsTable(1).Usage)})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Strings_ImportWithNoValidLineKeepsTheList()
+        File.WriteAllLines(m_Dir & "bad.txt", {"hello world", "x" & vbTab & "Alpha"})
+        Using f As New fclsMain
+            Dim Old As String() = {"Seoul"}
+            Assert.Same(Old, Run(f, "ReadTextStringsTXT", m_Dir & "bad.txt", Old))
         End Using
     End Sub
 
@@ -305,6 +325,35 @@ Public Class ListsAndStringsTests
             f.SaveStations(m_Dir & "st.dat")
             f.ReadStations(m_Dir & "st.dat")
             Assert.Equal(Read, f.StationIls)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ObjStringIdx_AppliedAfterAnUnsavedEditKeepsTheEdit()
+        Using f As New fclsMain
+            f.campaigndir = m_Dir
+            f.ObjectsText = {"Seoul", "Hill Radar", "Bridge"}
+            f.SaveObjStrings()
+            Run(f, "FillObjStrings")
+            Dim dgv As DataGridView = Ctl(Of DataGridView)(f, "dgvObjText")
+            dgv.CurrentCell = dgv(0, 1)
+            AnswerInputs(Sub() Run(f, "btnEditObjString_Click", Nothing, EventArgs.Empty), "Hill Top")
+            Dim dgvIdx As DataGridView = Ctl(Of DataGridView)(f, "dgvObjTextIndex")
+            dgvIdx.CreateControl()
+            Dim Rect As Drawing.Rectangle = dgvIdx.GetRowDisplayRectangle(1, False)
+            Dim strShown As String = Nothing
+            Using tm As New Timer With {.Interval = 100}
+                AddHandler tm.Tick, Sub()
+                                        For Each dlg As fclsObjStringIdx In Application.OpenForms.OfType(Of fclsObjStringIdx)().Where(Function(d) d.Visible).ToArray()
+                                            strShown = dlg.Controls.Find("lblText", True)(0).Text
+                                            CType(dlg.Controls.Find("btnApply", True)(0), Button).PerformClick()
+                                        Next
+                                    End Sub
+                tm.Start()
+                Run(f, "dgvObjTextIndex_MouseDoubleClick", dgvIdx, New MouseEventArgs(MouseButtons.Left, 2, Rect.X + 5, Rect.Y + Rect.Height \ 2, 0))
+            End Using
+            Assert.Equal({"Hill Top", "Hill Top"}, {strShown, CStr(dgv(1, 1).Value)})
+            Assert.Equal({0, 5, 13, 19}, f.ObjectsIndex.Select(Function(x) CInt(x)).ToArray())
         End Using
     End Sub
 

@@ -83,13 +83,15 @@ Public Class fclsTactics
 
     ''' <summary>
     ''' Apply (DialogResult OK) takes the shown values back into thisTactic, Fill's fields in
-    ''' reverse: "Any Team" as 255, the actions from the Action column in row order.
+    ''' reverse: "Any Team" as 255, the team the box shows (also one typed or picked by keys),
+    ''' the actions from the Action column in row order.
     ''' </summary>
     Private Sub btnApply_Click(sender As Object, e As EventArgs) Handles btnApply.Click
         Dim T As fclsMain.Tactic = thisTactic
         T.ID = CInt(numID.Value)
         T.Name = txtName.Text
-        T.team = If(cboTeam.SelectedIndex = 8, 255, cboTeam.SelectedIndex)
+        Dim intTeam As Integer = cboTeam.FindStringExact(cboTeam.Text)
+        If intTeam <> -1 Then T.team = If(intTeam = 8, 255, intTeam)
         T.domainType = CInt(numDomain.Value)
         T.unitType = CInt(numUnitType.Value)
         T.minRangeToDest = CInt(numMinRangeToDest.Value)

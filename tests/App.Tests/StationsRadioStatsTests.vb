@@ -108,6 +108,18 @@ Public Class StationsRadioStatsTests
                       End Sub)
     End Sub
 
+    ''' <summary>A team typed into the Team box (its text box, SelectedIndex stays -1) is the one applied.</summary>
+    <Fact>
+    Public Sub Tactics_TypedTeamIsTheOneApplied()
+        Using dlg As New fclsTactics With {.thisTactic = New fclsMain.Tactic With {.team = 1, .actionList = {}}}
+            dlg.Show()
+            Dim cbo As ComboBox = Ctl(Of ComboBox)(dlg, "cboTeam")
+            CType(GetType(ComboBox).GetField("textbox_ctrl", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(cbo), TextBox).Text = "Team 3"
+            Ctl(Of Button)(dlg, "btnApply").PerformClick()
+            Assert.Equal(3, dlg.thisTactic.team)
+        End Using
+    End Sub
+
     ''' <summary>
     ''' Every unit gets three vehicles of its first slot (roster 3): each team's row counts its
     ''' units, three vehicles a unit, each aircraft also under its sub type's role, and the

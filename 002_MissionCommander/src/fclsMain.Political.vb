@@ -15,16 +15,20 @@ Partial Public Class fclsMain
 #Region "Primary objective list"
     ''' <summary>
     ''' One row a primary objective: Nr, ID, CampID, the priority of the team in control, the
-    ''' objective's name and the team in control.
+    ''' objective's name, the team in control and its flag (FlagBlank while no flag art is loaded).
     ''' </summary>
     Public Sub FillPolitical()
         dgvPolitical.Rows.Clear()
+        Dim Flags() As Image = {FlagImage0, FlagImage1, FlagImage2, FlagImage3, FlagImage4, FlagImage5, FlagImage6, FlagImage7, FlagImage8,
+                                FlagImage9, FlagImage10, FlagImage11, FlagImage12, FlagImage13, FlagImage14, FlagImage15, FlagImage16}
         For i As Integer = 0 To PoliticalTable.Length - 1
             Dim p As BMSUtils.F4Structs.PrimaryObjective = PoliticalTable(i)
             Dim ObjNr As Integer = GetObjNr(p.id)
             Dim Owner As Integer = GetObjCurrentOwner(p.id)
             Dim Prio As String = If(Owner >= 0 AndAlso p.priority IsNot Nothing AndAlso Owner < p.priority.Length, CStr(p.priority(Owner)), "")
-            dgvPolitical.Rows.Add(i, p.id.num_, If(ObjNr = -1, "", CStr(ObjectiveTable(ObjNr).campId)), Prio, GetObjTName(p.id), GetTeamName(Owner), Nothing)
+            Dim Flag As Image = FlagBlank
+            If Owner >= 0 AndAlso Owner < TeamTable.Length AndAlso TeamTable(Owner).teamFlag < Flags.Length Then Flag = If(Flags(TeamTable(Owner).teamFlag), FlagBlank)
+            dgvPolitical.Rows.Add(i, p.id.num_, If(ObjNr = -1, "", CStr(ObjectiveTable(ObjNr).campId)), Prio, GetObjTName(p.id), GetTeamName(Owner), Flag)
         Next
     End Sub
 

@@ -162,16 +162,7 @@ Partial Public Class fclsFlight
 
     ''' <summary>The flag of the flight's team.</summary>
     Private Sub SetFlagPicture()
-        Dim Flags() As Image = {fclsMain.FlagImage0, fclsMain.FlagImage1, fclsMain.FlagImage2, fclsMain.FlagImage3, fclsMain.FlagImage4, _
-                                 fclsMain.FlagImage5, fclsMain.FlagImage6, fclsMain.FlagImage7, fclsMain.FlagImage8, fclsMain.FlagImage9, _
-                                 fclsMain.FlagImage10, fclsMain.FlagImage11, fclsMain.FlagImage12, fclsMain.FlagImage13, fclsMain.FlagImage14, _
-                                 fclsMain.FlagImage15, fclsMain.FlagImage16}
-        Dim Nr As Integer = fclsMain.TeamTable(OwnerNr).teamFlag
-        If Nr < Flags.Length Then
-            picFlag.Image = Flags(Nr)
-        Else
-            picFlag.Image = fclsMain.FlagBlank
-        End If
+        picFlag.Image = fclsMain.GetTeamFlag(OwnerNr)
     End Sub
 
     ''' <summary>The spotted byte as one mark per team that has spotted the flight.</summary>

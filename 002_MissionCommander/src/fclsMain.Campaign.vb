@@ -103,6 +103,17 @@ Partial Public Class fclsMain
     End Function
 
     ''' <summary>
+    ''' The flag of team Team (its teamFlag's FlagImage); FlagBlank for no such team or while no flag
+    ''' art is loaded.
+    ''' </summary>
+    Public Function GetTeamFlag(ByVal Team As Integer) As Image
+        Dim Flags() As Image = {FlagImage0, FlagImage1, FlagImage2, FlagImage3, FlagImage4, FlagImage5, FlagImage6, FlagImage7, FlagImage8,
+                                FlagImage9, FlagImage10, FlagImage11, FlagImage12, FlagImage13, FlagImage14, FlagImage15, FlagImage16}
+        If Team < 0 OrElse Team >= TeamTable.Length OrElse TeamTable(Team).teamFlag >= Flags.Length Then Return FlagBlank
+        Return If(Flags(TeamTable(Team).teamFlag), FlagBlank)
+    End Function
+
+    ''' <summary>
     ''' The campaign's squadron list (SquadInfo): one row each, No being its index in the list, with
     ''' the flag of its team and the patch of its squadron.
     ''' </summary>
@@ -110,15 +121,11 @@ Partial Public Class fclsMain
         dgvAirbases.Rows.Clear()
         Dim SquadInfo As F4Structs.SquadUIInfo() = CampaignTable(0).SquadInfo
         If SquadInfo Is Nothing Then SquadInfo = New F4Structs.SquadUIInfo() {}
-        Dim Flags() As Image = {FlagImage0, FlagImage1, FlagImage2, FlagImage3, FlagImage4, FlagImage5, FlagImage6, FlagImage7, FlagImage8,
-                                FlagImage9, FlagImage10, FlagImage11, FlagImage12, FlagImage13, FlagImage14, FlagImage15, FlagImage16}
         For i As Integer = 0 To SquadInfo.Length - 1
             Dim s As F4Structs.SquadUIInfo = SquadInfo(i)
-            Dim Flag As Image = FlagBlank
-            If s.country < TeamTable.Length AndAlso TeamTable(s.country).teamFlag < Flags.Length Then Flag = If(Flags(TeamTable(s.country).teamFlag), FlagBlank)
             Dim SqNr As Integer = GetSquadNr(s.id)
             Dim Patch As Image = If(SqNr <> -1, GetSquadronPatch(SquadronTable(SqNr).squadron_patch), Nothing)
-            dgvAirbases.Rows.Add(i, L.FixName(s.airbaseName), GetTeamName(s.country), Flag, s.id.num_ & "/" & s.id.creator_, Patch,
+            dgvAirbases.Rows.Add(i, L.FixName(s.airbaseName), GetTeamName(s.country), GetTeamFlag(s.country), s.id.num_ & "/" & s.id.creator_, Patch,
                                  s.nameId & L.GetNumExt(s.nameId), GetUnitTypeText(s.descriptionIndex), s.x, s.y, s.specialty, s.currentStrength, "")
         Next
         lblTotalSqVal.Text = SquadInfo.Length

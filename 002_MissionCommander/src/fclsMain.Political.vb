@@ -19,16 +19,12 @@ Partial Public Class fclsMain
     ''' </summary>
     Public Sub FillPolitical()
         dgvPolitical.Rows.Clear()
-        Dim Flags() As Image = {FlagImage0, FlagImage1, FlagImage2, FlagImage3, FlagImage4, FlagImage5, FlagImage6, FlagImage7, FlagImage8,
-                                FlagImage9, FlagImage10, FlagImage11, FlagImage12, FlagImage13, FlagImage14, FlagImage15, FlagImage16}
         For i As Integer = 0 To PoliticalTable.Length - 1
             Dim p As BMSUtils.F4Structs.PrimaryObjective = PoliticalTable(i)
             Dim ObjNr As Integer = GetObjNr(p.id)
             Dim Owner As Integer = GetObjCurrentOwner(p.id)
             Dim Prio As String = If(Owner >= 0 AndAlso p.priority IsNot Nothing AndAlso Owner < p.priority.Length, CStr(p.priority(Owner)), "")
-            Dim Flag As Image = FlagBlank
-            If Owner >= 0 AndAlso Owner < TeamTable.Length AndAlso TeamTable(Owner).teamFlag < Flags.Length Then Flag = If(Flags(TeamTable(Owner).teamFlag), FlagBlank)
-            dgvPolitical.Rows.Add(i, p.id.num_, If(ObjNr = -1, "", CStr(ObjectiveTable(ObjNr).campId)), Prio, GetObjTName(p.id), GetTeamName(Owner), Flag)
+            dgvPolitical.Rows.Add(i, p.id.num_, If(ObjNr = -1, "", CStr(ObjectiveTable(ObjNr).campId)), Prio, GetObjTName(p.id), GetTeamName(Owner), GetTeamFlag(Owner))
         Next
     End Sub
 

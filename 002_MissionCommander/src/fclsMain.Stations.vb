@@ -97,11 +97,14 @@ Partial Public Class fclsMain
     End Sub
 
     ''' <summary>
-    ''' The stations are read when their tab is first shown.
+    ''' The stations are read and listed when their tab is first shown (the grid keeps the row
+    ''' clicked, which Delete and Move act on, when the focus comes back to the tab).
     ''' </summary>
     Private Sub tabStationIls_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabStationIls.Enter
-        If StationIls.Length = 0 Then ReadStations(campaigndir & "Station+Ils.dat")
-        FillStations34()
+        If StationIls.Length = 0 Then
+            ReadStations(campaigndir & "Station+Ils.dat")
+            FillStations34()
+        End If
     End Sub
 
     Private Sub btnSaveStations_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSaveStations.Click

@@ -181,4 +181,25 @@ Public Class StationsRadioStatsTests
                       End Sub)
     End Sub
 
+    ''' <summary>
+    ''' A focus return to the Station ILS tab keeps the row clicked: Move Up and Delete act on it,
+    ''' Move Up on the top row changes nothing.
+    ''' </summary>
+    <Fact>
+    Public Sub Stations_MoveAndDeleteActOnTheClickedRow()
+        OnDefaultMain(Sub(frm)
+                          Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvStationsNew")
+                          Run(frm, "tabStationIls_Enter", frm, EventArgs.Empty)
+                          dgv.CurrentCell = dgv(0, 1)
+                          Run(frm, "tabStationIls_Enter", frm, EventArgs.Empty)
+                          Run(frm, "btnMoveStationUp_Click", frm, EventArgs.Empty)
+                          Run(frm, "btnMoveStationUp_Click", frm, EventArgs.Empty)
+                          Assert.Equal({5, 4}, frm.StationIls.Select(Function(s) s.CampId))
+                          dgv.CurrentCell = dgv(0, 1)
+                          Run(frm, "tabStationIls_Enter", frm, EventArgs.Empty)
+                          Run(frm, "btnDeleteStation_Click", frm, EventArgs.Empty)
+                          Assert.Equal({5}, frm.StationIls.Select(Function(s) s.CampId))
+                      End Sub)
+    End Sub
+
 End Class

@@ -286,6 +286,8 @@ Partial Public Class fclsMain
                         bFLAG29, _
                         bFLAG30)
                 End If
+                ' The row keeps its slot, which a sort by a column header does not change.
+                Me.dgvMissionData.Rows(ColIdx).Tag = i
 
                 ' Roles above 15 have no name in GetMissiondataRole, so they are marked red. Cells
                 ' are reset to white otherwise, so a corrected value clears the mark on the next
@@ -337,9 +339,9 @@ Partial Public Class fclsMain
             Next
 
             If SelectedRow >= 0 Then
-                ' The rows are the mission slots in order, so the row is the entry to edit.
+                ' The row's Tag is its mission slot, the entry to edit, also after a sort.
                 Me.dgvMissionData.CurrentCell = dgvMissionData(0, SelectedRow)
-                LNr = SelectedRow
+                LNr = Me.dgvMissionData.Rows(SelectedRow).Tag
 
                 Dim DataView As fclsMissionDataXml
 

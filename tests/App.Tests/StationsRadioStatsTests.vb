@@ -202,4 +202,32 @@ Public Class StationsRadioStatsTests
                       End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Sorted by Loiter Time (descending), BARCAP is the top row; a double click on it edits and
+    ''' saves BARCAP's slot, not slot 0.
+    ''' </summary>
+    <Fact>
+    Public Sub MissionData_SortedGridEditsTheRowsOwnSlot()
+        OnDefaultMain(Sub(frm)
+                          Dim fName As String = frm.campaigndir & "MissionData.xml"
+                          Run(frm, "LoadMissionData", fName)
+                          Dim Slot As Integer = BMSUtils.CampLib.AmisInteger("AMIS_BARCAP", frm.MinorPart, frm.Build)
+                          Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvMissionData")
+                          dgv.Height = 2000
+                          dgv.CreateControl()
+                          dgv.Sort(dgv.Columns("LoiterTime"), System.ComponentModel.ListSortDirection.Descending)
+                          dgv.ClearSelection()
+                          dgv.Rows(0).Selected = True
+                          Dim Rect As Drawing.Rectangle = dgv.GetRowDisplayRectangle(0, False)
+                          AnswerDialogs(Sub(d)
+                                            Ctl(Of NumericUpDown)(d, "numLoiterTime").Value = 45
+                                            Ctl(Of Button)(d, "btnSave").PerformClick()
+                                        End Sub,
+                                        Sub() Run(frm, "dgvMissions_DoubleClick", dgv, New MouseEventArgs(MouseButtons.Left, 2, Rect.X + 5, Rect.Y + Rect.Height \ 2, 0)))
+                          Assert.True(CBool(Run(frm, "ReadMissionData", fName)))
+                          Dim Data As fclsMain.MissionDataTeams() = CType(GetType(fclsMain).GetField("arrMissionData", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frm), fclsMain.MissionDataTeams())
+                          Assert.Equal({45, 0}, {CInt(Data(8).MissionData(Slot).loiterTime), CInt(Data(8).MissionData(0).loiterTime)})
+                      End Sub)
+    End Sub
+
 End Class

@@ -160,7 +160,7 @@ Partial Public Class fclsMain
     Private Sub btnCamoDelete_Click(sender As Object, e As EventArgs) Handles btnCamoDelete.Click
         Dim Nr As Integer = SelectedSqTexSet(dgvCamo)
         If Nr = -1 Then Exit Sub
-        SqTexSets = SqTexSets.Where(Function(t, i) i <> Nr).ToArray()
+        RemoveAt(SqTexSets, Nr)
         FillSqTexSetGrid(dgvCamo, SqTexSets)
         lblNumSqVal.Text = SqTexSets.Length
     End Sub
@@ -168,7 +168,7 @@ Partial Public Class fclsMain
     Private Sub btnSkinDelete_Click(sender As Object, e As EventArgs) Handles btnSkinDelete.Click
         Dim Nr As Integer = SelectedSqTexSet(dgvSkin)
         If Nr = -1 Then Exit Sub
-        MissionSqTexSets = MissionSqTexSets.Where(Function(t, i) i <> Nr).ToArray()
+        RemoveAt(MissionSqTexSets, Nr)
         FillSqTexSetGrid(dgvSkin, MissionSqTexSets)
         lblNumMissionSqVal.Text = MissionSqTexSets.Length
     End Sub

@@ -236,7 +236,7 @@ Partial Public Class fclsMain
         ElseIf e.ClickedItem Is DeleteSquad Then
             If MessageBox.Show("Delete squadron " & dgvAirbases.CurrentRow.Cells(6).Value & "?", "Caution", MessageBoxButtons.YesNo) <> Windows.Forms.DialogResult.Yes Then Exit Sub
             If SqNr <> -1 Then DeleteSquadron(SqNr)
-            CampaignTable(0).SquadInfo = CampaignTable(0).SquadInfo.Where(Function(s, i) i <> InfoNr).ToArray()
+            RemoveAt(CampaignTable(0).SquadInfo, InfoNr)
             FillUnits()
             Draw()
         End If

@@ -120,9 +120,7 @@ Partial Public Class fclsMain
     ''' </summary>
     Private Sub DeleteObjDelta(ByVal Row As Integer)
         If Row < 0 Or Row >= ObjectiveDeltaTable.Length Then Exit Sub
-        Dim Kept As New List(Of ObjectiveDeltas)(ObjectiveDeltaTable)
-        Kept.RemoveAt(Row)
-        ObjectiveDeltaTable = Kept.ToArray()
+        RemoveAt(ObjectiveDeltaTable, Row)
     End Sub
 
     ''' <summary>
@@ -310,9 +308,7 @@ Partial Public Class fclsMain
     Private Sub cmsPersist_ItemClicked(sender As Object, e As ToolStripItemClickedEventArgs) Handles cmsPersist.ItemClicked
         cmsPersist.Hide()
         If dgvPersistant.CurrentRow Is Nothing Then Exit Sub
-        Dim Kept As New List(Of F4Structs.PersistantObject)(PersistantTable)
-        Kept.RemoveAt(CInt(dgvPersistant.CurrentRow.Cells(0).Value))
-        PersistantTable = Kept.ToArray()
+        RemoveAt(PersistantTable, CInt(dgvPersistant.CurrentRow.Cells(0).Value))
         FillPersistant()
     End Sub
 

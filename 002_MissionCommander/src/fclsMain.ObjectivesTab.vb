@@ -355,9 +355,7 @@ Partial Public Class fclsMain
         Dim id As F4Structs.VU_ID = ObjectiveTable(ObjNr).id
         Dim intDelta As Integer = CheckForObjDelta(id)
         If intDelta <> -1 Then DeleteObjDelta(intDelta)
-        Dim Kept As New List(Of Objective)(ObjectiveTable)
-        Kept.RemoveAt(ObjNr)
-        ObjectiveTable = Kept.ToArray()
+        RemoveAt(ObjectiveTable, ObjNr)
         For i As Integer = 0 To ObjectiveTable.Length - 1
             RemoveObjLinks(i, id.num_)
         Next

@@ -145,11 +145,10 @@ Partial Public Class fclsMain
     ''' </summary>
     Private Sub MoveFltRadio(ByVal Offset As Integer)
         If dgvFltComm.CurrentRow Is Nothing Then Exit Sub
-        Dim n As Integer = CInt(dgvFltComm(0, dgvFltComm.CurrentRow.Index).Value)
-        If n + Offset < 0 Or n + Offset >= FltRadio.Length Then Exit Sub
-        Swap(FltRadio(n), FltRadio(n + Offset))
+        Dim n As Integer = MoveEntry(FltRadio, CInt(dgvFltComm(0, dgvFltComm.CurrentRow.Index).Value), Offset)
+        If n < 0 Then Exit Sub
         FillFltRadio()
-        dgvFltComm.CurrentCell = dgvFltComm(0, n + Offset)
+        dgvFltComm.CurrentCell = dgvFltComm(0, n)
     End Sub
 
     Private Sub btnFltCommSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnFltCommSave.Click

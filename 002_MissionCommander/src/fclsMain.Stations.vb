@@ -201,10 +201,9 @@ Partial Public Class fclsMain
     ''' </summary>
     Private Sub MoveStation(ByVal Offset As Integer)
         If dgvStationsNew.CurrentRow Is Nothing Then Exit Sub
-        Dim n As Integer = CInt(dgvStationsNew(0, dgvStationsNew.CurrentRow.Index).Value)
-        If n + Offset < 0 Or n + Offset >= StationIls.Length Then Exit Sub
-        Swap(StationIls(n), StationIls(n + Offset))
-        selDatagridStationRow = n + Offset
+        Dim n As Integer = MoveEntry(StationIls, CInt(dgvStationsNew(0, dgvStationsNew.CurrentRow.Index).Value), Offset)
+        If n < 0 Then Exit Sub
+        selDatagridStationRow = n
         FillStations34()
     End Sub
 

@@ -66,9 +66,7 @@ Partial Public Class fclsMain
     ''' </summary>
     Private Sub btnDeleteStrings_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDeleteStrings.Click
         If dgvText.CurrentCell Is Nothing Then Exit Sub
-        Dim Texts As New List(Of String)(StringText)
-        Texts.RemoveAt(dgvText.CurrentCell.RowIndex)
-        StringText = Texts.ToArray()
+        RemoveAt(StringText, dgvText.CurrentCell.RowIndex)
         FillTextStrings()
     End Sub
 
@@ -401,9 +399,7 @@ Partial Public Class fclsMain
     ''' </summary>
     Private Sub btnDeleteObjString_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDeleteObjString.Click
         If dgvObjText.CurrentCell Is Nothing Then Exit Sub
-        Dim Texts As New List(Of String)(ObjectsText)
-        Texts.RemoveAt(dgvObjText.CurrentCell.RowIndex)
-        ObjectsText = Texts.ToArray()
+        RemoveAt(ObjectsText, dgvObjText.CurrentCell.RowIndex)
         NeedToSave = True
         FillObjStrings()
     End Sub

@@ -333,19 +333,15 @@ Partial Public Class fclsMain
     ''' </summary>
     Private Sub MoveTePlane(ByVal intStep As Integer)
         If dgvTePlanes.CurrentCell Is Nothing Then Exit Sub
-        Dim intFrom As Integer = dgvTePlanes.CurrentCell.RowIndex
-        Dim intTo As Integer = intFrom + intStep
-        If intTo < 0 Or intTo >= TePlanes.Length Then Exit Sub
-        Swap(TePlanes(intFrom), TePlanes(intTo))
+        Dim intTo As Integer = MoveEntry(TePlanes, dgvTePlanes.CurrentCell.RowIndex, intStep)
+        If intTo < 0 Then Exit Sub
         FillTePlanes()
         dgvTePlanes.CurrentCell = dgvTePlanes(0, intTo)
     End Sub
 
     Private Sub btnDeleteTePlane_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDeleteTePlane.Click, ToolStripMenuItem10.Click
         If dgvTePlanes.CurrentCell Is Nothing Then Exit Sub
-        Dim Planes As New List(Of BMSUtils.F4Structs.TePlanes)(TePlanes)
-        Planes.RemoveAt(dgvTePlanes.CurrentCell.RowIndex)
-        TePlanes = Planes.ToArray()
+        RemoveAt(TePlanes, dgvTePlanes.CurrentCell.RowIndex)
         FillTePlanes()
     End Sub
 

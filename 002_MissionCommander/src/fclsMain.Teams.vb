@@ -533,10 +533,10 @@ Partial Public Class fclsMain
     ''' Removes team Nr and renumbers the teams after it (see DeleteTeam).
     ''' </summary>
     Private Sub RemoveTeam(ByVal Nr As Integer)
-        TeamTable = TeamTable.Where(Function(t, i) i <> Nr).ToArray()
-        airTaskingManagers = airTaskingManagers.Where(Function(m, i) i <> Nr).ToArray()
-        groundTaskingManagers = groundTaskingManagers.Where(Function(m, i) i <> Nr).ToArray()
-        navalTaskingManagers = navalTaskingManagers.Where(Function(m, i) i <> Nr).ToArray()
+        RemoveAt(TeamTable, Nr)
+        RemoveAt(airTaskingManagers, Nr)
+        RemoveAt(groundTaskingManagers, Nr)
+        RemoveAt(navalTaskingManagers, Nr)
         For Each t As Team In TeamTable
             If t.who > Nr Then t.who -= 1
             If t.cteam > Nr Then t.cteam -= 1 Else If t.cteam = Nr Then t.cteam = t.who

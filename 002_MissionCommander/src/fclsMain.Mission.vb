@@ -591,25 +591,11 @@ Partial Public Class fclsMain
 #Region "Objective strings"
 
     ''' <summary>
-    ''' Writes ObjectsText to the campaign's objects.wch, one text after the other, and their
-    ''' offsets to objects.idx: the count (UInt16), then the start of each text and the end of the
-    ''' last (UInt16 each). ObjectsIndex gets the new offsets.
+    ''' Writes ObjectsText to the campaign's objects.wch and objects.idx (see WriteStringFiles);
+    ''' ObjectsIndex gets the new offsets.
     ''' </summary>
     Public Sub SaveObjStrings()
-        Dim Wch As New MemoryStream
-        Dim Idx As New MemoryStream
-        ReDim ObjectsIndex(ObjectsText.Length)
-        Idx.Write(BitConverter.GetBytes(CUShort(ObjectsText.Length)), 0, 2)
-        For i As Integer = 0 To ObjectsText.Length - 1
-            ObjectsIndex(i) = CUShort(Wch.Length)
-            Idx.Write(BitConverter.GetBytes(ObjectsIndex(i)), 0, 2)
-            Dim b As Byte() = System.Text.Encoding.Default.GetBytes(If(ObjectsText(i), ""))
-            Wch.Write(b, 0, b.Length)
-        Next
-        ObjectsIndex(ObjectsText.Length) = CUShort(Wch.Length)
-        Idx.Write(BitConverter.GetBytes(ObjectsIndex(ObjectsText.Length)), 0, 2)
-        File.WriteAllBytes(campaigndir & "objects.idx", Idx.ToArray())
-        File.WriteAllBytes(campaigndir & "objects.wch", Wch.ToArray())
+        WriteStringFiles(campaigndir & "objects", ObjectsText, ObjectsIndex)
         NeedToSave = False
     End Sub
 

@@ -185,6 +185,33 @@ Partial Public Class fclsMain
     End Sub
 
     ''' <summary>
+    ''' Writes Texts to strBase.wch, one after the other, and their offsets to strBase.idx in the
+    ''' layout ReadStringFiles reads; Index gets the offsets.
+    ''' </summary>
+    Private Shared Sub WriteStringFiles(ByVal strBase As String, ByVal Texts As String(), ByRef Index As UInt16())
+        Dim Wch As Byte() = GetWch(Texts, Index)
+        Dim Idx As New MemoryStream
+        Idx.Write(BitConverter.GetBytes(CUShort(Texts.Length)), 0, 2)
+        For Each Offset As UInt16 In Index
+            Idx.Write(BitConverter.GetBytes(Offset), 0, 2)
+        Next
+        File.WriteAllBytes(strBase & ".idx", Idx.ToArray())
+        File.WriteAllBytes(strBase & ".wch", Wch)
+    End Sub
+
+    ''' <summary>
+    ''' The .wch data of Texts, one after the other; Index gets the start of each text and the end
+    ''' of the last.
+    ''' </summary>
+    Private Shared Function GetWch(ByVal Texts As String(), ByRef Index As UInt16()) As Byte()
+        ReDim Index(Texts.Length)
+        For i As Integer = 0 To Texts.Length - 1
+            Index(i + 1) = CUShort(Index(i) + System.Text.Encoding.Default.GetByteCount(If(Texts(i), "")))
+        Next
+        Return System.Text.Encoding.Default.GetBytes(String.Concat(Texts))
+    End Function
+
+    ''' <summary>
     ''' The texts of a .wch file: text i runs from Index(i) to Index(i + 1), cut at the end of the
     ''' data (an index set by hand may point past it).
     ''' </summary>
@@ -199,25 +226,11 @@ Partial Public Class fclsMain
     End Function
 
     ''' <summary>
-    ''' Writes StringText to the campaign's strings.wch, one text after the other, and their
-    ''' offsets to strings.idx: the count (UInt16), then the start of each text and the end of
-    ''' the last (UInt16 each). StringIndex gets the new offsets.
+    ''' Writes StringText to the campaign's strings.wch and strings.idx (see WriteStringFiles);
+    ''' StringIndex gets the new offsets.
     ''' </summary>
     Public Sub SaveTextStrings()
-        Dim Wch As New MemoryStream
-        Dim Idx As New MemoryStream
-        ReDim StringIndex(StringText.Length)
-        Idx.Write(BitConverter.GetBytes(CUShort(StringText.Length)), 0, 2)
-        For i As Integer = 0 To StringText.Length
-            If i > 0 Then
-                Dim b As Byte() = System.Text.Encoding.Default.GetBytes(If(StringText(i - 1), ""))
-                Wch.Write(b, 0, b.Length)
-            End If
-            StringIndex(i) = CUShort(Wch.Length)
-            Idx.Write(BitConverter.GetBytes(StringIndex(i)), 0, 2)
-        Next
-        File.WriteAllBytes(campaigndir & "strings.idx", Idx.ToArray())
-        File.WriteAllBytes(campaigndir & "strings.wch", Wch.ToArray())
+        WriteStringFiles(campaigndir & "strings", StringText, StringIndex)
     End Sub
 
     ''' <summary>
@@ -305,7 +318,7 @@ Partial Public Class fclsMain
     ''' dgvObjTextIndex, as Save would write it.
     ''' </summary>
     Private Sub FillObjStrings()
-        GetObjStringsWch()
+        GetWch(ObjectsText, ObjectsIndex)
         dgvObjText.Rows.Clear()
         For i As Integer = 0 To ObjectsText.Length - 1
             dgvObjText.Rows.Add(i, ObjectsText(i))
@@ -439,7 +452,7 @@ Partial Public Class fclsMain
         Dim Nr As Integer = dgvObjTextIndex.HitTest(e.X, e.Y).RowIndex
         If Nr < 0 Or Nr >= ObjectsText.Length Then Exit Sub
         Using frm As New fclsObjStringIdx
-            frm.ObjectsWch = GetObjStringsWch()
+            frm.ObjectsWch = GetWch(ObjectsText, ObjectsIndex)
             frm.Nr = Nr
             frm.Idx = ObjectsIndex(Nr)
             frm.PrevIdx = If(Nr > 0, ObjectsIndex(Nr - 1), 0)
@@ -455,7 +468,7 @@ Partial Public Class fclsMain
     ''' by the same amount) and takes the texts again at those starts from the list being edited.
     ''' </summary>
     Private Sub SetObjStringIdx(ByVal Nr As Integer, ByVal intIdx As Integer, ByVal blnShift As Boolean)
-        Dim Wch As Byte() = GetObjStringsWch()
+        Dim Wch As Byte() = GetWch(ObjectsText, ObjectsIndex)
         Dim intDiff As Integer = intIdx - ObjectsIndex(Nr)
         ObjectsIndex(Nr) = CUShort(intIdx)
         If blnShift Then
@@ -467,18 +480,6 @@ Partial Public Class fclsMain
         NeedToSave = True
         FillObjStrings()
     End Sub
-
-    ''' <summary>
-    ''' The .wch data of the list being edited, its texts one after the other; ObjectsIndex gets the
-    ''' start of each text and the end of the last, as SaveObjStrings writes them.
-    ''' </summary>
-    Private Function GetObjStringsWch() As Byte()
-        ReDim ObjectsIndex(ObjectsText.Length)
-        For i As Integer = 0 To ObjectsText.Length - 1
-            ObjectsIndex(i + 1) = CUShort(ObjectsIndex(i) + System.Text.Encoding.Default.GetByteCount(If(ObjectsText(i), "")))
-        Next
-        Return System.Text.Encoding.Default.GetBytes(String.Concat(ObjectsText))
-    End Function
 
 #End Region
 

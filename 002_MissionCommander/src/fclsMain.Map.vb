@@ -353,10 +353,10 @@ Partial Public Class fclsMain
     ''' Whether the filters let objective i be drawn: its kind and its state.
     ''' </summary>
     Public Function ObjectiveOnMap(ByVal i As Integer) As Boolean
-        Dim Ct As Integer = ObjectiveTable(i).entityType - 100
-        If Ct < 0 Or Ct >= classTableEntries.Length Then Return False
-        Dim ObjType As Integer = classTableEntries(Ct).vuClassData.classInfo_(2)
-        Return ObjectiveShown(ObjType, classTableEntries(Ct).vuClassData.classInfo_(3)) AndAlso ObjectiveStateShown(i, ObjType)
+        Dim Ct As Integer = ObjClassEntry(i)
+        If Ct = -1 Then Return False
+        Dim ObjType As Integer = classTableEntries(Ct).vuClassData.classInfo_(VU_TYPE)
+        Return ObjectiveShown(ObjType, classTableEntries(Ct).vuClassData.classInfo_(VU_STYPE)) AndAlso ObjectiveStateShown(i, ObjType)
     End Function
 
     ''' <summary>

@@ -473,11 +473,7 @@ Partial Public Class fclsMain
         Dim Found As New List(Of Integer)
         For i As Integer = 0 To ObjectiveTable.Length - 1
             If ObjectiveTable(i).x >= LowX And ObjectiveTable(i).x <= HighX And ObjectiveTable(i).y >= LowY And ObjectiveTable(i).y <= HighY Then
-                Dim Ct As Integer = ObjClassEntry(i)
-                If Ct = -1 Then Continue For
-                Dim ObjType As Integer = classTableEntries(Ct).vuClassData.classInfo_(VU_TYPE)
-                If Not ObjectiveShown(ObjType, classTableEntries(Ct).vuClassData.classInfo_(VU_STYPE)) OrElse Not ObjectiveStateShown(i, ObjType) Then Continue For
-                If Not IsCarrierObjective(i) Then Found.Add(i)
+                If ObjectiveOnMap(i) AndAlso Not IsCarrierObjective(i) Then Found.Add(i)
             End If
         Next
         Return Found

@@ -554,9 +554,10 @@ Partial Public Class fclsMain
     Public Function ValidAcCheck(ByVal UnitNr As Integer) As Boolean
         If ValidPlanes.Length = 0 Then ValidPlanes = ReadValidAc(ValidAcFile)
         If ValidPlanes.Length = 0 Then Return True
+        Dim Vehicle As Short = UnitDataEntries(UnitNr).VehicleType(0)
         For ct As Integer = 0 To classTableEntries.Length - 1
             Dim c As Byte() = classTableEntries(ct).vuClassData.classInfo_
-            If c(1) = 6 AndAlso UnitDataEntries(classTableEntries(ct).dataType).VehicleType(0) = UnitDataEntries(UnitNr).VehicleType(0) Then
+            If c(1) = 6 AndAlso UnitDataEntries(classTableEntries(ct).dataType).VehicleType(0) = Vehicle Then
                 For i As Integer = 0 To ValidPlanes.Length - 1
                     If ValidPlanes(i).ClassInfo.Take(5).SequenceEqual(c.Take(5)) Then Return True
                 Next

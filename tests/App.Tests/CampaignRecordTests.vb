@@ -9,13 +9,6 @@ Public Class CampaignRecordTests
     Private ReadOnly W As New CreateByteArray()
     Private ReadOnly R As New ReadByteArray()
 
-    Private Shared Function Id(ByVal num As UInteger, ByVal creator As UInteger) As F4Structs.VU_ID
-        Dim v As New F4Structs.VU_ID
-        v.num_ = num
-        v.creator_ = creator
-        Return v
-    End Function
-
     ''' <summary>
     ''' Gives the unit part fields that are not zero, and two waypoints: one with a target and a
     ''' departure time, one with the designated targets.

@@ -23,13 +23,9 @@ Public Class CampaignTabsTests
         Directory.Delete(m_Root, True)
     End Sub
 
-    Private Shared Function Ctl(Of T)(ByVal frm As Form, ByVal name As String) As T
-        Return CType(frm.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frm), T)
-    End Function
-
     ''' <summary>Calls the handler name of frm as the control sender (by name) raises it.</summary>
     Private Shared Sub Handler(ByVal frm As fclsMain, ByVal name As String, ByVal sender As String, ByVal e As EventArgs)
-        GetType(fclsMain).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, {Ctl(Of Object)(frm, sender), e})
+        Run(frm, name, Ctl(Of Object)(frm, sender), e)
     End Sub
 
     ''' <summary>frm (a new one when Nothing) with the install's database loaded and strFile open.</summary>

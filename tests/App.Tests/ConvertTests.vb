@@ -17,13 +17,6 @@ Imports BMSUtils.F4Structs
 ''' </summary>
 Public Class ConvertTests
 
-    Private Shared Function Cls(ByVal info As Byte(), ByVal dataType As Integer) As Falcon4EntityClassType
-        Dim c As New Falcon4EntityClassType
-        c.vuClassData.classInfo_ = info
-        c.dataType = dataType
-        Return c
-    End Function
-
     Private Shared Function UnitData(ByVal ct As Short, ByVal name As String, ByVal vehCt As Short) As UnitClassDataType
         Dim u As New UnitClassDataType
         u.Index = ct
@@ -56,8 +49,8 @@ Public Class ConvertTests
     ''' </summary>
     Private Shared Function NewMain(Optional ByVal frm As fclsMain = Nothing) As fclsMain
         If frm Is Nothing Then frm = New fclsMain
-        frm.prevClassTableEntries = {Cls({0, 0, 0, 0}, 0), Cls({2, 6, 3, 0}, 0), Cls({2, 6, 1, 0}, 1), Cls({2, 1, 1, 0}, 0),
-                                     Cls({3, 6, 1, 0}, 2), Cls({4, 6, 1, 0}, 3), Cls({3, 4, 1, 0}, 0)}
+        frm.prevClassTableEntries = {ClassEntry({0, 0, 0, 0}, 0), ClassEntry({2, 6, 3, 0}, 0), ClassEntry({2, 6, 1, 0}, 1), ClassEntry({2, 1, 1, 0}, 0),
+                                     ClassEntry({3, 6, 1, 0}, 2), ClassEntry({4, 6, 1, 0}, 3), ClassEntry({3, 4, 1, 0}, 0)}
         frm.prevUnitDataEntries = {UnitData(1, "F-16C Sq", 3), UnitData(2, "F-16C Fl", 3), UnitData(4, "Armor Bn", 0), UnitData(5, "Naval Group", 0)}
         frm.prevVehicleDataEntries = {Veh("F-16C")}
         frm.prevWeaponDataEntries = {Wpn(""), Wpn("AIM-9M"), Wpn("Mk-82")}
@@ -65,8 +58,8 @@ Public Class ConvertTests
         o.Name = "Airbase".ToCharArray()
         frm.prevObjectDataEntries = {o}
 
-        frm.classTableEntries = {Cls({0, 0, 0, 0}, 0), Cls({2, 1, 1, 0}, 0), Cls({2, 6, 3, 0}, 0), Cls({2, 6, 1, 0}, 1), Cls({2, 1, 1, 0}, 1),
-                                 Cls({2, 6, 3, 0}, 2), Cls({3, 6, 1, 0}, 3), Cls({4, 6, 1, 0}, 4), Cls({3, 4, 1, 0}, 0)}
+        frm.classTableEntries = {ClassEntry({0, 0, 0, 0}, 0), ClassEntry({2, 1, 1, 0}, 0), ClassEntry({2, 6, 3, 0}, 0), ClassEntry({2, 6, 1, 0}, 1), ClassEntry({2, 1, 1, 0}, 1),
+                                 ClassEntry({2, 6, 3, 0}, 2), ClassEntry({3, 6, 1, 0}, 3), ClassEntry({4, 6, 1, 0}, 4), ClassEntry({3, 4, 1, 0}, 0)}
         frm.UnitDataEntries = {UnitData(2, "F-16CM Sq", 1), UnitData(3, "F-16CM Fl", 1), UnitData(5, "F-16C Sq", 4),
                                UnitData(6, "Armor Bn", 0), UnitData(7, "Naval Group", 0)}
         frm.VehicleDataEntries = {Veh("F-16CM"), Veh("F-16C")}
@@ -104,7 +97,7 @@ Public Class ConvertTests
     Public Sub StoredList_WrittenAnswerIsReadBackByLoadConv()
         Using frm As fclsMain = NewMain()
             Dim args As Object() = {frm.arrAcConv, "Aircraft", "F-16C", "F-16CM"}
-            GetType(fclsMain).GetMethod("StoreConv", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, args)
+            Run(frm, "StoreConv", args)
             Assert.True(File.Exists(frm.ConvPath & "Korea\Aircraft.txt"))
             frm.arrAcConv = {}
             frm.LoadConvAc()
@@ -168,8 +161,8 @@ Public Class ConvertTests
             AddHandler tm.Tick, Sub()
                                     For Each dlg As T In Application.OpenForms.OfType(Of T)().Where(Function(f) f.Visible).ToArray()
                                         If look IsNot Nothing Then look(dlg)
-                                        CType(dlg.Controls.Find("chbAlways", True)(0), CheckBox).Checked = False
-                                        CType(dlg.Controls.Find(strButton, True)(0), Button).PerformClick()
+                                        Ctl(Of CheckBox)(dlg, "chbAlways").Checked = False
+                                        Ctl(Of Button)(dlg, strButton).PerformClick()
                                     Next
                                 End Sub
             tm.Start()
@@ -366,7 +359,7 @@ Public Class ConvertTests
                           Dim shown As String = Nothing
                           Dim ok As Boolean
                           AnswerDialogs(Of fclsSelectObj)("btnApply", Sub() ok = frm.TransObj(),
-                                                           Sub(dlg) shown = CStr(CType(dlg.Controls.Find("dgvObjectives", True)(0), DataGridView)(2, 0).Value))
+                                                           Sub(dlg) shown = CStr(Ctl(Of DataGridView)(dlg, "dgvObjectives")(2, 0).Value))
                           Assert.True(ok)
                           Assert.Equal("Airbase", shown)
                           Assert.Equal(108, CInt(obj.entityType))
@@ -409,7 +402,7 @@ Public Class ConvertTests
 
             Using frm As fclsMain = InstallMain(FakeInstall.Program.ProgramPathOf(cur))
                 frm.prevObjectdir = p & "\Data\terrdata\objects\"
-                GetType(fclsMain).GetMethod("PrevLoadDatabase", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, Nothing)
+                Run(frm, "PrevLoadDatabase")
                 Dim ok As Boolean
                 CloseMessages(Sub() ok = frm.PrevLoadMission(p & "\Data\Campaign\Save\" & FakeInstall.TeMission.FILE_NAME))
                 Assert.True(ok)

@@ -6,13 +6,6 @@ Imports BMSUtils.F4Structs
 ''' </summary>
 Public Class F4StructsTests
 
-    Private Shared Function Id(ByVal num As UInteger, ByVal creator As UInteger) As VU_ID
-        Dim v As New VU_ID
-        v.num_ = num
-        v.creator_ = creator
-        Return v
-    End Function
-
     <Fact>
     Public Sub VuIdIsSameEntityOnlyWhenNumAndCreatorMatch()
         Assert.True(Id(123, 4) = Id(123, 4))

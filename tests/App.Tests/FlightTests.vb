@@ -13,12 +13,6 @@ Public Class FlightTests
 
     Private Const VER As Integer = 109
 
-    Private Shared Function Id(ByVal num As UInteger) As VU_ID
-        Dim v As New VU_ID
-        v.num_ = num
-        Return v
-    End Function
-
     Private Shared Function Wpt(ByVal arrive As UInteger, ByVal flags As Integer) As BMSUtils.Waypoint
         Dim w As New BMSUtils.Waypoint(New Byte(200) {}, 0, VER)
         w.Arrive = arrive
@@ -179,8 +173,8 @@ Public Class FlightTests
         main.PackageTable = {NewPackage(10, 7, 1, 2)}
 
         Using frm As New fclsSelection
-            GetType(fclsSelection).GetMethod("FillNodes", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, Nothing)
-            Dim tree As TreeView = CType(frm.Controls.Find("tvwSelection", True)(0), TreeView)
+            Run(frm, "FillNodes")
+            Dim tree As TreeView = Ctl(Of TreeView)(frm, "tvwSelection")
             Dim country As TreeNode = tree.Nodes.Cast(Of TreeNode)().Single()
             Dim pack As TreeNode = country.Nodes.Cast(Of TreeNode)().Single()
             Assert.Equal("", country.Name)
@@ -206,8 +200,8 @@ Public Class FlightTests
         Dim frm As New fclsWaypoints With {.Waypoints = wpts, .SelWpt = 1, .FileVer = VER}
         frm.Show()
         ' Minutes are the field numArrive edits first: 02:00 becomes 02:40.
-        CType(FormControl(frm, "numArrive"), NumericUpDown).Value = 40
-        CType(FormControl(frm, "btnApply"), Button).PerformClick()
+        Ctl(Of NumericUpDown)(frm, "numArrive").Value = 40
+        Ctl(Of Button)(frm, "btnApply").PerformClick()
         Assert.True(frm.IsDisposed)
         Assert.Equal(9600000UI, wpts(1).Arrive)
         Assert.Equal(0, wpts(1).Flags)
@@ -246,20 +240,20 @@ Public Class FlightTests
                                             For Each Fed As fclsFed In Application.OpenForms.OfType(Of fclsFed)().Where(Function(f) f.Visible AndAlso f.Enabled).ToArray()
                                                 tm.Stop()
                                                 FedTitle = Fed.Text
-                                                CType(Fed.Controls.Find("chbTiles", True)(0), CheckBox).Checked = False
-                                                Dim dgv As DataGridView = CType(Fed.Controls.Find("dgvFed", True)(0), DataGridView)
+                                                Ctl(Of CheckBox)(Fed, "chbTiles").Checked = False
+                                                Dim dgv As DataGridView = Ctl(Of DataGridView)(Fed, "dgvFed")
                                                 dgv.Rows(0).Selected = True
-                                                Dim cms As ContextMenuStrip = CType(GetType(fclsFed).GetProperty("cmsFed", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Fed), ContextMenuStrip)
+                                                Dim cms As ContextMenuStrip = Ctl(Of ContextMenuStrip)(Fed, "cmsFed")
                                                 Dim Item As ToolStripItem = cms.Items.Cast(Of ToolStripItem)().First(Function(it) it.Text = "Set as Target")
-                                                GetType(fclsFed).GetMethod("cmsFed_ItemClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Fed, New Object() {cms, New ToolStripItemClickedEventArgs(Item)})
-                                                CType(Fed.Controls.Find("btnApply", True)(0), Button).PerformClick()
+                                                Run(Fed, "cmsFed_ItemClicked", cms, New ToolStripItemClickedEventArgs(Item))
+                                                Ctl(Of Button)(Fed, "btnApply").PerformClick()
                                             Next
                                         End Sub
                     tm.Start()
                     Dim Click As New DataGridViewCellMouseEventArgs(1, 2, 5, 5, New MouseEventArgs(MouseButtons.Right, 2, 0, 0, 0))
-                    GetType(fclsFlight).GetMethod("dgvSTPTs_CellMouseDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, New Object() {FormControl(frm, "dgvSTPTs"), Click})
+                    Run(frm, "dgvSTPTs_CellMouseDoubleClick", Ctl(Of DataGridView)(frm, "dgvSTPTs"), Click)
                 End Using
-                CType(FormControl(frm, "btnApply"), Button).PerformClick()
+                Ctl(Of Button)(frm, "btnApply").PerformClick()
             End Using
             Assert.StartsWith("Long Bridge", FedTitle)
             ' "Saved Ok" is answered.
@@ -299,12 +293,12 @@ Public Class FlightTests
         Try
             Using frm As New fclsAdvFltOptions With {.FltNr = 0, .thisFlight = f}
                 frm.Show()
-                Dim Box = Function(n As String) CType(FormControl(frm, n), TextBox)
+                Dim Box = Function(n As String) Ctl(Of TextBox)(frm, n)
                 Assert.Equal({"12/0", "12", "40", "41", "77/0", "0/3", "2"},
                              {"txtFlightId", "txtCampId", "txtDestX", "txtDestY", "txtTargetId", "txtCargoId", "txtLosses"}.Select(Function(n) Box(n).Text).ToArray())
                 Box("txtFlightId").Text = "13/1" : Box("txtCampId").Text = "4242" : Box("txtDestX").Text = "517" : Box("txtDestY").Text = "6"
                 Box("txtTargetId").Text = "78/2" : Box("txtCargoId").Text = "9/0" : Box("txtLosses").Text = "1"
-                CType(FormControl(frm, "btnApply"), Button).PerformClick()
+                Ctl(Of Button)(frm, "btnApply").PerformClick()
             End Using
         Finally
             MyForms.GetType().GetProperty("fclsMain").SetValue(MyForms, Nothing)
@@ -327,10 +321,10 @@ Public Class FlightTests
         Try
             Using frm As New fclsAdvFltOptions With {.FltNr = 0, .thisFlight = f}
                 frm.Show()
-                Dim Box = Function(n As String) CType(FormControl(frm, n), TextBox)
+                Dim Box = Function(n As String) Ctl(Of TextBox)(frm, n)
                 Box("txtFlightId").Text = "1x/0" : Box("txtDestX").Text = "70000" : Box("txtDestY").Text = "4x6"
                 Box("txtTargetId").Text = "abc" : Box("txtCargoId").Text = "99999999999/1" : Box("txtLosses").Text = "300"
-                CType(FormControl(frm, "btnApply"), Button).PerformClick()
+                Ctl(Of Button)(frm, "btnApply").PerformClick()
             End Using
         Finally
             MyForms.GetType().GetProperty("fclsMain").SetValue(MyForms, Nothing)
@@ -349,8 +343,4 @@ Public Class FlightTests
         main.LoadTheaterData()
         main.OpenMission(main.campaigndir & FakeInstall.TeMission.FILE_NAME)
     End Sub
-
-    Private Shared Function FormControl(frm As Form, name As String) As Control
-        Return CType(frm.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(frm), Control)
-    End Function
 End Class

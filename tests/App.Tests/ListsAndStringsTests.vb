@@ -14,20 +14,6 @@ Public Class ListsAndStringsTests
         Directory.CreateDirectory(m_Dir)
     End Sub
 
-    ''' <summary>
-    ''' Runs a private member of the main window.
-    ''' </summary>
-    Private Shared Function Run(ByVal f As fclsMain, ByVal Name As String, ParamArray Args As Object()) As Object
-        Return GetType(fclsMain).GetMethod(Name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(f, Args)
-    End Function
-
-    ''' <summary>
-    ''' A designer control of the main window (Friend, so reached by reflection).
-    ''' </summary>
-    Private Shared Function Ctl(Of T As Control)(ByVal f As fclsMain, ByVal Name As String) As T
-        Return CType(GetType(fclsMain).GetProperty(Name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(f, Nothing), T)
-    End Function
-
     <Fact>
     Public Sub FrequencyRules_RangeRasterAndReserved()
         Using f As New fclsMain
@@ -148,7 +134,7 @@ Public Class ListsAndStringsTests
             Run(f, "LoadMissionData", m_Dir & "md.xml")
             Run(f, "SaveMissionData", m_Dir & "md2.xml")
             Assert.True(CBool(Run(f, "ReadMissionData", m_Dir & "md2.xml")))
-            Dim Data As fclsMain.MissionDataTeams() = CType(GetType(fclsMain).GetField("arrMissionData", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f), fclsMain.MissionDataTeams())
+            Dim Data As fclsMain.MissionDataTeams() = Fld(Of fclsMain.MissionDataTeams())(f, "arrMissionData")
             Dim i As Integer = BMSUtils.CampLib.AmisInteger("AMIS_BARCAP", 36, 21278)
             Assert.Equal({30, 120}, {CInt(Data(8).MissionData(i).loiterTime), CInt(Data(8).MissionData(i).holdingTime)})
             Assert.Equal("0x5", Data(8).MissionData(i).flags)
@@ -156,7 +142,7 @@ Public Class ListsAndStringsTests
             GetType(fclsMain).GetField("MissionDataFile", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, m_Dir & "md2.xml")
             Run(f, "btnMissionDataCopyAll_Click", Nothing, EventArgs.Empty)
             Run(f, "ReadMissionData", m_Dir & "md2.xml")
-            Data = CType(GetType(fclsMain).GetField("arrMissionData", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f), fclsMain.MissionDataTeams())
+            Data = Fld(Of fclsMain.MissionDataTeams())(f, "arrMissionData")
             Assert.True(Data(3).TeamIncluded)
             Assert.Equal(120, CInt(Data(3).MissionData(i).holdingTime))
         End Using
@@ -345,8 +331,8 @@ Public Class ListsAndStringsTests
             Using tm As New Timer With {.Interval = 100}
                 AddHandler tm.Tick, Sub()
                                         For Each dlg As fclsObjStringIdx In Application.OpenForms.OfType(Of fclsObjStringIdx)().Where(Function(d) d.Visible).ToArray()
-                                            strShown = dlg.Controls.Find("lblText", True)(0).Text
-                                            CType(dlg.Controls.Find("btnApply", True)(0), Button).PerformClick()
+                                            strShown = Ctl(Of Label)(dlg, "lblText").Text
+                                            Ctl(Of Button)(dlg, "btnApply").PerformClick()
                                         Next
                                     End Sub
                 tm.Start()

@@ -10,14 +10,6 @@ Imports MissionCommander
 Public Class MapTests
 
     ''' <summary>
-    ''' A designer control of the main window (Friend, so reached by reflection).
-    ''' </summary>
-    Private Shared Function Ctl(Of T As Control)(ByVal f As fclsMain, ByVal Name As String) As T
-        Dim p As PropertyInfo = GetType(fclsMain).GetProperty(Name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
-        Return CType(p.GetValue(f, Nothing), T)
-    End Function
-
-    ''' <summary>
     ''' An objective record at km (X, Y), its other fields empty.
     ''' </summary>
     Private Shared Function ObjAt(ByVal X As Integer, ByVal Y As Integer) As Objective
@@ -213,7 +205,7 @@ Public Class MapTests
             Assert.NotEqual(Red, f.GetObjCurrentOwner(f.ObjectiveTable(City).id))
 
             ' The button's handler (PerformClick needs a shown window).
-            Dim OwnerMode = Sub() GetType(fclsMain).GetMethod("btnSetOwnerMode_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, New Object() {Nothing, EventArgs.Empty})
+            Dim OwnerMode = Sub() Run(f, "btnSetOwnerMode_Click", Nothing, EventArgs.Empty)
             Ctl(Of ComboBox)(f, "cboSetOwner").Text = "Red"
             OwnerMode()
             Ctl(Of CheckBox)(f, "chbAllObjectives").Checked = False
@@ -264,7 +256,7 @@ Public Class MapTests
             Using tm As New Timer With {.Interval = 100}
                 AddHandler tm.Tick, Sub()
                                         For Each dlg As fclsObjLinks In Application.OpenForms.OfType(Of fclsObjLinks)().Where(Function(d) d.Visible).ToArray()
-                                            CType(dlg.Controls.Find("btnApply", True)(0), Button).PerformClick()
+                                            Ctl(Of Button)(dlg, "btnApply").PerformClick()
                                         Next
                                     End Sub
                 tm.Start()
@@ -302,8 +294,7 @@ Public Class MapTests
             Root = OpenStandIn(f)
             Dim h As IntPtr = f.Handle
             Dim e As New System.ComponentModel.DoWorkEventArgs(Nothing)
-            Dim DoWork As MethodInfo = GetType(fclsMain).GetMethod("bgwGetHighElv_DoWork", BindingFlags.Instance Or BindingFlags.NonPublic)
-            CloseMessages(Sub() DoWork.Invoke(f, New Object() {Nothing, e}))
+            CloseMessages(Sub() Run(f, "bgwGetHighElv_DoWork", Nothing, e))
             Assert.Equal(New Point(143, 1023), e.Result)
         End Using
         Directory.Delete(Root, True)

@@ -163,7 +163,7 @@ Public Class ObjectiveTests
         Assert.Equal(CByte(90), f.ObjectiveTable(1).priority)
         Assert.Equal(CByte(0), f.ObjectiveTable(2).priority)
 
-        CType(f.Controls.Find("chbCity", True)(0), CheckBox).Checked = True
+        Ctl(Of CheckBox)(f, "chbCity").Checked = True
         f.SetPrioSelArea(0, 0, 100, 100, 70)
         Assert.Equal(CByte(70), f.ObjectiveTable(2).priority)
     End Sub
@@ -297,11 +297,10 @@ Public Class ObjectiveTests
         Try
             Using main As New fclsMain
                 OpenStandIn(main, strRoot)
-                Dim dgv As DataGridView = CType(main.Controls.Find("dgvObjectives", True)(0), DataGridView)
+                Dim dgv As DataGridView = Ctl(Of DataGridView)(main, "dgvObjectives")
                 dgv.CurrentCell = dgv(0, 2)
-                Dim Move As MethodInfo = GetType(fclsMain).GetMethod("btnObjMove_Click", BindingFlags.NonPublic Or BindingFlags.Instance)
                 For Each strButton As String In {"btnObjTop", "btnObjDown", "btnObjBottom", "btnObjUp"}
-                    Move.Invoke(main, New Object() {main.Controls.Find(strButton, True)(0), EventArgs.Empty})
+                    Run(main, "btnObjMove_Click", Ctl(Of Button)(main, strButton), EventArgs.Empty)
                 Next
                 Using Reopened As fclsMain = SaveAndReopen(main, main.campaigndir & "moved.tac")
                     Assert.Equal(New UInteger() {4, 5, 7, 6, 8}, Reopened.ObjectiveTable.Select(Function(o) o.id.num_).ToArray())
@@ -330,8 +329,8 @@ Public Class ObjectiveTests
                 frm.Nr = 2
                 frm.ID = main.ObjectiveTable(2).id
                 frm.Show()
-                CType(frm.Controls.Find("btnDelAllLinks", True)(0), Button).PerformClick()
-                CType(frm.Controls.Find("btnApply", True)(0), Button).PerformClick()
+                Ctl(Of Button)(frm, "btnDelAllLinks").PerformClick()
+                Ctl(Of Button)(frm, "btnApply").PerformClick()
             End Using
             Using Reopened As fclsMain = SaveAndReopen(main, main.campaigndir & "unlinked.tac")
                 For Each Obj As Objective In Reopened.ObjectiveTable
@@ -376,19 +375,19 @@ Public Class ObjectiveTests
                 frm.ObjectiveX = Obj.x
                 frm.ObjectiveY = Obj.y
                 ' Without the tiles, which need the game's DDS converter.
-                CType(frm.Controls.Find("chbTiles", True)(0), CheckBox).Checked = False
+                Ctl(Of CheckBox)(frm, "chbTiles").Checked = False
                 frm.Show()
-                Dim dgv As DataGridView = CType(frm.Controls.Find("dgvFed", True)(0), DataGridView)
+                Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvFed")
                 dgv.Rows(0).Selected = False
                 dgv.Rows(1).Selected = True
-                Dim cms As ContextMenuStrip = CType(GetType(fclsFed).GetProperty("cmsFed", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), ContextMenuStrip)
+                Dim cms As ContextMenuStrip = Ctl(Of ContextMenuStrip)(frm, "cmsFed")
                 Dim Item As ToolStripItem = cms.Items.Cast(Of ToolStripItem)().First(Function(it) it.Text = "Set Destroyed")
-                GetType(fclsFed).GetMethod("cmsFed_ItemClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, New Object() {cms, New ToolStripItemClickedEventArgs(Item)})
+                Run(frm, "cmsFed_ItemClicked", cms, New ToolStripItemClickedEventArgs(Item))
                 ' The runway, the first feature, passes its damage on: only to the hangar after it.
                 dgv.Rows(1).Selected = False
                 dgv.Rows(0).Selected = True
-                GetType(fclsFed).GetMethod("cmsFed_ItemClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, New Object() {cms, New ToolStripItemClickedEventArgs(Item)})
-                CType(frm.Controls.Find("btnApply", True)(0), Button).PerformClick()
+                Run(frm, "cmsFed_ItemClicked", cms, New ToolStripItemClickedEventArgs(Item))
+                Ctl(Of Button)(frm, "btnApply").PerformClick()
             End Using
 
             Assert.NotEqual(-1, main.CheckForObjDelta(Obj.id))

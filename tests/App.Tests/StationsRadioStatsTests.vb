@@ -21,14 +21,6 @@ Public Class StationsRadioStatsTests
         Directory.Delete(m_Root, True)
     End Sub
 
-    Private Shared Function Run(ByVal f As Object, ByVal Name As String, ParamArray Args As Object()) As Object
-        Return f.GetType().GetMethod(Name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(f, Args)
-    End Function
-
-    Private Shared Function Ctl(Of T As Control)(ByVal f As Form, ByVal Name As String) As T
-        Return CType(f.GetType().GetProperty(Name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(f, Nothing), T)
-    End Function
-
     ''' <summary>
     ''' Runs test on the default main form (the one the dialogs read) with the install's database
     ''' and its te_new.tac open; the later tests get a fresh one.
@@ -188,7 +180,7 @@ Public Class StationsRadioStatsTests
                                         Sub() Run(frm, "dgvMissions_DoubleClick", dgv, New MouseEventArgs(MouseButtons.Left, 2, Rect.X + 5, Rect.Y + Rect.Height \ 2, 0)))
                           Assert.Equal(Slot, Shown)
                           Assert.True(CBool(Run(frm, "ReadMissionData", fName)))
-                          Dim Data As fclsMain.MissionDataTeams() = CType(GetType(fclsMain).GetField("arrMissionData", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frm), fclsMain.MissionDataTeams())
+                          Dim Data As fclsMain.MissionDataTeams() = Fld(Of fclsMain.MissionDataTeams())(frm, "arrMissionData")
                           Assert.Equal({30, 15}, {CInt(Data(8).MissionData(Slot).loiterTime), CInt(Data(8).MissionData(Slot).misAltLowProfile)})
                       End Sub)
     End Sub
@@ -237,7 +229,7 @@ Public Class StationsRadioStatsTests
                                         End Sub,
                                         Sub() Run(frm, "dgvMissions_DoubleClick", dgv, New MouseEventArgs(MouseButtons.Left, 2, Rect.X + 5, Rect.Y + Rect.Height \ 2, 0)))
                           Assert.True(CBool(Run(frm, "ReadMissionData", fName)))
-                          Dim Data As fclsMain.MissionDataTeams() = CType(GetType(fclsMain).GetField("arrMissionData", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frm), fclsMain.MissionDataTeams())
+                          Dim Data As fclsMain.MissionDataTeams() = Fld(Of fclsMain.MissionDataTeams())(frm, "arrMissionData")
                           Assert.Equal({45, 0}, {CInt(Data(8).MissionData(Slot).loiterTime), CInt(Data(8).MissionData(0).loiterTime)})
                       End Sub)
     End Sub

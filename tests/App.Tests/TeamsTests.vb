@@ -9,11 +9,6 @@ Imports MissionCommander
 ''' </summary>
 Public Class TeamsTests
 
-    ''' <summary>A control of a form (the designer's Friend WithEvents property).</summary>
-    Private Shared Function Ctl(Of T)(ByVal frm As Form, ByVal name As String) As T
-        Return CType(frm.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frm), T)
-    End Function
-
     Private Shared Function NewTeam(ByVal nr As Integer, ByVal name As String, ByVal flag As Byte) As BMSUtils.Team
         Dim t As New BMSUtils.Team()
         t.id.num_ = CUInt(10 + nr)
@@ -141,7 +136,7 @@ Public Class TeamsTests
             Ctl(Of Label)(frm, "lblCurrTimeDay").Text = "2"
             Ctl(Of Label)(frm, "lblCurrTimeHour").Text = "06"
             AnswerDialog("")
-            GetType(fclsMain).GetMethod("ApplyCamp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, Nothing)
+            Run(frm, "ApplyCamp")
 
             Assert.Equal(CUInt(BMSUtils.CampLib.CampaignDay + 6 * BMSUtils.CampLib.CampaignHours), frm.CampaignTable(0).CurrentTime)
             Assert.Equal(3, CInt(frm.CampaignTable(0).DayZero))

@@ -42,14 +42,6 @@ Public Class TerrainToolTests
         Return a
     End Function
 
-    Private Shared Function Ctl(ByVal frm As Form, ByVal strName As String) As Control
-        Return frm.Controls.Find(strName, True)(0)
-    End Function
-
-    Private Shared Function CallPrivate(ByVal obj As Object, ByVal strName As String, ByVal ParamArray args() As Object) As Object
-        Return obj.GetType().GetMethod(strName, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(obj, args)
-    End Function
-
     ''' <summary>
     ''' The program's main form as the tool reaches it (fclsMain.X), set to the 32 km theater.
     ''' </summary>
@@ -110,7 +102,7 @@ Public Class TerrainToolTests
         ' The second area was added in the tool and has no soft rings yet (Nothing).
         Dim aFlat() As Flat = {Area(7, 500, {New Point(10, 21), New Point(11, 21)}, {New Point(12, 21)}),
                                Area(8, 100, {New Point(30, 41)}, Nothing)}
-        Assert.True(CBool(CallPrivate(frm, "ProcessFlattening", aFlat, strMap)))
+        Assert.True(CBool(Run(frm, "ProcessFlattening", aFlat, strMap)))
         ' A cell (X, Y) of the list is row Y - 1, column X of the height map.
         Assert.Equal(500S, HeightAt(strMap, 20, 10))
         Assert.Equal(500S, HeightAt(strMap, 20, 11))
@@ -130,7 +122,7 @@ Public Class TerrainToolTests
         saver.Dispose()
 
         Dim frm As fclsTerrainElevation = OpenTool(strFlat, strMap)
-        Dim dgv As DataGridView = CType(Ctl(frm, "dgvFlattening"), DataGridView)
+        Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvFlattening")
         Assert.Equal(2, dgv.Rows.Count)
         Assert.Equal(7, CInt(dgv.Item(1, 0).Value))
         Assert.Equal("Area 7", CStr(dgv.Item(2, 0).Value))
@@ -138,7 +130,7 @@ Public Class TerrainToolTests
         Assert.Equal(2, CInt(dgv.Item(4, 0).Value))
         Assert.Equal(1, CInt(dgv.Item(6, 0).Value))
         ' The open area is the one of the airbase the tool was started on.
-        Assert.Equal("420", Ctl(frm, "txtElevation").Text)
+        Assert.Equal("420", Ctl(Of TextBox)(frm, "txtElevation").Text)
         frm.Close()
         File.Delete(strFlat) : File.Delete(strMap)
     End Sub
@@ -151,21 +143,21 @@ Public Class TerrainToolTests
         saver.SaveFlatFile(strFlat, {Area(7, 420, {}, {})})
         saver.Dispose()
         Dim frm As fclsTerrainElevation = OpenTool(strFlat, strMap)
-        Dim dgv As DataGridView = CType(Ctl(frm, "dgvFlattening"), DataGridView)
-        Dim pic As Control = Ctl(frm, "picTerrainElevation")
+        Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvFlattening")
+        Dim pic As PictureBox = Ctl(Of PictureBox)(frm, "picTerrainElevation")
         Dim intMid As Integer = pic.Width \ 2
 
         For Each btn As MouseButtons In {MouseButtons.Left, MouseButtons.Left, MouseButtons.Right}
             Dim e As New MouseEventArgs(btn, 1, intMid, intMid, 0)
-            CallPrivate(frm, "picTerrainElevation_MouseClick", pic, e)
-            CallPrivate(frm, "picTerrainElevation_MouseUp", pic, e)
+            Run(frm, "picTerrainElevation_MouseClick", pic, e)
+            Run(frm, "picTerrainElevation_MouseUp", pic, e)
             ' A second click on the same cell does not add it twice.
             Assert.Equal(If(btn = MouseButtons.Left, 1, 0), CInt(dgv.Item(4, 0).Value))
         Next
         ' With Soft 1 chosen the cell goes to the area's first soft ring.
-        CType(Ctl(frm, "rbnSoft1"), RadioButton).Checked = True
-        CallPrivate(frm, "picTerrainElevation_MouseClick", pic, New MouseEventArgs(MouseButtons.Left, 1, intMid, intMid, 0))
-        CallPrivate(frm, "picTerrainElevation_MouseUp", pic, New MouseEventArgs(MouseButtons.Left, 1, intMid, intMid, 0))
+        Ctl(Of RadioButton)(frm, "rbnSoft1").Checked = True
+        Run(frm, "picTerrainElevation_MouseClick", pic, New MouseEventArgs(MouseButtons.Left, 1, intMid, intMid, 0))
+        Run(frm, "picTerrainElevation_MouseUp", pic, New MouseEventArgs(MouseButtons.Left, 1, intMid, intMid, 0))
         Assert.Equal(1, CInt(dgv.Item(6, 0).Value))
         Assert.Equal(0, CInt(dgv.Item(4, 0).Value))
         frm.Close()
@@ -180,8 +172,8 @@ Public Class TerrainToolTests
         saver.SaveFlatFile(strFlat, {Area(7, 420, {}, {})})
         saver.Dispose()
         Dim frm As fclsTerrainElevation = OpenTool(strFlat, strMap, NewObjective(8, 2, 5), NewObjective(9, 1, 20))
-        CType(Ctl(frm, "btnAirbaseList"), Button).PerformClick()
-        Dim dgv As DataGridView = CType(Ctl(frm, "dgvFlattening"), DataGridView)
+        Ctl(Of Button)(frm, "btnAirbaseList").PerformClick()
+        Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvFlattening")
         ' The airbase with an area keeps its one row; the city gets none.
         Assert.Equal(2, dgv.Rows.Count)
         Assert.Equal(9, CInt(dgv.Item(1, 1).Value))

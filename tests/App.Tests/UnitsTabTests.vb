@@ -18,19 +18,6 @@ Public Class UnitsTabTests
     Private Const CT_BRI As Integer = 4
     Private Const CT_TF As Integer = 5
 
-    Private Shared Function Id(ByVal num As UInteger) As VU_ID
-        Dim v As New VU_ID
-        v.num_ = num
-        Return v
-    End Function
-
-    Private Shared Function ClassEntry(ByVal info As Byte(), ByVal dataType As Integer) As Falcon4EntityClassType
-        Dim c As New Falcon4EntityClassType
-        c.vuClassData.classInfo_ = info
-        c.dataType = dataType
-        Return c
-    End Function
-
     ''' <summary>Unit data of class ct: slot 0 holds 3 elements, slot 1 holds 2 (flags per slot).</summary>
     Private Shared Function UnitEntry(ByVal ct As Short, ByVal name As String, ByVal flags As Byte) As UnitClassDataType
         Dim u As New UnitClassDataType
@@ -306,18 +293,17 @@ Public Class UnitsTabTests
             AddBat(frm, CT_BAT, 1, 1)
             AddBat(frm, CT_SAM, 1, 2)
             frm.CreateTaskForce(4, 1, 3, 1, 1)
-            Dim dgvUnits As DataGridView = CType(frm.Controls.Find("dgvUnits", True)(0), DataGridView)
-            Dim setFilter As MethodInfo = GetType(fclsMain).GetMethod("SetUnitFilter", BindingFlags.NonPublic Or BindingFlags.Instance)
+            Dim dgvUnits As DataGridView = Ctl(Of DataGridView)(frm, "dgvUnits")
 
-            setFilter.Invoke(frm, New Object() {"Battalions"})
+            Run(frm, "SetUnitFilter", "Battalions")
             Assert.Equal(2, dgvUnits.Rows.Count)
             Assert.Equal("Battalion", dgvUnits.Rows(0).Cells(6).Value)
 
-            setFilter.Invoke(frm, New Object() {"Taskforces"})
+            Run(frm, "SetUnitFilter", "Taskforces")
             Assert.Equal(1, dgvUnits.Rows.Count)
             Assert.Equal("3rd Naval Group", dgvUnits.Rows(0).Cells(1).Value)
 
-            setFilter.Invoke(frm, New Object() {"All"})
+            Run(frm, "SetUnitFilter", "All")
             Assert.Equal(3, dgvUnits.Rows.Count)
         End Using
     End Sub
@@ -373,10 +359,6 @@ Public Class UnitsTabTests
         End Using
     End Sub
 
-    Private Shared Function Ctl(Of T As Control)(ByVal frm As Form, ByVal name As String) As T
-        Return CType(frm.Controls.Find(name, True)(0), T)
-    End Function
-
     ''' <summary>The editor of squadron nr, shown (not modal) with the tables the Units grid gives it.</summary>
     Private Shared Function ShowSquadron(ByVal main As fclsMain, ByVal nr As Integer) As fclsSquadron
         Dim frm As New fclsSquadron With {.SquadNr = nr, .OffMapAbList = main.OffMapAbList, .classTableEntries = main.classTableEntries,
@@ -395,7 +377,7 @@ Public Class UnitsTabTests
                                                Answer(Sub(f)
                                                           If TypeOf f Is fclsAddSquadron Then Ctl(Of Button)(f, "btnApply").PerformClick() Else f.Close()
                                                       End Sub,
-                                                      Sub() GetType(fclsMain).GetMethod("btnAddSquadron_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, {main, EventArgs.Empty}))
+                                                      Sub() Run(main, "btnAddSquadron_Click", main, EventArgs.Empty))
                                                main.SaveFile = copy
                                                Answer(Sub(f) f.Close(), Sub() main.SaveTE())
                                            End Sub)
@@ -431,7 +413,7 @@ Public Class UnitsTabTests
                                                                        f.Close()
                                                                        Exit Sub
                                                                    End If
-                                                                   GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Ctl(Of CheckBox)(f, "chbAllTeams"), {EventArgs.Empty})
+                                                                   Run(Ctl(Of CheckBox)(f, "chbAllTeams"), "OnClick", EventArgs.Empty)
                                                                    Dim cbo As ComboBox = Ctl(Of ComboBox)(f, "cboAirbase")
                                                                    cbo.SelectedItem = cbo.Items.Cast(Of String)().Single(Function(s) s.EndsWith("(4)"))
                                                                    Ctl(Of Button)(f, "btnApply").PerformClick()

@@ -27,7 +27,7 @@ Public Class WaypointEditorTests
             Try
                 frm.Show()
                 ' Minutes are the field numArrive edits first: 02:00 becomes 02:40.
-                CType(frm.Controls.Find("numArrive", True)(0), NumericUpDown).Value = 40
+                Ctl(Of NumericUpDown)(frm, "numArrive").Value = 40
             Finally
                 MyForms.GetType().GetProperty("fclsMain").SetValue(MyForms, Nothing)
             End Try

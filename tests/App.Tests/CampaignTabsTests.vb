@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports MissionCommander
 
@@ -9,52 +8,11 @@ Imports MissionCommander
 ''' dialogs read the default main form, so the tests that open one run on it.
 ''' </summary>
 Public Class CampaignTabsTests
-    Implements IDisposable
-
-    Private ReadOnly m_Root As String = Path.Combine(Path.GetTempPath(), "camptabs_" & Guid.NewGuid().ToString("N"))
-    Private ReadOnly m_Dir As String
-
-    Public Sub New()
-        FakeInstall.Program.WriteInstall(m_Root)
-        m_Dir = FakeInstall.Program.ProgramPathOf(m_Root)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Directory.Delete(m_Root, True)
-    End Sub
+    Inherits StandInInstallTest
 
     ''' <summary>Calls the handler name of frm as the control sender (by name) raises it.</summary>
     Private Shared Sub Handler(ByVal frm As fclsMain, ByVal name As String, ByVal sender As String, ByVal e As EventArgs)
         Run(frm, name, Ctl(Of Object)(frm, sender), e)
-    End Sub
-
-    ''' <summary>frm (a new one when Nothing) with the install's database loaded and strFile open.</summary>
-    Private Function OpenMission(ByVal strFile As String, Optional ByVal frm As fclsMain = Nothing) As fclsMain
-        If frm Is Nothing Then frm = New fclsMain
-        frm.strFalconDir = m_Dir
-        frm.FalconVer = fclsMain.FalconType.BMS
-        frm.objectdir = m_Dir & "\Data\terrdata\objects\"
-        frm.artdir = m_Dir & "\Data\art\"
-        frm.campaigndir = m_Dir & "\Data\Campaign\Save\"
-        frm.LoadTheaterData()
-        frm.OpenMission(strFile)
-        Return frm
-    End Function
-
-    Private ReadOnly Property TeNewFile() As String
-        Get
-            Return m_Dir & "\Data\Campaign\Save\" & FakeInstall.TeMission.FILE_NAME
-        End Get
-    End Property
-
-    ''' <summary>Runs test on the default main form, dropped afterwards.</summary>
-    Private Shared Sub OnDefaultMain(ByVal test As Action(Of fclsMain))
-        Dim forms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
-        Try
-            test(CType(forms.GetType().GetProperty("fclsMain").GetValue(forms), fclsMain))
-        Finally
-            forms.GetType().GetProperty("fclsMain").SetValue(forms, Nothing)
-        End Try
     End Sub
 
     ''' <summary>Runs act while a timer gives each dialog T shown answer, and closes message boxes.</summary>
@@ -76,7 +34,7 @@ Public Class CampaignTabsTests
 
     <Fact>
     Public Sub OpenMission_ListsTheEventThePrimaryObjectiveAndTheCamoAndSkinEntries()
-        Using frm As fclsMain = OpenMission(TeNewFile)
+        Using frm As fclsMain = OpenStandIn(m_Dir)
             Assert.Equal(1, Ctl(Of DataGridView)(frm, "dgvEvents").Rows.Count)
             Dim pol As DataGridView = Ctl(Of DataGridView)(frm, "dgvPolitical")
             Assert.Equal(1, pol.Rows.Count)
@@ -92,57 +50,55 @@ Public Class CampaignTabsTests
 
     <Fact>
     Public Sub CamoEntry_AddedAndEditedThroughTheDialog_IsSavedAndReloaded()
-        OnDefaultMain(Sub(frm)
-                          OpenMission(TeNewFile, frm)
-                          AnswerDialogs(Of fclsAddCamo)(Sub(dlg)
-                                                            Ctl(Of TextBox)(dlg, "txtSquadron").Text = "57"
-                                                            dlg.Sq = 57
-                                                            Ctl(Of NumericUpDown)(dlg, "numSkinSet").Value = 3
-                                                            Ctl(Of ComboBox)(dlg, "cboCountry").SelectedIndex = 2
-                                                            Ctl(Of Button)(dlg, "btnOk").PerformClick()
-                                                        End Sub,
-                                                        Sub() Handler(frm, "btnCamoAdd_Click", "btnCamoAdd", EventArgs.Empty))
-                          Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvCamo")
-                          dgv.CurrentCell = dgv.Rows(1).Cells(0)
-                          AnswerDialogs(Of fclsAddCamo)(Sub(dlg)
-                                                            Ctl(Of NumericUpDown)(dlg, "numSkinSet").Value = 4
-                                                            Ctl(Of Button)(dlg, "btnOk").PerformClick()
-                                                        End Sub,
-                                                        Sub() Handler(frm, "btnCamoAdd_Click", "btnCamoEdit", EventArgs.Empty))
-                          AnswerDialogs(Of fclsAddCamo)(Sub(dlg) dlg.Close(), Sub() Handler(frm, "btnCamoSave_Click", "btnCamoSave", EventArgs.Empty))
-                          frm.SqTexSets = {}
-                          Handler(frm, "btnReloadCamo_Click", "btnReloadCamo", EventArgs.Empty)
+        OnStandInMain(m_Dir, Sub(frm)
+                                 AnswerDialogs(Of fclsAddCamo)(Sub(dlg)
+                                                                   Ctl(Of TextBox)(dlg, "txtSquadron").Text = "57"
+                                                                   dlg.Sq = 57
+                                                                   Ctl(Of NumericUpDown)(dlg, "numSkinSet").Value = 3
+                                                                   Ctl(Of ComboBox)(dlg, "cboCountry").SelectedIndex = 2
+                                                                   Ctl(Of Button)(dlg, "btnOk").PerformClick()
+                                                               End Sub,
+                                                               Sub() Handler(frm, "btnCamoAdd_Click", "btnCamoAdd", EventArgs.Empty))
+                                 Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvCamo")
+                                 dgv.CurrentCell = dgv.Rows(1).Cells(0)
+                                 AnswerDialogs(Of fclsAddCamo)(Sub(dlg)
+                                                                   Ctl(Of NumericUpDown)(dlg, "numSkinSet").Value = 4
+                                                                   Ctl(Of Button)(dlg, "btnOk").PerformClick()
+                                                               End Sub,
+                                                               Sub() Handler(frm, "btnCamoAdd_Click", "btnCamoEdit", EventArgs.Empty))
+                                 AnswerDialogs(Of fclsAddCamo)(Sub(dlg) dlg.Close(), Sub() Handler(frm, "btnCamoSave_Click", "btnCamoSave", EventArgs.Empty))
+                                 frm.SqTexSets = {}
+                                 Handler(frm, "btnReloadCamo_Click", "btnReloadCamo", EventArgs.Empty)
 
-                          Assert.Equal(2, frm.SqTexSets.Length)
-                          Assert.Equal(35, frm.SqTexSets(0).sq)
-                          Assert.Equal({2, 57, 4, -1, -1}, {frm.SqTexSets(1).team, frm.SqTexSets(1).sq, frm.SqTexSets(1).tex, frm.SqTexSets(1).SubType, frm.SqTexSets(1).Specific})
-                          Assert.Equal("# Squadron skins of the stand-in theater", Ctl(Of TextBox)(frm, "txtCamoComments").Text)
-                          Assert.Equal("Red", CStr(dgv.Rows(1).Cells(1).Value))
-                      End Sub)
+                                 Assert.Equal(2, frm.SqTexSets.Length)
+                                 Assert.Equal(35, frm.SqTexSets(0).sq)
+                                 Assert.Equal({2, 57, 4, -1, -1}, {frm.SqTexSets(1).team, frm.SqTexSets(1).sq, frm.SqTexSets(1).tex, frm.SqTexSets(1).SubType, frm.SqTexSets(1).Specific})
+                                 Assert.Equal("# Squadron skins of the stand-in theater", Ctl(Of TextBox)(frm, "txtCamoComments").Text)
+                                 Assert.Equal("Red", CStr(dgv.Rows(1).Cells(1).Value))
+                             End Sub)
     End Sub
 
     <Fact>
     Public Sub PolPriority_ChangedThroughFclsPolitical_IsKeptThroughSave()
         Dim strCopy As String = m_Dir & "\copy.tac"
-        OnDefaultMain(Sub(frm)
-                          OpenMission(TeNewFile, frm)
-                          AnswerDialogs(Of fclsPolitical)(Sub(dlg)
-                                                              Ctl(Of TrackBar)(dlg, "trbTeam2").Value = 30
-                                                              Ctl(Of Button)(dlg, "btnApply").PerformClick()
-                                                          End Sub,
-                                                          Sub() Handler(frm, "dgvPolitical_CellDoubleClick", "dgvPolitical", New DataGridViewCellEventArgs(0, 0)))
-                          Assert.Equal("30", CStr(Ctl(Of DataGridView)(frm, "dgvPolitical").Rows(0).Cells(3).Value))
-                          frm.SaveFile = strCopy
-                          AnswerDialogs(Of fclsPolitical)(Sub(dlg) dlg.Close(), Sub() frm.SaveTE())
-                      End Sub)
-        Using frm2 As fclsMain = OpenMission(strCopy)
+        OnStandInMain(m_Dir, Sub(frm)
+                                 AnswerDialogs(Of fclsPolitical)(Sub(dlg)
+                                                                     Ctl(Of TrackBar)(dlg, "trbTeam2").Value = 30
+                                                                     Ctl(Of Button)(dlg, "btnApply").PerformClick()
+                                                                 End Sub,
+                                                                 Sub() Handler(frm, "dgvPolitical_CellDoubleClick", "dgvPolitical", New DataGridViewCellEventArgs(0, 0)))
+                                 Assert.Equal("30", CStr(Ctl(Of DataGridView)(frm, "dgvPolitical").Rows(0).Cells(3).Value))
+                                 frm.SaveFile = strCopy
+                                 AnswerDialogs(Of fclsPolitical)(Sub(dlg) dlg.Close(), Sub() frm.SaveTE())
+                             End Sub)
+        Using frm2 As fclsMain = OpenStandIn(m_Dir, strFile:=strCopy)
             Assert.Equal({-1S, 80S, 30S}, frm2.PoliticalTable(0).priority.Take(3).ToArray())
         End Using
     End Sub
 
     <Fact>
     Public Sub PaintOnCampMap_WritesTheTeamIntoTheCellsNibble()
-        Using frm As fclsMain = OpenMission(TeNewFile)
+        Using frm As fclsMain = OpenStandIn(m_Dir)
             Ctl(Of ComboBox)(frm, "cboPaintTeam").SelectedIndex = 2
             Ctl(Of ComboBox)(frm, "cboBrush").SelectedIndex = 0
             Ctl(Of CheckBox)(frm, "chbCampMapWater").Checked = False
@@ -163,7 +119,7 @@ Public Class CampaignTabsTests
 
     <Fact>
     Public Sub ApplyChange_WithNoTeamSelected_LeavesTheTeamValues()
-        Using frm As fclsMain = OpenMission(TeNewFile)
+        Using frm As fclsMain = OpenStandIn(m_Dir)
             Ctl(Of ComboBox)(frm, "cboTeam").SelectedIndex = -1
             Ctl(Of TextBox)(frm, "txtNrAc").Text = "9"
             Ctl(Of TextBox)(frm, "txtMotto").Text = "typed"

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports MissionCommander
 Imports BMSUtils.F4Structs
@@ -143,13 +142,8 @@ Public Class ConvertTests
     ''' Runs test on the default main form (the one the mapping dialogs read and flag as fclsMain)
     ''' set up as NewMain sets up a form; the later tests get a fresh one.
     ''' </summary>
-    Private Shared Sub OnDefaultMain(ByVal test As Action(Of fclsMain))
-        Dim forms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
-        Try
-            test(NewMain(CType(forms.GetType().GetProperty("fclsMain").GetValue(forms), fclsMain)))
-        Finally
-            forms.GetType().GetProperty("fclsMain").SetValue(forms, Nothing)
-        End Try
+    Private Shared Sub OnNewMain(ByVal test As Action(Of fclsMain))
+        OnDefaultMain(Sub(frm) test(NewMain(frm)))
     End Sub
 
     ''' <summary>
@@ -172,43 +166,43 @@ Public Class ConvertTests
 
     <Fact>
     Public Sub TransAc_CancelledDialogStopsAndLeavesTheMissionUnchanged()
-        OnDefaultMain(Sub(frm)
-                          Dim sq As BMSUtils.Squadron = Nothing, prevSq As BMSUtils.Squadron = Nothing
-                          AddUnit(frm, AddressOf NewSquadron, 1, sq, prevSq)
-                          ' No current aircraft has the earlier name and none is stored: the dialog asks.
-                          frm.prevVehicleDataEntries(0).Name = "F-4E".ToCharArray()
-                          frm.VehicleDataEntries(0).Index = 1 ' the dialog lists the current aircraft
-                          Dim ok As Boolean = True
-                          AnswerDialogs(Of fclsSelectAc)("btnCancel", Sub() ok = frm.TransAc())
-                          Assert.False(ok)
-                          Assert.True(frm.StopConvert)
-                          Assert.Equal(101, CInt(sq.entityType))
-                          Assert.False(File.Exists(frm.ConvPath & "Korea\Aircraft.txt"))
-                      End Sub)
+        OnNewMain(Sub(frm)
+                      Dim sq As BMSUtils.Squadron = Nothing, prevSq As BMSUtils.Squadron = Nothing
+                      AddUnit(frm, AddressOf NewSquadron, 1, sq, prevSq)
+                      ' No current aircraft has the earlier name and none is stored: the dialog asks.
+                      frm.prevVehicleDataEntries(0).Name = "F-4E".ToCharArray()
+                      frm.VehicleDataEntries(0).Index = 1 ' the dialog lists the current aircraft
+                      Dim ok As Boolean = True
+                      AnswerDialogs(Of fclsSelectAc)("btnCancel", Sub() ok = frm.TransAc())
+                      Assert.False(ok)
+                      Assert.True(frm.StopConvert)
+                      Assert.Equal(101, CInt(sq.entityType))
+                      Assert.False(File.Exists(frm.ConvPath & "Korea\Aircraft.txt"))
+                  End Sub)
     End Sub
 
     <Fact>
     Public Sub TransWpn_SquadronStoresTakeTheAnswerGivenForAFlightsLoadout()
-        OnDefaultMain(Sub(frm)
-                          Dim sq = NewSquadron(), prevSq = NewSquadron(), fl = NewFlight(), prevFl = NewFlight()
-                          sq.entityType = 101 : prevSq.entityType = 101 : fl.entityType = 103 : prevFl.entityType = 102
-                          frm.UnitTable = {sq, fl}
-                          frm.prevUnitTable = {prevSq, prevFl}
-                          prevSq.stores(2) = 20
-                          Dim ld As New LoadoutStruct With {.WeaponID = New UShort(15) {}, .WeaponCount = New Byte(15) {}}
-                          ld.WeaponID(2) = 2 : ld.WeaponCount(2) = 4
-                          prevFl.loadout = {ld}
-                          ' The current Mk-82 has another name: the dialog asks, offering hardpoint 2's weapon.
-                          frm.WeaponDataEntries(1).Name = "Mk-82 LD".ToCharArray()
-                          frm.VehicleDataEntries(0).Weapon(2) = 1 : frm.VehicleDataEntries(0).Weapons(2) = 2
-                          frm.SimWeaponDataEntries = {New SimWeaponDataType}
-                          frm.prevSimWeaponDataEntries = {New SimWeaponDataType}
-                          Dim ok As Boolean
-                          AnswerDialogs(Of fclsSelectWpn)("btnApply", Sub() ok = frm.TransWpn())
-                          Assert.True(ok)
-                          Assert.Equal(1, CInt(fl.loadout(0).WeaponID(2)))
-                          Assert.Equal(20, CInt(sq.stores(1)))
-                      End Sub)
+        OnNewMain(Sub(frm)
+                      Dim sq = NewSquadron(), prevSq = NewSquadron(), fl = NewFlight(), prevFl = NewFlight()
+                      sq.entityType = 101 : prevSq.entityType = 101 : fl.entityType = 103 : prevFl.entityType = 102
+                      frm.UnitTable = {sq, fl}
+                      frm.prevUnitTable = {prevSq, prevFl}
+                      prevSq.stores(2) = 20
+                      Dim ld As New LoadoutStruct With {.WeaponID = New UShort(15) {}, .WeaponCount = New Byte(15) {}}
+                      ld.WeaponID(2) = 2 : ld.WeaponCount(2) = 4
+                      prevFl.loadout = {ld}
+                      ' The current Mk-82 has another name: the dialog asks, offering hardpoint 2's weapon.
+                      frm.WeaponDataEntries(1).Name = "Mk-82 LD".ToCharArray()
+                      frm.VehicleDataEntries(0).Weapon(2) = 1 : frm.VehicleDataEntries(0).Weapons(2) = 2
+                      frm.SimWeaponDataEntries = {New SimWeaponDataType}
+                      frm.prevSimWeaponDataEntries = {New SimWeaponDataType}
+                      Dim ok As Boolean
+                      AnswerDialogs(Of fclsSelectWpn)("btnApply", Sub() ok = frm.TransWpn())
+                      Assert.True(ok)
+                      Assert.Equal(1, CInt(fl.loadout(0).WeaponID(2)))
+                      Assert.Equal(20, CInt(sq.stores(1)))
+                  End Sub)
     End Sub
 
     <Fact>
@@ -347,35 +341,24 @@ Public Class ConvertTests
     ''' </summary>
     <Fact>
     Public Sub TransObj_SelectObjectiveShowsTheTranslatedType()
-        OnDefaultMain(Sub(frm)
-                          Dim obj = New BMSUtils.Objective(New Byte(8191) {}, 0, 109)
-                          Dim prevObj = New BMSUtils.Objective(New Byte(8191) {}, 0, 109)
-                          obj.entityType = 106 : prevObj.entityType = 106
-                          frm.ObjectiveTable = {obj}
-                          frm.prevObjectiveTable = {prevObj}
-                          Dim sq = NewSquadron()
-                          sq.airbase_id = New VU_ID With {.num_ = 99}
-                          frm.SquadronTable = {sq}
-                          Dim shown As String = Nothing
-                          Dim ok As Boolean
-                          AnswerDialogs(Of fclsSelectObj)("btnApply", Sub() ok = frm.TransObj(),
-                                                           Sub(dlg) shown = CStr(Ctl(Of DataGridView)(dlg, "dgvObjectives")(2, 0).Value))
-                          Assert.True(ok)
-                          Assert.Equal("Airbase", shown)
-                          Assert.Equal(108, CInt(obj.entityType))
-                      End Sub)
+        OnNewMain(Sub(frm)
+                      Dim obj = New BMSUtils.Objective(New Byte(8191) {}, 0, 109)
+                      Dim prevObj = New BMSUtils.Objective(New Byte(8191) {}, 0, 109)
+                      obj.entityType = 106 : prevObj.entityType = 106
+                      frm.ObjectiveTable = {obj}
+                      frm.prevObjectiveTable = {prevObj}
+                      Dim sq = NewSquadron()
+                      sq.airbase_id = New VU_ID With {.num_ = 99}
+                      frm.SquadronTable = {sq}
+                      Dim shown As String = Nothing
+                      Dim ok As Boolean
+                      AnswerDialogs(Of fclsSelectObj)("btnApply", Sub() ok = frm.TransObj(),
+                                                       Sub(dlg) shown = CStr(Ctl(Of DataGridView)(dlg, "dgvObjectives")(2, 0).Value))
+                      Assert.True(ok)
+                      Assert.Equal("Airbase", shown)
+                      Assert.Equal(108, CInt(obj.entityType))
+                  End Sub)
     End Sub
-
-    ''' <summary>A main window with the database of the install in folder strDir loaded.</summary>
-    Private Shared Function InstallMain(ByVal strDir As String) As fclsMain
-        Dim frm As New fclsMain
-        frm.strFalconDir = strDir
-        frm.objectdir = strDir & "\Data\terrdata\objects\"
-        frm.artdir = strDir & "\Data\art\"
-        frm.campaigndir = strDir & "\Data\Campaign\Save\"
-        frm.LoadTheaterData()
-        Return frm
-    End Function
 
     ''' <summary>Runs act while a timer closes the message boxes it shows.</summary>
     Private Shared Sub CloseMessages(ByVal act As Action)
@@ -400,7 +383,7 @@ Public Class ConvertTests
             FakeInstall.Renumbered.RenumberInstall(cur)
             Dim p As String = FakeInstall.Program.ProgramPathOf(prev)
 
-            Using frm As fclsMain = InstallMain(FakeInstall.Program.ProgramPathOf(cur))
+            Using frm As fclsMain = LoadStandIn(FakeInstall.Program.ProgramPathOf(cur))
                 frm.prevObjectdir = p & "\Data\terrdata\objects\"
                 Run(frm, "PrevLoadDatabase")
                 Dim ok As Boolean
@@ -413,8 +396,7 @@ Public Class ConvertTests
                 Assert.Equal(before, frm.prevUnitTable.Select(Function(u) CInt(u.entityType)))
                 CloseMessages(Sub() frm.SaveTE())
 
-                Using frm2 As fclsMain = InstallMain(frm.strFalconDir)
-                    frm2.OpenMission(frm.SaveFile)
+                Using frm2 As fclsMain = OpenStandIn(frm.strFalconDir, strFile:=frm.SaveFile)
                     Assert.Equal(after, frm2.UnitTable.Select(Function(u) CInt(u.entityType)))
                     Assert.Equal(frm.ObjectiveTable.Select(Function(o) CInt(o.entityType)), frm2.ObjectiveTable.Select(Function(o) CInt(o.entityType)))
                 End Using

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports MissionCommander
 Imports BMSUtils.F4Structs
@@ -157,8 +156,7 @@ Public Class FlightTests
     <Fact>
     Public Sub SelectionTree_CountryPackageAndFlightNodes()
         ' The default instance, the one fclsSelection reads as fclsMain.
-        Dim MyForms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
-        Dim main As fclsMain = CType(MyForms.GetType().GetProperty("fclsMain").GetValue(MyForms), fclsMain)
+        Dim main As fclsMain = DefaultMain
         Dim flightClass As New Falcon4EntityClassType With {.dataType = 0}
         Dim vehicleClass As New Falcon4EntityClassType With {.dataType = 0}
         main.classTableEntries = {flightClass, vehicleClass}
@@ -186,10 +184,9 @@ Public Class FlightTests
     End Sub
     <Fact>
     Public Sub WaypointEditor_ArrivalEditKeepsTheTimeAndMovesTheNextLeg()
-        Dim MyForms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
         ' A fresh main form: the objectives other tests leave in it would be taken for the target.
-        MyForms.GetType().GetProperty("fclsMain").SetValue(MyForms, Nothing)
-        Dim main As fclsMain = CType(MyForms.GetType().GetProperty("fclsMain").GetValue(MyForms), fclsMain)
+        DefaultMain = Nothing
+        Dim main As fclsMain = DefaultMain
         main.CampaignTable(0).TheaterSizeX = 1024
         main.CampaignTable(0).TheaterSizeY = 1024
         ' 02:00 and 02:30 at the second and third waypoint, 50 km apart.
@@ -218,11 +215,9 @@ Public Class FlightTests
     Public Sub SteerpointFeatureView_SetAsTarget_KeptAfterSaveAndReopen()
         Dim strRoot As String = IO.Path.Combine(IO.Path.GetTempPath(), "flt_" & Guid.NewGuid().ToString("N"))
         FakeInstall.Program.WriteInstall(strRoot)
-        Dim MyForms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
-        MyForms.GetType().GetProperty("fclsMain").SetValue(MyForms, Nothing)
+        DefaultMain = Nothing
         Try
-            Dim main As fclsMain = CType(MyForms.GetType().GetProperty("fclsMain").GetValue(MyForms), fclsMain)
-            OpenStandIn(main, FakeInstall.Program.ProgramPathOf(strRoot))
+            Dim main As fclsMain = OpenStandIn(FakeInstall.Program.ProgramPathOf(strRoot), DefaultMain)
             Dim Nr As Integer = 0
             Assert.Equal(255, CInt(main.FlightTable(Nr).waypoints(2).TargetBuilding))
             Dim FedTitle As String = Nothing
@@ -267,13 +262,12 @@ Public Class FlightTests
                 main.SaveTE()
             End Using
 
-            Using main2 As New fclsMain
-                OpenStandIn(main2, main.strFalconDir)
+            Using main2 As fclsMain = OpenStandIn(main.strFalconDir)
                 Assert.Equal(0, CInt(main2.FlightTable(Nr).waypoints(2).TargetBuilding))
                 Assert.Equal(main.ObjectiveTable(3).id, main2.FlightTable(Nr).waypoints(2).TargetID)
             End Using
         Finally
-            MyForms.GetType().GetProperty("fclsMain").SetValue(MyForms, Nothing)
+            DefaultMain = Nothing
             IO.Directory.Delete(strRoot, True)
         End Try
     End Sub
@@ -284,9 +278,8 @@ Public Class FlightTests
     ''' </summary>
     <Fact>
     Public Sub AdvancedOptions_ShowAndApplyIdsDestinationTargetCargoAndLosses()
-        Dim MyForms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
-        MyForms.GetType().GetProperty("fclsMain").SetValue(MyForms, Nothing)
-        Dim main As fclsMain = CType(MyForms.GetType().GetProperty("fclsMain").GetValue(MyForms), fclsMain)
+        DefaultMain = Nothing
+        Dim main As fclsMain = DefaultMain
         main.classTableEntries = {}
         Dim f As BMSUtils.Flight = NewFlight(12, 10)
         f.dest_x = 40 : f.dest_y = 41 : f.losses = 2 : f.target_id = Id(77) : f.cargo_id.creator_ = 3
@@ -301,7 +294,7 @@ Public Class FlightTests
                 Ctl(Of Button)(frm, "btnApply").PerformClick()
             End Using
         Finally
-            MyForms.GetType().GetProperty("fclsMain").SetValue(MyForms, Nothing)
+            DefaultMain = Nothing
         End Try
         Assert.Equal({13UI, 1UI, 78UI, 2UI, 9UI, 0UI}, {f.id.num_, f.id.creator_, f.target_id.num_, f.target_id.creator_, f.cargo_id.num_, f.cargo_id.creator_})
         Assert.Equal({4242, 517, 6, 1}, {CInt(f.campId), CInt(f.dest_x), CInt(f.dest_y), CInt(f.losses)})
@@ -313,9 +306,8 @@ Public Class FlightTests
     ''' </summary>
     <Fact>
     Public Sub AdvancedOptions_ApplyCutsNumbersBeyondTheFieldAndKeepsIdsForNoId()
-        Dim MyForms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
-        MyForms.GetType().GetProperty("fclsMain").SetValue(MyForms, Nothing)
-        CType(MyForms.GetType().GetProperty("fclsMain").GetValue(MyForms), fclsMain).classTableEntries = {}
+        DefaultMain = Nothing
+        DefaultMain.classTableEntries = {}
         Dim f As BMSUtils.Flight = NewFlight(12, 10)
         f.dest_y = 41 : f.target_id = Id(77) : f.cargo_id = Id(9)
         Try
@@ -327,20 +319,10 @@ Public Class FlightTests
                 Ctl(Of Button)(frm, "btnApply").PerformClick()
             End Using
         Finally
-            MyForms.GetType().GetProperty("fclsMain").SetValue(MyForms, Nothing)
+            DefaultMain = Nothing
         End Try
         Assert.Equal({12UI, 0UI, 77UI, 0UI, UInteger.MaxValue, 1UI}, {f.id.num_, f.id.creator_, f.target_id.num_, f.target_id.creator_, f.cargo_id.num_, f.cargo_id.creator_})
         Assert.Equal({32767, 41, 255}, {CInt(f.dest_x), CInt(f.dest_y), CInt(f.losses)})
     End Sub
 
-    ''' <summary>Loads the database of the stand-in install in strDir on main and opens its te_new.tac.</summary>
-    Private Shared Sub OpenStandIn(ByVal main As fclsMain, ByVal strDir As String)
-        main.strFalconDir = strDir
-        main.FalconVer = fclsMain.FalconType.BMS
-        main.objectdir = strDir & "\Data\terrdata\objects\"
-        main.artdir = strDir & "\Data\art\"
-        main.campaigndir = strDir & "\Data\Campaign\Save\"
-        main.LoadTheaterData()
-        main.OpenMission(main.campaigndir & FakeInstall.TeMission.FILE_NAME)
-    End Sub
 End Class

@@ -255,12 +255,7 @@ Public Class ListsAndStringsTests
         Dim strRoot As String = Path.Combine(m_Dir, "install")
         FakeInstall.Program.WriteInstall(strRoot)
         Dim strDir As String = FakeInstall.Program.ProgramPathOf(strRoot)
-        Using f As New fclsMain
-            f.strFalconDir = strDir
-            f.objectdir = strDir & "\Data\terrdata\objects\"
-            f.artdir = strDir & "\Data\art\"
-            f.campaigndir = strDir & "\Data\Campaign\Save\"
-            f.LoadTheaterData()
+        Using f As fclsMain = LoadStandIn(strDir)
             ' The stand-in's list holds the F-16C squadron type (unit data 0), not the MiG-29 one (1).
             Assert.Equal({True, False}, {f.ValidAcCheck(0), f.ValidAcCheck(1)})
             Run(f, "tabValidAc_Enter", Nothing, EventArgs.Empty)
@@ -290,14 +285,7 @@ Public Class ListsAndStringsTests
         Dim strRoot As String = Path.Combine(m_Dir, "install")
         FakeInstall.Program.WriteInstall(strRoot)
         Dim strDir As String = FakeInstall.Program.ProgramPathOf(strRoot)
-        Using f As New fclsMain
-            f.strFalconDir = strDir
-            f.FalconVer = fclsMain.FalconType.BMS
-            f.objectdir = strDir & "\Data\terrdata\objects\"
-            f.artdir = strDir & "\Data\art\"
-            f.campaigndir = strDir & "\Data\Campaign\Save\"
-            f.LoadTheaterData()
-            f.OpenMission(f.campaigndir & FakeInstall.TeMission.FILE_NAME)
+        Using f As fclsMain = OpenStandIn(strDir)
             Assert.Equal("Alpha Airbase", f.ObjectsText(1))
             Assert.Equal(6, Ctl(Of DataGridView)(f, "dgvObjText").Rows.Count)
             ' The stand-in's airbase: one runway as two ends, headings 45 and 225.

@@ -1,5 +1,4 @@
 Imports System.Drawing
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports MissionCommander
 
@@ -39,18 +38,9 @@ Public Class MapTests
         End Using
     End Sub
 
-    ''' <summary>
-    ''' The main window the program's own code reaches as fclsMain (its default instance).
-    ''' </summary>
-    Private Shared Function DefaultMain() As fclsMain
-        Dim tProject As Type = GetType(fclsMain).Assembly.GetType("My.MyProject")
-        Dim Forms As Object = tProject.GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(Nothing, Nothing)
-        Return CType(Forms.GetType().GetProperty("fclsMain").GetValue(Forms, Nothing), fclsMain)
-    End Function
-
     <Fact>
     Public Sub MouseOnMap_AndMapPos_MeetAtTwoZoomLevels()
-        Dim f As fclsMain = DefaultMain()
+        Dim f As fclsMain = DefaultMain
         f.MainMapFocused = False
         f.picMapW = 2048
         f.CampaignTable(0).TheaterSizeX = 1024
@@ -117,16 +107,8 @@ Public Class MapTests
         Dim Root As String = Path.Combine(Path.GetTempPath(), "map_" & Guid.NewGuid().ToString("N"))
         FakeInstall.Program.WriteInstall(Root)
         Dim Dir As String = FakeInstall.Program.ProgramPathOf(Root)
-        f.strFalconDir = Dir
-        f.FalconVer = fclsMain.FalconType.BMS
-        f.objectdir = Dir & "\Data\terrdata\objects\"
-        f.artdir = Dir & "\Data\art\"
-        f.campaigndir = Dir & "\Data\Campaign\Save\"
         f.terraindir = Dir & "\Data\terrdata\korea\"
-        CloseMessages(Sub()
-                          f.LoadTheaterData()
-                          f.OpenMission(f.campaigndir & FakeInstall.TeMission.FILE_NAME)
-                      End Sub)
+        CloseMessages(Sub() TestHelpers.OpenStandIn(Dir, f))
         Return Root
     End Function
 
@@ -243,9 +225,7 @@ Public Class MapTests
     ''' </summary>
     <Fact>
     Public Sub LinkMode_CtrlAddsALink_AltDeletesIt_ShiftDeletesAllOfTheObjective()
-        Dim tProject As Type = GetType(fclsMain).Assembly.GetType("My.MyProject")
-        Dim Forms As Object = tProject.GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(Nothing, Nothing)
-        Dim f As fclsMain = DefaultMain()
+        Dim f As fclsMain = DefaultMain
         Dim Root As String = OpenStandIn(f)
         Try
             Dim Alpha As Integer = ObjNamed(f, "Alpha Airbase"), Bridge As Integer = ObjNamed(f, "Long Bridge"), City As Integer = ObjNamed(f, "Riverside")
@@ -278,7 +258,7 @@ Public Class MapTests
             Assert.DoesNotContain(IdOf(City), Links(Alpha))
             Assert.DoesNotContain(IdOf(City), Links(Bridge))
         Finally
-            Forms.GetType().GetProperty("fclsMain").SetValue(Forms, Nothing)
+            DefaultMain = Nothing
             Directory.Delete(Root, True)
         End Try
     End Sub

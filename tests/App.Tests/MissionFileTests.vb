@@ -7,40 +7,13 @@ Imports MissionCommander
 ''' file. The program's paths use backslashes; the tests run with MONO_IOMAP=all as .ci/run sets it.
 ''' </summary>
 Public Class MissionFileTests
-    Implements IDisposable
-
-    Private ReadOnly m_Root As String = Path.Combine(Path.GetTempPath(), "mission_" & Guid.NewGuid().ToString("N"))
-    Private ReadOnly m_Dir As String
-
-    Public Sub New()
-        FakeInstall.Program.WriteInstall(m_Root)
-        m_Dir = FakeInstall.Program.ProgramPathOf(m_Root)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Directory.Delete(m_Root, True)
-    End Sub
+    Inherits StandInInstallTest
 
     Private ReadOnly Property TeNewFile() As String
         Get
             Return m_Dir & "\Data\Campaign\Save\" & FakeInstall.TeMission.FILE_NAME
         End Get
     End Property
-
-    ''' <summary>
-    ''' A main window with the install's database loaded and te_new.tac open.
-    ''' </summary>
-    Private Function OpenTeNew() As fclsMain
-        Dim frm As New fclsMain
-        frm.strFalconDir = m_Dir
-        frm.FalconVer = fclsMain.FalconType.BMS
-        frm.objectdir = m_Dir & "\Data\terrdata\objects\"
-        frm.artdir = m_Dir & "\Data\art\"
-        frm.campaigndir = m_Dir & "\Data\Campaign\Save\"
-        frm.LoadTheaterData()
-        frm.OpenMission(TeNewFile)
-        Return frm
-    End Function
 
     ''' <summary>
     ''' Runs act while a timer closes the message boxes it shows.
@@ -79,7 +52,7 @@ Public Class MissionFileTests
 
     <Fact>
     Public Sub OpenThenSave_WithoutChange_WritesTheSameEmbeddedFiles()
-        Using frm As fclsMain = OpenTeNew()
+        Using frm As fclsMain = OpenStandIn(m_Dir)
             Assert.Equal(5, frm.ObjectiveTable.Length)
             Assert.Equal(2, frm.SquadronTable.Length)
             Assert.Same(frm.SquadronTable(1), frm.UnitTable(frm.GetSquadNr(frm.SquadronTable(1).id)))
@@ -98,7 +71,7 @@ Public Class MissionFileTests
 
     <Fact>
     Public Sub Open_TruncatedArchive_KeepsTheOpenMission()
-        Using frm As fclsMain = OpenTeNew()
+        Using frm As fclsMain = OpenStandIn(m_Dir)
             Dim objectives = frm.ObjectiveTable
             Dim buf As Byte() = File.ReadAllBytes(TeNewFile.Replace("\", "/"))
             Dim strCut As String = m_Dir & "\cut.tac"

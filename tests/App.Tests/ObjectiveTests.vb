@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports BMSUtils
 Imports MissionCommander
@@ -246,21 +245,6 @@ Public Class ObjectiveTests
     End Sub
 
     ''' <summary>
-    ''' Loads the stand-in install at strRoot into main and opens its te_new.tac (objectives 4 to 8:
-    ''' alpha, bravo, city, bridge, radar; the city linked both ways with alpha and the bridge).
-    ''' </summary>
-    Private Shared Sub OpenStandIn(ByVal main As fclsMain, ByVal strRoot As String)
-        Dim strDir As String = FakeInstall.Program.ProgramPathOf(strRoot)
-        main.strFalconDir = strDir
-        main.FalconVer = fclsMain.FalconType.BMS
-        main.objectdir = strDir & "\Data\terrdata\objects\"
-        main.artdir = strDir & "\Data\art\"
-        main.campaigndir = strDir & "\Data\Campaign\Save\"
-        main.LoadTheaterData()
-        main.OpenMission(main.campaigndir & FakeInstall.TeMission.FILE_NAME)
-    End Sub
-
-    ''' <summary>
     ''' Saves the open mission of main as strFile, message boxes closed, and opens it again in a
     ''' new main form.
     ''' </summary>
@@ -275,28 +259,21 @@ Public Class ObjectiveTests
             t.Start()
             main.SaveTE()
         End Using
-        Dim Reopened As New fclsMain
-        Reopened.objectdir = main.objectdir
-        Reopened.artdir = main.artdir
-        Reopened.campaigndir = main.campaigndir
-        Reopened.strFalconDir = main.strFalconDir
-        Reopened.FalconVer = main.FalconVer
-        Reopened.LoadTheaterData()
-        Reopened.OpenMission(strFile)
-        Return Reopened
+        Return OpenStandIn(main.strFalconDir, strFile:=strFile)
     End Function
 
     ''' <summary>
     ''' Top, Down, Bottom and Up on the Objectives tab move the objective of the selected row, and
-    ''' the mission saved and opened again lists the objectives in that order.
+    ''' the mission saved and opened again lists the objectives in that order. The stand-in's
+    ''' te_new.tac has objectives 4 to 8: alpha, bravo, city, bridge, radar; the city linked both
+    ''' ways with alpha and the bridge.
     ''' </summary>
     <Fact>
     Public Sub ObjectiveMoves_KeepTheirOrderAfterSaveAndReopen()
         Dim strRoot As String = Path.Combine(Path.GetTempPath(), "obj_" & Guid.NewGuid().ToString("N"))
         FakeInstall.Program.WriteInstall(strRoot)
         Try
-            Using main As New fclsMain
-                OpenStandIn(main, strRoot)
+            Using main As fclsMain = OpenStandIn(FakeInstall.Program.ProgramPathOf(strRoot))
                 Dim dgv As DataGridView = Ctl(Of DataGridView)(main, "dgvObjectives")
                 dgv.CurrentCell = dgv(0, 2)
                 For Each strButton As String In {"btnObjTop", "btnObjDown", "btnObjBottom", "btnObjUp"}
@@ -319,10 +296,8 @@ Public Class ObjectiveTests
     Public Sub DeleteAllLinks_RemovesThemFromBothObjectivesAfterSaveAndReopen()
         Dim strRoot As String = Path.Combine(Path.GetTempPath(), "obj_" & Guid.NewGuid().ToString("N"))
         FakeInstall.Program.WriteInstall(strRoot)
-        Dim forms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
         Try
-            Dim main As fclsMain = CType(forms.GetType().GetProperty("fclsMain").GetValue(forms), fclsMain)
-            OpenStandIn(main, strRoot)
+            Dim main As fclsMain = OpenStandIn(FakeInstall.Program.ProgramPathOf(strRoot), DefaultMain)
             Assert.Equal(6UI, main.ObjectiveTable(2).id.num_)
             Assert.Equal(2, main.ObjectiveTable(2).link_data.Length)
             Using frm As New fclsObjective
@@ -341,7 +316,7 @@ Public Class ObjectiveTests
             End Using
         Finally
             ' The other tests get a fresh main form.
-            forms.GetType().GetProperty("fclsMain").SetValue(forms, Nothing)
+            DefaultMain = Nothing
             Directory.Delete(strRoot, True)
         End Try
     End Sub
@@ -356,17 +331,8 @@ Public Class ObjectiveTests
     Public Sub FeatureView_DestroyHangarThenApply_LeavesDamagedDelta()
         Dim strRoot As String = Path.Combine(Path.GetTempPath(), "obj_" & Guid.NewGuid().ToString("N"))
         FakeInstall.Program.WriteInstall(strRoot)
-        Dim forms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
         Try
-            Dim strDir As String = FakeInstall.Program.ProgramPathOf(strRoot)
-            Dim main As fclsMain = CType(forms.GetType().GetProperty("fclsMain").GetValue(forms), fclsMain)
-            main.strFalconDir = strDir
-            main.FalconVer = fclsMain.FalconType.BMS
-            main.objectdir = strDir & "\Data\terrdata\objects\"
-            main.artdir = strDir & "\Data\art\"
-            main.campaigndir = strDir & "\Data\Campaign\Save\"
-            main.LoadTheaterData()
-            main.OpenMission(main.campaigndir & FakeInstall.TeMission.FILE_NAME)
+            Dim main As fclsMain = OpenStandIn(FakeInstall.Program.ProgramPathOf(strRoot), DefaultMain)
             Dim Obj As Objective = main.ObjectiveTable(1)
 
             Using frm As New fclsFed
@@ -394,7 +360,7 @@ Public Class ObjectiveTests
             Assert.True(main.ObjHasDamage(Obj.id))
         Finally
             ' The other tests get a fresh main form.
-            forms.GetType().GetProperty("fclsMain").SetValue(forms, Nothing)
+            DefaultMain = Nothing
             Directory.Delete(strRoot, True)
         End Try
     End Sub

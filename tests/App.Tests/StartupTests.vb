@@ -8,19 +8,7 @@ Imports MissionCommander
 ''' backslashes; the tests run with MONO_IOMAP=all as .ci/run sets it.
 ''' </summary>
 Public Class StartupTests
-    Implements IDisposable
-
-    Private ReadOnly m_Root As String = Path.Combine(Path.GetTempPath(), "fakeinstall_" & Guid.NewGuid().ToString("N"))
-    Private ReadOnly m_Dir As String
-
-    Public Sub New()
-        FakeInstall.Program.WriteInstall(m_Root)
-        m_Dir = FakeInstall.Program.ProgramPathOf(m_Root)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Directory.Delete(m_Root, True)
-    End Sub
+    Inherits StandInInstallTest
 
     Private Function NewMain() As fclsMain
         Dim frm As New fclsMain

@@ -7,40 +7,7 @@ Imports MissionCommander
 ''' (GO) on the stand-in mission, and the Mission Data slot a double click edits.
 ''' </summary>
 Public Class StationsRadioStatsTests
-    Implements IDisposable
-
-    Private ReadOnly m_Root As String = Path.Combine(Path.GetTempPath(), "stations_" & Guid.NewGuid().ToString("N"))
-    Private ReadOnly m_Dir As String
-
-    Public Sub New()
-        FakeInstall.Program.WriteInstall(m_Root)
-        m_Dir = FakeInstall.Program.ProgramPathOf(m_Root)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Directory.Delete(m_Root, True)
-    End Sub
-
-    ''' <summary>
-    ''' Runs test on the default main form (the one the dialogs read) with the install's database
-    ''' and its te_new.tac open; the later tests get a fresh one.
-    ''' </summary>
-    Private Sub OnDefaultMain(ByVal test As Action(Of fclsMain))
-        Dim forms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
-        Try
-            Dim frm As fclsMain = CType(forms.GetType().GetProperty("fclsMain").GetValue(forms), fclsMain)
-            frm.strFalconDir = m_Dir
-            frm.FalconVer = fclsMain.FalconType.BMS
-            frm.objectdir = m_Dir & "\Data\terrdata\objects\"
-            frm.artdir = m_Dir & "\Data\art\"
-            frm.campaigndir = m_Dir & "\Data\Campaign\Save\"
-            frm.LoadTheaterData()
-            frm.OpenMission(frm.campaigndir & FakeInstall.TeMission.FILE_NAME)
-            test(frm)
-        Finally
-            forms.GetType().GetProperty("fclsMain").SetValue(forms, Nothing)
-        End Try
-    End Sub
+    Inherits StandInInstallTest
 
     ''' <summary>Runs act while a timer hands each modal form it shows to answer.</summary>
     Private Shared Sub AnswerDialogs(ByVal answer As Action(Of Form), ByVal act As Action)
@@ -57,47 +24,47 @@ Public Class StationsRadioStatsTests
 
     <Fact>
     Public Sub RadioMap_MovedAndDeletedEntriesAndCommentsSurviveSaveAndReload()
-        OnDefaultMain(Sub(frm)
-                          Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvFltComm")
-                          Run(frm, "tabFltComm_Enter", frm, EventArgs.Empty)
-                          Assert.Equal({"Enfield", "Springfield", "Uzi"}, dgv.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(1).Value)))
-                          dgv.CurrentCell = dgv(0, 2)
-                          Run(frm, "btnFltComMoveUp_Click", frm, EventArgs.Empty)
-                          dgv.CurrentCell = dgv(0, 0)
-                          Run(frm, "btnFltCommDelete_Click", frm, EventArgs.Empty)
-                          AnswerDialogs(Sub(d) d.Close(), Sub() Run(frm, "btnFltCommSave_Click", frm, EventArgs.Empty))
-                          ReDim frm.FltRadio(-1)
-                          Run(frm, "tabFltComm_Enter", frm, EventArgs.Empty)
-                          Assert.Equal({"Uzi", "Springfield"}, frm.FltRadio.Select(Function(r) r.Callsign))
-                          Assert.Equal({"253000", "NONE"}, {frm.FltRadio(0).Uhf, frm.FltRadio(0).Vhf})
-                          Assert.Equal("138000", frm.FltRadio(1).Vhf)
-                          Assert.Equal({"# Flight radio map of the stand-in theater"}, frm.FltRadioComments)
-                      End Sub)
+        OnStandInMain(m_Dir, Sub(frm)
+                                 Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvFltComm")
+                                 Run(frm, "tabFltComm_Enter", frm, EventArgs.Empty)
+                                 Assert.Equal({"Enfield", "Springfield", "Uzi"}, dgv.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(1).Value)))
+                                 dgv.CurrentCell = dgv(0, 2)
+                                 Run(frm, "btnFltComMoveUp_Click", frm, EventArgs.Empty)
+                                 dgv.CurrentCell = dgv(0, 0)
+                                 Run(frm, "btnFltCommDelete_Click", frm, EventArgs.Empty)
+                                 AnswerDialogs(Sub(d) d.Close(), Sub() Run(frm, "btnFltCommSave_Click", frm, EventArgs.Empty))
+                                 ReDim frm.FltRadio(-1)
+                                 Run(frm, "tabFltComm_Enter", frm, EventArgs.Empty)
+                                 Assert.Equal({"Uzi", "Springfield"}, frm.FltRadio.Select(Function(r) r.Callsign))
+                                 Assert.Equal({"253000", "NONE"}, {frm.FltRadio(0).Uhf, frm.FltRadio(0).Vhf})
+                                 Assert.Equal("138000", frm.FltRadio(1).Vhf)
+                                 Assert.Equal({"# Flight radio map of the stand-in theater"}, frm.FltRadioComments)
+                             End Sub)
     End Sub
 
     <Fact>
     Public Sub Tactics_ListedByDomainAndRoleAndAnEditThroughTheDialogSurvivesSaveAndReload()
-        OnDefaultMain(Sub(frm)
-                          Run(frm, "tabTactics_Enter", frm, EventArgs.Empty)
-                          Assert.Equal({1, 0, 1, 0}, {"dgvTacAA", "dgvTacAG", "dgvTacNaval", "dgvTacNoPlan"}.Select(Function(n) Ctl(Of DataGridView)(frm, n).Rows.Count))
-                          Assert.Equal("Naval Patrol", CStr(Ctl(Of DataGridView)(frm, "dgvTacNaval")(2, 0).Value))
-                          Using dlg As New fclsTactics With {.thisTactic = frm.TacticTable(0)}
-                              dlg.Show()
-                              Ctl(Of NumericUpDown)(dlg, "numPriority").Value = 42
-                              Ctl(Of ComboBox)(dlg, "cboTeam").SelectedIndex = 1
-                              Ctl(Of DataGridView)(dlg, "dgvTacAction")(1, 1).Value = "7"
-                              Ctl(Of Button)(dlg, "btnApply").PerformClick()
-                              frm.TacticTable(0) = dlg.thisTactic
-                          End Using
-                          AnswerDialogs(Sub(d) d.Close(), Sub() Run(frm, "btnSaveTac_Click", frm, EventArgs.Empty))
-                          ReDim frm.TacticTable(-1)
-                          Run(frm, "tabTactics_Enter", frm, EventArgs.Empty)
-                          Dim T As fclsMain.Tactic = frm.TacticTable(0)
-                          Assert.Equal({19, 1, 2, 1, 42, 50}, {T.ID, T.team, T.domainType, T.role, T.priority, T.fuel})
-                          Assert.Equal("Air Intercept", T.Name)
-                          Assert.Equal({1, 7}, T.actionList)
-                          Assert.Equal(2, frm.TacticTable.Length)
-                      End Sub)
+        OnStandInMain(m_Dir, Sub(frm)
+                                 Run(frm, "tabTactics_Enter", frm, EventArgs.Empty)
+                                 Assert.Equal({1, 0, 1, 0}, {"dgvTacAA", "dgvTacAG", "dgvTacNaval", "dgvTacNoPlan"}.Select(Function(n) Ctl(Of DataGridView)(frm, n).Rows.Count))
+                                 Assert.Equal("Naval Patrol", CStr(Ctl(Of DataGridView)(frm, "dgvTacNaval")(2, 0).Value))
+                                 Using dlg As New fclsTactics With {.thisTactic = frm.TacticTable(0)}
+                                     dlg.Show()
+                                     Ctl(Of NumericUpDown)(dlg, "numPriority").Value = 42
+                                     Ctl(Of ComboBox)(dlg, "cboTeam").SelectedIndex = 1
+                                     Ctl(Of DataGridView)(dlg, "dgvTacAction")(1, 1).Value = "7"
+                                     Ctl(Of Button)(dlg, "btnApply").PerformClick()
+                                     frm.TacticTable(0) = dlg.thisTactic
+                                 End Using
+                                 AnswerDialogs(Sub(d) d.Close(), Sub() Run(frm, "btnSaveTac_Click", frm, EventArgs.Empty))
+                                 ReDim frm.TacticTable(-1)
+                                 Run(frm, "tabTactics_Enter", frm, EventArgs.Empty)
+                                 Dim T As fclsMain.Tactic = frm.TacticTable(0)
+                                 Assert.Equal({19, 1, 2, 1, 42, 50}, {T.ID, T.team, T.domainType, T.role, T.priority, T.fuel})
+                                 Assert.Equal("Air Intercept", T.Name)
+                                 Assert.Equal({1, 7}, T.actionList)
+                                 Assert.Equal(2, frm.TacticTable.Length)
+                             End Sub)
     End Sub
 
     ''' <summary>A team typed into the Team box (its text box, SelectedIndex stays -1) is the one applied.</summary>
@@ -119,32 +86,32 @@ Public Class StationsRadioStatsTests
     ''' </summary>
     <Fact>
     Public Sub Stats_CountUnitsAndTheVehiclesOfTheirRostersByTeam()
-        OnDefaultMain(Sub(frm)
-                          Dim Units As BMSUtils.Unit() = frm.SquadronTable.Cast(Of BMSUtils.Unit)().Concat(frm.BattalionTable).Concat(frm.TaskForceTable).Where(Function(u) u IsNot Nothing).ToArray()
-                          For Each U As BMSUtils.Unit In Units
-                              U.roster = 3
-                          Next
-                          frm.SquadronTable(0).roster = 0
-                          Run(frm, "btnStatGo_Click", frm, EventArgs.Empty)
-                          For Each Kind In {New With {.Grid = "dgvStatAir", .Units = frm.SquadronTable.Cast(Of BMSUtils.Unit)(), .Col = 1, .Total = 2},
-                                            New With {.Grid = "dgvStatGnd", .Units = frm.BattalionTable.Cast(Of BMSUtils.Unit)(), .Col = 3, .Total = 4},
-                                            New With {.Grid = "dgvStatSea", .Units = frm.TaskForceTable.Cast(Of BMSUtils.Unit)(), .Col = 1, .Total = 2}}
-                              Dim Rows As DataGridViewRow() = Ctl(Of DataGridView)(frm, Kind.Grid).Rows.Cast(Of DataGridViewRow)().ToArray()
-                              Dim Veh As DataGridView = Ctl(Of DataGridView)(frm, Kind.Grid & "VehType")
-                              For Each Row As DataGridViewRow In Rows
-                                  Dim Team As Integer = CInt(CStr(Row.Cells(0).Value).Split(" "c)(0))
-                                  Dim Own As BMSUtils.Unit() = Kind.Units.Where(Function(u) u IsNot Nothing AndAlso frm.GetTeamNr(u.owner) = Team).ToArray()
-                                  Assert.Equal(Own.Length, CInt(Row.Cells(Kind.Col).Value))
-                                  Dim Vehicles As Integer = Own.Sum(Function(u) u.roster)
-                                  Assert.Equal(Vehicles, CInt(Row.Cells(Kind.Total).Value))
-                                  Assert.Equal(Vehicles, Veh.Rows.Cast(Of DataGridViewRow)().Sum(Function(r) CInt(r.Cells(2 + Team).Value)))
-                              Next
-                              Assert.Equal(Kind.Units.Count(Function(u) u IsNot Nothing), Rows.Sum(Function(r) CInt(r.Cells(Kind.Col).Value)))
-                          Next
-                          For Each Row As DataGridViewRow In Ctl(Of DataGridView)(frm, "dgvStatAir").Rows
-                              Assert.Equal(CInt(Row.Cells(2).Value), Enumerable.Range(3, 16).Sum(Function(c) CInt(Row.Cells(c).Value)))
-                          Next
-                      End Sub)
+        OnStandInMain(m_Dir, Sub(frm)
+                                 Dim Units As BMSUtils.Unit() = frm.SquadronTable.Cast(Of BMSUtils.Unit)().Concat(frm.BattalionTable).Concat(frm.TaskForceTable).Where(Function(u) u IsNot Nothing).ToArray()
+                                 For Each U As BMSUtils.Unit In Units
+                                     U.roster = 3
+                                 Next
+                                 frm.SquadronTable(0).roster = 0
+                                 Run(frm, "btnStatGo_Click", frm, EventArgs.Empty)
+                                 For Each Kind In {New With {.Grid = "dgvStatAir", .Units = frm.SquadronTable.Cast(Of BMSUtils.Unit)(), .Col = 1, .Total = 2},
+                                                   New With {.Grid = "dgvStatGnd", .Units = frm.BattalionTable.Cast(Of BMSUtils.Unit)(), .Col = 3, .Total = 4},
+                                                   New With {.Grid = "dgvStatSea", .Units = frm.TaskForceTable.Cast(Of BMSUtils.Unit)(), .Col = 1, .Total = 2}}
+                                     Dim Rows As DataGridViewRow() = Ctl(Of DataGridView)(frm, Kind.Grid).Rows.Cast(Of DataGridViewRow)().ToArray()
+                                     Dim Veh As DataGridView = Ctl(Of DataGridView)(frm, Kind.Grid & "VehType")
+                                     For Each Row As DataGridViewRow In Rows
+                                         Dim Team As Integer = CInt(CStr(Row.Cells(0).Value).Split(" "c)(0))
+                                         Dim Own As BMSUtils.Unit() = Kind.Units.Where(Function(u) u IsNot Nothing AndAlso frm.GetTeamNr(u.owner) = Team).ToArray()
+                                         Assert.Equal(Own.Length, CInt(Row.Cells(Kind.Col).Value))
+                                         Dim Vehicles As Integer = Own.Sum(Function(u) u.roster)
+                                         Assert.Equal(Vehicles, CInt(Row.Cells(Kind.Total).Value))
+                                         Assert.Equal(Vehicles, Veh.Rows.Cast(Of DataGridViewRow)().Sum(Function(r) CInt(r.Cells(2 + Team).Value)))
+                                     Next
+                                     Assert.Equal(Kind.Units.Count(Function(u) u IsNot Nothing), Rows.Sum(Function(r) CInt(r.Cells(Kind.Col).Value)))
+                                 Next
+                                 For Each Row As DataGridViewRow In Ctl(Of DataGridView)(frm, "dgvStatAir").Rows
+                                     Assert.Equal(CInt(Row.Cells(2).Value), Enumerable.Range(3, 16).Sum(Function(c) CInt(Row.Cells(c).Value)))
+                                 Next
+                             End Sub)
     End Sub
 
     ''' <summary>
@@ -153,36 +120,36 @@ Public Class StationsRadioStatsTests
     ''' </summary>
     <Fact>
     Public Sub MissionData_DoubleClickedRowIsTheSlotEditedAndSaved()
-        OnDefaultMain(Sub(frm)
-                          Dim fName As String = frm.campaigndir & "MissionData.xml"
-                          File.WriteAllText(fName, "<MissionData><Team Num=""-1""><AMIS_BARCAP><LoiterTime>30</LoiterTime></AMIS_BARCAP></Team></MissionData>")
-                          Run(frm, "LoadMissionData", fName)
-                          Dim Slot As Integer = BMSUtils.CampLib.AmisInteger("AMIS_BARCAP", frm.MinorPart, frm.Build)
-                          Assert.NotEqual(0, Slot)
-                          Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvMissionData")
-                          dgv.Height = 2000
-                          dgv.CreateControl()
-                          dgv.FirstDisplayedScrollingRowIndex = 0
-                          dgv.ClearSelection()
-                          dgv.Rows(Slot).Selected = True
-                          Dim Rect As Drawing.Rectangle = dgv.GetRowDisplayRectangle(Slot, False)
-                          Dim Shown As Integer = -1
-                          AnswerDialogs(Sub(d)
-                                            Dim md As fclsMissionDataXml = TryCast(d, fclsMissionDataXml)
-                                            If md Is Nothing OrElse Shown <> -1 Then
-                                                d.Close()
-                                                Exit Sub
-                                            End If
-                                            Shown = md.ThisAmis
-                                            Ctl(Of NumericUpDown)(md, "numMisAltLow").Value = 1500
-                                            Ctl(Of Button)(md, "btnSave").PerformClick()
-                                        End Sub,
-                                        Sub() Run(frm, "dgvMissions_DoubleClick", dgv, New MouseEventArgs(MouseButtons.Left, 2, Rect.X + 5, Rect.Y + Rect.Height \ 2, 0)))
-                          Assert.Equal(Slot, Shown)
-                          Assert.True(CBool(Run(frm, "ReadMissionData", fName)))
-                          Dim Data As fclsMain.MissionDataTeams() = Fld(Of fclsMain.MissionDataTeams())(frm, "arrMissionData")
-                          Assert.Equal({30, 15}, {CInt(Data(8).MissionData(Slot).loiterTime), CInt(Data(8).MissionData(Slot).misAltLowProfile)})
-                      End Sub)
+        OnStandInMain(m_Dir, Sub(frm)
+                                 Dim fName As String = frm.campaigndir & "MissionData.xml"
+                                 File.WriteAllText(fName, "<MissionData><Team Num=""-1""><AMIS_BARCAP><LoiterTime>30</LoiterTime></AMIS_BARCAP></Team></MissionData>")
+                                 Run(frm, "LoadMissionData", fName)
+                                 Dim Slot As Integer = BMSUtils.CampLib.AmisInteger("AMIS_BARCAP", frm.MinorPart, frm.Build)
+                                 Assert.NotEqual(0, Slot)
+                                 Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvMissionData")
+                                 dgv.Height = 2000
+                                 dgv.CreateControl()
+                                 dgv.FirstDisplayedScrollingRowIndex = 0
+                                 dgv.ClearSelection()
+                                 dgv.Rows(Slot).Selected = True
+                                 Dim Rect As Drawing.Rectangle = dgv.GetRowDisplayRectangle(Slot, False)
+                                 Dim Shown As Integer = -1
+                                 AnswerDialogs(Sub(d)
+                                                   Dim md As fclsMissionDataXml = TryCast(d, fclsMissionDataXml)
+                                                   If md Is Nothing OrElse Shown <> -1 Then
+                                                       d.Close()
+                                                       Exit Sub
+                                                   End If
+                                                   Shown = md.ThisAmis
+                                                   Ctl(Of NumericUpDown)(md, "numMisAltLow").Value = 1500
+                                                   Ctl(Of Button)(md, "btnSave").PerformClick()
+                                               End Sub,
+                                               Sub() Run(frm, "dgvMissions_DoubleClick", dgv, New MouseEventArgs(MouseButtons.Left, 2, Rect.X + 5, Rect.Y + Rect.Height \ 2, 0)))
+                                 Assert.Equal(Slot, Shown)
+                                 Assert.True(CBool(Run(frm, "ReadMissionData", fName)))
+                                 Dim Data As fclsMain.MissionDataTeams() = Fld(Of fclsMain.MissionDataTeams())(frm, "arrMissionData")
+                                 Assert.Equal({30, 15}, {CInt(Data(8).MissionData(Slot).loiterTime), CInt(Data(8).MissionData(Slot).misAltLowProfile)})
+                             End Sub)
     End Sub
 
     ''' <summary>
@@ -191,19 +158,19 @@ Public Class StationsRadioStatsTests
     ''' </summary>
     <Fact>
     Public Sub Stations_MoveAndDeleteActOnTheClickedRow()
-        OnDefaultMain(Sub(frm)
-                          Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvStationsNew")
-                          Run(frm, "tabStationIls_Enter", frm, EventArgs.Empty)
-                          dgv.CurrentCell = dgv(0, 1)
-                          Run(frm, "tabStationIls_Enter", frm, EventArgs.Empty)
-                          Run(frm, "btnMoveStationUp_Click", frm, EventArgs.Empty)
-                          Run(frm, "btnMoveStationUp_Click", frm, EventArgs.Empty)
-                          Assert.Equal({5, 4}, frm.StationIls.Select(Function(s) s.CampId))
-                          dgv.CurrentCell = dgv(0, 1)
-                          Run(frm, "tabStationIls_Enter", frm, EventArgs.Empty)
-                          Run(frm, "btnDeleteStation_Click", frm, EventArgs.Empty)
-                          Assert.Equal({5}, frm.StationIls.Select(Function(s) s.CampId))
-                      End Sub)
+        OnStandInMain(m_Dir, Sub(frm)
+                                 Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvStationsNew")
+                                 Run(frm, "tabStationIls_Enter", frm, EventArgs.Empty)
+                                 dgv.CurrentCell = dgv(0, 1)
+                                 Run(frm, "tabStationIls_Enter", frm, EventArgs.Empty)
+                                 Run(frm, "btnMoveStationUp_Click", frm, EventArgs.Empty)
+                                 Run(frm, "btnMoveStationUp_Click", frm, EventArgs.Empty)
+                                 Assert.Equal({5, 4}, frm.StationIls.Select(Function(s) s.CampId))
+                                 dgv.CurrentCell = dgv(0, 1)
+                                 Run(frm, "tabStationIls_Enter", frm, EventArgs.Empty)
+                                 Run(frm, "btnDeleteStation_Click", frm, EventArgs.Empty)
+                                 Assert.Equal({5}, frm.StationIls.Select(Function(s) s.CampId))
+                             End Sub)
     End Sub
 
     ''' <summary>
@@ -212,26 +179,26 @@ Public Class StationsRadioStatsTests
     ''' </summary>
     <Fact>
     Public Sub MissionData_SortedGridEditsTheRowsOwnSlot()
-        OnDefaultMain(Sub(frm)
-                          Dim fName As String = frm.campaigndir & "MissionData.xml"
-                          Run(frm, "LoadMissionData", fName)
-                          Dim Slot As Integer = BMSUtils.CampLib.AmisInteger("AMIS_BARCAP", frm.MinorPart, frm.Build)
-                          Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvMissionData")
-                          dgv.Height = 2000
-                          dgv.CreateControl()
-                          dgv.Sort(dgv.Columns("LoiterTime"), System.ComponentModel.ListSortDirection.Descending)
-                          dgv.ClearSelection()
-                          dgv.Rows(0).Selected = True
-                          Dim Rect As Drawing.Rectangle = dgv.GetRowDisplayRectangle(0, False)
-                          AnswerDialogs(Sub(d)
-                                            Ctl(Of NumericUpDown)(d, "numLoiterTime").Value = 45
-                                            Ctl(Of Button)(d, "btnSave").PerformClick()
-                                        End Sub,
-                                        Sub() Run(frm, "dgvMissions_DoubleClick", dgv, New MouseEventArgs(MouseButtons.Left, 2, Rect.X + 5, Rect.Y + Rect.Height \ 2, 0)))
-                          Assert.True(CBool(Run(frm, "ReadMissionData", fName)))
-                          Dim Data As fclsMain.MissionDataTeams() = Fld(Of fclsMain.MissionDataTeams())(frm, "arrMissionData")
-                          Assert.Equal({45, 0}, {CInt(Data(8).MissionData(Slot).loiterTime), CInt(Data(8).MissionData(0).loiterTime)})
-                      End Sub)
+        OnStandInMain(m_Dir, Sub(frm)
+                                 Dim fName As String = frm.campaigndir & "MissionData.xml"
+                                 Run(frm, "LoadMissionData", fName)
+                                 Dim Slot As Integer = BMSUtils.CampLib.AmisInteger("AMIS_BARCAP", frm.MinorPart, frm.Build)
+                                 Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvMissionData")
+                                 dgv.Height = 2000
+                                 dgv.CreateControl()
+                                 dgv.Sort(dgv.Columns("LoiterTime"), System.ComponentModel.ListSortDirection.Descending)
+                                 dgv.ClearSelection()
+                                 dgv.Rows(0).Selected = True
+                                 Dim Rect As Drawing.Rectangle = dgv.GetRowDisplayRectangle(0, False)
+                                 AnswerDialogs(Sub(d)
+                                                   Ctl(Of NumericUpDown)(d, "numLoiterTime").Value = 45
+                                                   Ctl(Of Button)(d, "btnSave").PerformClick()
+                                               End Sub,
+                                               Sub() Run(frm, "dgvMissions_DoubleClick", dgv, New MouseEventArgs(MouseButtons.Left, 2, Rect.X + 5, Rect.Y + Rect.Height \ 2, 0)))
+                                 Assert.True(CBool(Run(frm, "ReadMissionData", fName)))
+                                 Dim Data As fclsMain.MissionDataTeams() = Fld(Of fclsMain.MissionDataTeams())(frm, "arrMissionData")
+                                 Assert.Equal({45, 0}, {CInt(Data(8).MissionData(Slot).loiterTime), CInt(Data(8).MissionData(0).loiterTime)})
+                             End Sub)
     End Sub
 
 End Class

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports MissionCommander
 
@@ -24,8 +23,7 @@ Public Class TeamsTests
     ''' <summary>A main window with teams Red (0), Blue (1) and Green (2, of Blue's team), shown on the Teams tab.</summary>
     Private Shared Function NewMain() As fclsMain
         ' The default instance, the one the dialogs (fclsAddTeam) read as fclsMain.
-        Dim MyForms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
-        Dim frm As fclsMain = CType(MyForms.GetType().GetProperty("fclsMain").GetValue(MyForms), fclsMain)
+        Dim frm As fclsMain = DefaultMain
         frm.TeamTable = {NewTeam(0, "Red", 0), NewTeam(1, "Blue", 1), NewTeam(2, "Green", 2)}
         frm.TeamTable(2).cteam = 1
         frm.TeamTable(0).stance(1) = 4

@@ -1,5 +1,4 @@
 Imports System.Drawing
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports BMSUtils
 Imports MissionCommander
@@ -45,9 +44,8 @@ Public Class TerrainToolTests
     ''' <summary>
     ''' The program's main form as the tool reaches it (fclsMain.X), set to the 32 km theater.
     ''' </summary>
-    Private Shared Function DefaultMain() As fclsMain
-        Dim forms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
-        Dim f As fclsMain = CType(forms.GetType().GetProperty("fclsMain").GetValue(forms), fclsMain)
+    Private Shared Function TheaterMain() As fclsMain
+        Dim f As fclsMain = DefaultMain
         f.CampaignTable(0).TheaterSizeX = KM
         f.CampaignTable(0).TheaterSizeY = KM
         f.CampH = KM * CampLib.FEET_PER_KM
@@ -71,7 +69,7 @@ Public Class TerrainToolTests
         Dim ct(2) As F4Structs.Falcon4EntityClassType
         ct(1).vuClassData.classInfo_ = New Byte() {3, 4, 1, 1, 1, 0, 0, 0}
         ct(2).vuClassData.classInfo_ = New Byte() {3, 4, 8, 1, 1, 0, 0, 0}
-        Dim main As fclsMain = DefaultMain()
+        Dim main As fclsMain = TheaterMain()
         main.ObjectiveTable = {NewObjective(7, 1, KM \ 2)}.Concat(aMore).ToArray()
         main.classTableEntries = ct
 

@@ -4,8 +4,9 @@ Imports MissionCommander
 Imports BMSUtils.F4Structs
 
 ''' <summary>
-''' What the test classes share: controls and members reached by reflection, ids and class
-''' table entries.
+''' What the test classes share: controls, members and the default main form reached by
+''' reflection, ids and class table entries, and the stand-in install (stubs/FakeInstall) opened
+''' on a main form.
 ''' </summary>
 Public Module TestHelpers
 
@@ -40,4 +41,88 @@ Public Module TestHelpers
         Return c
     End Function
 
+    ''' <summary>
+    ''' The main window the program's own code and its dialogs reach as fclsMain (its default
+    ''' instance); Nothing drops it, and the next read makes a fresh one.
+    ''' </summary>
+    Public Property DefaultMain() As fclsMain
+        Get
+            Dim forms As Object = MyForms()
+            Return CType(forms.GetType().GetProperty("fclsMain").GetValue(forms), fclsMain)
+        End Get
+        Set(ByVal value As fclsMain)
+            Dim forms As Object = MyForms()
+            forms.GetType().GetProperty("fclsMain").SetValue(forms, value)
+        End Set
+    End Property
+
+    Private Function MyForms() As Object
+        Return GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+    End Function
+
+    ''' <summary>Runs test on the default main form, dropped afterwards.</summary>
+    Public Sub OnDefaultMain(ByVal test As Action(Of fclsMain))
+        Try
+            test(DefaultMain)
+        Finally
+            DefaultMain = Nothing
+        End Try
+    End Sub
+
+    ''' <summary>Runs test on the default main form with te_new.tac of the install in strDir open; the form is dropped afterwards.</summary>
+    Public Sub OnStandInMain(ByVal strDir As String, ByVal test As Action(Of fclsMain))
+        OnDefaultMain(Sub(frm) test(OpenStandIn(strDir, frm)))
+    End Sub
+
+    ''' <summary>Runs test on a stand-in install written into a temporary folder (its program path), deleted afterwards.</summary>
+    Public Sub WithInstall(ByVal test As Action(Of String))
+        Dim root As String = Path.Combine(Path.GetTempPath(), "standin_" & Guid.NewGuid().ToString("N"))
+        Try
+            FakeInstall.Program.WriteInstall(root)
+            test(FakeInstall.Program.ProgramPathOf(root))
+        Finally
+            Directory.Delete(root, True)
+        End Try
+    End Sub
+
+    ''' <summary>frm (a new main window when Nothing) with the database of the install in strDir loaded.</summary>
+    Public Function LoadStandIn(ByVal strDir As String, Optional ByVal frm As fclsMain = Nothing) As fclsMain
+        If frm Is Nothing Then frm = New fclsMain
+        frm.strFalconDir = strDir
+        frm.FalconVer = fclsMain.FalconType.BMS
+        frm.objectdir = strDir & "\Data\terrdata\objects\"
+        frm.artdir = strDir & "\Data\art\"
+        frm.campaigndir = strDir & "\Data\Campaign\Save\"
+        frm.LoadTheaterData()
+        Return frm
+    End Function
+
+    ''' <summary>LoadStandIn, then the mission strFile (the install's te_new.tac when Nothing) open.</summary>
+    Public Function OpenStandIn(ByVal strDir As String, Optional ByVal frm As fclsMain = Nothing, Optional ByVal strFile As String = Nothing) As fclsMain
+        frm = LoadStandIn(strDir, frm)
+        frm.OpenMission(If(strFile, frm.campaigndir & FakeInstall.TeMission.FILE_NAME))
+        Return frm
+    End Function
+
 End Module
+
+''' <summary>
+''' A test class on its own stand-in install, written into a temporary folder (m_Root, its program
+''' path m_Dir) for each test and deleted afterwards.
+''' </summary>
+Public MustInherit Class StandInInstallTest
+    Implements IDisposable
+
+    Protected ReadOnly m_Root As String = Path.Combine(Path.GetTempPath(), "standin_" & Guid.NewGuid().ToString("N"))
+    Protected ReadOnly m_Dir As String
+
+    Protected Sub New()
+        FakeInstall.Program.WriteInstall(m_Root)
+        m_Dir = FakeInstall.Program.ProgramPathOf(m_Root)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Directory.Delete(m_Root, True)
+    End Sub
+
+End Class

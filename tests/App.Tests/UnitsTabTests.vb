@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports MissionCommander
 Imports BMSUtils.F4Structs
@@ -308,42 +307,13 @@ Public Class UnitsTabTests
         End Using
     End Sub
 
-    ''' <summary>Runs test on a stand-in install written into a temporary folder (its program path).</summary>
-    Private Shared Sub WithInstall(ByVal test As Action(Of String))
-        Dim root As String = Path.Combine(Path.GetTempPath(), "units_" & Guid.NewGuid().ToString("N"))
-        Try
-            FakeInstall.Program.WriteInstall(root)
-            test(FakeInstall.Program.ProgramPathOf(root))
-        Finally
-            Directory.Delete(root, True)
-        End Try
-    End Sub
-
-    ''' <summary>frm with the database of the install in dir loaded and the mission file open.</summary>
-    Private Shared Function OpenMission(ByVal frm As fclsMain, ByVal dir As String, ByVal file As String) As fclsMain
-        frm.strFalconDir = dir
-        frm.FalconVer = fclsMain.FalconType.BMS
-        frm.objectdir = dir & "\Data\terrdata\objects\"
-        frm.artdir = dir & "\Data\art\"
-        frm.campaigndir = dir & "\Data\Campaign\Save\"
-        frm.LoadTheaterData()
-        frm.OpenMission(file)
-        Return frm
-    End Function
-
     ''' <summary>
     ''' Runs test on the default main form (the one the unit dialogs read as fclsMain) with te_new.tac
     ''' of the install in dir open; the form is dropped afterwards.
     ''' </summary>
     Private Shared Sub OnInstallMain(ByVal dir As String, ByVal test As Action(Of fclsMain))
-        Dim forms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
-        Dim main As PropertyInfo = forms.GetType().GetProperty("fclsMain")
-        main.SetValue(forms, Nothing)
-        Try
-            test(OpenMission(CType(main.GetValue(forms), fclsMain), dir, dir & "\Data\Campaign\Save\" & FakeInstall.TeMission.FILE_NAME))
-        Finally
-            main.SetValue(forms, Nothing)
-        End Try
+        DefaultMain = Nothing
+        OnStandInMain(dir, test)
     End Sub
 
     ''' <summary>Runs act while a timer hands each modal window it shows (message boxes too) to answer.</summary>
@@ -381,7 +351,7 @@ Public Class UnitsTabTests
                                                main.SaveFile = copy
                                                Answer(Sub(f) f.Close(), Sub() main.SaveTE())
                                            End Sub)
-                        Using reopened As fclsMain = OpenMission(New fclsMain, dir, copy)
+                        Using reopened As fclsMain = OpenStandIn(dir, strFile:=copy)
                             Assert.Equal(3, reopened.SquadronTable.Length)
                             Dim sq As BMSUtils.Squadron = reopened.SquadronTable.Single(Function(s) s.id.num_ > 8010)
                             Dim info() As Byte = reopened.classTableEntries(sq.entityType - 100).vuClassData.classInfo_
@@ -396,7 +366,7 @@ Public Class UnitsTabTests
     <Fact>
     Public Sub ValidAcCheck_ASquadronTypeAndItsFlightTypeGetOneAnswer()
         WithInstall(Sub(dir)
-                        Using frm As fclsMain = OpenMission(New fclsMain, dir, dir & "\Data\Campaign\Save\" & FakeInstall.TeMission.FILE_NAME)
+                        Using frm As fclsMain = OpenStandIn(dir)
                             ' Unit data 0 and 8: the F-16C squadron and flight types (listed); 1 and 10 the MiG-29's.
                             Assert.Equal({True, True, False, False}, {frm.ValidAcCheck(0), frm.ValidAcCheck(8), frm.ValidAcCheck(1), frm.ValidAcCheck(10)})
                         End Using

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports MissionCommander
 
@@ -11,10 +10,9 @@ Public Class WaypointEditorTests
 
     <Fact>
     Public Sub TaskforceArrivalEdit_RetimesTheUnlockedWaypointFromTheLegSpeeds()
-        Dim MyForms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
         ' A fresh main form (the dialog reads it as fclsMain), dropped afterwards.
-        MyForms.GetType().GetProperty("fclsMain").SetValue(MyForms, Nothing)
-        Dim main As fclsMain = CType(MyForms.GetType().GetProperty("fclsMain").GetValue(MyForms), fclsMain)
+        DefaultMain = Nothing
+        Dim main As fclsMain = DefaultMain
         main.CampaignTable(0).TheaterSizeX = 1024
         main.CampaignTable(0).TheaterSizeY = 1024
         ' 01:00, 02:00 and 02:30, 50 km apart.
@@ -29,7 +27,7 @@ Public Class WaypointEditorTests
                 ' Minutes are the field numArrive edits first: 02:00 becomes 02:40.
                 Ctl(Of NumericUpDown)(frm, "numArrive").Value = 40
             Finally
-                MyForms.GetType().GetProperty("fclsMain").SetValue(MyForms, Nothing)
+                DefaultMain = Nothing
             End Try
         End Using
         ' Not time-locked, the waypoint is re-timed from the leg speeds it had: back to 02:00.

@@ -15,23 +15,6 @@ Public Class CampaignTabsTests
         Run(frm, name, Ctl(Of Object)(frm, sender), e)
     End Sub
 
-    ''' <summary>Runs act while a timer gives each dialog T shown answer, and closes message boxes.</summary>
-    Private Shared Sub AnswerDialogs(Of T As Form)(ByVal answer As Action(Of T), ByVal act As Action)
-        Using tm As New Timer With {.Interval = 100}
-            AddHandler tm.Tick, Sub()
-                                    For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible).ToArray()
-                                        If TypeOf f Is T Then
-                                            answer(CType(f, T))
-                                        ElseIf f.Modal Then
-                                            f.Close()
-                                        End If
-                                    Next
-                                End Sub
-            tm.Start()
-            act()
-        End Using
-    End Sub
-
     <Fact>
     Public Sub OpenMission_ListsTheEventThePrimaryObjectiveAndTheCamoAndSkinEntries()
         Using frm As fclsMain = OpenStandIn(m_Dir)

@@ -148,20 +148,14 @@ Public Class ConvertTests
 
     ''' <summary>
     ''' Runs act while a timer answers each dialog T it shows: look reads it (when given), "Always"
-    ''' is cleared, then strButton pressed.
+    ''' is cleared, then strButton pressed; other modal windows are closed.
     ''' </summary>
-    Private Shared Sub AnswerDialogs(Of T As Form)(ByVal strButton As String, ByVal act As Action, Optional ByVal look As Action(Of T) = Nothing)
-        Using tm As New Timer With {.Interval = 100}
-            AddHandler tm.Tick, Sub()
-                                    For Each dlg As T In Application.OpenForms.OfType(Of T)().Where(Function(f) f.Visible).ToArray()
-                                        If look IsNot Nothing Then look(dlg)
-                                        Ctl(Of CheckBox)(dlg, "chbAlways").Checked = False
-                                        Ctl(Of Button)(dlg, strButton).PerformClick()
-                                    Next
-                                End Sub
-            tm.Start()
-            act()
-        End Using
+    Private Shared Sub AnswerSelect(Of T As Form)(ByVal strButton As String, ByVal act As Action, Optional ByVal look As Action(Of T) = Nothing)
+        AnswerDialogs(Of T)(Sub(dlg)
+                                If look IsNot Nothing Then look(dlg)
+                                Ctl(Of CheckBox)(dlg, "chbAlways").Checked = False
+                                Ctl(Of Button)(dlg, strButton).PerformClick()
+                            End Sub, act)
     End Sub
 
     <Fact>
@@ -173,7 +167,7 @@ Public Class ConvertTests
                       frm.prevVehicleDataEntries(0).Name = "F-4E".ToCharArray()
                       frm.VehicleDataEntries(0).Index = 1 ' the dialog lists the current aircraft
                       Dim ok As Boolean = True
-                      AnswerDialogs(Of fclsSelectAc)("btnCancel", Sub() ok = frm.TransAc())
+                      AnswerSelect(Of fclsSelectAc)("btnCancel", Sub() ok = frm.TransAc())
                       Assert.False(ok)
                       Assert.True(frm.StopConvert)
                       Assert.Equal(101, CInt(sq.entityType))
@@ -198,7 +192,7 @@ Public Class ConvertTests
                       frm.SimWeaponDataEntries = {New SimWeaponDataType}
                       frm.prevSimWeaponDataEntries = {New SimWeaponDataType}
                       Dim ok As Boolean
-                      AnswerDialogs(Of fclsSelectWpn)("btnApply", Sub() ok = frm.TransWpn())
+                      AnswerSelect(Of fclsSelectWpn)("btnApply", Sub() ok = frm.TransWpn())
                       Assert.True(ok)
                       Assert.Equal(1, CInt(fl.loadout(0).WeaponID(2)))
                       Assert.Equal(20, CInt(sq.stores(1)))
@@ -352,25 +346,12 @@ Public Class ConvertTests
                       frm.SquadronTable = {sq}
                       Dim shown As String = Nothing
                       Dim ok As Boolean
-                      AnswerDialogs(Of fclsSelectObj)("btnApply", Sub() ok = frm.TransObj(),
-                                                       Sub(dlg) shown = CStr(Ctl(Of DataGridView)(dlg, "dgvObjectives")(2, 0).Value))
+                      AnswerSelect(Of fclsSelectObj)("btnApply", Sub() ok = frm.TransObj(),
+                                                      Sub(dlg) shown = CStr(Ctl(Of DataGridView)(dlg, "dgvObjectives")(2, 0).Value))
                       Assert.True(ok)
                       Assert.Equal("Airbase", shown)
                       Assert.Equal(108, CInt(obj.entityType))
                   End Sub)
-    End Sub
-
-    ''' <summary>Runs act while a timer closes the message boxes it shows.</summary>
-    Private Shared Sub CloseMessages(ByVal act As Action)
-        Using t As New Timer With {.Interval = 100}
-            AddHandler t.Tick, Sub()
-                                   For Each fm As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                                       If fm.Modal Then fm.Close()
-                                   Next
-                               End Sub
-            t.Start()
-            act()
-        End Using
     End Sub
 
     <Fact>

@@ -252,15 +252,7 @@ Public Class FlightTests
             End Using
             Assert.StartsWith("Long Bridge", FedTitle)
             ' "Saved Ok" is answered.
-            Using tm As New Timer With {.Interval = 200}
-                AddHandler tm.Tick, Sub()
-                                        For Each fm As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToArray()
-                                            fm.Close()
-                                        Next
-                                    End Sub
-                tm.Start()
-                main.SaveTE()
-            End Using
+            CloseMessages(Sub() main.SaveTE())
 
             Using main2 As fclsMain = OpenStandIn(main.strFalconDir)
                 Assert.Equal(0, CInt(main2.FlightTable(Nr).waypoints(2).TargetBuilding))

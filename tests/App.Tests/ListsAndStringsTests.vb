@@ -192,18 +192,12 @@ Public Class ListsAndStringsTests
     ''' </summary>
     Private Shared Sub AnswerInputs(ByVal act As Action, ParamArray Answers As String())
         Dim intNext As Integer = 0
-        Using tm As New Timer With {.Interval = 100}
-            AddHandler tm.Tick, Sub()
-                                    For Each dlg As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso x.Modal).ToArray()
-                                        Dim tb As TextBox = GetTextBox(dlg)
-                                        tb.Text = Answers(intNext)
-                                        intNext += 1
-                                        dlg.AcceptButton.PerformClick()
-                                    Next
-                                End Sub
-            tm.Start()
-            act()
-        End Using
+        AnswerDialogs(Sub(dlg)
+                          Dim tb As TextBox = GetTextBox(dlg)
+                          tb.Text = Answers(intNext)
+                          intNext += 1
+                          dlg.AcceptButton.PerformClick()
+                      End Sub, act)
     End Sub
 
     Private Shared Function GetTextBox(ByVal c As Control) As TextBox
@@ -316,16 +310,11 @@ Public Class ListsAndStringsTests
             dgvIdx.CreateControl()
             Dim Rect As Drawing.Rectangle = dgvIdx.GetRowDisplayRectangle(1, False)
             Dim strShown As String = Nothing
-            Using tm As New Timer With {.Interval = 100}
-                AddHandler tm.Tick, Sub()
-                                        For Each dlg As fclsObjStringIdx In Application.OpenForms.OfType(Of fclsObjStringIdx)().Where(Function(d) d.Visible).ToArray()
-                                            strShown = Ctl(Of Label)(dlg, "lblText").Text
-                                            Ctl(Of Button)(dlg, "btnApply").PerformClick()
-                                        Next
-                                    End Sub
-                tm.Start()
-                Run(f, "dgvObjTextIndex_MouseDoubleClick", dgvIdx, New MouseEventArgs(MouseButtons.Left, 2, Rect.X + 5, Rect.Y + Rect.Height \ 2, 0))
-            End Using
+            AnswerDialogs(Of fclsObjStringIdx)(Sub(dlg)
+                                                   strShown = Ctl(Of Label)(dlg, "lblText").Text
+                                                   Ctl(Of Button)(dlg, "btnApply").PerformClick()
+                                               End Sub,
+                                               Sub() Run(f, "dgvObjTextIndex_MouseDoubleClick", dgvIdx, New MouseEventArgs(MouseButtons.Left, 2, Rect.X + 5, Rect.Y + Rect.Height \ 2, 0)))
             Assert.Equal({"Hill Top", "Hill Top"}, {strShown, CStr(dgv(1, 1).Value)})
             Assert.Equal({0, 5, 13, 19}, f.ObjectsIndex.Select(Function(x) CInt(x)).ToArray())
         End Using

@@ -75,21 +75,6 @@ Public Class MapTests
         End Using
     End Sub
 
-    ''' <summary>
-    ''' Runs act while a timer closes the message boxes it shows.
-    ''' </summary>
-    Private Shared Sub CloseMessages(ByVal act As Action)
-        Using t As New Timer With {.Interval = 100}
-            AddHandler t.Tick, Sub()
-                                   For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                                       If frm.Modal Then frm.Close()
-                                   Next
-                               End Sub
-            t.Start()
-            act()
-        End Using
-    End Sub
-
     Private Shared ReadOnly ObjectiveBoxes() As String = {"chbAirports", "chbHighwayStrips", "chbArmyBase", "chbBeach", _
         "chbBorder", "chbBridge", "chbMaritimePatrol", "chbChemical", "chbCity", "chbCCC", "chbDepot", "chbFactory", _
         "chbFortification", "chbHilltop", "chbIntersection", "chbVorTac", "chbNuclearPlant", "chbPort", "chbPowerPlant", _
@@ -233,16 +218,11 @@ Public Class MapTests
             Dim IdOf = Function(i As Integer) f.ObjectiveTable(i).id.num_
             Assert.DoesNotContain(IdOf(Bridge), Links(Alpha))
 
-            Using tm As New Timer With {.Interval = 100}
-                AddHandler tm.Tick, Sub()
-                                        For Each dlg As fclsObjLinks In Application.OpenForms.OfType(Of fclsObjLinks)().Where(Function(d) d.Visible).ToArray()
-                                            Ctl(Of Button)(dlg, "btnApply").PerformClick()
-                                        Next
-                                    End Sub
-                tm.Start()
-                f.LinkClick(Alpha, Keys.Control)
-                f.LinkClick(Bridge, Keys.Control)
-            End Using
+            AnswerDialogs(Of fclsObjLinks)(Sub(dlg) Ctl(Of Button)(dlg, "btnApply").PerformClick(),
+                                           Sub()
+                                               f.LinkClick(Alpha, Keys.Control)
+                                               f.LinkClick(Bridge, Keys.Control)
+                                           End Sub)
             Assert.Contains(IdOf(Bridge), Links(Alpha))
             Assert.Contains(IdOf(Alpha), Links(Bridge))
             Assert.Equal(Links(Alpha).Count, CInt(f.ObjectiveTable(Alpha).links))

@@ -1,4 +1,3 @@
-Imports System.Windows.Forms
 Imports MissionCommander
 
 ''' <summary>
@@ -14,21 +13,6 @@ Public Class MissionFileTests
             Return m_Dir & "\Data\Campaign\Save\" & FakeInstall.TeMission.FILE_NAME
         End Get
     End Property
-
-    ''' <summary>
-    ''' Runs act while a timer closes the message boxes it shows.
-    ''' </summary>
-    Private Shared Sub CloseMessages(ByVal act As Action)
-        Using t As New Timer With {.Interval = 100}
-            AddHandler t.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                                       If f.Modal Then f.Close()
-                                   Next
-                               End Sub
-            t.Start()
-            act()
-        End Using
-    End Sub
 
     ''' <summary>
     ''' The embedded files of an archive by extension, read through its index.

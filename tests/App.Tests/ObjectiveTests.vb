@@ -250,15 +250,7 @@ Public Class ObjectiveTests
     ''' </summary>
     Private Shared Function SaveAndReopen(ByVal main As fclsMain, ByVal strFile As String) As fclsMain
         main.SaveFile = strFile
-        Using t As New Timer With {.Interval = 100}
-            AddHandler t.Tick, Sub()
-                                   For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                                       If frm.Modal Then frm.Close()
-                                   Next
-                               End Sub
-            t.Start()
-            main.SaveTE()
-        End Using
+        CloseMessages(Sub() main.SaveTE())
         Return OpenStandIn(main.strFalconDir, strFile:=strFile)
     End Function
 

@@ -9,19 +9,6 @@ Imports MissionCommander
 Public Class StationsRadioStatsTests
     Inherits StandInInstallTest
 
-    ''' <summary>Runs act while a timer hands each modal form it shows to answer.</summary>
-    Private Shared Sub AnswerDialogs(ByVal answer As Action(Of Form), ByVal act As Action)
-        Using tm As New Timer With {.Interval = 100}
-            AddHandler tm.Tick, Sub()
-                                    For Each dlg As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.Visible).ToArray()
-                                        answer(dlg)
-                                    Next
-                                End Sub
-            tm.Start()
-            act()
-        End Using
-    End Sub
-
     <Fact>
     Public Sub RadioMap_MovedAndDeletedEntriesAndCommentsSurviveSaveAndReload()
         OnStandInMain(m_Dir, Sub(frm)

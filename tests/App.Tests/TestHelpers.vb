@@ -5,8 +5,8 @@ Imports BMSUtils.F4Structs
 
 ''' <summary>
 ''' What the test classes share: controls, members and the default main form reached by
-''' reflection, ids and class table entries, and the stand-in install (stubs/FakeInstall) opened
-''' on a main form.
+''' reflection, ids and class table entries, the stand-in install (stubs/FakeInstall) opened on
+''' a main form, and timers that answer the dialogs a call shows.
 ''' </summary>
 Public Module TestHelpers
 
@@ -103,6 +103,31 @@ Public Module TestHelpers
         frm.OpenMission(If(strFile, frm.campaigndir & FakeInstall.TeMission.FILE_NAME))
         Return frm
     End Function
+
+    ''' <summary>Runs act while a timer hands each modal window it shows (message boxes too) to answer.</summary>
+    Public Sub AnswerDialogs(ByVal answer As Action(Of Form), ByVal act As Action)
+        Using tm As New Timer With {.Interval = 100}
+            AddHandler tm.Tick, Sub()
+                                    For Each dlg As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.Visible).ToArray()
+                                        answer(dlg)
+                                    Next
+                                End Sub
+            tm.Start()
+            act()
+        End Using
+    End Sub
+
+    ''' <summary>Runs act while a timer hands each dialog T it shows to answer and closes the other modal windows.</summary>
+    Public Sub AnswerDialogs(Of T As Form)(ByVal answer As Action(Of T), ByVal act As Action)
+        AnswerDialogs(Sub(f)
+                          If TypeOf f Is T Then answer(CType(f, T)) Else f.Close()
+                      End Sub, act)
+    End Sub
+
+    ''' <summary>Runs act while a timer closes the message boxes it shows.</summary>
+    Public Sub CloseMessages(ByVal act As Action)
+        AnswerDialogs(Sub(f) f.Close(), act)
+    End Sub
 
 End Module
 

@@ -308,25 +308,12 @@ Public Class UnitsTabTests
     End Sub
 
     ''' <summary>
-    ''' Runs test on the default main form (the one the unit dialogs read as fclsMain) with te_new.tac
+    ''' Runs test on a fresh default main form (the one the unit dialogs read as fclsMain) with te_new.tac
     ''' of the install in dir open; the form is dropped afterwards.
     ''' </summary>
     Private Shared Sub OnInstallMain(ByVal dir As String, ByVal test As Action(Of fclsMain))
         DefaultMain = Nothing
         OnStandInMain(dir, test)
-    End Sub
-
-    ''' <summary>Runs act while a timer hands each modal window it shows (message boxes too) to answer.</summary>
-    Private Shared Sub Answer(ByVal answer As Action(Of Form), ByVal act As Action)
-        Using t As New Timer With {.Interval = 100}
-            AddHandler t.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                                       If f.Modal AndAlso f.Visible Then answer(f)
-                                   Next
-                               End Sub
-            t.Start()
-            act()
-        End Using
     End Sub
 
     ''' <summary>The editor of squadron nr, shown (not modal) with the tables the Units grid gives it.</summary>
@@ -344,12 +331,10 @@ Public Class UnitsTabTests
                         Dim copy As String = dir & "\copy.tac"
                         OnInstallMain(dir, Sub(main)
                                                ' The dialog starts at the F-16C and Alpha; OK adds the squadron.
-                                               Answer(Sub(f)
-                                                          If TypeOf f Is fclsAddSquadron Then Ctl(Of Button)(f, "btnApply").PerformClick() Else f.Close()
-                                                      End Sub,
-                                                      Sub() Run(main, "btnAddSquadron_Click", main, EventArgs.Empty))
+                                               AnswerDialogs(Of fclsAddSquadron)(Sub(f) Ctl(Of Button)(f, "btnApply").PerformClick(),
+                                                                                 Sub() Run(main, "btnAddSquadron_Click", main, EventArgs.Empty))
                                                main.SaveFile = copy
-                                               Answer(Sub(f) f.Close(), Sub() main.SaveTE())
+                                               CloseMessages(Sub() main.SaveTE())
                                            End Sub)
                         Using reopened As fclsMain = OpenStandIn(dir, strFile:=copy)
                             Assert.Equal(3, reopened.SquadronTable.Length)
@@ -378,17 +363,13 @@ Public Class UnitsTabTests
         WithInstall(Sub(dir) OnInstallMain(dir, Sub(main)
                                                     ' The MiG-29 squadron of Red at Bravo (700/650) moves to Blue's Alpha (300/400).
                                                     Using frm As fclsSquadron = ShowSquadron(main, 1)
-                                                        Answer(Sub(f)
-                                                                   If TypeOf f IsNot fclsMoveSquad Then
-                                                                       f.Close()
-                                                                       Exit Sub
-                                                                   End If
-                                                                   Run(Ctl(Of CheckBox)(f, "chbAllTeams"), "OnClick", EventArgs.Empty)
-                                                                   Dim cbo As ComboBox = Ctl(Of ComboBox)(f, "cboAirbase")
-                                                                   cbo.SelectedItem = cbo.Items.Cast(Of String)().Single(Function(s) s.EndsWith("(4)"))
-                                                                   Ctl(Of Button)(f, "btnApply").PerformClick()
-                                                               End Sub,
-                                                               Sub() Ctl(Of Button)(frm, "btnMoveSquad").PerformClick())
+                                                        AnswerDialogs(Of fclsMoveSquad)(Sub(f)
+                                                                                            Run(Ctl(Of CheckBox)(f, "chbAllTeams"), "OnClick", EventArgs.Empty)
+                                                                                            Dim cbo As ComboBox = Ctl(Of ComboBox)(f, "cboAirbase")
+                                                                                            cbo.SelectedItem = cbo.Items.Cast(Of String)().Single(Function(s) s.EndsWith("(4)"))
+                                                                                            Ctl(Of Button)(f, "btnApply").PerformClick()
+                                                                                        End Sub,
+                                                                                        Sub() Ctl(Of Button)(frm, "btnMoveSquad").PerformClick())
                                                         Ctl(Of Button)(frm, "btnApply").PerformClick()
                                                     End Using
                                                     Dim sq As BMSUtils.Squadron = main.SquadronTable(1)
@@ -404,18 +385,18 @@ Public Class UnitsTabTests
                                                     Using frm As fclsSquadron = ShowSquadron(main, 0)
                                                         ' Rows 1 and 2 are the AIM-9M and the Mk-82, 40 of each.
                                                         Dim dgvStores As DataGridView = Ctl(Of DataGridView)(frm, "dgvStores")
-                                                        Answer(Sub(f)
-                                                                   messages.Add(f.Text)
-                                                                   f.Close()
-                                                               End Sub,
-                                                               Sub()
-                                                                   For Each edit In {Tuple.Create(1, "25"), Tuple.Create(2, "abc")}
-                                                                       dgvStores.CurrentCell = dgvStores(2, edit.Item1)
-                                                                       dgvStores.BeginEdit(True)
-                                                                       dgvStores.EditingControl.Text = edit.Item2
-                                                                       dgvStores.EndEdit()
-                                                                   Next
-                                                               End Sub)
+                                                        AnswerDialogs(Sub(f)
+                                                                          messages.Add(f.Text)
+                                                                          f.Close()
+                                                                      End Sub,
+                                                                      Sub()
+                                                                          For Each edit In {Tuple.Create(1, "25"), Tuple.Create(2, "abc")}
+                                                                              dgvStores.CurrentCell = dgvStores(2, edit.Item1)
+                                                                              dgvStores.BeginEdit(True)
+                                                                              dgvStores.EditingControl.Text = edit.Item2
+                                                                              dgvStores.EndEdit()
+                                                                          Next
+                                                                      End Sub)
                                                         Assert.Equal("40", CStr(dgvStores(2, 2).Value))
                                                         Ctl(Of Button)(frm, "btnApply").PerformClick()
                                                     End Using

@@ -265,29 +265,35 @@ Public Class FlightTests
     End Sub
 
     ''' <summary>
+    ''' Shows Advanced Options of flight f on a fresh default main form without class table, runs
+    ''' edit with its text boxes by name, then presses Apply.
+    ''' </summary>
+    Private Shared Sub EditAdvancedOptions(ByVal f As BMSUtils.Flight, ByVal edit As Action(Of Func(Of String, TextBox)))
+        DefaultMain = Nothing
+        OnDefaultMain(Sub(main)
+                          main.classTableEntries = {}
+                          Using frm As New fclsAdvFltOptions With {.FltNr = 0, .thisFlight = f}
+                              frm.Show()
+                              edit(Function(n) Ctl(Of TextBox)(frm, n))
+                              Ctl(Of Button)(frm, "btnApply").PerformClick()
+                          End Using
+                      End Sub)
+    End Sub
+
+    ''' <summary>
     ''' Advanced Options show the flight's ids, destination, target, cargo and losses, and Apply
     ''' writes what is typed there into the flight.
     ''' </summary>
     <Fact>
     Public Sub AdvancedOptions_ShowAndApplyIdsDestinationTargetCargoAndLosses()
-        DefaultMain = Nothing
-        Dim main As fclsMain = DefaultMain
-        main.classTableEntries = {}
         Dim f As BMSUtils.Flight = NewFlight(12, 10)
         f.dest_x = 40 : f.dest_y = 41 : f.losses = 2 : f.target_id = Id(77) : f.cargo_id.creator_ = 3
-        Try
-            Using frm As New fclsAdvFltOptions With {.FltNr = 0, .thisFlight = f}
-                frm.Show()
-                Dim Box = Function(n As String) Ctl(Of TextBox)(frm, n)
-                Assert.Equal({"12/0", "12", "40", "41", "77/0", "0/3", "2"},
-                             {"txtFlightId", "txtCampId", "txtDestX", "txtDestY", "txtTargetId", "txtCargoId", "txtLosses"}.Select(Function(n) Box(n).Text).ToArray())
-                Box("txtFlightId").Text = "13/1" : Box("txtCampId").Text = "4242" : Box("txtDestX").Text = "517" : Box("txtDestY").Text = "6"
-                Box("txtTargetId").Text = "78/2" : Box("txtCargoId").Text = "9/0" : Box("txtLosses").Text = "1"
-                Ctl(Of Button)(frm, "btnApply").PerformClick()
-            End Using
-        Finally
-            DefaultMain = Nothing
-        End Try
+        EditAdvancedOptions(f, Sub(Box)
+                                   Assert.Equal({"12/0", "12", "40", "41", "77/0", "0/3", "2"},
+                                                {"txtFlightId", "txtCampId", "txtDestX", "txtDestY", "txtTargetId", "txtCargoId", "txtLosses"}.Select(Function(n) Box(n).Text).ToArray())
+                                   Box("txtFlightId").Text = "13/1" : Box("txtCampId").Text = "4242" : Box("txtDestX").Text = "517" : Box("txtDestY").Text = "6"
+                                   Box("txtTargetId").Text = "78/2" : Box("txtCargoId").Text = "9/0" : Box("txtLosses").Text = "1"
+                               End Sub)
         Assert.Equal({13UI, 1UI, 78UI, 2UI, 9UI, 0UI}, {f.id.num_, f.id.creator_, f.target_id.num_, f.target_id.creator_, f.cargo_id.num_, f.cargo_id.creator_})
         Assert.Equal({4242, 517, 6, 1}, {CInt(f.campId), CInt(f.dest_x), CInt(f.dest_y), CInt(f.losses)})
     End Sub
@@ -298,21 +304,12 @@ Public Class FlightTests
     ''' </summary>
     <Fact>
     Public Sub AdvancedOptions_ApplyCutsNumbersBeyondTheFieldAndKeepsIdsForNoId()
-        DefaultMain = Nothing
-        DefaultMain.classTableEntries = {}
         Dim f As BMSUtils.Flight = NewFlight(12, 10)
         f.dest_y = 41 : f.target_id = Id(77) : f.cargo_id = Id(9)
-        Try
-            Using frm As New fclsAdvFltOptions With {.FltNr = 0, .thisFlight = f}
-                frm.Show()
-                Dim Box = Function(n As String) Ctl(Of TextBox)(frm, n)
-                Box("txtFlightId").Text = "1x/0" : Box("txtDestX").Text = "70000" : Box("txtDestY").Text = "4x6"
-                Box("txtTargetId").Text = "abc" : Box("txtCargoId").Text = "99999999999/1" : Box("txtLosses").Text = "300"
-                Ctl(Of Button)(frm, "btnApply").PerformClick()
-            End Using
-        Finally
-            DefaultMain = Nothing
-        End Try
+        EditAdvancedOptions(f, Sub(Box)
+                                   Box("txtFlightId").Text = "1x/0" : Box("txtDestX").Text = "70000" : Box("txtDestY").Text = "4x6"
+                                   Box("txtTargetId").Text = "abc" : Box("txtCargoId").Text = "99999999999/1" : Box("txtLosses").Text = "300"
+                               End Sub)
         Assert.Equal({12UI, 0UI, 77UI, 0UI, UInteger.MaxValue, 1UI}, {f.id.num_, f.id.creator_, f.target_id.num_, f.target_id.creator_, f.cargo_id.num_, f.cargo_id.creator_})
         Assert.Equal({32767, 41, 255}, {CInt(f.dest_x), CInt(f.dest_y), CInt(f.losses)})
     End Sub

@@ -246,54 +246,52 @@ Public Class ListsAndStringsTests
 
     <Fact>
     Public Sub ValidAc_CheckAnswersFromTheListAndANewListSavesAndReadsBack()
-        Dim strRoot As String = Path.Combine(m_Dir, "install")
-        FakeInstall.Program.WriteInstall(strRoot)
-        Dim strDir As String = FakeInstall.Program.ProgramPathOf(strRoot)
-        Using f As fclsMain = LoadStandIn(strDir)
-            ' The stand-in's list holds the F-16C squadron type (unit data 0), not the MiG-29 one (1).
-            Assert.Equal({True, False}, {f.ValidAcCheck(0), f.ValidAcCheck(1)})
-            Run(f, "tabValidAc_Enter", Nothing, EventArgs.Empty)
-            Dim dgv As DataGridView = Ctl(Of DataGridView)(f, "dgvAvailSquads")
-            Assert.Equal({True, False}, dgv.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CBool(r.Cells(0).Value)).ToArray())
-            Run(f, "btnSelAll_Click", Nothing, EventArgs.Empty)
-            Run(f, "btnNewAcList_Click", Nothing, EventArgs.Empty)
-            Assert.Equal(2, Ctl(Of DataGridView)(f, "dgvValidAc").Rows.Count)
-            f.SaveValidAc(m_Dir & "ValidAc.act")
-            Dim Read As BMSUtils.F4Structs.ValidPlane() = f.ReadValidAc(m_Dir & "ValidAc.act")
-            Assert.Equal({"F-16C", "MiG-29"}, Read.Select(Function(p) p.Name).ToArray())
-            Assert.Equal(New Byte() {2, 6, 3, 1, 2, 0, 0, 0}, Read(1).ClassInfo)
-            Assert.True(f.ValidAcCheck(1))
-            ' De-select all and a new list: the list is empty, read again from the campaign's file.
-            Run(f, "btnDeSelAll_Click", Nothing, EventArgs.Empty)
-            Run(f, "btnNewAcList_Click", Nothing, EventArgs.Empty)
-            Assert.False(f.ValidAcCheck(1))
-            ' No list at all: every aircraft is valid.
-            f.campaigndir = m_Dir & "none\"
-            f.ValidPlanes = New BMSUtils.F4Structs.ValidPlane() {}
-            Assert.True(f.ValidAcCheck(1))
-        End Using
+        WithInstall(Sub(strDir)
+                    Using f As fclsMain = LoadStandIn(strDir)
+                        ' The stand-in's list holds the F-16C squadron type (unit data 0), not the MiG-29 one (1).
+                        Assert.Equal({True, False}, {f.ValidAcCheck(0), f.ValidAcCheck(1)})
+                        Run(f, "tabValidAc_Enter", Nothing, EventArgs.Empty)
+                        Dim dgv As DataGridView = Ctl(Of DataGridView)(f, "dgvAvailSquads")
+                        Assert.Equal({True, False}, dgv.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CBool(r.Cells(0).Value)).ToArray())
+                        Run(f, "btnSelAll_Click", Nothing, EventArgs.Empty)
+                        Run(f, "btnNewAcList_Click", Nothing, EventArgs.Empty)
+                        Assert.Equal(2, Ctl(Of DataGridView)(f, "dgvValidAc").Rows.Count)
+                        f.SaveValidAc(m_Dir & "ValidAc.act")
+                        Dim Read As BMSUtils.F4Structs.ValidPlane() = f.ReadValidAc(m_Dir & "ValidAc.act")
+                        Assert.Equal({"F-16C", "MiG-29"}, Read.Select(Function(p) p.Name).ToArray())
+                        Assert.Equal(New Byte() {2, 6, 3, 1, 2, 0, 0, 0}, Read(1).ClassInfo)
+                        Assert.True(f.ValidAcCheck(1))
+                        ' De-select all and a new list: the list is empty, read again from the campaign's file.
+                        Run(f, "btnDeSelAll_Click", Nothing, EventArgs.Empty)
+                        Run(f, "btnNewAcList_Click", Nothing, EventArgs.Empty)
+                        Assert.False(f.ValidAcCheck(1))
+                        ' No list at all: every aircraft is valid.
+                        f.campaigndir = m_Dir & "none\"
+                        f.ValidPlanes = New BMSUtils.F4Structs.ValidPlane() {}
+                        Assert.True(f.ValidAcCheck(1))
+                    End Using
+                    End Sub)
     End Sub
 
     <Fact>
     Public Sub OpenMission_ReadsObjStringsRunwaysAndTheStationFile()
-        Dim strRoot As String = Path.Combine(m_Dir, "install")
-        FakeInstall.Program.WriteInstall(strRoot)
-        Dim strDir As String = FakeInstall.Program.ProgramPathOf(strRoot)
-        Using f As fclsMain = OpenStandIn(strDir)
-            Assert.Equal("Alpha Airbase", f.ObjectsText(1))
-            Assert.Equal(6, Ctl(Of DataGridView)(f, "dgvObjText").Rows.Count)
-            ' The stand-in's airbase: one runway as two ends, headings 45 and 225.
-            Assert.Equal({"05", "23"}, f.GetRwys(4).Select(Function(r) f.GetRwyName(r.Heading, r.LtRt)).ToArray())
-            ' The station file reads back what SaveStations writes.
-            f.ReadStations(f.campaigndir & "Station+Ils.dat")
-            Assert.Equal({4, 5}, f.StationIls.Select(Function(x) x.CampId).ToArray())
-            Assert.Equal({292300, 10990, 11030}, {f.StationIls(0).UHF, f.StationIls(0).ILS_2, f.StationIls(1).ILS_1})
-            Assert.Equal("Alpha Airbase", f.StationIls(0).Comment1)
-            Dim Read As fclsMain.Stations() = f.StationIls
-            f.SaveStations(m_Dir & "st.dat")
-            f.ReadStations(m_Dir & "st.dat")
-            Assert.Equal(Read, f.StationIls)
-        End Using
+        WithInstall(Sub(strDir)
+                    Using f As fclsMain = OpenStandIn(strDir)
+                        Assert.Equal("Alpha Airbase", f.ObjectsText(1))
+                        Assert.Equal(6, Ctl(Of DataGridView)(f, "dgvObjText").Rows.Count)
+                        ' The stand-in's airbase: one runway as two ends, headings 45 and 225.
+                        Assert.Equal({"05", "23"}, f.GetRwys(4).Select(Function(r) f.GetRwyName(r.Heading, r.LtRt)).ToArray())
+                        ' The station file reads back what SaveStations writes.
+                        f.ReadStations(f.campaigndir & "Station+Ils.dat")
+                        Assert.Equal({4, 5}, f.StationIls.Select(Function(x) x.CampId).ToArray())
+                        Assert.Equal({292300, 10990, 11030}, {f.StationIls(0).UHF, f.StationIls(0).ILS_2, f.StationIls(1).ILS_1})
+                        Assert.Equal("Alpha Airbase", f.StationIls(0).Comment1)
+                        Dim Read As fclsMain.Stations() = f.StationIls
+                        f.SaveStations(m_Dir & "st.dat")
+                        f.ReadStations(m_Dir & "st.dat")
+                        Assert.Equal(Read, f.StationIls)
+                    End Using
+                    End Sub)
     End Sub
 
     <Fact>

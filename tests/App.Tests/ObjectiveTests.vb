@@ -262,22 +262,18 @@ Public Class ObjectiveTests
     ''' </summary>
     <Fact>
     Public Sub ObjectiveMoves_KeepTheirOrderAfterSaveAndReopen()
-        Dim strRoot As String = Path.Combine(Path.GetTempPath(), "obj_" & Guid.NewGuid().ToString("N"))
-        FakeInstall.Program.WriteInstall(strRoot)
-        Try
-            Using main As fclsMain = OpenStandIn(FakeInstall.Program.ProgramPathOf(strRoot))
-                Dim dgv As DataGridView = Ctl(Of DataGridView)(main, "dgvObjectives")
-                dgv.CurrentCell = dgv(0, 2)
-                For Each strButton As String In {"btnObjTop", "btnObjDown", "btnObjBottom", "btnObjUp"}
-                    Run(main, "btnObjMove_Click", Ctl(Of Button)(main, strButton), EventArgs.Empty)
-                Next
-                Using Reopened As fclsMain = SaveAndReopen(main, main.campaigndir & "moved.tac")
-                    Assert.Equal(New UInteger() {4, 5, 7, 6, 8}, Reopened.ObjectiveTable.Select(Function(o) o.id.num_).ToArray())
-                End Using
-            End Using
-        Finally
-            Directory.Delete(strRoot, True)
-        End Try
+        WithInstall(Sub(strDir)
+                        Using main As fclsMain = OpenStandIn(strDir)
+                            Dim dgv As DataGridView = Ctl(Of DataGridView)(main, "dgvObjectives")
+                            dgv.CurrentCell = dgv(0, 2)
+                            For Each strButton As String In {"btnObjTop", "btnObjDown", "btnObjBottom", "btnObjUp"}
+                                Run(main, "btnObjMove_Click", Ctl(Of Button)(main, strButton), EventArgs.Empty)
+                            Next
+                            Using Reopened As fclsMain = SaveAndReopen(main, main.campaigndir & "moved.tac")
+                                Assert.Equal(New UInteger() {4, 5, 7, 6, 8}, Reopened.ObjectiveTable.Select(Function(o) o.id.num_).ToArray())
+                            End Using
+                        End Using
+                    End Sub)
     End Sub
 
     ''' <summary>
@@ -286,31 +282,24 @@ Public Class ObjectiveTests
     ''' </summary>
     <Fact>
     Public Sub DeleteAllLinks_RemovesThemFromBothObjectivesAfterSaveAndReopen()
-        Dim strRoot As String = Path.Combine(Path.GetTempPath(), "obj_" & Guid.NewGuid().ToString("N"))
-        FakeInstall.Program.WriteInstall(strRoot)
-        Try
-            Dim main As fclsMain = OpenStandIn(FakeInstall.Program.ProgramPathOf(strRoot), DefaultMain)
-            Assert.Equal(6UI, main.ObjectiveTable(2).id.num_)
-            Assert.Equal(2, main.ObjectiveTable(2).link_data.Length)
-            Using frm As New fclsObjective
-                frm.Nr = 2
-                frm.ID = main.ObjectiveTable(2).id
-                frm.Show()
-                Ctl(Of Button)(frm, "btnDelAllLinks").PerformClick()
-                Ctl(Of Button)(frm, "btnApply").PerformClick()
-            End Using
-            Using Reopened As fclsMain = SaveAndReopen(main, main.campaigndir & "unlinked.tac")
-                For Each Obj As Objective In Reopened.ObjectiveTable
-                    Dim Links As Objective.LinkData() = If(Obj.link_data, New Objective.LinkData() {})
-                    If Obj.id.num_ = 6 Then Assert.Empty(Links)
-                    Assert.DoesNotContain(Links, Function(l) l.id.num_ = 6UI)
-                Next
-            End Using
-        Finally
-            ' The other tests get a fresh main form.
-            DefaultMain = Nothing
-            Directory.Delete(strRoot, True)
-        End Try
+        WithInstall(Sub(strDir) OnStandInMain(strDir, Sub(main)
+                                                          Assert.Equal(6UI, main.ObjectiveTable(2).id.num_)
+                                                          Assert.Equal(2, main.ObjectiveTable(2).link_data.Length)
+                                                          Using frm As New fclsObjective
+                                                              frm.Nr = 2
+                                                              frm.ID = main.ObjectiveTable(2).id
+                                                              frm.Show()
+                                                              Ctl(Of Button)(frm, "btnDelAllLinks").PerformClick()
+                                                              Ctl(Of Button)(frm, "btnApply").PerformClick()
+                                                          End Using
+                                                          Using Reopened As fclsMain = SaveAndReopen(main, main.campaigndir & "unlinked.tac")
+                                                              For Each Obj As Objective In Reopened.ObjectiveTable
+                                                                  Dim Links As Objective.LinkData() = If(Obj.link_data, New Objective.LinkData() {})
+                                                                  If Obj.id.num_ = 6 Then Assert.Empty(Links)
+                                                                  Assert.DoesNotContain(Links, Function(l) l.id.num_ = 6UI)
+                                                              Next
+                                                          End Using
+                                                      End Sub))
     End Sub
 
     ''' <summary>
@@ -321,40 +310,33 @@ Public Class ObjectiveTests
     ''' </summary>
     <Fact>
     Public Sub FeatureView_DestroyHangarThenApply_LeavesDamagedDelta()
-        Dim strRoot As String = Path.Combine(Path.GetTempPath(), "obj_" & Guid.NewGuid().ToString("N"))
-        FakeInstall.Program.WriteInstall(strRoot)
-        Try
-            Dim main As fclsMain = OpenStandIn(FakeInstall.Program.ProgramPathOf(strRoot), DefaultMain)
-            Dim Obj As Objective = main.ObjectiveTable(1)
+        WithInstall(Sub(strDir) OnStandInMain(strDir, Sub(main)
+                                                          Dim Obj As Objective = main.ObjectiveTable(1)
 
-            Using frm As New fclsFed
-                frm.SelObjective = 1
-                frm.SelObj = main.classTableEntries(Obj.entityType - 100).dataType
-                frm.ObjectiveX = Obj.x
-                frm.ObjectiveY = Obj.y
-                ' Without the tiles, which need the game's DDS converter.
-                Ctl(Of CheckBox)(frm, "chbTiles").Checked = False
-                frm.Show()
-                Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvFed")
-                dgv.Rows(0).Selected = False
-                dgv.Rows(1).Selected = True
-                Dim cms As ContextMenuStrip = Ctl(Of ContextMenuStrip)(frm, "cmsFed")
-                Dim Item As ToolStripItem = cms.Items.Cast(Of ToolStripItem)().First(Function(it) it.Text = "Set Destroyed")
-                Run(frm, "cmsFed_ItemClicked", cms, New ToolStripItemClickedEventArgs(Item))
-                ' The runway, the first feature, passes its damage on: only to the hangar after it.
-                dgv.Rows(1).Selected = False
-                dgv.Rows(0).Selected = True
-                Run(frm, "cmsFed_ItemClicked", cms, New ToolStripItemClickedEventArgs(Item))
-                Ctl(Of Button)(frm, "btnApply").PerformClick()
-            End Using
+                                                          Using frm As New fclsFed
+                                                              frm.SelObjective = 1
+                                                              frm.SelObj = main.classTableEntries(Obj.entityType - 100).dataType
+                                                              frm.ObjectiveX = Obj.x
+                                                              frm.ObjectiveY = Obj.y
+                                                              ' Without the tiles, which need the game's DDS converter.
+                                                              Ctl(Of CheckBox)(frm, "chbTiles").Checked = False
+                                                              frm.Show()
+                                                              Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvFed")
+                                                              dgv.Rows(0).Selected = False
+                                                              dgv.Rows(1).Selected = True
+                                                              Dim cms As ContextMenuStrip = Ctl(Of ContextMenuStrip)(frm, "cmsFed")
+                                                              Dim Item As ToolStripItem = cms.Items.Cast(Of ToolStripItem)().First(Function(it) it.Text = "Set Destroyed")
+                                                              Run(frm, "cmsFed_ItemClicked", cms, New ToolStripItemClickedEventArgs(Item))
+                                                              ' The runway, the first feature, passes its damage on: only to the hangar after it.
+                                                              dgv.Rows(1).Selected = False
+                                                              dgv.Rows(0).Selected = True
+                                                              Run(frm, "cmsFed_ItemClicked", cms, New ToolStripItemClickedEventArgs(Item))
+                                                              Ctl(Of Button)(frm, "btnApply").PerformClick()
+                                                          End Using
 
-            Assert.NotEqual(-1, main.CheckForObjDelta(Obj.id))
-            Assert.True(main.ObjHasDamage(Obj.id))
-        Finally
-            ' The other tests get a fresh main form.
-            DefaultMain = Nothing
-            Directory.Delete(strRoot, True)
-        End Try
+                                                          Assert.NotEqual(-1, main.CheckForObjDelta(Obj.id))
+                                                          Assert.True(main.ObjHasDamage(Obj.id))
+                                                      End Sub))
     End Sub
 
 End Class

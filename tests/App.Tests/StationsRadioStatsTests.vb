@@ -9,6 +9,14 @@ Imports MissionCommander
 Public Class StationsRadioStatsTests
     Inherits StandInInstallTest
 
+    ''' <summary>Double clicks row nr of the Mission Data grid dgv, selected, while answer answers the dialogs it shows.</summary>
+    Private Shared Sub DoubleClickRow(ByVal frm As fclsMain, ByVal dgv As DataGridView, ByVal nr As Integer, ByVal answer As Action(Of Form))
+        dgv.ClearSelection()
+        dgv.Rows(nr).Selected = True
+        Dim Rect As Drawing.Rectangle = dgv.GetRowDisplayRectangle(nr, False)
+        AnswerDialogs(answer, Sub() Run(frm, "dgvMissions_DoubleClick", dgv, New MouseEventArgs(MouseButtons.Left, 2, Rect.X + 5, Rect.Y + Rect.Height \ 2, 0)))
+    End Sub
+
     <Fact>
     Public Sub RadioMap_MovedAndDeletedEntriesAndCommentsSurviveSaveAndReload()
         OnStandInMain(m_Dir, Sub(frm)
@@ -117,21 +125,17 @@ Public Class StationsRadioStatsTests
                                  dgv.Height = 2000
                                  dgv.CreateControl()
                                  dgv.FirstDisplayedScrollingRowIndex = 0
-                                 dgv.ClearSelection()
-                                 dgv.Rows(Slot).Selected = True
-                                 Dim Rect As Drawing.Rectangle = dgv.GetRowDisplayRectangle(Slot, False)
                                  Dim Shown As Integer = -1
-                                 AnswerDialogs(Sub(d)
-                                                   Dim md As fclsMissionDataXml = TryCast(d, fclsMissionDataXml)
-                                                   If md Is Nothing OrElse Shown <> -1 Then
-                                                       d.Close()
-                                                       Exit Sub
-                                                   End If
-                                                   Shown = md.ThisAmis
-                                                   Ctl(Of NumericUpDown)(md, "numMisAltLow").Value = 1500
-                                                   Ctl(Of Button)(md, "btnSave").PerformClick()
-                                               End Sub,
-                                               Sub() Run(frm, "dgvMissions_DoubleClick", dgv, New MouseEventArgs(MouseButtons.Left, 2, Rect.X + 5, Rect.Y + Rect.Height \ 2, 0)))
+                                 DoubleClickRow(frm, dgv, Slot, Sub(d)
+                                                                    Dim md As fclsMissionDataXml = TryCast(d, fclsMissionDataXml)
+                                                                    If md Is Nothing OrElse Shown <> -1 Then
+                                                                        d.Close()
+                                                                        Exit Sub
+                                                                    End If
+                                                                    Shown = md.ThisAmis
+                                                                    Ctl(Of NumericUpDown)(md, "numMisAltLow").Value = 1500
+                                                                    Ctl(Of Button)(md, "btnSave").PerformClick()
+                                                                End Sub)
                                  Assert.Equal(Slot, Shown)
                                  Assert.True(CBool(Run(frm, "ReadMissionData", fName)))
                                  Dim Data As fclsMain.MissionDataTeams() = Fld(Of fclsMain.MissionDataTeams())(frm, "arrMissionData")
@@ -174,14 +178,10 @@ Public Class StationsRadioStatsTests
                                  dgv.Height = 2000
                                  dgv.CreateControl()
                                  dgv.Sort(dgv.Columns("LoiterTime"), System.ComponentModel.ListSortDirection.Descending)
-                                 dgv.ClearSelection()
-                                 dgv.Rows(0).Selected = True
-                                 Dim Rect As Drawing.Rectangle = dgv.GetRowDisplayRectangle(0, False)
-                                 AnswerDialogs(Sub(d)
-                                                   Ctl(Of NumericUpDown)(d, "numLoiterTime").Value = 45
-                                                   Ctl(Of Button)(d, "btnSave").PerformClick()
-                                               End Sub,
-                                               Sub() Run(frm, "dgvMissions_DoubleClick", dgv, New MouseEventArgs(MouseButtons.Left, 2, Rect.X + 5, Rect.Y + Rect.Height \ 2, 0)))
+                                 DoubleClickRow(frm, dgv, 0, Sub(d)
+                                                                    Ctl(Of NumericUpDown)(d, "numLoiterTime").Value = 45
+                                                                    Ctl(Of Button)(d, "btnSave").PerformClick()
+                                                                End Sub)
                                  Assert.True(CBool(Run(frm, "ReadMissionData", fName)))
                                  Dim Data As fclsMain.MissionDataTeams() = Fld(Of fclsMain.MissionDataTeams())(frm, "arrMissionData")
                                  Assert.Equal({45, 0}, {CInt(Data(8).MissionData(Slot).loiterTime), CInt(Data(8).MissionData(0).loiterTime)})

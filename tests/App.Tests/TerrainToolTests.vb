@@ -25,6 +25,15 @@ Public Class TerrainToolTests
         Return strFile
     End Function
 
+    ''' <summary>An area list of these areas beside the height map strMap, saved by the tool (its file name).</summary>
+    Private Shared Function NewAreaList(ByVal strMap As String, ByVal aAreas() As Flat) As String
+        Dim strFlat As String = Path.ChangeExtension(strMap, ".aef")
+        Using saver As New fclsTerrainElevation
+            saver.SaveFlatFile(strFlat, aAreas)
+        End Using
+        Return strFlat
+    End Function
+
     Private Shared Function HeightAt(ByVal strFile As String, ByVal intRow As Integer, ByVal intCol As Integer) As Short
         Using br As New BinaryReader(File.OpenRead(strFile))
             br.BaseStream.Position = (intRow * ROWS + intCol) * 2
@@ -114,10 +123,7 @@ Public Class TerrainToolTests
     <Fact>
     Public Sub SavedAreaList_OpensWithItsAreasListed()
         Dim strMap As String = NewHeightmap()
-        Dim strFlat As String = Path.ChangeExtension(strMap, ".aef")
-        Dim saver As New fclsTerrainElevation
-        saver.SaveFlatFile(strFlat, {Area(7, 420, {New Point(5, 6), New Point(6, 6)}, {New Point(7, 6)}), Area(9, 80, {}, {})})
-        saver.Dispose()
+        Dim strFlat As String = NewAreaList(strMap, {Area(7, 420, {New Point(5, 6), New Point(6, 6)}, {New Point(7, 6)}), Area(9, 80, {}, {})})
 
         Dim frm As fclsTerrainElevation = OpenTool(strFlat, strMap)
         Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvFlattening")
@@ -136,10 +142,7 @@ Public Class TerrainToolTests
     <Fact>
     Public Sub PaintOnTerrain_LeftClickAddsAreaCellAndRightClickRemovesIt()
         Dim strMap As String = NewHeightmap()
-        Dim strFlat As String = Path.ChangeExtension(strMap, ".aef")
-        Dim saver As New fclsTerrainElevation
-        saver.SaveFlatFile(strFlat, {Area(7, 420, {}, {})})
-        saver.Dispose()
+        Dim strFlat As String = NewAreaList(strMap, {Area(7, 420, {}, {})})
         Dim frm As fclsTerrainElevation = OpenTool(strFlat, strMap)
         Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvFlattening")
         Dim pic As PictureBox = Ctl(Of PictureBox)(frm, "picTerrainElevation")
@@ -165,10 +168,7 @@ Public Class TerrainToolTests
     <Fact>
     Public Sub AirbaseList_AddsAnAreaForEachAirbaseWithoutOne()
         Dim strMap As String = NewHeightmap()
-        Dim strFlat As String = Path.ChangeExtension(strMap, ".aef")
-        Dim saver As New fclsTerrainElevation
-        saver.SaveFlatFile(strFlat, {Area(7, 420, {}, {})})
-        saver.Dispose()
+        Dim strFlat As String = NewAreaList(strMap, {Area(7, 420, {}, {})})
         Dim frm As fclsTerrainElevation = OpenTool(strFlat, strMap, NewObjective(8, 2, 5), NewObjective(9, 1, 20))
         Ctl(Of Button)(frm, "btnAirbaseList").PerformClick()
         Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvFlattening")

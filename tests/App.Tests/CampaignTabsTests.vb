@@ -49,7 +49,7 @@ Public Class CampaignTabsTests
                                                                    Ctl(Of Button)(dlg, "btnOk").PerformClick()
                                                                End Sub,
                                                                Sub() Handler(frm, "btnCamoAdd_Click", "btnCamoEdit", EventArgs.Empty))
-                                 AnswerDialogs(Of fclsAddCamo)(Sub(dlg) dlg.Close(), Sub() Handler(frm, "btnCamoSave_Click", "btnCamoSave", EventArgs.Empty))
+                                 CloseMessages(Sub() Handler(frm, "btnCamoSave_Click", "btnCamoSave", EventArgs.Empty))
                                  frm.SqTexSets = {}
                                  Handler(frm, "btnReloadCamo_Click", "btnReloadCamo", EventArgs.Empty)
 
@@ -72,7 +72,7 @@ Public Class CampaignTabsTests
                                                                  Sub() Handler(frm, "dgvPolitical_CellDoubleClick", "dgvPolitical", New DataGridViewCellEventArgs(0, 0)))
                                  Assert.Equal("30", CStr(Ctl(Of DataGridView)(frm, "dgvPolitical").Rows(0).Cells(3).Value))
                                  frm.SaveFile = strCopy
-                                 AnswerDialogs(Of fclsPolitical)(Sub(dlg) dlg.Close(), Sub() frm.SaveTE())
+                                 CloseMessages(Sub() frm.SaveTE())
                              End Sub)
         Using frm2 As fclsMain = OpenStandIn(m_Dir, strFile:=strCopy)
             Assert.Equal({-1S, 80S, 30S}, frm2.PoliticalTable(0).priority.Take(3).ToArray())
@@ -106,7 +106,7 @@ Public Class CampaignTabsTests
             Ctl(Of ComboBox)(frm, "cboTeam").SelectedIndex = -1
             Ctl(Of TextBox)(frm, "txtNrAc").Text = "9"
             Ctl(Of TextBox)(frm, "txtMotto").Text = "typed"
-            AnswerDialogs(Of fclsAddCamo)(Sub(dlg) dlg.Close(), Sub() Handler(frm, "btnApplyChange_Click", "btnApplyChange", EventArgs.Empty))
+            CloseMessages(Sub() Handler(frm, "btnApplyChange_Click", "btnApplyChange", EventArgs.Empty))
             Assert.DoesNotContain(9, frm.CampaignTable(0).TE_number_aircraft)
             Assert.DoesNotContain("typed", frm.TeamBasicInfoTable.Select(Function(t) t.teamMotto))
         End Using

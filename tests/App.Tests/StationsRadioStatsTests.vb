@@ -27,7 +27,7 @@ Public Class StationsRadioStatsTests
                                  Run(frm, "btnFltComMoveUp_Click", frm, EventArgs.Empty)
                                  dgv.CurrentCell = dgv(0, 0)
                                  Run(frm, "btnFltCommDelete_Click", frm, EventArgs.Empty)
-                                 AnswerDialogs(Sub(d) d.Close(), Sub() Run(frm, "btnFltCommSave_Click", frm, EventArgs.Empty))
+                                 CloseMessages(Sub() Run(frm, "btnFltCommSave_Click", frm, EventArgs.Empty))
                                  ReDim frm.FltRadio(-1)
                                  Run(frm, "tabFltComm_Enter", frm, EventArgs.Empty)
                                  Assert.Equal({"Uzi", "Springfield"}, frm.FltRadio.Select(Function(r) r.Callsign))
@@ -51,7 +51,7 @@ Public Class StationsRadioStatsTests
                                      Ctl(Of Button)(dlg, "btnApply").PerformClick()
                                      frm.TacticTable(0) = dlg.thisTactic
                                  End Using
-                                 AnswerDialogs(Sub(d) d.Close(), Sub() Run(frm, "btnSaveTac_Click", frm, EventArgs.Empty))
+                                 CloseMessages(Sub() Run(frm, "btnSaveTac_Click", frm, EventArgs.Empty))
                                  ReDim frm.TacticTable(-1)
                                  Run(frm, "tabTactics_Enter", frm, EventArgs.Empty)
                                  Dim T As fclsMain.Tactic = frm.TacticTable(0)

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports MissionCommander
 Imports BMSUtils.F4Structs
@@ -16,13 +15,6 @@ Imports BMSUtils.F4Structs
 ''' They open a form, so they run under xvfb-run.
 ''' </summary>
 Public Class ConvertTests
-
-    Private Shared Function Cls(ByVal info As Byte(), ByVal dataType As Integer) As Falcon4EntityClassType
-        Dim c As New Falcon4EntityClassType
-        c.vuClassData.classInfo_ = info
-        c.dataType = dataType
-        Return c
-    End Function
 
     Private Shared Function UnitData(ByVal ct As Short, ByVal name As String, ByVal vehCt As Short) As UnitClassDataType
         Dim u As New UnitClassDataType
@@ -56,8 +48,8 @@ Public Class ConvertTests
     ''' </summary>
     Private Shared Function NewMain(Optional ByVal frm As fclsMain = Nothing) As fclsMain
         If frm Is Nothing Then frm = New fclsMain
-        frm.prevClassTableEntries = {Cls({0, 0, 0, 0}, 0), Cls({2, 6, 3, 0}, 0), Cls({2, 6, 1, 0}, 1), Cls({2, 1, 1, 0}, 0),
-                                     Cls({3, 6, 1, 0}, 2), Cls({4, 6, 1, 0}, 3), Cls({3, 4, 1, 0}, 0)}
+        frm.prevClassTableEntries = {ClassEntry({0, 0, 0, 0}, 0), ClassEntry({2, 6, 3, 0}, 0), ClassEntry({2, 6, 1, 0}, 1), ClassEntry({2, 1, 1, 0}, 0),
+                                     ClassEntry({3, 6, 1, 0}, 2), ClassEntry({4, 6, 1, 0}, 3), ClassEntry({3, 4, 1, 0}, 0)}
         frm.prevUnitDataEntries = {UnitData(1, "F-16C Sq", 3), UnitData(2, "F-16C Fl", 3), UnitData(4, "Armor Bn", 0), UnitData(5, "Naval Group", 0)}
         frm.prevVehicleDataEntries = {Veh("F-16C")}
         frm.prevWeaponDataEntries = {Wpn(""), Wpn("AIM-9M"), Wpn("Mk-82")}
@@ -65,8 +57,8 @@ Public Class ConvertTests
         o.Name = "Airbase".ToCharArray()
         frm.prevObjectDataEntries = {o}
 
-        frm.classTableEntries = {Cls({0, 0, 0, 0}, 0), Cls({2, 1, 1, 0}, 0), Cls({2, 6, 3, 0}, 0), Cls({2, 6, 1, 0}, 1), Cls({2, 1, 1, 0}, 1),
-                                 Cls({2, 6, 3, 0}, 2), Cls({3, 6, 1, 0}, 3), Cls({4, 6, 1, 0}, 4), Cls({3, 4, 1, 0}, 0)}
+        frm.classTableEntries = {ClassEntry({0, 0, 0, 0}, 0), ClassEntry({2, 1, 1, 0}, 0), ClassEntry({2, 6, 3, 0}, 0), ClassEntry({2, 6, 1, 0}, 1), ClassEntry({2, 1, 1, 0}, 1),
+                                 ClassEntry({2, 6, 3, 0}, 2), ClassEntry({3, 6, 1, 0}, 3), ClassEntry({4, 6, 1, 0}, 4), ClassEntry({3, 4, 1, 0}, 0)}
         frm.UnitDataEntries = {UnitData(2, "F-16CM Sq", 1), UnitData(3, "F-16CM Fl", 1), UnitData(5, "F-16C Sq", 4),
                                UnitData(6, "Armor Bn", 0), UnitData(7, "Naval Group", 0)}
         frm.VehicleDataEntries = {Veh("F-16CM"), Veh("F-16C")}
@@ -104,7 +96,7 @@ Public Class ConvertTests
     Public Sub StoredList_WrittenAnswerIsReadBackByLoadConv()
         Using frm As fclsMain = NewMain()
             Dim args As Object() = {frm.arrAcConv, "Aircraft", "F-16C", "F-16CM"}
-            GetType(fclsMain).GetMethod("StoreConv", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, args)
+            Run(frm, "StoreConv", args)
             Assert.True(File.Exists(frm.ConvPath & "Korea\Aircraft.txt"))
             frm.arrAcConv = {}
             frm.LoadConvAc()
@@ -150,72 +142,61 @@ Public Class ConvertTests
     ''' Runs test on the default main form (the one the mapping dialogs read and flag as fclsMain)
     ''' set up as NewMain sets up a form; the later tests get a fresh one.
     ''' </summary>
-    Private Shared Sub OnDefaultMain(ByVal test As Action(Of fclsMain))
-        Dim forms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
-        Try
-            test(NewMain(CType(forms.GetType().GetProperty("fclsMain").GetValue(forms), fclsMain)))
-        Finally
-            forms.GetType().GetProperty("fclsMain").SetValue(forms, Nothing)
-        End Try
+    Private Shared Sub OnNewMain(ByVal test As Action(Of fclsMain))
+        OnDefaultMain(Sub(frm) test(NewMain(frm)))
     End Sub
 
     ''' <summary>
     ''' Runs act while a timer answers each dialog T it shows: look reads it (when given), "Always"
-    ''' is cleared, then strButton pressed.
+    ''' is cleared, then strButton pressed; other modal windows are closed.
     ''' </summary>
-    Private Shared Sub AnswerDialogs(Of T As Form)(ByVal strButton As String, ByVal act As Action, Optional ByVal look As Action(Of T) = Nothing)
-        Using tm As New Timer With {.Interval = 100}
-            AddHandler tm.Tick, Sub()
-                                    For Each dlg As T In Application.OpenForms.OfType(Of T)().Where(Function(f) f.Visible).ToArray()
-                                        If look IsNot Nothing Then look(dlg)
-                                        CType(dlg.Controls.Find("chbAlways", True)(0), CheckBox).Checked = False
-                                        CType(dlg.Controls.Find(strButton, True)(0), Button).PerformClick()
-                                    Next
-                                End Sub
-            tm.Start()
-            act()
-        End Using
+    Private Shared Sub AnswerSelect(Of T As Form)(ByVal strButton As String, ByVal act As Action, Optional ByVal look As Action(Of T) = Nothing)
+        AnswerDialogs(Of T)(Sub(dlg)
+                                If look IsNot Nothing Then look(dlg)
+                                Ctl(Of CheckBox)(dlg, "chbAlways").Checked = False
+                                Ctl(Of Button)(dlg, strButton).PerformClick()
+                            End Sub, act)
     End Sub
 
     <Fact>
     Public Sub TransAc_CancelledDialogStopsAndLeavesTheMissionUnchanged()
-        OnDefaultMain(Sub(frm)
-                          Dim sq As BMSUtils.Squadron = Nothing, prevSq As BMSUtils.Squadron = Nothing
-                          AddUnit(frm, AddressOf NewSquadron, 1, sq, prevSq)
-                          ' No current aircraft has the earlier name and none is stored: the dialog asks.
-                          frm.prevVehicleDataEntries(0).Name = "F-4E".ToCharArray()
-                          frm.VehicleDataEntries(0).Index = 1 ' the dialog lists the current aircraft
-                          Dim ok As Boolean = True
-                          AnswerDialogs(Of fclsSelectAc)("btnCancel", Sub() ok = frm.TransAc())
-                          Assert.False(ok)
-                          Assert.True(frm.StopConvert)
-                          Assert.Equal(101, CInt(sq.entityType))
-                          Assert.False(File.Exists(frm.ConvPath & "Korea\Aircraft.txt"))
-                      End Sub)
+        OnNewMain(Sub(frm)
+                      Dim sq As BMSUtils.Squadron = Nothing, prevSq As BMSUtils.Squadron = Nothing
+                      AddUnit(frm, AddressOf NewSquadron, 1, sq, prevSq)
+                      ' No current aircraft has the earlier name and none is stored: the dialog asks.
+                      frm.prevVehicleDataEntries(0).Name = "F-4E".ToCharArray()
+                      frm.VehicleDataEntries(0).Index = 1 ' the dialog lists the current aircraft
+                      Dim ok As Boolean = True
+                      AnswerSelect(Of fclsSelectAc)("btnCancel", Sub() ok = frm.TransAc())
+                      Assert.False(ok)
+                      Assert.True(frm.StopConvert)
+                      Assert.Equal(101, CInt(sq.entityType))
+                      Assert.False(File.Exists(frm.ConvPath & "Korea\Aircraft.txt"))
+                  End Sub)
     End Sub
 
     <Fact>
     Public Sub TransWpn_SquadronStoresTakeTheAnswerGivenForAFlightsLoadout()
-        OnDefaultMain(Sub(frm)
-                          Dim sq = NewSquadron(), prevSq = NewSquadron(), fl = NewFlight(), prevFl = NewFlight()
-                          sq.entityType = 101 : prevSq.entityType = 101 : fl.entityType = 103 : prevFl.entityType = 102
-                          frm.UnitTable = {sq, fl}
-                          frm.prevUnitTable = {prevSq, prevFl}
-                          prevSq.stores(2) = 20
-                          Dim ld As New LoadoutStruct With {.WeaponID = New UShort(15) {}, .WeaponCount = New Byte(15) {}}
-                          ld.WeaponID(2) = 2 : ld.WeaponCount(2) = 4
-                          prevFl.loadout = {ld}
-                          ' The current Mk-82 has another name: the dialog asks, offering hardpoint 2's weapon.
-                          frm.WeaponDataEntries(1).Name = "Mk-82 LD".ToCharArray()
-                          frm.VehicleDataEntries(0).Weapon(2) = 1 : frm.VehicleDataEntries(0).Weapons(2) = 2
-                          frm.SimWeaponDataEntries = {New SimWeaponDataType}
-                          frm.prevSimWeaponDataEntries = {New SimWeaponDataType}
-                          Dim ok As Boolean
-                          AnswerDialogs(Of fclsSelectWpn)("btnApply", Sub() ok = frm.TransWpn())
-                          Assert.True(ok)
-                          Assert.Equal(1, CInt(fl.loadout(0).WeaponID(2)))
-                          Assert.Equal(20, CInt(sq.stores(1)))
-                      End Sub)
+        OnNewMain(Sub(frm)
+                      Dim sq = NewSquadron(), prevSq = NewSquadron(), fl = NewFlight(), prevFl = NewFlight()
+                      sq.entityType = 101 : prevSq.entityType = 101 : fl.entityType = 103 : prevFl.entityType = 102
+                      frm.UnitTable = {sq, fl}
+                      frm.prevUnitTable = {prevSq, prevFl}
+                      prevSq.stores(2) = 20
+                      Dim ld As New LoadoutStruct With {.WeaponID = New UShort(15) {}, .WeaponCount = New Byte(15) {}}
+                      ld.WeaponID(2) = 2 : ld.WeaponCount(2) = 4
+                      prevFl.loadout = {ld}
+                      ' The current Mk-82 has another name: the dialog asks, offering hardpoint 2's weapon.
+                      frm.WeaponDataEntries(1).Name = "Mk-82 LD".ToCharArray()
+                      frm.VehicleDataEntries(0).Weapon(2) = 1 : frm.VehicleDataEntries(0).Weapons(2) = 2
+                      frm.SimWeaponDataEntries = {New SimWeaponDataType}
+                      frm.prevSimWeaponDataEntries = {New SimWeaponDataType}
+                      Dim ok As Boolean
+                      AnswerSelect(Of fclsSelectWpn)("btnApply", Sub() ok = frm.TransWpn())
+                      Assert.True(ok)
+                      Assert.Equal(1, CInt(fl.loadout(0).WeaponID(2)))
+                      Assert.Equal(20, CInt(sq.stores(1)))
+                  End Sub)
     End Sub
 
     <Fact>
@@ -354,47 +335,23 @@ Public Class ConvertTests
     ''' </summary>
     <Fact>
     Public Sub TransObj_SelectObjectiveShowsTheTranslatedType()
-        OnDefaultMain(Sub(frm)
-                          Dim obj = New BMSUtils.Objective(New Byte(8191) {}, 0, 109)
-                          Dim prevObj = New BMSUtils.Objective(New Byte(8191) {}, 0, 109)
-                          obj.entityType = 106 : prevObj.entityType = 106
-                          frm.ObjectiveTable = {obj}
-                          frm.prevObjectiveTable = {prevObj}
-                          Dim sq = NewSquadron()
-                          sq.airbase_id = New VU_ID With {.num_ = 99}
-                          frm.SquadronTable = {sq}
-                          Dim shown As String = Nothing
-                          Dim ok As Boolean
-                          AnswerDialogs(Of fclsSelectObj)("btnApply", Sub() ok = frm.TransObj(),
-                                                           Sub(dlg) shown = CStr(CType(dlg.Controls.Find("dgvObjectives", True)(0), DataGridView)(2, 0).Value))
-                          Assert.True(ok)
-                          Assert.Equal("Airbase", shown)
-                          Assert.Equal(108, CInt(obj.entityType))
-                      End Sub)
-    End Sub
-
-    ''' <summary>A main window with the database of the install in folder strDir loaded.</summary>
-    Private Shared Function InstallMain(ByVal strDir As String) As fclsMain
-        Dim frm As New fclsMain
-        frm.strFalconDir = strDir
-        frm.objectdir = strDir & "\Data\terrdata\objects\"
-        frm.artdir = strDir & "\Data\art\"
-        frm.campaigndir = strDir & "\Data\Campaign\Save\"
-        frm.LoadTheaterData()
-        Return frm
-    End Function
-
-    ''' <summary>Runs act while a timer closes the message boxes it shows.</summary>
-    Private Shared Sub CloseMessages(ByVal act As Action)
-        Using t As New Timer With {.Interval = 100}
-            AddHandler t.Tick, Sub()
-                                   For Each fm As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                                       If fm.Modal Then fm.Close()
-                                   Next
-                               End Sub
-            t.Start()
-            act()
-        End Using
+        OnNewMain(Sub(frm)
+                      Dim obj = New BMSUtils.Objective(New Byte(8191) {}, 0, 109)
+                      Dim prevObj = New BMSUtils.Objective(New Byte(8191) {}, 0, 109)
+                      obj.entityType = 106 : prevObj.entityType = 106
+                      frm.ObjectiveTable = {obj}
+                      frm.prevObjectiveTable = {prevObj}
+                      Dim sq = NewSquadron()
+                      sq.airbase_id = New VU_ID With {.num_ = 99}
+                      frm.SquadronTable = {sq}
+                      Dim shown As String = Nothing
+                      Dim ok As Boolean
+                      AnswerSelect(Of fclsSelectObj)("btnApply", Sub() ok = frm.TransObj(),
+                                                      Sub(dlg) shown = CStr(Ctl(Of DataGridView)(dlg, "dgvObjectives")(2, 0).Value))
+                      Assert.True(ok)
+                      Assert.Equal("Airbase", shown)
+                      Assert.Equal(108, CInt(obj.entityType))
+                  End Sub)
     End Sub
 
     <Fact>
@@ -407,9 +364,9 @@ Public Class ConvertTests
             FakeInstall.Renumbered.RenumberInstall(cur)
             Dim p As String = FakeInstall.Program.ProgramPathOf(prev)
 
-            Using frm As fclsMain = InstallMain(FakeInstall.Program.ProgramPathOf(cur))
+            Using frm As fclsMain = LoadStandIn(FakeInstall.Program.ProgramPathOf(cur))
                 frm.prevObjectdir = p & "\Data\terrdata\objects\"
-                GetType(fclsMain).GetMethod("PrevLoadDatabase", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, Nothing)
+                Run(frm, "PrevLoadDatabase")
                 Dim ok As Boolean
                 CloseMessages(Sub() ok = frm.PrevLoadMission(p & "\Data\Campaign\Save\" & FakeInstall.TeMission.FILE_NAME))
                 Assert.True(ok)
@@ -420,8 +377,7 @@ Public Class ConvertTests
                 Assert.Equal(before, frm.prevUnitTable.Select(Function(u) CInt(u.entityType)))
                 CloseMessages(Sub() frm.SaveTE())
 
-                Using frm2 As fclsMain = InstallMain(frm.strFalconDir)
-                    frm2.OpenMission(frm.SaveFile)
+                Using frm2 As fclsMain = OpenStandIn(frm.strFalconDir, strFile:=frm.SaveFile)
                     Assert.Equal(after, frm2.UnitTable.Select(Function(u) CInt(u.entityType)))
                     Assert.Equal(frm.ObjectiveTable.Select(Function(o) CInt(o.entityType)), frm2.ObjectiveTable.Select(Function(o) CInt(o.entityType)))
                 End Using

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports MissionCommander
 Imports BMSUtils.F4Structs
@@ -12,12 +11,6 @@ Imports BMSUtils.F4Enums
 Public Class FlightTests
 
     Private Const VER As Integer = 109
-
-    Private Shared Function Id(ByVal num As UInteger) As VU_ID
-        Dim v As New VU_ID
-        v.num_ = num
-        Return v
-    End Function
 
     Private Shared Function Wpt(ByVal arrive As UInteger, ByVal flags As Integer) As BMSUtils.Waypoint
         Dim w As New BMSUtils.Waypoint(New Byte(200) {}, 0, VER)
@@ -163,8 +156,7 @@ Public Class FlightTests
     <Fact>
     Public Sub SelectionTree_CountryPackageAndFlightNodes()
         ' The default instance, the one fclsSelection reads as fclsMain.
-        Dim MyForms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
-        Dim main As fclsMain = CType(MyForms.GetType().GetProperty("fclsMain").GetValue(MyForms), fclsMain)
+        Dim main As fclsMain = DefaultMain
         Dim flightClass As New Falcon4EntityClassType With {.dataType = 0}
         Dim vehicleClass As New Falcon4EntityClassType With {.dataType = 0}
         main.classTableEntries = {flightClass, vehicleClass}
@@ -179,8 +171,8 @@ Public Class FlightTests
         main.PackageTable = {NewPackage(10, 7, 1, 2)}
 
         Using frm As New fclsSelection
-            GetType(fclsSelection).GetMethod("FillNodes", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, Nothing)
-            Dim tree As TreeView = CType(frm.Controls.Find("tvwSelection", True)(0), TreeView)
+            Run(frm, "FillNodes")
+            Dim tree As TreeView = Ctl(Of TreeView)(frm, "tvwSelection")
             Dim country As TreeNode = tree.Nodes.Cast(Of TreeNode)().Single()
             Dim pack As TreeNode = country.Nodes.Cast(Of TreeNode)().Single()
             Assert.Equal("", country.Name)
@@ -192,10 +184,9 @@ Public Class FlightTests
     End Sub
     <Fact>
     Public Sub WaypointEditor_ArrivalEditKeepsTheTimeAndMovesTheNextLeg()
-        Dim MyForms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
         ' A fresh main form: the objectives other tests leave in it would be taken for the target.
-        MyForms.GetType().GetProperty("fclsMain").SetValue(MyForms, Nothing)
-        Dim main As fclsMain = CType(MyForms.GetType().GetProperty("fclsMain").GetValue(MyForms), fclsMain)
+        DefaultMain = Nothing
+        Dim main As fclsMain = DefaultMain
         main.CampaignTable(0).TheaterSizeX = 1024
         main.CampaignTable(0).TheaterSizeY = 1024
         ' 02:00 and 02:30 at the second and third waypoint, 50 km apart.
@@ -206,8 +197,8 @@ Public Class FlightTests
         Dim frm As New fclsWaypoints With {.Waypoints = wpts, .SelWpt = 1, .FileVer = VER}
         frm.Show()
         ' Minutes are the field numArrive edits first: 02:00 becomes 02:40.
-        CType(FormControl(frm, "numArrive"), NumericUpDown).Value = 40
-        CType(FormControl(frm, "btnApply"), Button).PerformClick()
+        Ctl(Of NumericUpDown)(frm, "numArrive").Value = 40
+        Ctl(Of Button)(frm, "btnApply").PerformClick()
         Assert.True(frm.IsDisposed)
         Assert.Equal(9600000UI, wpts(1).Arrive)
         Assert.Equal(0, wpts(1).Flags)
@@ -224,11 +215,9 @@ Public Class FlightTests
     Public Sub SteerpointFeatureView_SetAsTarget_KeptAfterSaveAndReopen()
         Dim strRoot As String = IO.Path.Combine(IO.Path.GetTempPath(), "flt_" & Guid.NewGuid().ToString("N"))
         FakeInstall.Program.WriteInstall(strRoot)
-        Dim MyForms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
-        MyForms.GetType().GetProperty("fclsMain").SetValue(MyForms, Nothing)
+        DefaultMain = Nothing
         Try
-            Dim main As fclsMain = CType(MyForms.GetType().GetProperty("fclsMain").GetValue(MyForms), fclsMain)
-            OpenStandIn(main, FakeInstall.Program.ProgramPathOf(strRoot))
+            Dim main As fclsMain = OpenStandIn(FakeInstall.Program.ProgramPathOf(strRoot), DefaultMain)
             Dim Nr As Integer = 0
             Assert.Equal(255, CInt(main.FlightTable(Nr).waypoints(2).TargetBuilding))
             Dim FedTitle As String = Nothing
@@ -246,42 +235,49 @@ Public Class FlightTests
                                             For Each Fed As fclsFed In Application.OpenForms.OfType(Of fclsFed)().Where(Function(f) f.Visible AndAlso f.Enabled).ToArray()
                                                 tm.Stop()
                                                 FedTitle = Fed.Text
-                                                CType(Fed.Controls.Find("chbTiles", True)(0), CheckBox).Checked = False
-                                                Dim dgv As DataGridView = CType(Fed.Controls.Find("dgvFed", True)(0), DataGridView)
+                                                Ctl(Of CheckBox)(Fed, "chbTiles").Checked = False
+                                                Dim dgv As DataGridView = Ctl(Of DataGridView)(Fed, "dgvFed")
                                                 dgv.Rows(0).Selected = True
-                                                Dim cms As ContextMenuStrip = CType(GetType(fclsFed).GetProperty("cmsFed", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Fed), ContextMenuStrip)
+                                                Dim cms As ContextMenuStrip = Ctl(Of ContextMenuStrip)(Fed, "cmsFed")
                                                 Dim Item As ToolStripItem = cms.Items.Cast(Of ToolStripItem)().First(Function(it) it.Text = "Set as Target")
-                                                GetType(fclsFed).GetMethod("cmsFed_ItemClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Fed, New Object() {cms, New ToolStripItemClickedEventArgs(Item)})
-                                                CType(Fed.Controls.Find("btnApply", True)(0), Button).PerformClick()
+                                                Run(Fed, "cmsFed_ItemClicked", cms, New ToolStripItemClickedEventArgs(Item))
+                                                Ctl(Of Button)(Fed, "btnApply").PerformClick()
                                             Next
                                         End Sub
                     tm.Start()
                     Dim Click As New DataGridViewCellMouseEventArgs(1, 2, 5, 5, New MouseEventArgs(MouseButtons.Right, 2, 0, 0, 0))
-                    GetType(fclsFlight).GetMethod("dgvSTPTs_CellMouseDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, New Object() {FormControl(frm, "dgvSTPTs"), Click})
+                    Run(frm, "dgvSTPTs_CellMouseDoubleClick", Ctl(Of DataGridView)(frm, "dgvSTPTs"), Click)
                 End Using
-                CType(FormControl(frm, "btnApply"), Button).PerformClick()
+                Ctl(Of Button)(frm, "btnApply").PerformClick()
             End Using
             Assert.StartsWith("Long Bridge", FedTitle)
             ' "Saved Ok" is answered.
-            Using tm As New Timer With {.Interval = 200}
-                AddHandler tm.Tick, Sub()
-                                        For Each fm As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToArray()
-                                            fm.Close()
-                                        Next
-                                    End Sub
-                tm.Start()
-                main.SaveTE()
-            End Using
+            CloseMessages(Sub() main.SaveTE())
 
-            Using main2 As New fclsMain
-                OpenStandIn(main2, main.strFalconDir)
+            Using main2 As fclsMain = OpenStandIn(main.strFalconDir)
                 Assert.Equal(0, CInt(main2.FlightTable(Nr).waypoints(2).TargetBuilding))
                 Assert.Equal(main.ObjectiveTable(3).id, main2.FlightTable(Nr).waypoints(2).TargetID)
             End Using
         Finally
-            MyForms.GetType().GetProperty("fclsMain").SetValue(MyForms, Nothing)
+            DefaultMain = Nothing
             IO.Directory.Delete(strRoot, True)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Shows Advanced Options of flight f on a fresh default main form without class table, runs
+    ''' edit with its text boxes by name, then presses Apply.
+    ''' </summary>
+    Private Shared Sub EditAdvancedOptions(ByVal f As BMSUtils.Flight, ByVal edit As Action(Of Func(Of String, TextBox)))
+        DefaultMain = Nothing
+        OnDefaultMain(Sub(main)
+                          main.classTableEntries = {}
+                          Using frm As New fclsAdvFltOptions With {.FltNr = 0, .thisFlight = f}
+                              frm.Show()
+                              edit(Function(n) Ctl(Of TextBox)(frm, n))
+                              Ctl(Of Button)(frm, "btnApply").PerformClick()
+                          End Using
+                      End Sub)
     End Sub
 
     ''' <summary>
@@ -290,25 +286,14 @@ Public Class FlightTests
     ''' </summary>
     <Fact>
     Public Sub AdvancedOptions_ShowAndApplyIdsDestinationTargetCargoAndLosses()
-        Dim MyForms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
-        MyForms.GetType().GetProperty("fclsMain").SetValue(MyForms, Nothing)
-        Dim main As fclsMain = CType(MyForms.GetType().GetProperty("fclsMain").GetValue(MyForms), fclsMain)
-        main.classTableEntries = {}
         Dim f As BMSUtils.Flight = NewFlight(12, 10)
         f.dest_x = 40 : f.dest_y = 41 : f.losses = 2 : f.target_id = Id(77) : f.cargo_id.creator_ = 3
-        Try
-            Using frm As New fclsAdvFltOptions With {.FltNr = 0, .thisFlight = f}
-                frm.Show()
-                Dim Box = Function(n As String) CType(FormControl(frm, n), TextBox)
-                Assert.Equal({"12/0", "12", "40", "41", "77/0", "0/3", "2"},
-                             {"txtFlightId", "txtCampId", "txtDestX", "txtDestY", "txtTargetId", "txtCargoId", "txtLosses"}.Select(Function(n) Box(n).Text).ToArray())
-                Box("txtFlightId").Text = "13/1" : Box("txtCampId").Text = "4242" : Box("txtDestX").Text = "517" : Box("txtDestY").Text = "6"
-                Box("txtTargetId").Text = "78/2" : Box("txtCargoId").Text = "9/0" : Box("txtLosses").Text = "1"
-                CType(FormControl(frm, "btnApply"), Button).PerformClick()
-            End Using
-        Finally
-            MyForms.GetType().GetProperty("fclsMain").SetValue(MyForms, Nothing)
-        End Try
+        EditAdvancedOptions(f, Sub(Box)
+                                   Assert.Equal({"12/0", "12", "40", "41", "77/0", "0/3", "2"},
+                                                {"txtFlightId", "txtCampId", "txtDestX", "txtDestY", "txtTargetId", "txtCargoId", "txtLosses"}.Select(Function(n) Box(n).Text).ToArray())
+                                   Box("txtFlightId").Text = "13/1" : Box("txtCampId").Text = "4242" : Box("txtDestX").Text = "517" : Box("txtDestY").Text = "6"
+                                   Box("txtTargetId").Text = "78/2" : Box("txtCargoId").Text = "9/0" : Box("txtLosses").Text = "1"
+                               End Sub)
         Assert.Equal({13UI, 1UI, 78UI, 2UI, 9UI, 0UI}, {f.id.num_, f.id.creator_, f.target_id.num_, f.target_id.creator_, f.cargo_id.num_, f.cargo_id.creator_})
         Assert.Equal({4242, 517, 6, 1}, {CInt(f.campId), CInt(f.dest_x), CInt(f.dest_y), CInt(f.losses)})
     End Sub
@@ -319,38 +304,14 @@ Public Class FlightTests
     ''' </summary>
     <Fact>
     Public Sub AdvancedOptions_ApplyCutsNumbersBeyondTheFieldAndKeepsIdsForNoId()
-        Dim MyForms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
-        MyForms.GetType().GetProperty("fclsMain").SetValue(MyForms, Nothing)
-        CType(MyForms.GetType().GetProperty("fclsMain").GetValue(MyForms), fclsMain).classTableEntries = {}
         Dim f As BMSUtils.Flight = NewFlight(12, 10)
         f.dest_y = 41 : f.target_id = Id(77) : f.cargo_id = Id(9)
-        Try
-            Using frm As New fclsAdvFltOptions With {.FltNr = 0, .thisFlight = f}
-                frm.Show()
-                Dim Box = Function(n As String) CType(FormControl(frm, n), TextBox)
-                Box("txtFlightId").Text = "1x/0" : Box("txtDestX").Text = "70000" : Box("txtDestY").Text = "4x6"
-                Box("txtTargetId").Text = "abc" : Box("txtCargoId").Text = "99999999999/1" : Box("txtLosses").Text = "300"
-                CType(FormControl(frm, "btnApply"), Button).PerformClick()
-            End Using
-        Finally
-            MyForms.GetType().GetProperty("fclsMain").SetValue(MyForms, Nothing)
-        End Try
+        EditAdvancedOptions(f, Sub(Box)
+                                   Box("txtFlightId").Text = "1x/0" : Box("txtDestX").Text = "70000" : Box("txtDestY").Text = "4x6"
+                                   Box("txtTargetId").Text = "abc" : Box("txtCargoId").Text = "99999999999/1" : Box("txtLosses").Text = "300"
+                               End Sub)
         Assert.Equal({12UI, 0UI, 77UI, 0UI, UInteger.MaxValue, 1UI}, {f.id.num_, f.id.creator_, f.target_id.num_, f.target_id.creator_, f.cargo_id.num_, f.cargo_id.creator_})
         Assert.Equal({32767, 41, 255}, {CInt(f.dest_x), CInt(f.dest_y), CInt(f.losses)})
     End Sub
 
-    ''' <summary>Loads the database of the stand-in install in strDir on main and opens its te_new.tac.</summary>
-    Private Shared Sub OpenStandIn(ByVal main As fclsMain, ByVal strDir As String)
-        main.strFalconDir = strDir
-        main.FalconVer = fclsMain.FalconType.BMS
-        main.objectdir = strDir & "\Data\terrdata\objects\"
-        main.artdir = strDir & "\Data\art\"
-        main.campaigndir = strDir & "\Data\Campaign\Save\"
-        main.LoadTheaterData()
-        main.OpenMission(main.campaigndir & FakeInstall.TeMission.FILE_NAME)
-    End Sub
-
-    Private Shared Function FormControl(frm As Form, name As String) As Control
-        Return CType(frm.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(frm), Control)
-    End Function
 End Class

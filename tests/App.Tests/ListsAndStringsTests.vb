@@ -14,20 +14,6 @@ Public Class ListsAndStringsTests
         Directory.CreateDirectory(m_Dir)
     End Sub
 
-    ''' <summary>
-    ''' Runs a private member of the main window.
-    ''' </summary>
-    Private Shared Function Run(ByVal f As fclsMain, ByVal Name As String, ParamArray Args As Object()) As Object
-        Return GetType(fclsMain).GetMethod(Name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(f, Args)
-    End Function
-
-    ''' <summary>
-    ''' A designer control of the main window (Friend, so reached by reflection).
-    ''' </summary>
-    Private Shared Function Ctl(Of T As Control)(ByVal f As fclsMain, ByVal Name As String) As T
-        Return CType(GetType(fclsMain).GetProperty(Name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(f, Nothing), T)
-    End Function
-
     <Fact>
     Public Sub FrequencyRules_RangeRasterAndReserved()
         Using f As New fclsMain
@@ -148,7 +134,7 @@ Public Class ListsAndStringsTests
             Run(f, "LoadMissionData", m_Dir & "md.xml")
             Run(f, "SaveMissionData", m_Dir & "md2.xml")
             Assert.True(CBool(Run(f, "ReadMissionData", m_Dir & "md2.xml")))
-            Dim Data As fclsMain.MissionDataTeams() = CType(GetType(fclsMain).GetField("arrMissionData", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f), fclsMain.MissionDataTeams())
+            Dim Data As fclsMain.MissionDataTeams() = Fld(Of fclsMain.MissionDataTeams())(f, "arrMissionData")
             Dim i As Integer = BMSUtils.CampLib.AmisInteger("AMIS_BARCAP", 36, 21278)
             Assert.Equal({30, 120}, {CInt(Data(8).MissionData(i).loiterTime), CInt(Data(8).MissionData(i).holdingTime)})
             Assert.Equal("0x5", Data(8).MissionData(i).flags)
@@ -156,7 +142,7 @@ Public Class ListsAndStringsTests
             GetType(fclsMain).GetField("MissionDataFile", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, m_Dir & "md2.xml")
             Run(f, "btnMissionDataCopyAll_Click", Nothing, EventArgs.Empty)
             Run(f, "ReadMissionData", m_Dir & "md2.xml")
-            Data = CType(GetType(fclsMain).GetField("arrMissionData", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f), fclsMain.MissionDataTeams())
+            Data = Fld(Of fclsMain.MissionDataTeams())(f, "arrMissionData")
             Assert.True(Data(3).TeamIncluded)
             Assert.Equal(120, CInt(Data(3).MissionData(i).holdingTime))
         End Using
@@ -206,18 +192,12 @@ Public Class ListsAndStringsTests
     ''' </summary>
     Private Shared Sub AnswerInputs(ByVal act As Action, ParamArray Answers As String())
         Dim intNext As Integer = 0
-        Using tm As New Timer With {.Interval = 100}
-            AddHandler tm.Tick, Sub()
-                                    For Each dlg As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso x.Modal).ToArray()
-                                        Dim tb As TextBox = GetTextBox(dlg)
-                                        tb.Text = Answers(intNext)
-                                        intNext += 1
-                                        dlg.AcceptButton.PerformClick()
-                                    Next
-                                End Sub
-            tm.Start()
-            act()
-        End Using
+        AnswerDialogs(Sub(dlg)
+                          Dim tb As TextBox = GetTextBox(dlg)
+                          tb.Text = Answers(intNext)
+                          intNext += 1
+                          dlg.AcceptButton.PerformClick()
+                      End Sub, act)
     End Sub
 
     Private Shared Function GetTextBox(ByVal c As Control) As TextBox
@@ -266,66 +246,52 @@ Public Class ListsAndStringsTests
 
     <Fact>
     Public Sub ValidAc_CheckAnswersFromTheListAndANewListSavesAndReadsBack()
-        Dim strRoot As String = Path.Combine(m_Dir, "install")
-        FakeInstall.Program.WriteInstall(strRoot)
-        Dim strDir As String = FakeInstall.Program.ProgramPathOf(strRoot)
-        Using f As New fclsMain
-            f.strFalconDir = strDir
-            f.objectdir = strDir & "\Data\terrdata\objects\"
-            f.artdir = strDir & "\Data\art\"
-            f.campaigndir = strDir & "\Data\Campaign\Save\"
-            f.LoadTheaterData()
-            ' The stand-in's list holds the F-16C squadron type (unit data 0), not the MiG-29 one (1).
-            Assert.Equal({True, False}, {f.ValidAcCheck(0), f.ValidAcCheck(1)})
-            Run(f, "tabValidAc_Enter", Nothing, EventArgs.Empty)
-            Dim dgv As DataGridView = Ctl(Of DataGridView)(f, "dgvAvailSquads")
-            Assert.Equal({True, False}, dgv.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CBool(r.Cells(0).Value)).ToArray())
-            Run(f, "btnSelAll_Click", Nothing, EventArgs.Empty)
-            Run(f, "btnNewAcList_Click", Nothing, EventArgs.Empty)
-            Assert.Equal(2, Ctl(Of DataGridView)(f, "dgvValidAc").Rows.Count)
-            f.SaveValidAc(m_Dir & "ValidAc.act")
-            Dim Read As BMSUtils.F4Structs.ValidPlane() = f.ReadValidAc(m_Dir & "ValidAc.act")
-            Assert.Equal({"F-16C", "MiG-29"}, Read.Select(Function(p) p.Name).ToArray())
-            Assert.Equal(New Byte() {2, 6, 3, 1, 2, 0, 0, 0}, Read(1).ClassInfo)
-            Assert.True(f.ValidAcCheck(1))
-            ' De-select all and a new list: the list is empty, read again from the campaign's file.
-            Run(f, "btnDeSelAll_Click", Nothing, EventArgs.Empty)
-            Run(f, "btnNewAcList_Click", Nothing, EventArgs.Empty)
-            Assert.False(f.ValidAcCheck(1))
-            ' No list at all: every aircraft is valid.
-            f.campaigndir = m_Dir & "none\"
-            f.ValidPlanes = New BMSUtils.F4Structs.ValidPlane() {}
-            Assert.True(f.ValidAcCheck(1))
-        End Using
+        WithInstall(Sub(strDir)
+                    Using f As fclsMain = LoadStandIn(strDir)
+                        ' The stand-in's list holds the F-16C squadron type (unit data 0), not the MiG-29 one (1).
+                        Assert.Equal({True, False}, {f.ValidAcCheck(0), f.ValidAcCheck(1)})
+                        Run(f, "tabValidAc_Enter", Nothing, EventArgs.Empty)
+                        Dim dgv As DataGridView = Ctl(Of DataGridView)(f, "dgvAvailSquads")
+                        Assert.Equal({True, False}, dgv.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CBool(r.Cells(0).Value)).ToArray())
+                        Run(f, "btnSelAll_Click", Nothing, EventArgs.Empty)
+                        Run(f, "btnNewAcList_Click", Nothing, EventArgs.Empty)
+                        Assert.Equal(2, Ctl(Of DataGridView)(f, "dgvValidAc").Rows.Count)
+                        f.SaveValidAc(m_Dir & "ValidAc.act")
+                        Dim Read As BMSUtils.F4Structs.ValidPlane() = f.ReadValidAc(m_Dir & "ValidAc.act")
+                        Assert.Equal({"F-16C", "MiG-29"}, Read.Select(Function(p) p.Name).ToArray())
+                        Assert.Equal(New Byte() {2, 6, 3, 1, 2, 0, 0, 0}, Read(1).ClassInfo)
+                        Assert.True(f.ValidAcCheck(1))
+                        ' De-select all and a new list: the list is empty, read again from the campaign's file.
+                        Run(f, "btnDeSelAll_Click", Nothing, EventArgs.Empty)
+                        Run(f, "btnNewAcList_Click", Nothing, EventArgs.Empty)
+                        Assert.False(f.ValidAcCheck(1))
+                        ' No list at all: every aircraft is valid.
+                        f.campaigndir = m_Dir & "none\"
+                        f.ValidPlanes = New BMSUtils.F4Structs.ValidPlane() {}
+                        Assert.True(f.ValidAcCheck(1))
+                    End Using
+                    End Sub)
     End Sub
 
     <Fact>
     Public Sub OpenMission_ReadsObjStringsRunwaysAndTheStationFile()
-        Dim strRoot As String = Path.Combine(m_Dir, "install")
-        FakeInstall.Program.WriteInstall(strRoot)
-        Dim strDir As String = FakeInstall.Program.ProgramPathOf(strRoot)
-        Using f As New fclsMain
-            f.strFalconDir = strDir
-            f.FalconVer = fclsMain.FalconType.BMS
-            f.objectdir = strDir & "\Data\terrdata\objects\"
-            f.artdir = strDir & "\Data\art\"
-            f.campaigndir = strDir & "\Data\Campaign\Save\"
-            f.LoadTheaterData()
-            f.OpenMission(f.campaigndir & FakeInstall.TeMission.FILE_NAME)
-            Assert.Equal("Alpha Airbase", f.ObjectsText(1))
-            Assert.Equal(6, Ctl(Of DataGridView)(f, "dgvObjText").Rows.Count)
-            ' The stand-in's airbase: one runway as two ends, headings 45 and 225.
-            Assert.Equal({"05", "23"}, f.GetRwys(4).Select(Function(r) f.GetRwyName(r.Heading, r.LtRt)).ToArray())
-            ' The station file reads back what SaveStations writes.
-            f.ReadStations(f.campaigndir & "Station+Ils.dat")
-            Assert.Equal({4, 5}, f.StationIls.Select(Function(x) x.CampId).ToArray())
-            Assert.Equal({292300, 10990, 11030}, {f.StationIls(0).UHF, f.StationIls(0).ILS_2, f.StationIls(1).ILS_1})
-            Assert.Equal("Alpha Airbase", f.StationIls(0).Comment1)
-            Dim Read As fclsMain.Stations() = f.StationIls
-            f.SaveStations(m_Dir & "st.dat")
-            f.ReadStations(m_Dir & "st.dat")
-            Assert.Equal(Read, f.StationIls)
-        End Using
+        WithInstall(Sub(strDir)
+                    Using f As fclsMain = OpenStandIn(strDir)
+                        Assert.Equal("Alpha Airbase", f.ObjectsText(1))
+                        Assert.Equal(6, Ctl(Of DataGridView)(f, "dgvObjText").Rows.Count)
+                        ' The stand-in's airbase: one runway as two ends, headings 45 and 225.
+                        Assert.Equal({"05", "23"}, f.GetRwys(4).Select(Function(r) f.GetRwyName(r.Heading, r.LtRt)).ToArray())
+                        ' The station file reads back what SaveStations writes.
+                        f.ReadStations(f.campaigndir & "Station+Ils.dat")
+                        Assert.Equal({4, 5}, f.StationIls.Select(Function(x) x.CampId).ToArray())
+                        Assert.Equal({292300, 10990, 11030}, {f.StationIls(0).UHF, f.StationIls(0).ILS_2, f.StationIls(1).ILS_1})
+                        Assert.Equal("Alpha Airbase", f.StationIls(0).Comment1)
+                        Dim Read As fclsMain.Stations() = f.StationIls
+                        f.SaveStations(m_Dir & "st.dat")
+                        f.ReadStations(m_Dir & "st.dat")
+                        Assert.Equal(Read, f.StationIls)
+                    End Using
+                    End Sub)
     End Sub
 
     <Fact>
@@ -342,16 +308,11 @@ Public Class ListsAndStringsTests
             dgvIdx.CreateControl()
             Dim Rect As Drawing.Rectangle = dgvIdx.GetRowDisplayRectangle(1, False)
             Dim strShown As String = Nothing
-            Using tm As New Timer With {.Interval = 100}
-                AddHandler tm.Tick, Sub()
-                                        For Each dlg As fclsObjStringIdx In Application.OpenForms.OfType(Of fclsObjStringIdx)().Where(Function(d) d.Visible).ToArray()
-                                            strShown = dlg.Controls.Find("lblText", True)(0).Text
-                                            CType(dlg.Controls.Find("btnApply", True)(0), Button).PerformClick()
-                                        Next
-                                    End Sub
-                tm.Start()
-                Run(f, "dgvObjTextIndex_MouseDoubleClick", dgvIdx, New MouseEventArgs(MouseButtons.Left, 2, Rect.X + 5, Rect.Y + Rect.Height \ 2, 0))
-            End Using
+            AnswerDialogs(Of fclsObjStringIdx)(Sub(dlg)
+                                                   strShown = Ctl(Of Label)(dlg, "lblText").Text
+                                                   Ctl(Of Button)(dlg, "btnApply").PerformClick()
+                                               End Sub,
+                                               Sub() Run(f, "dgvObjTextIndex_MouseDoubleClick", dgvIdx, New MouseEventArgs(MouseButtons.Left, 2, Rect.X + 5, Rect.Y + Rect.Height \ 2, 0)))
             Assert.Equal({"Hill Top", "Hill Top"}, {strShown, CStr(dgv(1, 1).Value)})
             Assert.Equal({0, 5, 13, 19}, f.ObjectsIndex.Select(Function(x) CInt(x)).ToArray())
         End Using

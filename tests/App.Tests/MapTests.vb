@@ -1,5 +1,4 @@
 Imports System.Drawing
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports MissionCommander
 
@@ -8,14 +7,6 @@ Imports MissionCommander
 ''' the occupation map cells.
 ''' </summary>
 Public Class MapTests
-
-    ''' <summary>
-    ''' A designer control of the main window (Friend, so reached by reflection).
-    ''' </summary>
-    Private Shared Function Ctl(Of T As Control)(ByVal f As fclsMain, ByVal Name As String) As T
-        Dim p As PropertyInfo = GetType(fclsMain).GetProperty(Name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
-        Return CType(p.GetValue(f, Nothing), T)
-    End Function
 
     ''' <summary>
     ''' An objective record at km (X, Y), its other fields empty.
@@ -47,18 +38,9 @@ Public Class MapTests
         End Using
     End Sub
 
-    ''' <summary>
-    ''' The main window the program's own code reaches as fclsMain (its default instance).
-    ''' </summary>
-    Private Shared Function DefaultMain() As fclsMain
-        Dim tProject As Type = GetType(fclsMain).Assembly.GetType("My.MyProject")
-        Dim Forms As Object = tProject.GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(Nothing, Nothing)
-        Return CType(Forms.GetType().GetProperty("fclsMain").GetValue(Forms, Nothing), fclsMain)
-    End Function
-
     <Fact>
     Public Sub MouseOnMap_AndMapPos_MeetAtTwoZoomLevels()
-        Dim f As fclsMain = DefaultMain()
+        Dim f As fclsMain = DefaultMain
         f.MainMapFocused = False
         f.picMapW = 2048
         f.CampaignTable(0).TheaterSizeX = 1024
@@ -93,21 +75,6 @@ Public Class MapTests
         End Using
     End Sub
 
-    ''' <summary>
-    ''' Runs act while a timer closes the message boxes it shows.
-    ''' </summary>
-    Private Shared Sub CloseMessages(ByVal act As Action)
-        Using t As New Timer With {.Interval = 100}
-            AddHandler t.Tick, Sub()
-                                   For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                                       If frm.Modal Then frm.Close()
-                                   Next
-                               End Sub
-            t.Start()
-            act()
-        End Using
-    End Sub
-
     Private Shared ReadOnly ObjectiveBoxes() As String = {"chbAirports", "chbHighwayStrips", "chbArmyBase", "chbBeach", _
         "chbBorder", "chbBridge", "chbMaritimePatrol", "chbChemical", "chbCity", "chbCCC", "chbDepot", "chbFactory", _
         "chbFortification", "chbHilltop", "chbIntersection", "chbVorTac", "chbNuclearPlant", "chbPort", "chbPowerPlant", _
@@ -125,16 +92,8 @@ Public Class MapTests
         Dim Root As String = Path.Combine(Path.GetTempPath(), "map_" & Guid.NewGuid().ToString("N"))
         FakeInstall.Program.WriteInstall(Root)
         Dim Dir As String = FakeInstall.Program.ProgramPathOf(Root)
-        f.strFalconDir = Dir
-        f.FalconVer = fclsMain.FalconType.BMS
-        f.objectdir = Dir & "\Data\terrdata\objects\"
-        f.artdir = Dir & "\Data\art\"
-        f.campaigndir = Dir & "\Data\Campaign\Save\"
         f.terraindir = Dir & "\Data\terrdata\korea\"
-        CloseMessages(Sub()
-                          f.LoadTheaterData()
-                          f.OpenMission(f.campaigndir & FakeInstall.TeMission.FILE_NAME)
-                      End Sub)
+        CloseMessages(Sub() TestHelpers.OpenStandIn(Dir, f))
         Return Root
     End Function
 
@@ -213,7 +172,7 @@ Public Class MapTests
             Assert.NotEqual(Red, f.GetObjCurrentOwner(f.ObjectiveTable(City).id))
 
             ' The button's handler (PerformClick needs a shown window).
-            Dim OwnerMode = Sub() GetType(fclsMain).GetMethod("btnSetOwnerMode_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, New Object() {Nothing, EventArgs.Empty})
+            Dim OwnerMode = Sub() Run(f, "btnSetOwnerMode_Click", Nothing, EventArgs.Empty)
             Ctl(Of ComboBox)(f, "cboSetOwner").Text = "Red"
             OwnerMode()
             Ctl(Of CheckBox)(f, "chbAllObjectives").Checked = False
@@ -251,9 +210,7 @@ Public Class MapTests
     ''' </summary>
     <Fact>
     Public Sub LinkMode_CtrlAddsALink_AltDeletesIt_ShiftDeletesAllOfTheObjective()
-        Dim tProject As Type = GetType(fclsMain).Assembly.GetType("My.MyProject")
-        Dim Forms As Object = tProject.GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(Nothing, Nothing)
-        Dim f As fclsMain = DefaultMain()
+        Dim f As fclsMain = DefaultMain
         Dim Root As String = OpenStandIn(f)
         Try
             Dim Alpha As Integer = ObjNamed(f, "Alpha Airbase"), Bridge As Integer = ObjNamed(f, "Long Bridge"), City As Integer = ObjNamed(f, "Riverside")
@@ -261,16 +218,11 @@ Public Class MapTests
             Dim IdOf = Function(i As Integer) f.ObjectiveTable(i).id.num_
             Assert.DoesNotContain(IdOf(Bridge), Links(Alpha))
 
-            Using tm As New Timer With {.Interval = 100}
-                AddHandler tm.Tick, Sub()
-                                        For Each dlg As fclsObjLinks In Application.OpenForms.OfType(Of fclsObjLinks)().Where(Function(d) d.Visible).ToArray()
-                                            CType(dlg.Controls.Find("btnApply", True)(0), Button).PerformClick()
-                                        Next
-                                    End Sub
-                tm.Start()
-                f.LinkClick(Alpha, Keys.Control)
-                f.LinkClick(Bridge, Keys.Control)
-            End Using
+            AnswerDialogs(Of fclsObjLinks)(Sub(dlg) Ctl(Of Button)(dlg, "btnApply").PerformClick(),
+                                           Sub()
+                                               f.LinkClick(Alpha, Keys.Control)
+                                               f.LinkClick(Bridge, Keys.Control)
+                                           End Sub)
             Assert.Contains(IdOf(Bridge), Links(Alpha))
             Assert.Contains(IdOf(Alpha), Links(Bridge))
             Assert.Equal(Links(Alpha).Count, CInt(f.ObjectiveTable(Alpha).links))
@@ -286,7 +238,7 @@ Public Class MapTests
             Assert.DoesNotContain(IdOf(City), Links(Alpha))
             Assert.DoesNotContain(IdOf(City), Links(Bridge))
         Finally
-            Forms.GetType().GetProperty("fclsMain").SetValue(Forms, Nothing)
+            DefaultMain = Nothing
             Directory.Delete(Root, True)
         End Try
     End Sub
@@ -302,8 +254,7 @@ Public Class MapTests
             Root = OpenStandIn(f)
             Dim h As IntPtr = f.Handle
             Dim e As New System.ComponentModel.DoWorkEventArgs(Nothing)
-            Dim DoWork As MethodInfo = GetType(fclsMain).GetMethod("bgwGetHighElv_DoWork", BindingFlags.Instance Or BindingFlags.NonPublic)
-            CloseMessages(Sub() DoWork.Invoke(f, New Object() {Nothing, e}))
+            CloseMessages(Sub() Run(f, "bgwGetHighElv_DoWork", Nothing, e))
             Assert.Equal(New Point(143, 1023), e.Result)
         End Using
         Directory.Delete(Root, True)

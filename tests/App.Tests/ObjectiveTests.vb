@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports BMSUtils
 Imports MissionCommander
@@ -163,7 +162,7 @@ Public Class ObjectiveTests
         Assert.Equal(CByte(90), f.ObjectiveTable(1).priority)
         Assert.Equal(CByte(0), f.ObjectiveTable(2).priority)
 
-        CType(f.Controls.Find("chbCity", True)(0), CheckBox).Checked = True
+        Ctl(Of CheckBox)(f, "chbCity").Checked = True
         f.SetPrioSelArea(0, 0, 100, 100, 70)
         Assert.Equal(CByte(70), f.ObjectiveTable(2).priority)
     End Sub
@@ -246,70 +245,35 @@ Public Class ObjectiveTests
     End Sub
 
     ''' <summary>
-    ''' Loads the stand-in install at strRoot into main and opens its te_new.tac (objectives 4 to 8:
-    ''' alpha, bravo, city, bridge, radar; the city linked both ways with alpha and the bridge).
-    ''' </summary>
-    Private Shared Sub OpenStandIn(ByVal main As fclsMain, ByVal strRoot As String)
-        Dim strDir As String = FakeInstall.Program.ProgramPathOf(strRoot)
-        main.strFalconDir = strDir
-        main.FalconVer = fclsMain.FalconType.BMS
-        main.objectdir = strDir & "\Data\terrdata\objects\"
-        main.artdir = strDir & "\Data\art\"
-        main.campaigndir = strDir & "\Data\Campaign\Save\"
-        main.LoadTheaterData()
-        main.OpenMission(main.campaigndir & FakeInstall.TeMission.FILE_NAME)
-    End Sub
-
-    ''' <summary>
     ''' Saves the open mission of main as strFile, message boxes closed, and opens it again in a
     ''' new main form.
     ''' </summary>
     Private Shared Function SaveAndReopen(ByVal main As fclsMain, ByVal strFile As String) As fclsMain
         main.SaveFile = strFile
-        Using t As New Timer With {.Interval = 100}
-            AddHandler t.Tick, Sub()
-                                   For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                                       If frm.Modal Then frm.Close()
-                                   Next
-                               End Sub
-            t.Start()
-            main.SaveTE()
-        End Using
-        Dim Reopened As New fclsMain
-        Reopened.objectdir = main.objectdir
-        Reopened.artdir = main.artdir
-        Reopened.campaigndir = main.campaigndir
-        Reopened.strFalconDir = main.strFalconDir
-        Reopened.FalconVer = main.FalconVer
-        Reopened.LoadTheaterData()
-        Reopened.OpenMission(strFile)
-        Return Reopened
+        CloseMessages(Sub() main.SaveTE())
+        Return OpenStandIn(main.strFalconDir, strFile:=strFile)
     End Function
 
     ''' <summary>
     ''' Top, Down, Bottom and Up on the Objectives tab move the objective of the selected row, and
-    ''' the mission saved and opened again lists the objectives in that order.
+    ''' the mission saved and opened again lists the objectives in that order. The stand-in's
+    ''' te_new.tac has objectives 4 to 8: alpha, bravo, city, bridge, radar; the city linked both
+    ''' ways with alpha and the bridge.
     ''' </summary>
     <Fact>
     Public Sub ObjectiveMoves_KeepTheirOrderAfterSaveAndReopen()
-        Dim strRoot As String = Path.Combine(Path.GetTempPath(), "obj_" & Guid.NewGuid().ToString("N"))
-        FakeInstall.Program.WriteInstall(strRoot)
-        Try
-            Using main As New fclsMain
-                OpenStandIn(main, strRoot)
-                Dim dgv As DataGridView = CType(main.Controls.Find("dgvObjectives", True)(0), DataGridView)
-                dgv.CurrentCell = dgv(0, 2)
-                Dim Move As MethodInfo = GetType(fclsMain).GetMethod("btnObjMove_Click", BindingFlags.NonPublic Or BindingFlags.Instance)
-                For Each strButton As String In {"btnObjTop", "btnObjDown", "btnObjBottom", "btnObjUp"}
-                    Move.Invoke(main, New Object() {main.Controls.Find(strButton, True)(0), EventArgs.Empty})
-                Next
-                Using Reopened As fclsMain = SaveAndReopen(main, main.campaigndir & "moved.tac")
-                    Assert.Equal(New UInteger() {4, 5, 7, 6, 8}, Reopened.ObjectiveTable.Select(Function(o) o.id.num_).ToArray())
-                End Using
-            End Using
-        Finally
-            Directory.Delete(strRoot, True)
-        End Try
+        WithInstall(Sub(strDir)
+                        Using main As fclsMain = OpenStandIn(strDir)
+                            Dim dgv As DataGridView = Ctl(Of DataGridView)(main, "dgvObjectives")
+                            dgv.CurrentCell = dgv(0, 2)
+                            For Each strButton As String In {"btnObjTop", "btnObjDown", "btnObjBottom", "btnObjUp"}
+                                Run(main, "btnObjMove_Click", Ctl(Of Button)(main, strButton), EventArgs.Empty)
+                            Next
+                            Using Reopened As fclsMain = SaveAndReopen(main, main.campaigndir & "moved.tac")
+                                Assert.Equal(New UInteger() {4, 5, 7, 6, 8}, Reopened.ObjectiveTable.Select(Function(o) o.id.num_).ToArray())
+                            End Using
+                        End Using
+                    End Sub)
     End Sub
 
     ''' <summary>
@@ -318,33 +282,24 @@ Public Class ObjectiveTests
     ''' </summary>
     <Fact>
     Public Sub DeleteAllLinks_RemovesThemFromBothObjectivesAfterSaveAndReopen()
-        Dim strRoot As String = Path.Combine(Path.GetTempPath(), "obj_" & Guid.NewGuid().ToString("N"))
-        FakeInstall.Program.WriteInstall(strRoot)
-        Dim forms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
-        Try
-            Dim main As fclsMain = CType(forms.GetType().GetProperty("fclsMain").GetValue(forms), fclsMain)
-            OpenStandIn(main, strRoot)
-            Assert.Equal(6UI, main.ObjectiveTable(2).id.num_)
-            Assert.Equal(2, main.ObjectiveTable(2).link_data.Length)
-            Using frm As New fclsObjective
-                frm.Nr = 2
-                frm.ID = main.ObjectiveTable(2).id
-                frm.Show()
-                CType(frm.Controls.Find("btnDelAllLinks", True)(0), Button).PerformClick()
-                CType(frm.Controls.Find("btnApply", True)(0), Button).PerformClick()
-            End Using
-            Using Reopened As fclsMain = SaveAndReopen(main, main.campaigndir & "unlinked.tac")
-                For Each Obj As Objective In Reopened.ObjectiveTable
-                    Dim Links As Objective.LinkData() = If(Obj.link_data, New Objective.LinkData() {})
-                    If Obj.id.num_ = 6 Then Assert.Empty(Links)
-                    Assert.DoesNotContain(Links, Function(l) l.id.num_ = 6UI)
-                Next
-            End Using
-        Finally
-            ' The other tests get a fresh main form.
-            forms.GetType().GetProperty("fclsMain").SetValue(forms, Nothing)
-            Directory.Delete(strRoot, True)
-        End Try
+        WithInstall(Sub(strDir) OnStandInMain(strDir, Sub(main)
+                                                          Assert.Equal(6UI, main.ObjectiveTable(2).id.num_)
+                                                          Assert.Equal(2, main.ObjectiveTable(2).link_data.Length)
+                                                          Using frm As New fclsObjective
+                                                              frm.Nr = 2
+                                                              frm.ID = main.ObjectiveTable(2).id
+                                                              frm.Show()
+                                                              Ctl(Of Button)(frm, "btnDelAllLinks").PerformClick()
+                                                              Ctl(Of Button)(frm, "btnApply").PerformClick()
+                                                          End Using
+                                                          Using Reopened As fclsMain = SaveAndReopen(main, main.campaigndir & "unlinked.tac")
+                                                              For Each Obj As Objective In Reopened.ObjectiveTable
+                                                                  Dim Links As Objective.LinkData() = If(Obj.link_data, New Objective.LinkData() {})
+                                                                  If Obj.id.num_ = 6 Then Assert.Empty(Links)
+                                                                  Assert.DoesNotContain(Links, Function(l) l.id.num_ = 6UI)
+                                                              Next
+                                                          End Using
+                                                      End Sub))
     End Sub
 
     ''' <summary>
@@ -355,49 +310,33 @@ Public Class ObjectiveTests
     ''' </summary>
     <Fact>
     Public Sub FeatureView_DestroyHangarThenApply_LeavesDamagedDelta()
-        Dim strRoot As String = Path.Combine(Path.GetTempPath(), "obj_" & Guid.NewGuid().ToString("N"))
-        FakeInstall.Program.WriteInstall(strRoot)
-        Dim forms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
-        Try
-            Dim strDir As String = FakeInstall.Program.ProgramPathOf(strRoot)
-            Dim main As fclsMain = CType(forms.GetType().GetProperty("fclsMain").GetValue(forms), fclsMain)
-            main.strFalconDir = strDir
-            main.FalconVer = fclsMain.FalconType.BMS
-            main.objectdir = strDir & "\Data\terrdata\objects\"
-            main.artdir = strDir & "\Data\art\"
-            main.campaigndir = strDir & "\Data\Campaign\Save\"
-            main.LoadTheaterData()
-            main.OpenMission(main.campaigndir & FakeInstall.TeMission.FILE_NAME)
-            Dim Obj As Objective = main.ObjectiveTable(1)
+        WithInstall(Sub(strDir) OnStandInMain(strDir, Sub(main)
+                                                          Dim Obj As Objective = main.ObjectiveTable(1)
 
-            Using frm As New fclsFed
-                frm.SelObjective = 1
-                frm.SelObj = main.classTableEntries(Obj.entityType - 100).dataType
-                frm.ObjectiveX = Obj.x
-                frm.ObjectiveY = Obj.y
-                ' Without the tiles, which need the game's DDS converter.
-                CType(frm.Controls.Find("chbTiles", True)(0), CheckBox).Checked = False
-                frm.Show()
-                Dim dgv As DataGridView = CType(frm.Controls.Find("dgvFed", True)(0), DataGridView)
-                dgv.Rows(0).Selected = False
-                dgv.Rows(1).Selected = True
-                Dim cms As ContextMenuStrip = CType(GetType(fclsFed).GetProperty("cmsFed", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), ContextMenuStrip)
-                Dim Item As ToolStripItem = cms.Items.Cast(Of ToolStripItem)().First(Function(it) it.Text = "Set Destroyed")
-                GetType(fclsFed).GetMethod("cmsFed_ItemClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, New Object() {cms, New ToolStripItemClickedEventArgs(Item)})
-                ' The runway, the first feature, passes its damage on: only to the hangar after it.
-                dgv.Rows(1).Selected = False
-                dgv.Rows(0).Selected = True
-                GetType(fclsFed).GetMethod("cmsFed_ItemClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, New Object() {cms, New ToolStripItemClickedEventArgs(Item)})
-                CType(frm.Controls.Find("btnApply", True)(0), Button).PerformClick()
-            End Using
+                                                          Using frm As New fclsFed
+                                                              frm.SelObjective = 1
+                                                              frm.SelObj = main.classTableEntries(Obj.entityType - 100).dataType
+                                                              frm.ObjectiveX = Obj.x
+                                                              frm.ObjectiveY = Obj.y
+                                                              ' Without the tiles, which need the game's DDS converter.
+                                                              Ctl(Of CheckBox)(frm, "chbTiles").Checked = False
+                                                              frm.Show()
+                                                              Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvFed")
+                                                              dgv.Rows(0).Selected = False
+                                                              dgv.Rows(1).Selected = True
+                                                              Dim cms As ContextMenuStrip = Ctl(Of ContextMenuStrip)(frm, "cmsFed")
+                                                              Dim Item As ToolStripItem = cms.Items.Cast(Of ToolStripItem)().First(Function(it) it.Text = "Set Destroyed")
+                                                              Run(frm, "cmsFed_ItemClicked", cms, New ToolStripItemClickedEventArgs(Item))
+                                                              ' The runway, the first feature, passes its damage on: only to the hangar after it.
+                                                              dgv.Rows(1).Selected = False
+                                                              dgv.Rows(0).Selected = True
+                                                              Run(frm, "cmsFed_ItemClicked", cms, New ToolStripItemClickedEventArgs(Item))
+                                                              Ctl(Of Button)(frm, "btnApply").PerformClick()
+                                                          End Using
 
-            Assert.NotEqual(-1, main.CheckForObjDelta(Obj.id))
-            Assert.True(main.ObjHasDamage(Obj.id))
-        Finally
-            ' The other tests get a fresh main form.
-            forms.GetType().GetProperty("fclsMain").SetValue(forms, Nothing)
-            Directory.Delete(strRoot, True)
-        End Try
+                                                          Assert.NotEqual(-1, main.CheckForObjDelta(Obj.id))
+                                                          Assert.True(main.ObjHasDamage(Obj.id))
+                                                      End Sub))
     End Sub
 
 End Class

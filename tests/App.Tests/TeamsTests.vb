@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports MissionCommander
 
@@ -8,11 +7,6 @@ Imports MissionCommander
 ''' test puts a small mission of three teams into a main window; they run under xvfb-run.
 ''' </summary>
 Public Class TeamsTests
-
-    ''' <summary>A control of a form (the designer's Friend WithEvents property).</summary>
-    Private Shared Function Ctl(Of T)(ByVal frm As Form, ByVal name As String) As T
-        Return CType(frm.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frm), T)
-    End Function
 
     Private Shared Function NewTeam(ByVal nr As Integer, ByVal name As String, ByVal flag As Byte) As BMSUtils.Team
         Dim t As New BMSUtils.Team()
@@ -29,8 +23,7 @@ Public Class TeamsTests
     ''' <summary>A main window with teams Red (0), Blue (1) and Green (2, of Blue's team), shown on the Teams tab.</summary>
     Private Shared Function NewMain() As fclsMain
         ' The default instance, the one the dialogs (fclsAddTeam) read as fclsMain.
-        Dim MyForms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
-        Dim frm As fclsMain = CType(MyForms.GetType().GetProperty("fclsMain").GetValue(MyForms), fclsMain)
+        Dim frm As fclsMain = DefaultMain
         frm.TeamTable = {NewTeam(0, "Red", 0), NewTeam(1, "Blue", 1), NewTeam(2, "Green", 2)}
         frm.TeamTable(2).cteam = 1
         frm.TeamTable(0).stance(1) = 4
@@ -141,7 +134,7 @@ Public Class TeamsTests
             Ctl(Of Label)(frm, "lblCurrTimeDay").Text = "2"
             Ctl(Of Label)(frm, "lblCurrTimeHour").Text = "06"
             AnswerDialog("")
-            GetType(fclsMain).GetMethod("ApplyCamp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, Nothing)
+            Run(frm, "ApplyCamp")
 
             Assert.Equal(CUInt(BMSUtils.CampLib.CampaignDay + 6 * BMSUtils.CampLib.CampaignHours), frm.CampaignTable(0).CurrentTime)
             Assert.Equal(3, CInt(frm.CampaignTable(0).DayZero))

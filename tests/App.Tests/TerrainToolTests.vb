@@ -1,5 +1,4 @@
 Imports System.Drawing
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports BMSUtils
 Imports MissionCommander
@@ -26,6 +25,15 @@ Public Class TerrainToolTests
         Return strFile
     End Function
 
+    ''' <summary>An area list of these areas beside the height map strMap, saved by the tool (its file name).</summary>
+    Private Shared Function NewAreaList(ByVal strMap As String, ByVal aAreas() As Flat) As String
+        Dim strFlat As String = Path.ChangeExtension(strMap, ".aef")
+        Using saver As New fclsTerrainElevation
+            saver.SaveFlatFile(strFlat, aAreas)
+        End Using
+        Return strFlat
+    End Function
+
     Private Shared Function HeightAt(ByVal strFile As String, ByVal intRow As Integer, ByVal intCol As Integer) As Short
         Using br As New BinaryReader(File.OpenRead(strFile))
             br.BaseStream.Position = (intRow * ROWS + intCol) * 2
@@ -42,20 +50,11 @@ Public Class TerrainToolTests
         Return a
     End Function
 
-    Private Shared Function Ctl(ByVal frm As Form, ByVal strName As String) As Control
-        Return frm.Controls.Find(strName, True)(0)
-    End Function
-
-    Private Shared Function CallPrivate(ByVal obj As Object, ByVal strName As String, ByVal ParamArray args() As Object) As Object
-        Return obj.GetType().GetMethod(strName, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(obj, args)
-    End Function
-
     ''' <summary>
     ''' The program's main form as the tool reaches it (fclsMain.X), set to the 32 km theater.
     ''' </summary>
-    Private Shared Function DefaultMain() As fclsMain
-        Dim forms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
-        Dim f As fclsMain = CType(forms.GetType().GetProperty("fclsMain").GetValue(forms), fclsMain)
+    Private Shared Function TheaterMain() As fclsMain
+        Dim f As fclsMain = DefaultMain
         f.CampaignTable(0).TheaterSizeX = KM
         f.CampaignTable(0).TheaterSizeY = KM
         f.CampH = KM * CampLib.FEET_PER_KM
@@ -79,7 +78,7 @@ Public Class TerrainToolTests
         Dim ct(2) As F4Structs.Falcon4EntityClassType
         ct(1).vuClassData.classInfo_ = New Byte() {3, 4, 1, 1, 1, 0, 0, 0}
         ct(2).vuClassData.classInfo_ = New Byte() {3, 4, 8, 1, 1, 0, 0, 0}
-        Dim main As fclsMain = DefaultMain()
+        Dim main As fclsMain = TheaterMain()
         main.ObjectiveTable = {NewObjective(7, 1, KM \ 2)}.Concat(aMore).ToArray()
         main.classTableEntries = ct
 
@@ -110,7 +109,7 @@ Public Class TerrainToolTests
         ' The second area was added in the tool and has no soft rings yet (Nothing).
         Dim aFlat() As Flat = {Area(7, 500, {New Point(10, 21), New Point(11, 21)}, {New Point(12, 21)}),
                                Area(8, 100, {New Point(30, 41)}, Nothing)}
-        Assert.True(CBool(CallPrivate(frm, "ProcessFlattening", aFlat, strMap)))
+        Assert.True(CBool(Run(frm, "ProcessFlattening", aFlat, strMap)))
         ' A cell (X, Y) of the list is row Y - 1, column X of the height map.
         Assert.Equal(500S, HeightAt(strMap, 20, 10))
         Assert.Equal(500S, HeightAt(strMap, 20, 11))
@@ -124,13 +123,10 @@ Public Class TerrainToolTests
     <Fact>
     Public Sub SavedAreaList_OpensWithItsAreasListed()
         Dim strMap As String = NewHeightmap()
-        Dim strFlat As String = Path.ChangeExtension(strMap, ".aef")
-        Dim saver As New fclsTerrainElevation
-        saver.SaveFlatFile(strFlat, {Area(7, 420, {New Point(5, 6), New Point(6, 6)}, {New Point(7, 6)}), Area(9, 80, {}, {})})
-        saver.Dispose()
+        Dim strFlat As String = NewAreaList(strMap, {Area(7, 420, {New Point(5, 6), New Point(6, 6)}, {New Point(7, 6)}), Area(9, 80, {}, {})})
 
         Dim frm As fclsTerrainElevation = OpenTool(strFlat, strMap)
-        Dim dgv As DataGridView = CType(Ctl(frm, "dgvFlattening"), DataGridView)
+        Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvFlattening")
         Assert.Equal(2, dgv.Rows.Count)
         Assert.Equal(7, CInt(dgv.Item(1, 0).Value))
         Assert.Equal("Area 7", CStr(dgv.Item(2, 0).Value))
@@ -138,7 +134,7 @@ Public Class TerrainToolTests
         Assert.Equal(2, CInt(dgv.Item(4, 0).Value))
         Assert.Equal(1, CInt(dgv.Item(6, 0).Value))
         ' The open area is the one of the airbase the tool was started on.
-        Assert.Equal("420", Ctl(frm, "txtElevation").Text)
+        Assert.Equal("420", Ctl(Of TextBox)(frm, "txtElevation").Text)
         frm.Close()
         File.Delete(strFlat) : File.Delete(strMap)
     End Sub
@@ -146,26 +142,23 @@ Public Class TerrainToolTests
     <Fact>
     Public Sub PaintOnTerrain_LeftClickAddsAreaCellAndRightClickRemovesIt()
         Dim strMap As String = NewHeightmap()
-        Dim strFlat As String = Path.ChangeExtension(strMap, ".aef")
-        Dim saver As New fclsTerrainElevation
-        saver.SaveFlatFile(strFlat, {Area(7, 420, {}, {})})
-        saver.Dispose()
+        Dim strFlat As String = NewAreaList(strMap, {Area(7, 420, {}, {})})
         Dim frm As fclsTerrainElevation = OpenTool(strFlat, strMap)
-        Dim dgv As DataGridView = CType(Ctl(frm, "dgvFlattening"), DataGridView)
-        Dim pic As Control = Ctl(frm, "picTerrainElevation")
+        Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvFlattening")
+        Dim pic As PictureBox = Ctl(Of PictureBox)(frm, "picTerrainElevation")
         Dim intMid As Integer = pic.Width \ 2
 
         For Each btn As MouseButtons In {MouseButtons.Left, MouseButtons.Left, MouseButtons.Right}
             Dim e As New MouseEventArgs(btn, 1, intMid, intMid, 0)
-            CallPrivate(frm, "picTerrainElevation_MouseClick", pic, e)
-            CallPrivate(frm, "picTerrainElevation_MouseUp", pic, e)
+            Run(frm, "picTerrainElevation_MouseClick", pic, e)
+            Run(frm, "picTerrainElevation_MouseUp", pic, e)
             ' A second click on the same cell does not add it twice.
             Assert.Equal(If(btn = MouseButtons.Left, 1, 0), CInt(dgv.Item(4, 0).Value))
         Next
         ' With Soft 1 chosen the cell goes to the area's first soft ring.
-        CType(Ctl(frm, "rbnSoft1"), RadioButton).Checked = True
-        CallPrivate(frm, "picTerrainElevation_MouseClick", pic, New MouseEventArgs(MouseButtons.Left, 1, intMid, intMid, 0))
-        CallPrivate(frm, "picTerrainElevation_MouseUp", pic, New MouseEventArgs(MouseButtons.Left, 1, intMid, intMid, 0))
+        Ctl(Of RadioButton)(frm, "rbnSoft1").Checked = True
+        Run(frm, "picTerrainElevation_MouseClick", pic, New MouseEventArgs(MouseButtons.Left, 1, intMid, intMid, 0))
+        Run(frm, "picTerrainElevation_MouseUp", pic, New MouseEventArgs(MouseButtons.Left, 1, intMid, intMid, 0))
         Assert.Equal(1, CInt(dgv.Item(6, 0).Value))
         Assert.Equal(0, CInt(dgv.Item(4, 0).Value))
         frm.Close()
@@ -175,13 +168,10 @@ Public Class TerrainToolTests
     <Fact>
     Public Sub AirbaseList_AddsAnAreaForEachAirbaseWithoutOne()
         Dim strMap As String = NewHeightmap()
-        Dim strFlat As String = Path.ChangeExtension(strMap, ".aef")
-        Dim saver As New fclsTerrainElevation
-        saver.SaveFlatFile(strFlat, {Area(7, 420, {}, {})})
-        saver.Dispose()
+        Dim strFlat As String = NewAreaList(strMap, {Area(7, 420, {}, {})})
         Dim frm As fclsTerrainElevation = OpenTool(strFlat, strMap, NewObjective(8, 2, 5), NewObjective(9, 1, 20))
-        CType(Ctl(frm, "btnAirbaseList"), Button).PerformClick()
-        Dim dgv As DataGridView = CType(Ctl(frm, "dgvFlattening"), DataGridView)
+        Ctl(Of Button)(frm, "btnAirbaseList").PerformClick()
+        Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvFlattening")
         ' The airbase with an area keeps its one row; the city gets none.
         Assert.Equal(2, dgv.Rows.Count)
         Assert.Equal(9, CInt(dgv.Item(1, 1).Value))

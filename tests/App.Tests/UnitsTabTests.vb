@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports MissionCommander
 Imports BMSUtils.F4Structs
@@ -17,19 +16,6 @@ Public Class UnitsTabTests
     Private Const CT_AAA As Integer = 3
     Private Const CT_BRI As Integer = 4
     Private Const CT_TF As Integer = 5
-
-    Private Shared Function Id(ByVal num As UInteger) As VU_ID
-        Dim v As New VU_ID
-        v.num_ = num
-        Return v
-    End Function
-
-    Private Shared Function ClassEntry(ByVal info As Byte(), ByVal dataType As Integer) As Falcon4EntityClassType
-        Dim c As New Falcon4EntityClassType
-        c.vuClassData.classInfo_ = info
-        c.dataType = dataType
-        Return c
-    End Function
 
     ''' <summary>Unit data of class ct: slot 0 holds 3 elements, slot 1 holds 2 (flags per slot).</summary>
     Private Shared Function UnitEntry(ByVal ct As Short, ByVal name As String, ByVal flags As Byte) As UnitClassDataType
@@ -306,76 +292,29 @@ Public Class UnitsTabTests
             AddBat(frm, CT_BAT, 1, 1)
             AddBat(frm, CT_SAM, 1, 2)
             frm.CreateTaskForce(4, 1, 3, 1, 1)
-            Dim dgvUnits As DataGridView = CType(frm.Controls.Find("dgvUnits", True)(0), DataGridView)
-            Dim setFilter As MethodInfo = GetType(fclsMain).GetMethod("SetUnitFilter", BindingFlags.NonPublic Or BindingFlags.Instance)
+            Dim dgvUnits As DataGridView = Ctl(Of DataGridView)(frm, "dgvUnits")
 
-            setFilter.Invoke(frm, New Object() {"Battalions"})
+            Run(frm, "SetUnitFilter", "Battalions")
             Assert.Equal(2, dgvUnits.Rows.Count)
             Assert.Equal("Battalion", dgvUnits.Rows(0).Cells(6).Value)
 
-            setFilter.Invoke(frm, New Object() {"Taskforces"})
+            Run(frm, "SetUnitFilter", "Taskforces")
             Assert.Equal(1, dgvUnits.Rows.Count)
             Assert.Equal("3rd Naval Group", dgvUnits.Rows(0).Cells(1).Value)
 
-            setFilter.Invoke(frm, New Object() {"All"})
+            Run(frm, "SetUnitFilter", "All")
             Assert.Equal(3, dgvUnits.Rows.Count)
         End Using
     End Sub
 
-    ''' <summary>Runs test on a stand-in install written into a temporary folder (its program path).</summary>
-    Private Shared Sub WithInstall(ByVal test As Action(Of String))
-        Dim root As String = Path.Combine(Path.GetTempPath(), "units_" & Guid.NewGuid().ToString("N"))
-        Try
-            FakeInstall.Program.WriteInstall(root)
-            test(FakeInstall.Program.ProgramPathOf(root))
-        Finally
-            Directory.Delete(root, True)
-        End Try
-    End Sub
-
-    ''' <summary>frm with the database of the install in dir loaded and the mission file open.</summary>
-    Private Shared Function OpenMission(ByVal frm As fclsMain, ByVal dir As String, ByVal file As String) As fclsMain
-        frm.strFalconDir = dir
-        frm.FalconVer = fclsMain.FalconType.BMS
-        frm.objectdir = dir & "\Data\terrdata\objects\"
-        frm.artdir = dir & "\Data\art\"
-        frm.campaigndir = dir & "\Data\Campaign\Save\"
-        frm.LoadTheaterData()
-        frm.OpenMission(file)
-        Return frm
-    End Function
-
     ''' <summary>
-    ''' Runs test on the default main form (the one the unit dialogs read as fclsMain) with te_new.tac
+    ''' Runs test on a fresh default main form (the one the unit dialogs read as fclsMain) with te_new.tac
     ''' of the install in dir open; the form is dropped afterwards.
     ''' </summary>
     Private Shared Sub OnInstallMain(ByVal dir As String, ByVal test As Action(Of fclsMain))
-        Dim forms As Object = GetType(fclsMain).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
-        Dim main As PropertyInfo = forms.GetType().GetProperty("fclsMain")
-        main.SetValue(forms, Nothing)
-        Try
-            test(OpenMission(CType(main.GetValue(forms), fclsMain), dir, dir & "\Data\Campaign\Save\" & FakeInstall.TeMission.FILE_NAME))
-        Finally
-            main.SetValue(forms, Nothing)
-        End Try
+        DefaultMain = Nothing
+        OnStandInMain(dir, test)
     End Sub
-
-    ''' <summary>Runs act while a timer hands each modal window it shows (message boxes too) to answer.</summary>
-    Private Shared Sub Answer(ByVal answer As Action(Of Form), ByVal act As Action)
-        Using t As New Timer With {.Interval = 100}
-            AddHandler t.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                                       If f.Modal AndAlso f.Visible Then answer(f)
-                                   Next
-                               End Sub
-            t.Start()
-            act()
-        End Using
-    End Sub
-
-    Private Shared Function Ctl(Of T As Control)(ByVal frm As Form, ByVal name As String) As T
-        Return CType(frm.Controls.Find(name, True)(0), T)
-    End Function
 
     ''' <summary>The editor of squadron nr, shown (not modal) with the tables the Units grid gives it.</summary>
     Private Shared Function ShowSquadron(ByVal main As fclsMain, ByVal nr As Integer) As fclsSquadron
@@ -392,14 +331,12 @@ Public Class UnitsTabTests
                         Dim copy As String = dir & "\copy.tac"
                         OnInstallMain(dir, Sub(main)
                                                ' The dialog starts at the F-16C and Alpha; OK adds the squadron.
-                                               Answer(Sub(f)
-                                                          If TypeOf f Is fclsAddSquadron Then Ctl(Of Button)(f, "btnApply").PerformClick() Else f.Close()
-                                                      End Sub,
-                                                      Sub() GetType(fclsMain).GetMethod("btnAddSquadron_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, {main, EventArgs.Empty}))
+                                               AnswerDialogs(Of fclsAddSquadron)(Sub(f) Ctl(Of Button)(f, "btnApply").PerformClick(),
+                                                                                 Sub() Run(main, "btnAddSquadron_Click", main, EventArgs.Empty))
                                                main.SaveFile = copy
-                                               Answer(Sub(f) f.Close(), Sub() main.SaveTE())
+                                               CloseMessages(Sub() main.SaveTE())
                                            End Sub)
-                        Using reopened As fclsMain = OpenMission(New fclsMain, dir, copy)
+                        Using reopened As fclsMain = OpenStandIn(dir, strFile:=copy)
                             Assert.Equal(3, reopened.SquadronTable.Length)
                             Dim sq As BMSUtils.Squadron = reopened.SquadronTable.Single(Function(s) s.id.num_ > 8010)
                             Dim info() As Byte = reopened.classTableEntries(sq.entityType - 100).vuClassData.classInfo_
@@ -414,7 +351,7 @@ Public Class UnitsTabTests
     <Fact>
     Public Sub ValidAcCheck_ASquadronTypeAndItsFlightTypeGetOneAnswer()
         WithInstall(Sub(dir)
-                        Using frm As fclsMain = OpenMission(New fclsMain, dir, dir & "\Data\Campaign\Save\" & FakeInstall.TeMission.FILE_NAME)
+                        Using frm As fclsMain = OpenStandIn(dir)
                             ' Unit data 0 and 8: the F-16C squadron and flight types (listed); 1 and 10 the MiG-29's.
                             Assert.Equal({True, True, False, False}, {frm.ValidAcCheck(0), frm.ValidAcCheck(8), frm.ValidAcCheck(1), frm.ValidAcCheck(10)})
                         End Using
@@ -426,17 +363,13 @@ Public Class UnitsTabTests
         WithInstall(Sub(dir) OnInstallMain(dir, Sub(main)
                                                     ' The MiG-29 squadron of Red at Bravo (700/650) moves to Blue's Alpha (300/400).
                                                     Using frm As fclsSquadron = ShowSquadron(main, 1)
-                                                        Answer(Sub(f)
-                                                                   If TypeOf f IsNot fclsMoveSquad Then
-                                                                       f.Close()
-                                                                       Exit Sub
-                                                                   End If
-                                                                   GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Ctl(Of CheckBox)(f, "chbAllTeams"), {EventArgs.Empty})
-                                                                   Dim cbo As ComboBox = Ctl(Of ComboBox)(f, "cboAirbase")
-                                                                   cbo.SelectedItem = cbo.Items.Cast(Of String)().Single(Function(s) s.EndsWith("(4)"))
-                                                                   Ctl(Of Button)(f, "btnApply").PerformClick()
-                                                               End Sub,
-                                                               Sub() Ctl(Of Button)(frm, "btnMoveSquad").PerformClick())
+                                                        AnswerDialogs(Of fclsMoveSquad)(Sub(f)
+                                                                                            Run(Ctl(Of CheckBox)(f, "chbAllTeams"), "OnClick", EventArgs.Empty)
+                                                                                            Dim cbo As ComboBox = Ctl(Of ComboBox)(f, "cboAirbase")
+                                                                                            cbo.SelectedItem = cbo.Items.Cast(Of String)().Single(Function(s) s.EndsWith("(4)"))
+                                                                                            Ctl(Of Button)(f, "btnApply").PerformClick()
+                                                                                        End Sub,
+                                                                                        Sub() Ctl(Of Button)(frm, "btnMoveSquad").PerformClick())
                                                         Ctl(Of Button)(frm, "btnApply").PerformClick()
                                                     End Using
                                                     Dim sq As BMSUtils.Squadron = main.SquadronTable(1)
@@ -452,18 +385,18 @@ Public Class UnitsTabTests
                                                     Using frm As fclsSquadron = ShowSquadron(main, 0)
                                                         ' Rows 1 and 2 are the AIM-9M and the Mk-82, 40 of each.
                                                         Dim dgvStores As DataGridView = Ctl(Of DataGridView)(frm, "dgvStores")
-                                                        Answer(Sub(f)
-                                                                   messages.Add(f.Text)
-                                                                   f.Close()
-                                                               End Sub,
-                                                               Sub()
-                                                                   For Each edit In {Tuple.Create(1, "25"), Tuple.Create(2, "abc")}
-                                                                       dgvStores.CurrentCell = dgvStores(2, edit.Item1)
-                                                                       dgvStores.BeginEdit(True)
-                                                                       dgvStores.EditingControl.Text = edit.Item2
-                                                                       dgvStores.EndEdit()
-                                                                   Next
-                                                               End Sub)
+                                                        AnswerDialogs(Sub(f)
+                                                                          messages.Add(f.Text)
+                                                                          f.Close()
+                                                                      End Sub,
+                                                                      Sub()
+                                                                          For Each edit In {Tuple.Create(1, "25"), Tuple.Create(2, "abc")}
+                                                                              dgvStores.CurrentCell = dgvStores(2, edit.Item1)
+                                                                              dgvStores.BeginEdit(True)
+                                                                              dgvStores.EditingControl.Text = edit.Item2
+                                                                              dgvStores.EndEdit()
+                                                                          Next
+                                                                      End Sub)
                                                         Assert.Equal("40", CStr(dgvStores(2, 2).Value))
                                                         Ctl(Of Button)(frm, "btnApply").PerformClick()
                                                     End Using

@@ -229,7 +229,7 @@ Partial Public Class fclsFlight
         cboMission.SelectedItem = fclsMain.GetMissionName(m_thisFlight.mission)
         lblMissionVal.Text = "(" & CStr(m_thisFlight.mission) & ")"
         SelAmis = m_thisFlight.mission
-        sCallsign = fclsMain.CallsignTable(m_thisFlight.callsign_id).Name & CStr(m_thisFlight.callsign_num)
+        sCallsign = fclsMain.GetFlightCallsign(m_thisFlight)
         lblCallsign.Text = "Callsign: " & sCallsign
         Package = fclsMain.GetPackageNr(m_thisFlight.package)
         ' -1 means the package was not found. m_Packages is then not indexed, and the labels show

@@ -150,14 +150,8 @@ Partial Public Class fclsFlight
 
     ''' <summary>UHF and VHF of the flight's callsign from the flight radio table.</summary>
     Private Sub FillFreqs()
-        Dim strCallsign As String = fclsMain.CallsignTable(m_thisFlight.callsign_id).Name & CStr(m_thisFlight.callsign_num)
-        For i As Integer = 0 To fclsMain.FltRadio.Length - 1
-            If String.Equals(Trim(fclsMain.FltRadio(i).Callsign), strCallsign, StringComparison.OrdinalIgnoreCase) Then
-                lblUHF.Text = "UHF: " & fclsMain.FltRadio(i).Uhf
-                lblVHF.Text = "VHF: " & fclsMain.FltRadio(i).Vhf
-                Exit Sub
-            End If
-        Next
+        lblUHF.Text = "UHF: " & fclsMain.GetFlightRadio(m_thisFlight).Uhf
+        lblVHF.Text = "VHF: " & fclsMain.GetFlightRadio(m_thisFlight).Vhf
     End Sub
 
     ''' <summary>The flag of the flight's team.</summary>

@@ -36,6 +36,11 @@ Partial Public Class fclsMain
         Return -1
     End Function
 
+    ''' <summary>A flight's callsign as the flight editor shows it: its name and number, e.g. Viper1.</summary>
+    Public Function GetFlightCallsign(ByVal Flt As Flight) As String
+        Return CallsignTable(Flt.callsign_id).Name & CStr(Flt.callsign_num)
+    End Function
+
     ''' <summary>Name of an air mission number, by the game build's mission list.</summary>
     Public Function GetMissionName(ByVal Mission As Integer) As String
         Return L.AmisString(Mission, MinorPart, Build)

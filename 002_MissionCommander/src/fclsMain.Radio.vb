@@ -92,6 +92,17 @@ Partial Public Class fclsMain
     End Sub
 
     ''' <summary>
+    ''' The flight radio entry of a flight's callsign: the entry named as its callsign (the radio
+    ''' map lists callsign names, without a flight number); an empty entry when there is none.
+    ''' </summary>
+    Public Function GetFlightRadio(ByVal Flt As BMSUtils.Flight) As FLtRad
+        For Each R As FLtRad In FltRadio
+            If String.Equals(Trim(R.Callsign), CallsignTable(Flt.callsign_id).Name, StringComparison.OrdinalIgnoreCase) Then Return R
+        Next
+        Return New FLtRad
+    End Function
+
+    ''' <summary>
     ''' Writes FltRadioComments (each line as a "#" line) and FltRadio in the layout ReadFltRadio
     ''' reads, one entry a line; the backup UHF only for the versions that have it.
     ''' </summary>

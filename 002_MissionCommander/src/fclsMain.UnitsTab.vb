@@ -177,10 +177,30 @@ Partial Public Class fclsMain
                 Division = CStr(U.division)
                 If Kind = "Brigade" Then Elements = CStr(U.elements)
             End If
-            dgvUnits.Rows.Add(i, Name, TypeName, Nothing, "", Nothing, Kind, "", Elements, "", _
-                              UnitTable(i).id.num_ & "/" & UnitTable(i).id.creator_, UnitTable(i).campId, "", "", _
-                              IIf(UnitIsActive(Flags), "", "X"), IIf((Flags And &H10) <> 0, "X", ""), "", Flags, AObj, _
-                              U.x, U.dest_x, U.y, U.dest_y, "", "", "", Orders, Division)
+            ' The squadron's patch, blank (not Nothing, which draws a broken image) for the others.
+            Dim Patch As Image = FlagBlank
+            Dim Callsign As String = ""
+            Dim Home As String = ""
+            Dim TakeOff As String = ""
+            Dim Radio As New FLtRad
+            Dim Supply As String = ""
+            Dim Fuel As String = ""
+            If Kind = "Squadron" Then
+                Patch = If(GetSquadronPatch(U.squadron_patch), FlagBlank)
+                Home = GetObjName(U.airbase_id)
+                Fuel = CStr(U.fuel)
+            ElseIf Kind = "Flight" Then
+                Callsign = GetFlightCallsign(U)
+                If GetSquadNr(U.squadron) <> -1 Then Home = GetObjName(SquadronTable(GetSquadNr(U.squadron)).airbase_id)
+                TakeOff = L.GetTimeDay(U.waypoints(0).Depart)
+                Radio = GetFlightRadio(U)
+            ElseIf Kind = "Battalion" Or Kind = "Taskforce" Then
+                Supply = CStr(U.supply)
+            End If
+            dgvUnits.Rows.Add(i, Name, TypeName, Patch, Callsign, GetTeamFlag(U.owner), Kind, Home, Elements, TakeOff, _
+                              UnitTable(i).id.num_ & "/" & UnitTable(i).id.creator_, UnitTable(i).campId, Radio.Uhf, Radio.Vhf, _
+                              IIf(UnitIsActive(Flags), "", "X"), IIf((Flags And &H10) <> 0, "X", ""), U.baseFlags, Flags, AObj, _
+                              U.x, U.dest_x, U.y, U.dest_y, Supply, Fuel, U.reinforcement, Orders, Division)
         Next
     End Sub
 

@@ -149,6 +149,7 @@ Public Module TeMission
         SetUnit(bat, 8007, CT_BATTALION, 520, 540, 2, 12)
         Dim tf As New BMSUtils.TaskForce(New Byte(1300) {}, 0, v)
         SetUnit(tf, 8008, CT_TASKFORCE, 200, 300, 1, 3)
+        tf.supply = 80
 
         ' The package (8009) and its flight (8010): takeoff 08:10, steerpoint 08:25, strike on the
         ' bridge 08:40, landing 09:10 (waypoint actions 1 takeoff, 17 strike, 7 land; mission 15 strike).

@@ -406,4 +406,38 @@ Public Class UnitsTabTests
                                                 End Sub))
     End Sub
 
+    ''' <summary>
+    ''' All Units on the stand-in mission, as the filter button fills it: the squadrons' patches,
+    ''' airbases and fuel, the F-16C flight's callsign, its squadron's airbase and its takeoff, the
+    ''' task force's supply and no image cell left Nothing; the flight's UHF once the FLT Radio tab
+    ''' adds its callsign.
+    ''' </summary>
+    <Fact>
+    Public Sub FillUnits_FillsColumnsAndColours()
+        WithInstall(Sub(dir) OnInstallMain(dir, Sub(main)
+                                                    Dim dgvUnits As DataGridView = Ctl(Of DataGridView)(main, "dgvUnits")
+                                                    Dim Rows = Function(kind As String) dgvUnits.Rows.Cast(Of DataGridViewRow)().Where(Function(r) CStr(r.Cells(6).Value) = kind).ToArray()
+                                                    Run(main, "btnAllUnits_Click", main, EventArgs.Empty)
+
+                                                    Dim squads As DataGridViewRow() = Rows("Squadron")
+                                                    Assert.Equal({"Alpha Airbase", "Bravo Airbase"}, squads.Select(Function(r) CStr(r.Cells(7).Value)))
+                                                    Assert.Equal({"50000", "50000"}, squads.Select(Function(r) CStr(r.Cells(24).Value)))
+                                                    Assert.All(squads, Sub(r) Assert.NotSame(main.FlagBlank, Assert.IsAssignableFrom(Of Drawing.Image)(r.Cells(3).Value)))
+                                                    Dim flight As DataGridViewRow = Rows("Flight").Single()
+                                                    Assert.Equal({"Viper1", "Alpha Airbase", "1 08:10:00"}, {flight.Cells(4), flight.Cells(7), flight.Cells(9)}.Select(Function(c) CStr(c.Value)))
+                                                    Assert.Equal("80", CStr(Rows("Taskforce").Single().Cells(23).Value))
+                                                    Assert.All(dgvUnits.Rows.Cast(Of DataGridViewRow)(), Sub(r) Assert.All({r.Cells(3).Value, r.Cells(5).Value}, Sub(v) Assert.IsAssignableFrom(Of Drawing.Image)(v)))
+
+                                                    Run(main, "tabFltComm_Enter", main, EventArgs.Empty)
+                                                    AnswerDialogs(Of fclsRadio)(Sub(f)
+                                                                                    Ctl(Of TextBox)(f, "txtCallsign").Text = "Viper"
+                                                                                    Ctl(Of MaskedTextBox)(f, "mxtUHF").Text = "251.500"
+                                                                                    Ctl(Of Button)(f, "btnAdd").PerformClick()
+                                                                                End Sub,
+                                                                                Sub() Run(main, "btnFltCommAdd_Click", main, EventArgs.Empty))
+                                                    Run(main, "btnAllUnits_Click", main, EventArgs.Empty)
+                                                    Assert.Equal({"251500", "NONE"}, {12, 13}.Select(Function(c) CStr(Rows("Flight").Single().Cells(c).Value)))
+                                                End Sub))
+    End Sub
+
 End Class

@@ -281,31 +281,7 @@ Public Class fclsChangeTePlane
                         m_TePlanes(m_Nr).Name = vehName
 
                         ' try to find a matching unit entry
-                        For j = 0 To m_UnitDataEntries.Length - 1
-                            unitCt = -1
-                            If m_UnitDataEntries(j).VehicleType(0) = m_Ct Then
-                                unitCt = m_UnitDataEntries(j).Index
-                                If unitCt > 0 And unitCt < m_classTableEntries.Length Then
-                                    '0 = CLASS_DOMAIN
-                                    '1 = CLASS_CLASS
-                                    '2 = CLASS_TYPE
-                                    '3 = CLASS_SUBTYPE
-                                    '4 = CLASS_SPECIFIC
-                                    Select Case m_classTableEntries(unitCt).vuClassData.classInfo_(2)
-                                        Case 1
-                                            ' this is a flight
-                                            FltIdx = j
-                                        Case 3
-                                            ' this is a squadron
-                                            SqdIdx = j
-                                        Case Else
-                                    End Select
-                                End If
-                            End If
-                            If SqdIdx <> -1 And FltIdx <> -1 Then
-                                Exit For
-                            End If
-                        Next
+                        GetFltSqdUnits(m_Ct, m_classTableEntries, m_UnitDataEntries, FltIdx, SqdIdx)
                     Else
                         m_TePlanes(m_Nr).Name = "New Airplane"
                     End If
@@ -328,6 +304,26 @@ Public Class fclsChangeTePlane
         End If
 
 
+    End Sub
+
+    ''' <summary>
+    ''' Finds the flight (FltIdx) and squadron (SqdIdx) unit data entries whose first vehicle is
+    ''' class table entry Ct; an index stays as passed (-1) when there is none.
+    ''' </summary>
+    Public Shared Sub GetFltSqdUnits(ByVal Ct As Integer, ByVal Classes() As Falcon4EntityClassType, ByVal Units() As UnitClassDataType, ByRef FltIdx As Integer, ByRef SqdIdx As Integer)
+        For j = 0 To Units.Length - 1
+            Dim unitCt As Integer = Units(j).Index
+            If Units(j).VehicleType(0) = Ct And unitCt > 0 And unitCt < Classes.Length Then
+                ' CLASS_TYPE (class byte 2): 1 is a flight, 3 a squadron
+                Select Case Classes(unitCt).vuClassData.classInfo_(2)
+                    Case 1
+                        FltIdx = j
+                    Case 3
+                        SqdIdx = j
+                End Select
+            End If
+            If SqdIdx <> -1 And FltIdx <> -1 Then Exit For
+        Next
     End Sub
 
     Private Sub FillData()

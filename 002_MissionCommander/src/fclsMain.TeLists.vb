@@ -416,22 +416,28 @@ Partial Public Class fclsMain
 
     ''' <summary>
     ''' Lists TePlanes in dgvTePlanes: number, name, class bytes, the aircraft the database has for
-    ''' them, unit sub type, id, text name and the unit icon.
+    ''' them, unit sub type, id, text name, the unit icon and the icons of the database's flight and
+    ''' squadron types of that aircraft (a picture is blank where the icon art has none).
     ''' </summary>
     Private Sub FillTePlanes()
         dgvTePlanes.Rows.Clear()
         For i As Integer = 0 To TePlanes.Length - 1
             Dim P As BMSUtils.F4Structs.TePlanes = TePlanes(i)
             Dim strVeh As String = ""
+            Dim Flt As Integer = -1, Sqd As Integer = -1
             For ct As Integer = 0 To If(classTableEntries Is Nothing, -1, classTableEntries.Length - 1)
                 Dim c As Byte() = classTableEntries(ct).vuClassData.classInfo_
                 Dim VehIdx As Integer = classTableEntries(ct).dataType
                 If c(0) = 2 And c(1) = 7 And c(2) = P.Type And c(3) = P.SubType And c(4) = P.Specific And VehIdx >= 0 And VehIdx < VehicleDataEntries.Length Then
                     strVeh = L.FixName(New String(VehicleDataEntries(VehIdx).Name))
+                    fclsChangeTePlane.GetFltSqdUnits(ct, classTableEntries, UnitDataEntries, Flt, Sqd)
                     Exit For
                 End If
             Next
-            dgvTePlanes.Rows.Add(i, P.Name, P.Type, P.SubType, P.Specific, strVeh, P.UnitSubType, P.ID, GetTextName(P.textId), P.UnitIcon, GetPlaneIcon(P.UnitIcon, 2, 0))
+            Dim FltIcon As String = If(Flt = -1, "", CStr(UnitDataEntries(Flt).IconIndex))
+            Dim SqdIcon As String = If(Sqd = -1, "", CStr(UnitDataEntries(Sqd).IconIndex))
+            dgvTePlanes.Rows.Add(i, P.Name, P.Type, P.SubType, P.Specific, strVeh, P.UnitSubType, P.ID, GetTextName(P.textId), P.UnitIcon, If(GetPlaneIcon(P.UnitIcon, 2, 0), FlagBlank),
+                                 FltIcon, If(GetPlaneIcon(Val(FltIcon), 2, 0), FlagBlank), SqdIcon, If(GetPlaneIcon(Val(SqdIcon), 2, 0), FlagBlank))
         Next
     End Sub
 

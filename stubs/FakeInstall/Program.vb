@@ -92,9 +92,9 @@ Public Module Program
         Return e
     End Function
 
-    Private Function Unit(ByVal index As Short, ByVal name As String, ByVal vehicleCt As Short, ByVal count As Integer, ByVal flags As Byte, Optional ByVal role As Byte = 0) As S.UnitClassDataType
+    Private Function Unit(ByVal index As Short, ByVal name As String, ByVal vehicleCt As Short, ByVal count As Integer, ByVal flags As Byte, Optional ByVal role As Byte = 0, Optional ByVal icon As Short = 0) As S.UnitClassDataType
         Dim u As New S.UnitClassDataType
-        u.Index = index
+        u.Index = index : u.IconIndex = icon
         u.Role = role
         u.Name = Chars(name)
         u.NumElements = New Integer(15) {} : u.NumElements(0) = count * 256   ' the count is the high byte
@@ -134,7 +134,8 @@ Public Module Program
     ''' 8-10 weapons, 11-14 objectives (airbase, city, bridge, radar), 15-16 features (runway,
     ''' hangar), 17 the F-16C vehicle, 18-19 two brigades of armor battalions, 20-21 a SAM and an
     ''' AAA battalion (element flags 2 launcher, 4 gun), 22 an F-16C flight and
-    ''' 23 a package.
+    ''' 23 a package. Unit icons: the MiG-29 squadron type 10065, the F-16C flight type 10066 (the
+    ''' MiG-29 flight type Flights.vb adds copies it).
     ''' </summary>
     Public Sub WriteDatabase(ByVal objDir As String)
         Dim cts As New List(Of S.Falcon4EntityClassType) From {
@@ -149,11 +150,11 @@ Public Module Program
         F4Database.WriteClassTable(Path.Combine(objDir, "Falcon4.ct"), cts.ToArray())
 
         F4Database.WriteUnitData(Path.Combine(objDir, "Falcon4.ucd"), {
-            Unit(4, "F-16C", 17, 3, 0, 4), Unit(5, "MiG-29", 1, 3, 0, 1),
+            Unit(4, "F-16C", 17, 3, 0, 4), Unit(5, "MiG-29", 1, 3, 0, 1, 10065),
             Unit(6, "Armor", 2, 3, 0), Unit(7, "Frigate", 3, 1, 1),
             Unit(18, "Armor Brigade", 6, 3, 0), Unit(19, "Mech Brigade", 6, 2, 0),
             Unit(20, "SAM", 2, 3, 2), Unit(21, "AAA", 2, 3, 4),
-            Unit(22, "F-16C", 17, 4, 0, 4), Unit(23, "Package", 0, 0, 0)})
+            Unit(22, "F-16C", 17, 4, 0, 4, 10066), Unit(23, "Package", 0, 0, 0)})
         Dim f16 As S.VehicleClassDataType = Vehicle(17, "F-16C", "F16", {0, 1, 1})
         f16.Weapons(1) = 255 : f16.Weapons(2) = 255
         F4Database.WriteVehicleData(Path.Combine(objDir, "Falcon4.vcd"), {

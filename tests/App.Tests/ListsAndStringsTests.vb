@@ -109,6 +109,19 @@ Public Class ListsAndStringsTests
     End Sub
 
     <Fact>
+    Public Sub TePlanesAndObjStrings_FillColumns()
+        WithInstall(Sub(strDir)
+                    Using f As fclsMain = OpenStandIn(strDir)
+                        Run(f, "tabPlanes_Enter", Nothing, EventArgs.Empty)
+                        ' The MiG-29 row: the icons of the stand-in's MiG-29 flight (10066) and squadron (10065) types; with no icon art the pictures are blank.
+                        Dim dgv As DataGridView = Ctl(Of DataGridView)(f, "dgvTePlanes")
+                        Assert.Equal({"MiG-29", "10066", "10065"}, {CStr(dgv(5, 0).Value), CStr(dgv(11, 0).Value), CStr(dgv(13, 0).Value)})
+                        Assert.All({10, 12, 14}, Sub(c) Assert.NotNull(dgv(c, 0).Value))
+                    End Using
+                    End Sub)
+    End Sub
+
+    <Fact>
     Public Sub TextStrings_TxtExportImportAndIdxWchRoundTrip()
         Using f As New fclsMain
             f.campaigndir = m_Dir

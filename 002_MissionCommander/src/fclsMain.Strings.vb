@@ -314,14 +314,16 @@ Partial Public Class fclsMain
     End Sub
 
     ''' <summary>
-    ''' Lists ObjectsText in dgvObjText (index and text) and the .idx start of each string in
-    ''' dgvObjTextIndex, as Save would write it.
+    ''' Lists ObjectsText in dgvObjText (index, text, the owner of the first objective named by the
+    ''' string and how many objectives take their name from it) and the .idx start of each string
+    ''' in dgvObjTextIndex, as Save would write it.
     ''' </summary>
     Private Sub FillObjStrings()
         GetWch(ObjectsText, ObjectsIndex)
         dgvObjText.Rows.Clear()
         For i As Integer = 0 To ObjectsText.Length - 1
-            dgvObjText.Rows.Add(i, ObjectsText(i))
+            Dim Used As Objective() = ObjectiveTable.Where(Function(o) o.nameId = i).ToArray()
+            dgvObjText.Rows.Add(i, ObjectsText(i), If(Used.Length = 0, "", GetTeamName(GetObjCurrentOwner(Used(0).id))), Used.Length)
         Next
         dgvObjTextIndex.Rows.Clear()
         For i As Integer = 0 To ObjectsIndex.Length - 2

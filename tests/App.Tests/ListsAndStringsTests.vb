@@ -295,6 +295,19 @@ Public Class ListsAndStringsTests
     End Sub
 
     <Fact>
+    Public Sub ObjStrings_FillsCountryAndUsed()
+        WithInstall(Sub(strDir)
+                    Using f As fclsMain = OpenStandIn(strDir)
+                        Run(f, "FillObjStrings")
+                        Dim dgv As DataGridView = Ctl(Of DataGridView)(f, "dgvObjText")
+                        Assert.Equal({"Alpha Airbase", "Blue", "1"}, {CStr(dgv(1, 1).Value), CStr(dgv(2, 1).Value), CStr(dgv(3, 1).Value)})
+                        ' String 0 names no objective.
+                        Assert.Equal({"", "0"}, {CStr(dgv(2, 0).Value), CStr(dgv(3, 0).Value)})
+                    End Using
+                    End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ObjStringIdx_AppliedAfterAnUnsavedEditKeepsTheEdit()
         Using f As New fclsMain
             f.campaigndir = m_Dir

@@ -315,15 +315,16 @@ Partial Public Class fclsMain
 
     ''' <summary>
     ''' Lists ObjectsText in dgvObjText (index, text, the owner of the first objective named by the
-    ''' string and how many objectives take their name from it) and the .idx start of each string
-    ''' in dgvObjTextIndex, as Save would write it.
+    ''' string and how many objectives take their name from it; a row no objective uses has the colour
+    ''' of lblStringColorInfo) and the .idx start of each string in dgvObjTextIndex, as Save would write it.
     ''' </summary>
     Private Sub FillObjStrings()
         GetWch(ObjectsText, ObjectsIndex)
         dgvObjText.Rows.Clear()
         For i As Integer = 0 To ObjectsText.Length - 1
             Dim Used As Objective() = ObjectiveTable.Where(Function(o) o.nameId = i).ToArray()
-            dgvObjText.Rows.Add(i, ObjectsText(i), If(Used.Length = 0, "", GetTeamName(GetObjCurrentOwner(Used(0).id))), Used.Length)
+            Dim Row As Integer = dgvObjText.Rows.Add(i, ObjectsText(i), If(Used.Length = 0, "", GetTeamName(GetObjCurrentOwner(Used(0).id))), Used.Length)
+            If Used.Length = 0 Then dgvObjText.Rows(Row).DefaultCellStyle.BackColor = lblStringColorInfo.BackColor
         Next
         dgvObjTextIndex.Rows.Clear()
         For i As Integer = 0 To ObjectsIndex.Length - 2

@@ -117,6 +117,12 @@ Public Class ListsAndStringsTests
                         Dim dgv As DataGridView = Ctl(Of DataGridView)(f, "dgvTePlanes")
                         Assert.Equal({"MiG-29", "10066", "10065"}, {CStr(dgv(5, 0).Value), CStr(dgv(11, 0).Value), CStr(dgv(13, 0).Value)})
                         Assert.All({10, 12, 14}, Sub(c) Assert.NotNull(dgv(c, 0).Value))
+                        ' Obj Strings: Alpha Airbase names one Blue objective; string 0 names none and is orange.
+                        Run(f, "FillObjStrings")
+                        dgv = Ctl(Of DataGridView)(f, "dgvObjText")
+                        Assert.Equal({"Alpha Airbase", "Blue", "1"}, {CStr(dgv(1, 1).Value), CStr(dgv(2, 1).Value), CStr(dgv(3, 1).Value)})
+                        Assert.Equal({"", "0", "Orange"}, {CStr(dgv(2, 0).Value), CStr(dgv(3, 0).Value), dgv.Rows(0).DefaultCellStyle.BackColor.Name})
+                        Assert.NotEqual(Drawing.Color.Orange, dgv.Rows(1).DefaultCellStyle.BackColor)
                     End Using
                     End Sub)
     End Sub
@@ -303,19 +309,6 @@ Public Class ListsAndStringsTests
                         f.SaveStations(m_Dir & "st.dat")
                         f.ReadStations(m_Dir & "st.dat")
                         Assert.Equal(Read, f.StationIls)
-                    End Using
-                    End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub ObjStrings_FillsCountryAndUsed()
-        WithInstall(Sub(strDir)
-                    Using f As fclsMain = OpenStandIn(strDir)
-                        Run(f, "FillObjStrings")
-                        Dim dgv As DataGridView = Ctl(Of DataGridView)(f, "dgvObjText")
-                        Assert.Equal({"Alpha Airbase", "Blue", "1"}, {CStr(dgv(1, 1).Value), CStr(dgv(2, 1).Value), CStr(dgv(3, 1).Value)})
-                        ' String 0 names no objective.
-                        Assert.Equal({"", "0"}, {CStr(dgv(2, 0).Value), CStr(dgv(3, 0).Value)})
                     End Using
                     End Sub)
     End Sub

@@ -30,6 +30,7 @@ Public Module Program
         If args.Length > 2 AndAlso args(2) = "renumbered" Then RenumberInstall(root)
         WriteRegistry(root, strKey)
         If args.Length > 2 AndAlso args(2) = "islands" Then WriteSecondTheater(root, strKey)
+        If args.Length > 2 AndAlso args(2) = "badunits" Then TeMission.WriteTeNew(Path.Combine(root, "data", "Campaign", "Save"), True)
         Console.WriteLine("Install written to " & root & " (registry key " & strKey & ")")
         Return 0
     End Function

@@ -5,6 +5,7 @@
 ' an Int32 offset of the index, the embedded files, then the index (an Int32 count and per file a
 ' 1-byte name length, the name, a UInt32 offset and a UInt32 size). Its objects and units use the
 ' class table entries Program.WriteDatabase writes.
+' Usage of its variant with units in error (WriteTeNew): FakeInstall.exe <folder> <registry key> badunits
 
 Imports S = BMSUtils.F4Structs
 
@@ -19,6 +20,7 @@ Public Module TeMission
     Private Const CT_SQUADRON_MIG29 As Integer = 5
     Private Const CT_BATTALION As Integer = 6
     Private Const CT_TASKFORCE As Integer = 7
+    Private Const CT_BRIGADE As Integer = 18
     Private Const CT_AIRBASE As Integer = 11
     Private Const CT_CITY As Integer = 12
     Private Const CT_BRIDGE As Integer = 13
@@ -65,6 +67,7 @@ Public Module TeMission
         u.owner = owner
         u.name_id = nameId
         u.roster = &HFFFF
+        u.campId = CShort(num)
     End Sub
 
     Private Function NewSquadron(ByVal num As UInteger, ByVal ct As Integer, ByVal airbase As BMSUtils.Objective, ByVal nameId As Short, ByVal firstPilot As Short) As BMSUtils.Squadron
@@ -112,8 +115,12 @@ Public Module TeMission
     ''' a city, a bridge, a radar), two squadrons, an armor battalion and a frigate task force,
     ''' one package holding a two-ship F-16C strike flight of the first squadron on the bridge (with
     ''' Sidewinders and bombs), eight pilots, four callsigns, one primary objective and one event.
+    ''' Each unit has its own CampId (its id number) and both squadrons are in the squadron list.
+    ''' blnBadUnits (the variant "badunits", Program.Main) leaves the MiG-29 squadron out of the
+    ''' squadron list and adds a Red brigade (8011) of the armor battalion, which does not name it
+    ''' as its parent.
     ''' </summary>
-    Public Sub WriteTeNew(ByVal campaignDir As String)
+    Public Sub WriteTeNew(ByVal campaignDir As String, Optional ByVal blnBadUnits As Boolean = False)
         Dim v As Integer = FILE_VERSION
         Dim w As New BMSUtils.CreateByteArray
 
@@ -195,7 +202,8 @@ Public Module TeMission
             .SaveFile = "te_new"
             .UIName = "Training mission"
             .PlayerSquadronID = sq1.id
-            .SquadInfo = Units.SquadInfo(sq1, 0, alpha, "Alpha Airbase", 4)
+            .SquadInfo = {Units.SquadInfo(sq1, 0, alpha, "Alpha Airbase", 4), Units.SquadInfo(sq2, 1, bravo, "Bravo Airbase", 1)}
+            If blnBadUnits Then ReDim Preserve .SquadInfo(0)
         End With
 
         Dim pilots(7) As PilotInfo
@@ -233,7 +241,13 @@ Public Module TeMission
         uniData.AddRange(w.TaskForce(tf, v))
         uniData.AddRange(w.Package(pkg, v))
         uniData.AddRange(w.Flight(fl, v))
-        files.Add(New KeyValuePair(Of String, Byte())(".uni", Packed(uniData.ToArray(), 6S, False)))
+        If blnBadUnits Then
+            Dim bri As New BMSUtils.Brigade(New Byte(1300) {}, 0, v)
+            SetUnit(bri, 8011, CT_BRIGADE, bat.x, bat.y, 2, 1)
+            bri.elements = 1 : bri.element = {bat.id}
+            uniData.AddRange(w.Brigade(bri, v))
+        End If
+        files.Add(New KeyValuePair(Of String, Byte())(".uni", Packed(uniData.ToArray(), If(blnBadUnits, 7S, 6S), False)))
 
         files.Add(New KeyValuePair(Of String, Byte())(".tea", w.Team(teams, v, Nothing, Nothing, Nothing)))
         files.Add(New KeyValuePair(Of String, Byte())(".evt", w.EventFile(events)))

@@ -6,11 +6,11 @@ Imports S = BMSUtils.F4Structs
 Public Module Units
 
     ''' <summary>
-    ''' The campaign's squadron list (SquadInfo) with one entry: squadron sq of unit data entry
+    ''' An entry of the campaign's squadron list (SquadInfo): squadron sq of unit data entry
     ''' dataIndex at its airbase, as the campaign record keeps it (position, ids, airbase name,
     ''' air role, strength, country and its class table entry).
     ''' </summary>
-    Public Function SquadInfo(ByVal sq As BMSUtils.Squadron, ByVal dataIndex As Short, ByVal airbase As BMSUtils.Objective, ByVal airbaseName As String, ByVal role As Byte) As S.SquadUIInfo()
+    Public Function SquadInfo(ByVal sq As BMSUtils.Squadron, ByVal dataIndex As Short, ByVal airbase As BMSUtils.Objective, ByVal airbaseName As String, ByVal role As Byte) As S.SquadUIInfo
         Dim s As New S.SquadUIInfo
         s.x = airbase.x : s.y = airbase.y
         s.id = sq.id
@@ -21,7 +21,7 @@ Public Module Units
         s.currentStrength = 12
         s.country = sq.owner
         s.descriptionIndex = CShort(sq.entityType - 100)
-        Return {s}
+        Return s
     End Function
 
 End Module

@@ -157,6 +157,7 @@ Partial Public Class fclsMain
         If cboType.SelectedIndex > 0 Then TypeFilter = CStr(cboType.SelectedItem)
 
         dgvUnits.Rows.Clear()
+        CampIdError = UnitTable.GroupBy(Function(u) CInt(u.campId)).Where(Function(g) g.Count() > 1).Select(Function(g) g.Key).ToArray()
         For i As Integer = 0 To UnitTable.Length - 1
             ' Late bound, as each kind of unit carries its own fields.
             Dim U As Object = UnitTable(i)
@@ -181,8 +182,27 @@ Partial Public Class fclsMain
                               UnitTable(i).id.num_ & "/" & UnitTable(i).id.creator_, UnitTable(i).campId, "", "", _
                               IIf(UnitIsActive(Flags), "", "X"), IIf((Flags And &H10) <> 0, "X", ""), "", Flags, AObj, _
                               U.x, U.dest_x, U.y, U.dest_y, "", "", "", Orders, Division)
+            dgvUnits.Rows(dgvUnits.Rows.Count - 1).DefaultCellStyle.BackColor = GetUnitColor(UnitTable(i), Kind)
         Next
     End Sub
+
+    ''' <summary>
+    ''' Row colour of a unit in dgvUnits, as the legend "View Unit error colors" names them: a
+    ''' squadron red when another unit has its CampId (CampIdError), orange when it is not in the
+    ''' campaign's squadron info table; a brigade red when one of its elements is no unit of the
+    ''' mission, orange when one is a battalion of another team; every other row white.
+    ''' </summary>
+    Private Function GetUnitColor(ByVal U As Unit, ByVal Kind As String) As Color
+        If Kind = "Squadron" Then
+            If Array.IndexOf(CampIdError, CInt(U.campId)) <> -1 Then Return Color.Red
+            If GetSquadNrinInfoTable(U.id) = -1 Then Return Color.Orange
+        ElseIf Kind = "Brigade" Then
+            Dim Elements() As VU_ID = CType(U, Brigade).element
+            If Elements.Any(Function(e) GetUnitNrinUnitTable(e) = -1) Then Return Color.Red
+            If Elements.Any(Function(e) GetBattalionNr(e) <> -1 AndAlso BattalionTable(GetBattalionNr(e)).owner <> U.owner) Then Return Color.Orange
+        End If
+        Return Color.White
+    End Function
 
     ''' <summary>Id of the unit in the selected row of dgvUnits (its ID column "num/creator").</summary>
     Private Function GetSelectedUnitId(ByRef id As VU_ID) As Boolean

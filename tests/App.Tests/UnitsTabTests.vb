@@ -1,3 +1,4 @@
+Imports System.Drawing
 Imports System.Windows.Forms
 Imports MissionCommander
 Imports BMSUtils.F4Structs
@@ -305,6 +306,33 @@ Public Class UnitsTabTests
             Run(frm, "SetUnitFilter", "All")
             Assert.Equal(3, dgvUnits.Rows.Count)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub FillUnits_RowColours()
+        WithInstall(Sub(dir)
+                        Using frm As fclsMain = OpenStandIn(dir)
+                            ' Row colour by the ID column ("num/creator").
+                            Dim Colours = Function()
+                                              frm.FillUnits()
+                                              Return Ctl(Of DataGridView)(frm, "dgvUnits").Rows.Cast(Of DataGridViewRow)().ToDictionary(Function(r) CStr(r.Cells(10).Value), Function(r) r.DefaultCellStyle.BackColor)
+                                          End Function
+                            ' The stand-in is a clean mission: its six units are white.
+                            Assert.Equal(Enumerable.Repeat(Color.White, 6), Colours().Values)
+                            ' The F-16C flight takes the 35th's CampId, the 57th (MiG-29) leaves the squadron info
+                            ' table, one Blue brigade names a battalion the mission lacks, another Red's battalion.
+                            frm.FlightTable(0).campId = frm.SquadronTable(0).campId
+                            ReDim Preserve frm.CampaignTable(0).SquadInfo(0)
+                            frm.CreateBrigade(4, 1, 1, Id(0), 0, 0)
+                            frm.CreateBrigade(4, 1, 2, Id(0), 0, 0)
+                            Dim Missing As BMSUtils.Brigade = frm.BrigadeTable(0), OtherTeam As BMSUtils.Brigade = frm.BrigadeTable(1)
+                            Missing.element = {Id(8099)}
+                            OtherTeam.element = {frm.BattalionTable(0).id}
+                            Dim c As Dictionary(Of String, Color) = Colours()
+                            Assert.Equal({Color.Red, Color.Orange, Color.Red, Color.Orange, Color.White, Color.White, Color.White, Color.White},
+                                         {"8005", "8006", CStr(Missing.id.num_), CStr(OtherTeam.id.num_), "8007", "8008", "8009", "8010"}.Select(Function(n) c(n & "/0")))
+                        End Using
+                    End Sub)
     End Sub
 
     ''' <summary>

@@ -1,3 +1,4 @@
+Imports System.Drawing
 Imports System.Windows.Forms
 Imports MissionCommander
 Imports BMSUtils.F4Structs
@@ -437,6 +438,22 @@ Public Class UnitsTabTests
                                                                                 Sub() Run(main, "btnFltCommAdd_Click", main, EventArgs.Empty))
                                                     Run(main, "btnAllUnits_Click", main, EventArgs.Empty)
                                                     Assert.Equal({"251500", "NONE"}, {12, 13}.Select(Function(c) CStr(Rows("Flight").Single().Cells(c).Value)))
+
+                                                    ' Row colours: the stand-in is a clean mission, all white. Then the F-16C flight takes the 35th's
+                                                    ' CampId, the 57th (MiG-29) leaves the squadron info table, one Blue brigade names a battalion
+                                                    ' the mission lacks, another Red's battalion.
+                                                    Assert.All(dgvUnits.Rows.Cast(Of DataGridViewRow)(), Sub(r) Assert.Equal(Color.White, r.DefaultCellStyle.BackColor))
+                                                    main.FlightTable(0).campId = main.SquadronTable(0).campId
+                                                    ReDim Preserve main.CampaignTable(0).SquadInfo(0)
+                                                    main.CreateBrigade(4, 1, 1, Id(0), 0, 0)
+                                                    main.CreateBrigade(4, 1, 2, Id(0), 0, 0)
+                                                    Dim Missing As BMSUtils.Brigade = main.BrigadeTable(0), OtherTeam As BMSUtils.Brigade = main.BrigadeTable(1)
+                                                    Missing.element = {Id(8099)}
+                                                    OtherTeam.element = {main.BattalionTable(0).id}
+                                                    Run(main, "btnAllUnits_Click", main, EventArgs.Empty)
+                                                    Dim Colours As Dictionary(Of String, Color) = dgvUnits.Rows.Cast(Of DataGridViewRow)().ToDictionary(Function(r) CStr(r.Cells(10).Value), Function(r) r.DefaultCellStyle.BackColor)
+                                                    Assert.Equal({Color.Red, Color.Orange, Color.Red, Color.Orange, Color.White, Color.White, Color.White, Color.White},
+                                                                 {"8005", "8006", CStr(Missing.id.num_), CStr(OtherTeam.id.num_), "8007", "8008", "8009", "8010"}.Select(Function(n) Colours(n & "/0")))
                                                 End Sub))
     End Sub
 

@@ -150,8 +150,9 @@ Partial Public Class fclsFlight
 
     ''' <summary>UHF and VHF of the flight's callsign from the flight radio table.</summary>
     Private Sub FillFreqs()
-        lblUHF.Text = "UHF: " & fclsMain.GetFlightRadio(m_thisFlight).Uhf
-        lblVHF.Text = "VHF: " & fclsMain.GetFlightRadio(m_thisFlight).Vhf
+        Dim Radio As fclsMain.FLtRad = fclsMain.GetFlightRadio(m_thisFlight)
+        lblUHF.Text = "UHF: " & Radio.Uhf
+        lblVHF.Text = "VHF: " & Radio.Vhf
     End Sub
 
     ''' <summary>The flag of the flight's team.</summary>

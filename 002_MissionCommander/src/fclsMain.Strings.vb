@@ -321,8 +321,9 @@ Partial Public Class fclsMain
     Private Sub FillObjStrings()
         GetWch(ObjectsText, ObjectsIndex)
         dgvObjText.Rows.Clear()
+        Dim Named As ILookup(Of Integer, Objective) = ObjectiveTable.ToLookup(Function(o) CInt(o.nameId))
         For i As Integer = 0 To ObjectsText.Length - 1
-            Dim Used As Objective() = ObjectiveTable.Where(Function(o) o.nameId = i).ToArray()
+            Dim Used As Objective() = Named(i).ToArray()
             Dim Row As Integer = dgvObjText.Rows.Add(i, ObjectsText(i), If(Used.Length = 0, "", GetTeamName(GetObjCurrentOwner(Used(0).id))), Used.Length)
             If Used.Length = 0 Then dgvObjText.Rows(Row).DefaultCellStyle.BackColor = lblStringColorInfo.BackColor
         Next

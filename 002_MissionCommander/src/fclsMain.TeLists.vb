@@ -434,10 +434,11 @@ Partial Public Class fclsMain
                     Exit For
                 End If
             Next
-            Dim FltIcon As String = If(Flt = -1, "", CStr(UnitDataEntries(Flt).IconIndex))
-            Dim SqdIcon As String = If(Sqd = -1, "", CStr(UnitDataEntries(Sqd).IconIndex))
-            dgvTePlanes.Rows.Add(i, P.Name, P.Type, P.SubType, P.Specific, strVeh, P.UnitSubType, P.ID, GetTextName(P.textId), P.UnitIcon, If(GetPlaneIcon(P.UnitIcon, 2, 0), FlagBlank),
-                                 FltIcon, If(GetPlaneIcon(Val(FltIcon), 2, 0), FlagBlank), SqdIcon, If(GetPlaneIcon(Val(SqdIcon), 2, 0), FlagBlank))
+            Dim FltIcon As Integer = If(Flt = -1, -1, UnitDataEntries(Flt).IconIndex)
+            Dim SqdIcon As Integer = If(Sqd = -1, -1, UnitDataEntries(Sqd).IconIndex)
+            Dim Pic = Function(IconId As Integer) If(GetPlaneIcon(IconId, 2, 0), FlagBlank)
+            dgvTePlanes.Rows.Add(i, P.Name, P.Type, P.SubType, P.Specific, strVeh, P.UnitSubType, P.ID, GetTextName(P.textId), P.UnitIcon, Pic(P.UnitIcon),
+                                 If(Flt = -1, "", CStr(FltIcon)), Pic(FltIcon), If(Sqd = -1, "", CStr(SqdIcon)), Pic(SqdIcon))
         Next
     End Sub
 

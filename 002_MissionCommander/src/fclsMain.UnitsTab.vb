@@ -192,7 +192,8 @@ Partial Public Class fclsMain
                 Fuel = CStr(U.fuel)
             ElseIf Kind = "Flight" Then
                 Callsign = GetFlightCallsign(U)
-                If GetSquadNr(U.squadron) <> -1 Then Home = GetObjName(SquadronTable(GetSquadNr(U.squadron)).airbase_id)
+                Dim SqNr As Integer = GetSquadNr(U.squadron)
+                If SqNr <> -1 Then Home = GetObjName(SquadronTable(SqNr).airbase_id)
                 TakeOff = L.GetTimeDay(U.waypoints(0).Depart)
                 Radio = GetFlightRadio(U)
             ElseIf Kind = "Battalion" Or Kind = "Taskforce" Then

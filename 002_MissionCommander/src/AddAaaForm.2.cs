@@ -251,6 +251,11 @@ namespace MissionCommander
             int rName = System.Convert.ToInt32(numNameStart1.Value);
             lngIndex = getBatType(Conversions.ToString(cboType1.SelectedItem));
             lngIndex2 = getBatType(Conversions.ToString(cboType2.SelectedItem));
+            if (lngIndex == -1)
+            {
+                this.Cursor = Cursors.Arrow;
+                return;
+            }
             // Alternation is used only when both combo boxes resolve to valid units.
             if (((lngIndex != -1) & (lngIndex2 != -1)))
             {
@@ -297,6 +302,10 @@ namespace MissionCommander
                     {
                         u = lngIndex;
                         rName = GetRandomeName1();
+                    }
+                    if (rName == int.MinValue)
+                    {
+                        break;
                     }
                     // CreateBattalion's return value is used as the index into BattalionTable for
                     // the follow-up settings below.
@@ -392,6 +401,10 @@ namespace MissionCommander
         private int GetRandomeName1()
         {
             int i;
+            if (!NameAvailable(System.Convert.ToInt32(numNameStart1.Value), System.Convert.ToInt32(numNameEnd1.Value)))
+            {
+                return int.MinValue;
+            }
             do
             {
                 // Random.Next excludes its upper bound, so a 1000 to 2000 range yields 1000 to
@@ -404,6 +417,10 @@ namespace MissionCommander
         private int GetRandomeName2()
         {
             int i;
+            if (!NameAvailable(System.Convert.ToInt32(numNameStart2.Value), System.Convert.ToInt32(numNameEnd2.Value)))
+            {
+                return int.MinValue;
+            }
             do
             {
                 i = GetRandom(System.Convert.ToInt32(numNameStart2.Value), System.Convert.ToInt32(numNameEnd2.Value));
@@ -419,6 +436,19 @@ namespace MissionCommander
             // repeat values from the same time-based seed.
             if (rnd == null) { rnd = new System.Random(); }
             return rnd.Next(Min, Max);
+        }
+
+        //return true if GetRandom(Min, Max) can give a number not used by this team
+        private bool NameAvailable(int Min, int Max)
+        {
+            for (int n = Min; n < Math.Max(Min + 1, Max); n++)
+            {
+                if (NameInUse(n, Country) == false)
+                {
+                    return true;
+                }
+            }
+            return false;
         }
 
         //return true if name is in use

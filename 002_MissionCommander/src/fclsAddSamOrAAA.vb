@@ -394,6 +394,7 @@ Public Class fclsAddSamOrAAA
                                     'get Sim2 name id
                                     NameId = GetRandomeName1()
                                 End If
+                                If NameId = -1 Then Exit For
 
 
                                 'Get obj x/y coordinates
@@ -457,6 +458,7 @@ Public Class fclsAddSamOrAAA
                                     'get Sim2 name id
                                     NameId = GetRandomeName1()
                                 End If
+                                If NameId = -1 Then Exit For
 
 
                                 'Get obj x/y coordinates
@@ -554,6 +556,7 @@ Public Class fclsAddSamOrAAA
                                 ' Objectives of other subtypes are skipped and not counted, and
                                 ' only name range 1 is used.
                                 NameId = GetRandomeName1()
+                                If NameId = -1 Then Exit For
 
                                 'Get obj x/y coordinates
                                 'Airbase/Airstrips
@@ -648,9 +651,9 @@ Public Class fclsAddSamOrAAA
 
         ' Get random Name ---------------------------------------------------------
         'We want a name that is not used by other batallions of same owner
+        ' -1 when every number of the range is taken by this country's SAM or AAA battalions.
+        If Not NameAvailable(numNameStart1.Value, numNameEnd1.Value) Then Return -1
         Do
-            ' The range must hold at least one number not yet used by this country's SAM or AAA
-            ' battalions. If every number in it is taken, this loop never ends.
             Numb = GetRandom(numNameStart1.Value, numNameEnd1.Value)
 
             'check if Name is already in Use
@@ -664,6 +667,7 @@ Public Class fclsAddSamOrAAA
 
         ' Get random Name ---------------------------------------------------------
         'We want a name that is not used by other batallions of same owner
+        If Not NameAvailable(numNameStart2.Value, numNameEnd2.Value) Then Return -1
         Do
             Numb = GetRandom(numNameStart2.Value, numNameEnd2.Value)
 
@@ -681,6 +685,14 @@ Public Class fclsAddSamOrAAA
         ' end 2000 the names run from 1000 to 1999. Equal bounds always return that one value, and
         ' a start above the end throws ArgumentOutOfRangeException.
         Return Generator.Next(Min, Max)
+    End Function
+
+    ''' <summary>True when GetRandom(Min, Max) can give a number this country's SAM and AAA battalions don't use.</summary>
+    Private Function NameAvailable(ByVal Min As Integer, ByVal Max As Integer) As Boolean
+        For n As Integer = Min To Math.Max(Min, Max - 1)
+            If NameInUse(n, Country) = False Then Return True
+        Next
+        Return False
     End Function
 
     Private Function NameInUse(ByVal bName As Integer, ByVal country As Integer) As Boolean

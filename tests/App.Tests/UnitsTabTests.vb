@@ -408,6 +408,35 @@ Public Class UnitsTabTests
     End Sub
 
     ''' <summary>
+    ''' Add AAA to Mission on the stand-in mission: Place puts an AAA battalion of Blue, named from
+    ''' the name range, on Blue's airbase; on Blue's city with that range's one number taken, it
+    ''' places none and returns (the search for a free name never ended before).
+    ''' </summary>
+    <Fact>
+    Public Sub AddAaa_PlacesBattalionsWhileTheNameRangeHasAFreeNumber()
+        WithInstall(Sub(dir) OnInstallMain(dir, Sub(main)
+                                                    Using frm As New fclsAddSamOrAAA With {.SetSam = False}
+                                                        frm.Show()
+                                                        Ctl(Of ComboBox)(frm, "cboType1").SelectedIndex = 1
+                                                        Ctl(Of NumericUpDown)(frm, "numNameStart1").Value = 1000
+                                                        Ctl(Of NumericUpDown)(frm, "numNameEnd1").Value = 1001
+                                                        Dim place As Action = Sub() CloseMessages(Sub() Ctl(Of Button)(frm, "btnPlace").PerformClick())
+                                                        place()
+                                                        Dim count As Integer = main.BattalionTable.Length
+                                                        Dim bat As BMSUtils.Battalion = main.BattalionTable(count - 1)
+                                                        Assert.Equal({121, 1, 1000, 4}, {CInt(bat.entityType), CInt(bat.owner), CInt(bat.name_id), CInt(bat.aobj.num_)})
+
+                                                        Ctl(Of ComboBox)(frm, "cboObjectives").SelectedItem = "City"
+                                                        ' Should the search not end, a watchdog empties the table after 10 s so that it does and the count fails.
+                                                        Using New Threading.Timer(Sub(s) main.BattalionTable = {}, Nothing, 10000, Threading.Timeout.Infinite)
+                                                            place()
+                                                        End Using
+                                                        Assert.Equal(count, main.BattalionTable.Length)
+                                                    End Using
+                                                End Sub))
+    End Sub
+
+    ''' <summary>
     ''' All Units on the stand-in mission, as the filter button fills it: the squadrons' patches,
     ''' airbases and fuel, the F-16C flight's callsign, its squadron's airbase and its takeoff, the
     ''' task force's supply and no image cell left Nothing; the flight's UHF once the FLT Radio tab

@@ -45,7 +45,7 @@ Public Class clsCoordinates
     ''' <summary>
     ''' Earth radius in feet (WGS84 equatorial radius).
     ''' </summary>
-    Private Const EARTH_RADIUS_FT As Double = 6378137.0 / 0.3048
+    Private Const EARTH_RADIUS_FT As Double = WGS84_A / METERS_PER_FT
     Private Const METERS_PER_FT As Double = 0.3048
     Private Const WGS84_A As Double = 6378137.0
     Private Const WGS84_F As Double = 1.0 / 298.257223563

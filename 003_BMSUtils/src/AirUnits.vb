@@ -185,7 +185,7 @@ End Class
 Public Class Flight
     Inherits Unit
 
-    Public Const HARDPOINT_MAX As Integer = 16
+    Public Const HARDPOINT_MAX As Integer = CampLib.HARDPOINT_MAX
     Public Const PILOTS_PER_FLIGHT As Integer = 4
 
     Public fuel_burnt As Integer

@@ -94,8 +94,7 @@ Public Class Battalion
         heading = r.ReadByte()
         final_heading = r.ReadByte()
         position = r.ReadByte()
-        Dim steps As Byte = r.ReadByte()
-        path = r.ReadBytes(steps)
+        path = r.ReadBytes(r.ReadByte())
         EndRead(r)
     End Sub
 

@@ -155,8 +155,7 @@ Public Structure ObjectiveDeltas
         supply = r.ReadByte()
         fuel = r.ReadByte()
         losses = r.ReadByte()
-        Dim n As Byte = r.ReadByte()
-        fStatus = r.ReadBytes(n)
+        fStatus = r.ReadBytes(r.ReadByte())
         m_Length = r.Pos - offset
     End Sub
 

@@ -1,465 +1,481 @@
 using System;
-using System.Runtime.CompilerServices;
+using System.Drawing;
 using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 
 namespace MissionCommander
 {
-    [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
     public partial class AddAaaForm : System.Windows.Forms.Form
     {
-
-        //Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
-        [System.Diagnostics.DebuggerNonUserCode()]
-        protected override void Dispose(bool disposing)
+        public AddAaaForm()
         {
-            // The finally block makes sure the base form is disposed even if disposing the
-            // component container throws.
+            // Handlers are attached before InitializeComponent. Load and Shown only fire after the
+            // form is shown, so the controls exist by then.
+            Load += new System.EventHandler(AddAaaForm_Load);
+            Shown += new System.EventHandler(AddAaaForm_Shown);
+            InitializeComponent();
+        }
+
+        //################################################################
+        //#
+        //#  Form - Events
+        //#
+        //################################################################
+
+        private void AddAaaForm_Load(object sender, System.EventArgs e)
+        {
+            // FillCountry selects a team, which raises the country handler and sets Country and
+            // the flag before anything else runs.
+            FillCountry();
+            // Both type lists are filled before item 1 of cboType1 is selected. The type handler
+            // may set cboType2.SelectedIndex = 0, which needs the blank entry to exist already.
+            CreateTypeList();
+            FillObjTypeCombox();
+        }
+        private void AddAaaForm_Shown(object sender, System.EventArgs e)
+        {
+            btnClose.Focus();
+            //resize and center form
+            Width = (int)(btnClose.Location.X + btnClose.Width + 40);
+            Height = (int)(btnClose.Location.Y + btnClose.Height + 50);
+            // The form is centred on the main window: new position = main window centre minus half
+            // this form's size.
+            Point newPos = new Point();
+            Point p = new Point();
+            p.X = (int)Math.Round(MissionCommander.My.MyProject.Forms.fclsMain.Location.X + (MissionCommander.My.MyProject.Forms.fclsMain.Width / 2.0));
+            p.Y = (int)Math.Round(MissionCommander.My.MyProject.Forms.fclsMain.Location.Y + (MissionCommander.My.MyProject.Forms.fclsMain.Height / 2.0));
+            newPos.X = (int)Math.Round(p.X - (Width / 2.0));
+            newPos.Y = (int)Math.Round(p.Y - (Height / 2.0));
+            Location = new Point(new Size(newPos));
+        }
+
+        private void cboCountry_SelectedIndexChanged(object sender, System.EventArgs e)
+        {
+            Cursor = Cursors.WaitCursor;
+            Country = cboCountry.SelectedIndex;
+            SetFlagPicture();
+            Cursor = Cursors.Arrow;
+        }
+
+        //change button caption to selected objective
+        private void cboObjectives_SelectedIndexChanged(object sender, System.EventArgs e)
+        {
+            btnPlace.Text = "Place Battalion on all " + cboObjectives.Text;
+        }
+
+        private void cboType1_SelectedIndexChanged(object sender, System.EventArgs e)
+        {
+            // The second type can only be used when the first type resolves to a valid unit.
+            // Otherwise the second type is disabled and reset to the blank entry at index 0, so
+            // PlaceBattalions sees only one type.
+            if ((getBatType(Conversions.ToString(cboType1.SelectedItem)) != -1))
+            {
+                cboType2.Enabled = true;
+            }
+            else
+            {
+                cboType2.Enabled = false;
+                cboType2.SelectedIndex = 0;
+            }
+        }
+
+        //Place a battalion on all selected objectives
+        private void btnPlace_Click(object sender, System.EventArgs e)
+        {
+            PlaceBattalions();
+        }
+
+        //################################################################
+        //#
+        //#  Form Methods
+        //#
+        //################################################################
+
+        //add name of all teams to country combo box
+        private void FillCountry()
+        {
+            int i = 0;
+            cboCountry.Items.Clear();
+            for (i = 0; i <= (MissionCommander.My.MyProject.Forms.fclsMain.TeamNR - 1); i++)
+            {
+                // Combo index i matches team index i, so SelectedIndex can be used directly as the
+                // Country value.
+                cboCountry.Items.Add(L.FixName(MissionCommander.My.MyProject.Forms.fclsMain.TeamTable[i].name));
+            }
+
+            //select the second team as default
+            if ((cboCountry.Items.Count > 2))
+            {
+                // Setting SelectedIndex raises cboCountry_SelectedIndexChanged, which sets Country
+                // and the flag.
+                cboCountry.SelectedIndex = 1;
+            }
+        }
+
+        //add objectives to combobox
+        private void FillObjTypeCombox()
+        {
+            short i = 1;
+            do
+            {
+                // Types 1 to 31 are added in order. PlaceBattalions turns the selected text back
+                // into a number with TypeToInteger, so the text must convert both ways.
+                cboObjectives.Items.Add(L.TypeToString(3, 4, Convert.ToByte(i)));
+                i += 1;
+            } while ((i <= 31));
+            cboObjectives.SelectedIndex = 0;
+        }
+
+        //set country flag picture
+        private void SetFlagPicture()
+        {
+            // Team flag values outside 0 to 7 leave the previous picture in place.
+            switch (MissionCommander.My.MyProject.Forms.fclsMain.TeamTable[Country].teamFlag)
+            {
+                case 0:
+                    picFlag.BackgroundImage = MissionCommander.My.MyProject.Forms.fclsMain.FlagImage0;
+                    break;
+                case 1:
+                    picFlag.BackgroundImage = MissionCommander.My.MyProject.Forms.fclsMain.FlagImage1;
+                    break;
+                case 2:
+                    picFlag.BackgroundImage = MissionCommander.My.MyProject.Forms.fclsMain.FlagImage2;
+                    break;
+                case 3:
+                    picFlag.BackgroundImage = MissionCommander.My.MyProject.Forms.fclsMain.FlagImage3;
+                    break;
+                case 4:
+                    picFlag.BackgroundImage = MissionCommander.My.MyProject.Forms.fclsMain.FlagImage4;
+                    break;
+                case 5:
+                    picFlag.BackgroundImage = MissionCommander.My.MyProject.Forms.fclsMain.FlagImage5;
+                    break;
+                case 6:
+                    picFlag.BackgroundImage = MissionCommander.My.MyProject.Forms.fclsMain.FlagImage6;
+                    break;
+                case 7:
+                    picFlag.BackgroundImage = MissionCommander.My.MyProject.Forms.fclsMain.FlagImage7;
+                    break;
+            }
+            picFlag.Refresh();
+        }
+
+        //fill the two combo boxes with the unit types suitable for AAA battalions
+        private void CreateTypeList()
+        {
+            cboType1.Items.Clear();
+            cboType2.Items.Clear();
+            // A blank first entry means "no type". getBatType gives -1 for it because the text has
+            // no "(".
+            cboType1.Items.Add("");
+            cboType2.Items.Add("");
+            int i = 0;
+            string strGround;
+            string strTest;
+            int lngCt;
+            int lngDataType;
+
+            for (i = 0; i <= (MissionCommander.My.MyProject.Forms.fclsMain.classTableEntries.Length - 1); i++)
+            {
+                // Only class table entries with this exact four-part class info are considered. Of
+                // those, only ones that UnitIsSamOrAaa reports as 2 are listed.
+                if (((MissionCommander.My.MyProject.Forms.fclsMain.classTableEntries[i].vuClassData.classInfo_[0] == 3)
+                            & ((MissionCommander.My.MyProject.Forms.fclsMain.classTableEntries[i].vuClassData.classInfo_[1] == 6)
+                            & ((MissionCommander.My.MyProject.Forms.fclsMain.classTableEntries[i].vuClassData.classInfo_[2] == 1)
+                            & (MissionCommander.My.MyProject.Forms.fclsMain.classTableEntries[i].vuClassData.classInfo_[3] == 1)))))
+                {
+                    lngCt = MissionCommander.My.MyProject.Forms.fclsMain.UnitIsSamOrAaa(i);
+                    switch (lngCt)
+                    {
+                        case 0:
+                            //none
+                            break;
+                        case 1:
+                            //none
+                            break;
+                        case 2:
+                            //AAA
+                            lngDataType = MissionCommander.My.MyProject.Forms.fclsMain.classTableEntries[i].dataType;
+                            // This skips data types that lie outside UnitDataEntries, so
+                            // GetVehName and the Name lookup stay in range.
+                            if (lngDataType < MissionCommander.My.MyProject.Forms.fclsMain.UnitDataEntries.Length)
+                            {
+                                strGround = MissionCommander.My.MyProject.Forms.fclsMain.GetVehName(lngDataType);
+                                strTest = L.FixName(new string(MissionCommander.My.MyProject.Forms.fclsMain.UnitDataEntries[lngDataType].Name));
+                                if ((strGround != ""))
+                                {
+                                    // Vehicle names ending in "*" are left out of both lists.
+                                    if ((strGround.Substring(strGround.Length - 1, 1) != "*"))
+                                    {
+                                        // The trailing " (CT:n)" carries the class table index,
+                                        // which getCt reads back out. The suffix format must match
+                                        // getCt exactly.
+                                        cboType1.Items.Add((strGround + " " + strTest + " (CT:" + i + ")"));
+                                        cboType2.Items.Add((strGround + " " + strTest + " (CT:" + i + ")"));
+                                    }
+                                }
+                            }
+                            break;
+                        case 3:
+                            //AWACS
+                            break;
+                        default:
+                            break;
+                    }
+                }
+            }
+            // Sorting is switched on after filling. The blank entry sorts first and stays at index
+            // 0.
+            cboType1.Sorted = true;
+            cboType2.Sorted = true;
+            //select item 1, since 0 is blank
+            if ((cboType1.Items.Count > 2))
+            {
+                cboType1.SelectedIndex = 1;
+            }
+        }
+
+        //place the battalions on the objectives
+        private void PlaceBattalions()
+        {
+            this.Cursor = Cursors.WaitCursor;
+            int lngType = 0;
+            int lngIndex = 0;
+            int lngIndex2 = 0;
+            int lngCount = 0;
+            bool bln2Types = false;
+
+            //get type of current objectives
+            lngType = L.TypeToInteger(3, 4, Conversions.ToString(cboObjectives.SelectedItem));
+            int rName = System.Convert.ToInt32(numNameStart1.Value);
+            lngIndex = getBatType(Conversions.ToString(cboType1.SelectedItem));
+            lngIndex2 = getBatType(Conversions.ToString(cboType2.SelectedItem));
+            if (lngIndex == -1)
+            {
+                this.Cursor = Cursors.Arrow;
+                return;
+            }
+            // Alternation is used only when both combo boxes resolve to valid units.
+            if (((lngIndex != -1) & (lngIndex2 != -1)))
+            {
+                bln2Types = true;
+            }
+
+            for (int i = 0; (i <= (MissionCommander.My.MyProject.Forms.fclsMain.ObjectiveTable.Length - 1)); i++)
+            {
+                //check for selected objective
+                var obj = MissionCommander.My.MyProject.Forms.fclsMain.ObjectiveTable[i];
+                // entityType minus 100 is the class table index. Objectives whose index falls
+                // outside the table are skipped instead of throwing.
+                if ((((obj.entityType - 100) < 0)
+                            | ((obj.entityType - 100) >= MissionCommander.My.MyProject.Forms.fclsMain.classTableEntries.Length)))
+                {
+                    continue;
+                }
+                int tmpType = MissionCommander.My.MyProject.Forms.fclsMain.classTableEntries[obj.entityType - 100].vuClassData.classInfo_[2];
+                // An objective qualifies when it is of the chosen kind, owned by the chosen team,
+                // and no battalion yet has it as its objective. Running the placement again
+                // therefore skips objectives that are already covered.
+                if ((((lngType == tmpType)
+                            & (obj.owner == Country))
+                            & (ObjHasAaaAssigned(i) == false)))
+                {
+                    int u;
+                    if (bln2Types)
+                    {
+                        // Alternation follows the objective's position in ObjectiveTable, not the
+                        // count placed so far. Even indexes get type 2 with range 2, and odd
+                        // indexes get type 1 with range 1.
+                        if (MissionCommander.My.MyProject.Forms.fclsMain.IsEven(i))
+                        {
+                            u = lngIndex2;
+                            rName = GetRandomeName2();
+                        }
+                        else
+                        {
+                            u = lngIndex;
+                            rName = GetRandomeName1();
+                        }
+                    }
+                    else
+                    {
+                        u = lngIndex;
+                        rName = GetRandomeName1();
+                    }
+                    if (rName == int.MinValue)
+                    {
+                        break;
+                    }
+                    // CreateBattalion's return value is used as the index into BattalionTable for
+                    // the follow-up settings below.
+                    int batu = Convert.ToInt32(MissionCommander.My.MyProject.Forms.fclsMain.CreateBattalion(Convert.ToUInt16(u), Country, Convert.ToInt16(rName), obj.id, obj.x, obj.y));
+                    MissionCommander.My.MyProject.Forms.fclsMain.BattalionTable[batu].orders = 9;
+                    MissionCommander.My.MyProject.Forms.fclsMain.BattalionTable[batu].unit_flags = (MissionCommander.My.MyProject.Forms.fclsMain.BattalionTable[batu].unit_flags | 32);
+                    lngCount += 1;
+                }
+            }
+            this.Cursor = Cursors.Arrow;
+            MessageBox.Show((Convert.ToString(lngCount) + " AAA battalions created."), "Information", MessageBoxButtons.OK, MessageBoxIcon.Information);
+            // The main map is redrawn so the new battalions show up.
+            MissionCommander.My.MyProject.Forms.fclsMain.Draw();
+        }
+
+        private short getBatType(string strType)
+        {
+            int i;
+            short sRet = -1;
+            if (strType != null)
+            {
+                i = getCt(strType);
+            }
+            else
+            {
+                i = -1;
+            }
+
+            if ((i != -1))
+            {
+                // This returns the Index of a UnitDataEntries record equal to the CT number, or -1
+                // if none matches. The value returned is the CT number itself, once it has been
+                // confirmed to exist.
+                for (int j = 0; (j <= (MissionCommander.My.MyProject.Forms.fclsMain.UnitDataEntries.Length - 1)); j++)
+                {
+                    if ((i == MissionCommander.My.MyProject.Forms.fclsMain.UnitDataEntries[j].Index))
+                    {
+                        sRet = MissionCommander.My.MyProject.Forms.fclsMain.UnitDataEntries[j].Index;
+                    }
+                }
+            }
+
+            return sRet;
+        }
+
+        private int getCt(string Type)
+        {
+            int lngStart;
+            int lngRet = -1;
+            string strTest;
+            string strCheck;
             try
             {
-                // components stays null when the designer added no container-owned components, so
-                // it is checked before use.
-                if (disposing && components != null)
+                // For "Name X (CT:42)", the last "(" is found, the 4 characters "(CT:" are
+                // skipped, giving "42)", and the closing ")" is dropped to leave "42".
+                lngStart = Type.LastIndexOf("(");
+                if (((lngStart > 0)
+                            & (lngStart < Type.Length)))
                 {
-                    components.Dispose();
+                    strTest = Type.Substring(lngStart + 4);
+                    strCheck = strTest.Substring(0, strTest.Length - 1);
+                    if (Information.IsNumeric(strCheck))
+                    {
+                        lngRet = Conversions.ToInteger(strCheck);
+                    }
                 }
             }
-            finally
+            catch (Exception e)
             {
-                base.Dispose(disposing);
+                // Any parse failure, such as text too short for the substrings, is swallowed and
+                // -1 is returned.
+                ProjectData.SetProjectError(e);
+                ProjectData.ClearProjectError();
             }
+            return lngRet;
         }
 
-        //Wird vom Windows Form-Designer benötigt.
-        private System.ComponentModel.IContainer components;
-
-        //Hinweis: Die folgende Prozedur ist für den Windows Form-Designer erforderlich.
-        //Das Bearbeiten ist mit dem Windows Form-Designer möglich.  Das Bearbeiten mit dem Code-Editor ist nicht möglich.
-        [System.Diagnostics.DebuggerStepThrough()]
-        private void InitializeComponent()
+        private bool ObjHasAaaAssigned(int ObjNr)
         {
-            this.btnClose = new System.Windows.Forms.Button();
-            this.cboCountry = new System.Windows.Forms.ComboBox();
-            this.picFlag = new System.Windows.Forms.PictureBox();
-            this.cboType1 = new System.Windows.Forms.ComboBox();
-            this.cboObjectives = new System.Windows.Forms.ComboBox();
-            this.lblType1 = new System.Windows.Forms.Label();
-            this.lblObjectives = new System.Windows.Forms.Label();
-            this.cboType2 = new System.Windows.Forms.ComboBox();
-            this.lblType2 = new System.Windows.Forms.Label();
-            this.btnPlace = new System.Windows.Forms.Button();
-            this.lblFRandomeName = new System.Windows.Forms.Label();
-            this.numNameStart1 = new System.Windows.Forms.NumericUpDown();
-            this.numNameStart2 = new System.Windows.Forms.NumericUpDown();
-            this.numNameEnd2 = new System.Windows.Forms.NumericUpDown();
-            this.numNameEnd1 = new System.Windows.Forms.NumericUpDown();
-            ((System.ComponentModel.ISupportInitialize)this.picFlag).BeginInit();
-            ((System.ComponentModel.ISupportInitialize)this.numNameStart1).BeginInit();
-            ((System.ComponentModel.ISupportInitialize)this.numNameStart2).BeginInit();
-            ((System.ComponentModel.ISupportInitialize)this.numNameEnd2).BeginInit();
-            ((System.ComponentModel.ISupportInitialize)this.numNameEnd1).BeginInit();
-            this.SuspendLayout();
-            //
-            //btnClose
-            //
-            this.btnClose.DialogResult = System.Windows.Forms.DialogResult.OK;
-            this.btnClose.Location = new System.Drawing.Point(774, 263);
-            this.btnClose.Name = "btnClose";
-            this.btnClose.Size = new System.Drawing.Size(75, 23);
-            this.btnClose.TabIndex = 0;
-            this.btnClose.Text = "Close";
-            this.btnClose.UseVisualStyleBackColor = true;
-            //
-            //cboCountry
-            //
-            this.cboCountry.Font = new System.Drawing.Font("Microsoft Sans Serif", 15.75F, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 0);
-            this.cboCountry.FormattingEnabled = true;
-            this.cboCountry.Location = new System.Drawing.Point(142, 29);
-            this.cboCountry.Margin = new System.Windows.Forms.Padding(4, 3, 4, 3);
-            this.cboCountry.Name = "cboCountry";
-            this.cboCountry.Size = new System.Drawing.Size(240, 33);
-            this.cboCountry.TabIndex = 4;
-            //
-            //picFlag
-            //
-            this.picFlag.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch;
-            this.picFlag.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D;
-            this.picFlag.Location = new System.Drawing.Point(21, 22);
-            this.picFlag.Margin = new System.Windows.Forms.Padding(4, 3, 4, 3);
-            this.picFlag.Name = "picFlag";
-            this.picFlag.Size = new System.Drawing.Size(68, 43);
-            this.picFlag.TabIndex = 128;
-            this.picFlag.TabStop = false;
-            //
-            //cboType1
-            //
-            this.cboType1.Font = new System.Drawing.Font("Microsoft Sans Serif", 15.75F, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 0);
-            this.cboType1.FormattingEnabled = true;
-            this.cboType1.Location = new System.Drawing.Point(142, 150);
-            this.cboType1.Margin = new System.Windows.Forms.Padding(4, 3, 4, 3);
-            this.cboType1.Name = "cboType1";
-            this.cboType1.Size = new System.Drawing.Size(450, 33);
-            this.cboType1.TabIndex = 129;
-            //
-            //cboObjectives
-            //
-            this.cboObjectives.Font = new System.Drawing.Font("Microsoft Sans Serif", 15.75F, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 0);
-            this.cboObjectives.FormattingEnabled = true;
-            this.cboObjectives.Location = new System.Drawing.Point(142, 68);
-            this.cboObjectives.Margin = new System.Windows.Forms.Padding(4, 3, 4, 3);
-            this.cboObjectives.Name = "cboObjectives";
-            this.cboObjectives.Size = new System.Drawing.Size(240, 33);
-            this.cboObjectives.TabIndex = 130;
-            //
-            //lblType1
-            //
-            this.lblType1.Font = new System.Drawing.Font("Microsoft Sans Serif", 15.75F, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 0);
-            this.lblType1.Location = new System.Drawing.Point(16, 154);
-            this.lblType1.Margin = new System.Windows.Forms.Padding(4, 0, 4, 0);
-            this.lblType1.Name = "lblType1";
-            this.lblType1.Size = new System.Drawing.Size(126, 25);
-            this.lblType1.TabIndex = 131;
-            this.lblType1.Text = "AAA Type 1";
-            //
-            //lblObjectives
-            //
-            this.lblObjectives.Font = new System.Drawing.Font("Microsoft Sans Serif", 15.75F, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 0);
-            this.lblObjectives.Location = new System.Drawing.Point(16, 71);
-            this.lblObjectives.Margin = new System.Windows.Forms.Padding(4, 0, 4, 0);
-            this.lblObjectives.Name = "lblObjectives";
-            this.lblObjectives.Size = new System.Drawing.Size(118, 25);
-            this.lblObjectives.TabIndex = 132;
-            this.lblObjectives.Text = "Objectives";
-            //
-            //cboType2
-            //
-            this.cboType2.Font = new System.Drawing.Font("Microsoft Sans Serif", 15.75F, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 0);
-            this.cboType2.FormattingEnabled = true;
-            this.cboType2.Location = new System.Drawing.Point(142, 189);
-            this.cboType2.Margin = new System.Windows.Forms.Padding(4, 3, 4, 3);
-            this.cboType2.Name = "cboType2";
-            this.cboType2.Size = new System.Drawing.Size(450, 33);
-            this.cboType2.TabIndex = 133;
-            //
-            //lblType2
-            //
-            this.lblType2.Font = new System.Drawing.Font("Microsoft Sans Serif", 15.75F, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 0);
-            this.lblType2.Location = new System.Drawing.Point(16, 193);
-            this.lblType2.Margin = new System.Windows.Forms.Padding(4, 0, 4, 0);
-            this.lblType2.Name = "lblType2";
-            this.lblType2.Size = new System.Drawing.Size(126, 25);
-            this.lblType2.TabIndex = 134;
-            this.lblType2.Text = "AAA Type 2";
-            //
-            //btnPlace
-            //
-            this.btnPlace.Font = new System.Drawing.Font("Microsoft Sans Serif", 12F, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 0);
-            this.btnPlace.Location = new System.Drawing.Point(142, 238);
-            this.btnPlace.Name = "btnPlace";
-            this.btnPlace.Size = new System.Drawing.Size(272, 32);
-            this.btnPlace.TabIndex = 137;
-            this.btnPlace.Text = "Place Battalion on all";
-            this.btnPlace.UseVisualStyleBackColor = true;
-            //
-            //lblFRandomeName
-            //
-            this.lblFRandomeName.Font = new System.Drawing.Font("Microsoft Sans Serif", 15.75F, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 0);
-            this.lblFRandomeName.Location = new System.Drawing.Point(599, 119);
-            this.lblFRandomeName.Margin = new System.Windows.Forms.Padding(4, 0, 4, 0);
-            this.lblFRandomeName.Name = "lblFRandomeName";
-            this.lblFRandomeName.Size = new System.Drawing.Size(247, 25);
-            this.lblFRandomeName.TabIndex = 138;
-            this.lblFRandomeName.Text = "Random Name between";
-            //
-            //numNameStart1
-            //
-            this.numNameStart1.Font = new System.Drawing.Font("Microsoft Sans Serif", 14.25F, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 0);
-            this.numNameStart1.Location = new System.Drawing.Point(616, 152);
-            this.numNameStart1.Maximum = new decimal(new int[] { 4000, 0, 0, 0 });
-            this.numNameStart1.Minimum = new decimal(new int[] { 1, 0, 0, 0 });
-            this.numNameStart1.Name = "numNameStart1";
-            this.numNameStart1.Size = new System.Drawing.Size(67, 29);
-            this.numNameStart1.TabIndex = 139;
-            this.numNameStart1.Value = new decimal(new int[] { 1000, 0, 0, 0 });
-            //
-            //numNameStart2
-            //
-            this.numNameStart2.Font = new System.Drawing.Font("Microsoft Sans Serif", 14.25F, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 0);
-            this.numNameStart2.Location = new System.Drawing.Point(616, 191);
-            this.numNameStart2.Maximum = new decimal(new int[] { 4000, 0, 0, 0 });
-            this.numNameStart2.Minimum = new decimal(new int[] { 1, 0, 0, 0 });
-            this.numNameStart2.Name = "numNameStart2";
-            this.numNameStart2.Size = new System.Drawing.Size(67, 29);
-            this.numNameStart2.TabIndex = 140;
-            this.numNameStart2.Value = new decimal(new int[] { 3000, 0, 0, 0 });
-            //
-            //numNameEnd2
-            //
-            this.numNameEnd2.Font = new System.Drawing.Font("Microsoft Sans Serif", 14.25F, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 0);
-            this.numNameEnd2.Location = new System.Drawing.Point(754, 191);
-            this.numNameEnd2.Maximum = new decimal(new int[] { 4000, 0, 0, 0 });
-            this.numNameEnd2.Minimum = new decimal(new int[] { 1, 0, 0, 0 });
-            this.numNameEnd2.Name = "numNameEnd2";
-            this.numNameEnd2.Size = new System.Drawing.Size(67, 29);
-            this.numNameEnd2.TabIndex = 142;
-            this.numNameEnd2.Value = new decimal(new int[] { 4000, 0, 0, 0 });
-            //
-            //numNameEnd1
-            //
-            this.numNameEnd1.Font = new System.Drawing.Font("Microsoft Sans Serif", 14.25F, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 0);
-            this.numNameEnd1.Location = new System.Drawing.Point(754, 152);
-            this.numNameEnd1.Maximum = new decimal(new int[] { 4000, 0, 0, 0 });
-            this.numNameEnd1.Minimum = new decimal(new int[] { 1, 0, 0, 0 });
-            this.numNameEnd1.Name = "numNameEnd1";
-            this.numNameEnd1.Size = new System.Drawing.Size(67, 29);
-            this.numNameEnd1.TabIndex = 141;
-            this.numNameEnd1.Value = new decimal(new int[] { 2000, 0, 0, 0 });
-            //
-            //AddAaaForm
-            //
-            this.AutoScaleDimensions = new System.Drawing.SizeF(6F, 13F);
-            this.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font;
-            this.ClientSize = new System.Drawing.Size(861, 298);
-            this.Controls.Add(this.numNameEnd2);
-            this.Controls.Add(this.numNameEnd1);
-            this.Controls.Add(this.numNameStart2);
-            this.Controls.Add(this.numNameStart1);
-            this.Controls.Add(this.lblFRandomeName);
-            this.Controls.Add(this.btnPlace);
-            this.Controls.Add(this.cboType2);
-            this.Controls.Add(this.lblType2);
-            this.Controls.Add(this.cboType1);
-            this.Controls.Add(this.cboObjectives);
-            this.Controls.Add(this.lblType1);
-            this.Controls.Add(this.lblObjectives);
-            this.Controls.Add(this.picFlag);
-            this.Controls.Add(this.cboCountry);
-            this.Controls.Add(this.btnClose);
-            this.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Fixed3D;
-            this.Name = "AddAaaForm";
-            this.ShowIcon = false;
-            this.ShowInTaskbar = false;
-            this.Text = " Add AAA";
-            ((System.ComponentModel.ISupportInitialize)this.picFlag).EndInit();
-            ((System.ComponentModel.ISupportInitialize)this.numNameStart1).EndInit();
-            ((System.ComponentModel.ISupportInitialize)this.numNameStart2).EndInit();
-            ((System.ComponentModel.ISupportInitialize)this.numNameEnd2).EndInit();
-            ((System.ComponentModel.ISupportInitialize)this.numNameEnd1).EndInit();
-            this.ResumeLayout(false);
-        }
-        /// <summary>
-        /// Each control is held in a backing field behind a property, so assigning a control can
-        /// also wire up its event handlers.
-        /// </summary>
-        private Button _btnClose;
-
-        /// <summary>
-        /// Properties without event handling only store the control. The Synchronized setter takes
-        /// a lock on the form instance during assignment.
-        /// </summary>
-        internal virtual Button btnClose
-        {
-            get { return _btnClose; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _btnClose = value; }
-        }
-
-        private ComboBox _cboCountry;
-
-        /// <summary>
-        /// The setter moves the SelectedIndexChanged handler from the old combo box to the new one.
-        /// Replacing the control this way never leaves a handler on a discarded box or attaches it
-        /// twice.
-        /// </summary>
-        internal virtual ComboBox cboCountry
-        {
-            get { return _cboCountry; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { EventHandler EventHandler = cboCountry_SelectedIndexChanged;
-                if (_cboCountry != null)
+            bool bRet = false;
+            for (int i = 0; (i <= (MissionCommander.My.MyProject.Forms.fclsMain.BattalionTable.Length - 1)); i++)
+            {
+                // Any battalion targeting this objective counts, whatever its type or owner.
+                if ((MissionCommander.My.MyProject.Forms.fclsMain.BattalionTable[i].aobj.num_ == MissionCommander.My.MyProject.Forms.fclsMain.ObjectiveTable[ObjNr].id.num_))
                 {
-                    // This unhooks the same handler delegate from the old control before the field
-                    // is overwritten.
-                    _cboCountry.SelectedIndexChanged -= EventHandler;
-                }
-
-                _cboCountry = value;
-                if (_cboCountry != null)
-                {
-                    // The handler is attached in the setter, so InitializeComponent wires it as
-                    // soon as it assigns the control.
-                    _cboCountry.SelectedIndexChanged += EventHandler;
+                    bRet = true;
+                    break;
                 }
             }
+            return bRet;
         }
 
-        private PictureBox _picFlag;
-
-        internal virtual PictureBox picFlag
+        private int GetRandomeName1()
         {
-            get { return _picFlag; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _picFlag = value; }
+            int i;
+            if (!NameAvailable(System.Convert.ToInt32(numNameStart1.Value), System.Convert.ToInt32(numNameEnd1.Value)))
+            {
+                return int.MinValue;
+            }
+            do
+            {
+                // Random.Next excludes its upper bound, so a 1000 to 2000 range yields 1000 to
+                // 1999. The loop repeats until it finds a number not used by this team.
+                i = GetRandom(System.Convert.ToInt32(numNameStart1.Value), System.Convert.ToInt32(numNameEnd1.Value));
+            } while ((NameInUse(i, Country) == true));
+            return i;
         }
 
-        private ComboBox _cboType1;
-
-        /// <summary>
-        /// This follows the same rewiring pattern, so choosing a first type can enable or reset the
-        /// second type box.
-        /// </summary>
-        internal virtual ComboBox cboType1
+        private int GetRandomeName2()
         {
-            get { return _cboType1; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { EventHandler EventHandler = cboType1_SelectedIndexChanged;
-                if (_cboType1 != null)
-                {
-                    _cboType1.SelectedIndexChanged -= EventHandler;
-                }
+            int i;
+            if (!NameAvailable(System.Convert.ToInt32(numNameStart2.Value), System.Convert.ToInt32(numNameEnd2.Value)))
+            {
+                return int.MinValue;
+            }
+            do
+            {
+                i = GetRandom(System.Convert.ToInt32(numNameStart2.Value), System.Convert.ToInt32(numNameEnd2.Value));
+            } while ((NameInUse(i, Country) == true));
+            return i;
+        }
 
-                _cboType1 = value;
-                if (_cboType1 != null)
+        private System.Random rnd = null;
+
+        private int GetRandom(int Min, int Max)
+        {
+            // One Random instance is created lazily and reused, so quick successive calls do not
+            // repeat values from the same time-based seed.
+            if (rnd == null) { rnd = new System.Random(); }
+            return rnd.Next(Min, Max);
+        }
+
+        //return true if GetRandom(Min, Max) can give a number not used by this team
+        private bool NameAvailable(int Min, int Max)
+        {
+            for (int n = Min; n < Math.Max(Min + 1, Max); n++)
+            {
+                if (NameInUse(n, Country) == false)
                 {
-                    _cboType1.SelectedIndexChanged += EventHandler;
+                    return true;
                 }
             }
+            return false;
         }
 
-        private ComboBox _cboObjectives;
-
-        /// <summary>
-        /// The same rewiring keeps the Place button caption in step with the chosen objective kind.
-        /// </summary>
-        internal virtual ComboBox cboObjectives
+        //return true if name is in use
+        private bool NameInUse(int bName, int country)
         {
-            get { return _cboObjectives; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { EventHandler EventHandler = cboObjectives_SelectedIndexChanged;
-                if (_cboObjectives != null)
+            int i;
+            int lngType;
+            bool bln2Types = false;
+
+            for (int x = 0; (x <= (MissionCommander.My.MyProject.Forms.fclsMain.BattalionTable.Length - 1)); x++)
+            {
+                // Only battalions of the same team that UnitIsSamOrAaa reports above 0 count as
+                // clashes. Other teams, and other unit kinds, may share a number.
+                if ((MissionCommander.My.MyProject.Forms.fclsMain.BattalionTable[x].owner == country))
                 {
-                    _cboObjectives.SelectedIndexChanged -= EventHandler;
-                }
-
-                _cboObjectives = value;
-                if (_cboObjectives != null)
-                {
-                    _cboObjectives.SelectedIndexChanged += EventHandler;
-                }
-            }
-        }
-
-        private Label _lblType1;
-
-        internal virtual Label lblType1
-        {
-            get { return _lblType1; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _lblType1 = value; }
-        }
-
-        private Label _lblObjectives;
-
-        internal virtual Label lblObjectives
-        {
-            get { return _lblObjectives; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _lblObjectives = value; }
-        }
-
-        private ComboBox _cboType2;
-
-        internal virtual ComboBox cboType2
-        {
-            get { return _cboType2; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _cboType2 = value; }
-        }
-
-        private Label _lblType2;
-
-        internal virtual Label lblType2
-        {
-            get { return _lblType2; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _lblType2 = value; }
-        }
-
-        private Button _btnPlace;
-
-        internal virtual Button btnPlace
-        {
-            get { return _btnPlace; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { EventHandler EventHandler = btnPlace_Click;
-                if (_btnPlace != null)
-                {
-                    _btnPlace.Click -= EventHandler;
-                }
-
-                _btnPlace = value;
-                if (_btnPlace != null)
-                {
-                    _btnPlace.Click += EventHandler;
+                    i = (MissionCommander.My.MyProject.Forms.fclsMain.BattalionTable[x].entityType - 100);
+                    lngType = MissionCommander.My.MyProject.Forms.fclsMain.UnitIsSamOrAaa(i);
+                    if (((lngType > 0) & (MissionCommander.My.MyProject.Forms.fclsMain.BattalionTable[x].name_id == bName)))
+                    {
+                        bln2Types = true;
+                        break;
+                    }
                 }
             }
+            return bln2Types;
         }
 
-        private Label _lblFRandomeName;
-
-        internal virtual Label lblFRandomeName
-        {
-            get { return _lblFRandomeName; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _lblFRandomeName = value; }
-        }
-
-        private NumericUpDown _numNameStart1;
-
-        internal virtual NumericUpDown numNameStart1
-        {
-            get { return _numNameStart1; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _numNameStart1 = value; }
-        }
-
-        private NumericUpDown _numNameStart2;
-
-        internal virtual NumericUpDown numNameStart2
-        {
-            get { return _numNameStart2; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _numNameStart2 = value; }
-        }
-
-        private NumericUpDown _numNameEnd2;
-
-        internal virtual NumericUpDown numNameEnd2
-        {
-            get { return _numNameEnd2; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _numNameEnd2 = value; }
-        }
-
-        private NumericUpDown _numNameEnd1;
-
-        internal virtual NumericUpDown numNameEnd1
-        {
-            get { return _numNameEnd1; }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set { _numNameEnd1 = value; }
-        }
-
-        /// <summary>
-        /// A helper used for name cleanup and for converting objective types between text and
-        /// numbers.
-        /// </summary>
-        private BMSUtils.CampLib L = new BMSUtils.CampLib();
-        /// <summary>
-        /// This is the team index chosen in cboCountry. It is used as the owner for new battalions
-        /// and when filtering objectives and checking names.
-        /// </summary>
-        private int Country;
     }
+
 }

@@ -37,8 +37,8 @@ namespace MissionCommander
         {
             btnClose.Focus();
             //resize and center form
-            Width = (int)(btnClose.Location.X + btnClose.Width + 40);
-            Height = (int)(btnClose.Location.Y + btnClose.Height + 50);
+            Width = btnClose.Location.X + btnClose.Width + 40;
+            Height = btnClose.Location.Y + btnClose.Height + 50;
             // The form is centred on the main window: new position = main window centre minus half
             // this form's size.
             Point newPos = new Point();

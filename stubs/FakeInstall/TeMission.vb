@@ -38,7 +38,7 @@ Public Module TeMission
     Private Function NewObjective(ByVal num As UInteger, ByVal ct As Integer, ByVal x As Short, ByVal y As Short, ByVal owner As Byte, ByVal nameId As Short, ByVal features As Byte) As BMSUtils.Objective
         Dim o As New BMSUtils.Objective(New Byte(1300) {}, 0, FILE_VERSION)
         o.id = Id(num)
-        o.entityType = CUShort(ct + 100)
+        o.entityType = CUShort(ct + ENTITY_TYPE_OFFSET)
         o.x = x : o.y = y
         o.owner = owner : o.first_owner = owner
         o.campId = CShort(num)
@@ -62,7 +62,7 @@ Public Module TeMission
 
     Private Sub SetUnit(ByVal u As BMSUtils.Unit, ByVal num As UInteger, ByVal ct As Integer, ByVal x As Short, ByVal y As Short, ByVal owner As Byte, ByVal nameId As Short)
         u.id = Id(num)
-        u.entityType = CUShort(ct + 100)
+        u.entityType = CUShort(ct + ENTITY_TYPE_OFFSET)
         u.x = x : u.y = y
         u.owner = owner
         u.name_id = nameId
@@ -160,7 +160,7 @@ Public Module TeMission
 
         ' The package (8009) and its flight (8010): takeoff 08:10, steerpoint 08:25, strike on the
         ' bridge 08:40, landing 09:10 (waypoint actions 1 takeoff, 17 strike, 7 land; mission 15 strike).
-        Const T0 As UInteger = 28800000UI, MIN As UInteger = 60000UI
+        Const T0 As UInteger = 28800000UI, MIN As UInteger = CampLib.CampaignMinutes
         Dim pkg As New BMSUtils.Package(New Byte(1300) {}, 0, v)
         SetUnit(pkg, 8009, CT_PACKAGE, alpha.x, alpha.y, 1, 1)
         Dim fl As New BMSUtils.Flight(New Byte(1300) {}, 0, v)
@@ -191,7 +191,7 @@ Public Module TeMission
 
         Dim campaign(0) As S.CampaignClassDataType
         With campaign(0)
-            .CurrentTime = 28800000 : .StartTime = 28800000 : .TimeLimit = 86400000
+            .CurrentTime = 28800000 : .StartTime = 28800000 : .TimeLimit = CampLib.CampaignDay
             .TE_Type = 1 : .TE_number_teams = 2 : .TE_team = 1
             .GroundRatio = 1 : .AirRatio = 1 : .AirDefenseRatio = 1 : .NavalRatio = 1
             .TheaterSizeX = 1024 : .TheaterSizeY = 1024

@@ -20,7 +20,7 @@ Public Module Units
         s.specialty = role
         s.currentStrength = 12
         s.country = sq.owner
-        s.descriptionIndex = CShort(sq.entityType - 100)
+        s.descriptionIndex = CShort(sq.entityType - ENTITY_TYPE_OFFSET)
         Return s
     End Function
 

@@ -79,7 +79,7 @@ Public Class ConvertTests
     ''' <summary>Puts one earlier unit into the mission twice: as read (UnitTable) and untranslated (prevUnitTable).</summary>
     Private Shared Sub AddUnit(Of T As BMSUtils.Unit)(ByVal frm As fclsMain, ByVal make As Func(Of T), ByVal ct As Integer, ByRef mission As T, ByRef earlier As T)
         mission = make() : earlier = make()
-        mission.entityType = CUShort(ct + 100) : earlier.entityType = CUShort(ct + 100)
+        mission.entityType = CUShort(ct + ENTITY_TYPE_OFFSET) : earlier.entityType = CUShort(ct + ENTITY_TYPE_OFFSET)
         frm.UnitTable = {mission}
         frm.prevUnitTable = {earlier}
     End Sub

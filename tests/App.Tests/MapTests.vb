@@ -117,7 +117,7 @@ Public Class MapTests
 
             Dim Airbases As New List(Of Integer)
             For i As Integer = 0 To f.ObjectiveTable.Length - 1
-                If f.classTableEntries(f.ObjectiveTable(i).entityType - 100).vuClassData.classInfo_(2) = 1 Then Airbases.Add(i)
+                If f.classTableEntries(f.ObjectiveTable(i).entityType - ENTITY_TYPE_OFFSET).vuClassData.classInfo_(2) = 1 Then Airbases.Add(i)
             Next
             Assert.NotEmpty(Airbases)
 

@@ -315,7 +315,7 @@ Public Class ObjectiveTests
 
                                                           Using frm As New fclsFed
                                                               frm.SelObjective = 1
-                                                              frm.SelObj = main.classTableEntries(Obj.entityType - 100).dataType
+                                                              frm.SelObj = main.classTableEntries(Obj.entityType - ENTITY_TYPE_OFFSET).dataType
                                                               frm.ObjectiveX = Obj.x
                                                               frm.ObjectiveY = Obj.y
                                                               ' Without the tiles, which need the game's DDS converter.

@@ -63,7 +63,7 @@ Public Class TerrainToolTests
 
     Private Shared Function NewObjective(ByVal intCampId As Short, ByVal intCt As Integer, ByVal intKm As Integer) As Objective
         Dim obj As New Objective(New Byte(1300) {}, 0, 109, 0)
-        obj.campId = intCampId : obj.entityType = CUShort(100 + intCt) : obj.x = CShort(intKm) : obj.y = CShort(intKm)
+        obj.campId = intCampId : obj.entityType = CUShort(ENTITY_TYPE_OFFSET + intCt) : obj.x = CShort(intKm) : obj.y = CShort(intKm)
         obj.simPostion.x = (intKm + 0.5F) * CampLib.FEET_PER_KM
         obj.simPostion.y = (intKm + 0.5F) * CampLib.FEET_PER_KM
         Return obj

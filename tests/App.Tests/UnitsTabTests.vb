@@ -69,7 +69,7 @@ Public Class UnitsTabTests
             Assert.Equal(2, frm.UnitTable.Length)
             Dim bat As BMSUtils.Battalion = frm.BattalionTable(nr)
             Assert.Same(bat, frm.UnitTable(frm.GetUnitNrinUnitTable(bat.id)))
-            Assert.Equal(CT_SAM + 100, CInt(bat.entityType))
+            Assert.Equal(CT_SAM + ENTITY_TYPE_OFFSET, CInt(bat.entityType))
             Assert.Equal(3, CInt(bat.owner))
             Assert.Equal(7, CInt(bat.name_id))
             Assert.Equal(4321UI, bat.aobj.num_)
@@ -99,9 +99,9 @@ Public Class UnitsTabTests
         Using frm As fclsMain = NewMain()
             Dim bri As Integer = frm.CreateBrigade(3, 2, 9, Id(0), 5, 6)
             Dim tf As Integer = frm.CreateTaskForce(4, 2, 3, 7, 8)
-            Assert.Equal(CT_BRI + 100, CInt(frm.BrigadeTable(bri).entityType))
+            Assert.Equal(CT_BRI + ENTITY_TYPE_OFFSET, CInt(frm.BrigadeTable(bri).entityType))
             Assert.Empty(frm.BrigadeTable(bri).element)
-            Assert.Equal(CT_TF + 100, CInt(frm.TaskForceTable(tf).entityType))
+            Assert.Equal(CT_TF + ENTITY_TYPE_OFFSET, CInt(frm.TaskForceTable(tf).entityType))
             Assert.Equal(tf, frm.GetTaskForceNr(frm.TaskForceTable(tf).id))
             Assert.Equal(-1, frm.GetBrigadeNr(frm.TaskForceTable(tf).id))
             Assert.Equal(2, frm.UnitTable.Length)
@@ -118,7 +118,7 @@ Public Class UnitsTabTests
             Dim sq As BMSUtils.Squadron = frm.SquadronTable(nr)
             Assert.Equal(nr, frm.GetSquadNr(sq.id))
             Assert.Same(sq, frm.UnitTable(frm.GetUnitNrinUnitTable(sq.id)))
-            Assert.Equal(CT_SAM + 100, CInt(sq.entityType))
+            Assert.Equal(CT_SAM + ENTITY_TYPE_OFFSET, CInt(sq.entityType))
             Assert.Equal(77UI, sq.airbase_id.num_)
             Assert.Equal(4, CInt(sq.squadron_patch))
             Assert.Equal(300, CInt(sq.x))
@@ -340,7 +340,7 @@ Public Class UnitsTabTests
                         Using reopened As fclsMain = OpenStandIn(dir, strFile:=copy)
                             Assert.Equal(3, reopened.SquadronTable.Length)
                             Dim sq As BMSUtils.Squadron = reopened.SquadronTable.Single(Function(s) s.id.num_ > 8010)
-                            Dim info() As Byte = reopened.classTableEntries(sq.entityType - 100).vuClassData.classInfo_
+                            Dim info() As Byte = reopened.classTableEntries(sq.entityType - ENTITY_TYPE_OFFSET).vuClassData.classInfo_
                             Assert.Equal("Squadron", BMSUtils.CampLib.TypeToString(info(0), info(1), info(2)))
                             ' Class table entry 4, the F-16C squadron (not 23, the package), at Alpha (4).
                             Assert.Equal(104, CInt(sq.entityType))

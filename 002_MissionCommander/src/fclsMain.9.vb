@@ -332,7 +332,7 @@ nextX:
 
                         ' entityType minus 100 indexes classTableEntries. Out-of-range indexes
                         ' still add to the aircraft total but never to the F16 count.
-                        dataIdx = SquadronTable(i).entityType - 100
+                        dataIdx = SquadronTable(i).entityType - ENTITY_TYPE_OFFSET
                         If dataIdx >= 0 And dataIdx < classTableEntries.Length Then
                             vehicleIdx = classTableEntries(dataIdx).dataType
 

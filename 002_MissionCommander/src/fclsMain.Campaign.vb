@@ -79,7 +79,7 @@ Partial Public Class fclsMain
     ''' </summary>
     Private Function SquadText(ByVal Nr As Integer) As String
         Dim sq As Squadron = SquadronTable(Nr)
-        Return sq.name_id & L.GetNumExt(sq.name_id) & " " & GetUnitTypeText(sq.entityType - 100) & " (" & sq.id.num_ & ")"
+        Return sq.name_id & L.GetNumExt(sq.name_id) & " " & GetUnitTypeText(sq.entityType - ENTITY_TYPE_OFFSET) & " (" & sq.id.num_ & ")"
     End Function
 
     ''' <summary>

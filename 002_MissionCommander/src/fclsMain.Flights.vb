@@ -25,7 +25,7 @@ Partial Public Class fclsMain
     ''' </summary>
     Public Function GetFlightVehName(ByVal Nr As Integer) As String
         If Nr < 0 Or Nr >= FlightTable.Length Then Return ""
-        Return GetVehName(classTableEntries(FlightTable(Nr).entityType - 100).dataType)
+        Return GetVehName(classTableEntries(FlightTable(Nr).entityType - ENTITY_TYPE_OFFSET).dataType)
     End Function
 
     ''' <summary>Index of a callsign name in CallsignTable, -1 when there is none.</summary>
@@ -74,7 +74,7 @@ Partial Public Class fclsMain
         If GetObjNr(id) <> -1 Then Return GetObjTName(id)
         Dim Nr As Integer = GetUnitNrinUnitTable(id)
         If Nr = -1 Then Return ""
-        Dim DataNr As Integer = classTableEntries(UnitTable(Nr).entityType - 100).dataType
+        Dim DataNr As Integer = classTableEntries(UnitTable(Nr).entityType - ENTITY_TYPE_OFFSET).dataType
         Return UnitTable(Nr).name_id & L.GetNumExt(UnitTable(Nr).name_id) & " " & L.FixName(New String(UnitDataEntries(DataNr).Name))
     End Function
 
@@ -85,7 +85,7 @@ Partial Public Class fclsMain
     Public Function GetSquadType(ByVal Nr As Integer) As Integer
         Dim SqNr As Integer = GetSquadNr(FlightTable(Nr).squadron)
         If SqNr = -1 Then Return -1
-        Return classTableEntries(SquadronTable(SqNr).entityType - 100).dataType
+        Return classTableEntries(SquadronTable(SqNr).entityType - ENTITY_TYPE_OFFSET).dataType
     End Function
 #End Region
 

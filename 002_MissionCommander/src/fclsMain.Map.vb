@@ -340,7 +340,7 @@ Partial Public Class fclsMain
     Private Function UnitStateShown(ByVal i As Integer) As Boolean
         Dim u As Object = UnitTable(i)
         If chbShowInactiveOnly.Checked AndAlso (u.unit_flags And 131072) = 0 Then Return False
-        With classTableEntries(UnitTable(i).entityType - 100).vuClassData
+        With classTableEntries(UnitTable(i).entityType - ENTITY_TYPE_OFFSET).vuClassData
             If .classInfo_(0) = 3 Then
                 If chbFilterUnitsMoving.Checked AndAlso (u.unit_flags And 1024) = 0 Then Return False
                 If chbBatInBrigadeOnly.Checked AndAlso .classInfo_(2) = 1 AndAlso u.parent_id.num_ <= 0 Then Return False
@@ -423,7 +423,7 @@ Partial Public Class fclsMain
         lblTotalObjShown.Text = "Total Obj Shown: " & CStr(TotalMapObjCount)
 
         For i As Integer = 0 To UnitTable.Length - 1
-            Dim Ct As Integer = UnitTable(i).entityType - 100
+            Dim Ct As Integer = UnitTable(i).entityType - ENTITY_TYPE_OFFSET
             If UnitShown(Ct) AndAlso UnitStateShown(i) Then
                 Select Case classTableEntries(Ct).vuClassData.classInfo_(0)
                     Case 4
@@ -472,7 +472,7 @@ Partial Public Class fclsMain
         If ObjNr < 0 Or ObjNr >= ObjectiveTable.Length Then Return bmp
         Dim p As Point = ObjectivePos(ObjNr)
         Dim Owner As Integer = GetObjCurrentOwner(ObjectiveTable(ObjNr).id)
-        Dim Ct As Integer = ObjectiveTable(ObjNr).entityType - 100
+        Dim Ct As Integer = ObjectiveTable(ObjNr).entityType - ENTITY_TYPE_OFFSET
         Dim ObjType As Integer = 0
         If Ct >= 0 And Ct < classTableEntries.Length Then ObjType = classTableEntries(Ct).vuClassData.classInfo_(2)
 
@@ -515,7 +515,7 @@ Partial Public Class fclsMain
     ''' </summary>
     Public Function DrawSeaUnits(ByVal bmp As Bitmap, ByVal UnitNr As Integer, ByVal Names As Boolean, ByVal Selected As Boolean) As Bitmap
         If UnitNr < 0 Or UnitNr >= UnitTable.Length Then Return bmp
-        Dim Ct As Integer = UnitTable(UnitNr).entityType - 100
+        Dim Ct As Integer = UnitTable(UnitNr).entityType - ENTITY_TYPE_OFFSET
         Dim IconIndex As Integer = 0
         If Ct >= 0 And Ct < classTableEntries.Length Then IconIndex = UnitDataEntries(classTableEntries(Ct).dataType).IconIndex
         Dim strName As String = ""
@@ -550,7 +550,7 @@ Partial Public Class fclsMain
     Public Function DrawGndUnitsLoc(ByVal bmp As Bitmap, ByVal UnitNr As Integer, ByVal X As Integer, ByVal Y As Integer, ByVal Names As Boolean, ByVal Selected As Boolean) As Bitmap
         If UnitNr < 0 Or UnitNr >= UnitTable.Length Then Return bmp
         Dim p As Point = MapPos(X, Y)
-        Dim Ct As Integer = UnitTable(UnitNr).entityType - 100
+        Dim Ct As Integer = UnitTable(UnitNr).entityType - ENTITY_TYPE_OFFSET
         Using g As Graphics = Graphics.FromImage(bmp)
             g.FillRectangle(OwnerBrush(UnitTable(UnitNr).owner), p.X - 6, p.Y - 4, 12, 8)
             g.DrawRectangle(Pens.Black, p.X - 6, p.Y - 4, 12, 8)
@@ -675,7 +675,7 @@ Partial Public Class fclsMain
             SelObj = -1
         Else
             selObjective = Found(0)
-            Dim Ct As Integer = ObjectiveTable(selObjective).entityType - 100
+            Dim Ct As Integer = ObjectiveTable(selObjective).entityType - ENTITY_TYPE_OFFSET
             If Ct >= 0 And Ct < classTableEntries.Length Then SelObj = classTableEntries(Ct).dataType
             lblInfo0.Text = GetObjName(ObjectiveTable(selObjective).id)
             lblInfo0.Visible = True
@@ -819,7 +819,7 @@ Partial Public Class fclsMain
             SelectList.Add(New KeyValuePair(Of String, Integer)("O", i))
         Next
         For Each i As Integer In UnitsAt(MapClick, ClickRadius())
-            Dim Ct As Integer = UnitTable(i).entityType - 100
+            Dim Ct As Integer = UnitTable(i).entityType - ENTITY_TYPE_OFFSET
             Dim strName As String = CStr(UnitTable(i).name_id)
             If Ct >= 0 And Ct < classTableEntries.Length Then strName = L.FixName(CStr(UnitDataEntries(classTableEntries(Ct).dataType).Name)) & " " & strName
             lsbSelect.Items.Add(strName)

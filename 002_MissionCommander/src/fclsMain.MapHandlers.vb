@@ -414,7 +414,7 @@ Partial Public Class fclsMain
         End If
         Dim Count As Integer = 0
         For i As Integer = 0 To ObjectiveTable.Length - 1
-            Dim Ct As Integer = ObjectiveTable(i).entityType - 100
+            Dim Ct As Integer = ObjectiveTable(i).entityType - ENTITY_TYPE_OFFSET
             If Ct < 0 Or Ct >= classTableEntries.Length Then Continue For
             If classTableEntries(Ct).vuClassData.classInfo_(2) <> 1 Or IsCarrierObjective(i) Then Continue For
             Dim strName As String = GetObjName(ObjectiveTable(i).id)

@@ -410,7 +410,7 @@ Partial Public Class fclsMain
     Private Sub ReadUnits(ByVal uData As Byte(), ByVal unitCount As Integer, ByVal Mission As MissionArchive)
         Dim Pos As Integer = 0
         For i As Integer = 0 To unitCount - 1
-            Dim ct As Integer = BitConverter.ToUInt16(uData, Pos) - 100
+            Dim ct As Integer = BitConverter.ToUInt16(uData, Pos) - ENTITY_TYPE_OFFSET
             Dim Domain As Byte = classTableEntries(ct).vuClassData.classInfo_(0)
             Dim UType As Byte = classTableEntries(ct).vuClassData.classInfo_(2)
             Dim ThisUnit As Unit
@@ -464,7 +464,7 @@ Partial Public Class fclsMain
     Public Function GetObjCt(ByVal id As BMSUtils.F4Structs.VU_ID) As Integer
         Dim nr As Integer = GetObjNr(id)
         If nr = -1 Then Return -1
-        Return ObjectiveTable(nr).entityType - 100
+        Return ObjectiveTable(nr).entityType - ENTITY_TYPE_OFFSET
     End Function
 
     ''' <summary>
@@ -515,7 +515,7 @@ Partial Public Class fclsMain
     ''' </summary>
     Public Function IsCarrierObjective(ByVal objNr As Integer) As Boolean
         If objNr < 0 OrElse objNr >= ObjectiveTable.Length Then Return False
-        Dim ObjType As Integer = ObjectiveTable(objNr).entityType - 100
+        Dim ObjType As Integer = ObjectiveTable(objNr).entityType - ENTITY_TYPE_OFFSET
         For i As Integer = 0 To VehicleDataEntries.Length - 1
             Dim ct As Integer = VehicleDataEntries(i).Index
             If ct >= 0 AndAlso ct < classTableEntries.Length Then
@@ -533,7 +533,7 @@ Partial Public Class fclsMain
         If GetObjNr(id) <> -1 Then Return GetObjName(id)
         For i As Integer = 0 To TaskForceTable.Length - 1
             If TaskForceTable(i) IsNot Nothing AndAlso TaskForceTable(i).id.num_ = id.num_ Then
-                Dim dt As Integer = classTableEntries(TaskForceTable(i).entityType - 100).dataType
+                Dim dt As Integer = classTableEntries(TaskForceTable(i).entityType - ENTITY_TYPE_OFFSET).dataType
                 Return TaskForceTable(i).name_id & L.GetNumExt(TaskForceTable(i).name_id) & " " & L.FixName(UnitDataEntries(dt).Name)
             End If
         Next

@@ -466,7 +466,7 @@ Partial Public Class fclsMain
         Dim Rwys As Runway() = New Runway() {}
         Dim ObjectiveNr As Integer = GetObjNrByCampId(CampId)
         If ObjectiveNr = -1 Then Return Rwys
-        Dim etype As Integer = ObjectiveTable(ObjectiveNr).entityType - 100
+        Dim etype As Integer = ObjectiveTable(ObjectiveNr).entityType - ENTITY_TYPE_OFFSET
         If etype <= 0 Or etype >= classTableEntries.Length Then Return Rwys
         Dim classnr As Integer = classTableEntries(etype).vuClassData.classInfo_(2)
         If classnr <> 1 And classnr <> 2 Then Return Rwys

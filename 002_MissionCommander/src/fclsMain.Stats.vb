@@ -122,7 +122,7 @@ Partial Public Class fclsMain
 
     ''' <summary>Sub type of a unit's class table entry, -1 when its entity type lies outside the table.</summary>
     Private Function UnitSubType(ByVal U As Unit) As Integer
-        Dim ct As Integer = U.entityType - 100
+        Dim ct As Integer = U.entityType - ENTITY_TYPE_OFFSET
         If ct < 0 Or ct >= classTableEntries.Length Then Return -1
         Return classTableEntries(ct).vuClassData.classInfo_(3)
     End Function
@@ -134,7 +134,7 @@ Partial Public Class fclsMain
     ''' </summary>
     Private Sub AddStatVehicles(ByVal U As Unit, ByVal Row As Integer(), ByVal TotalCol As Integer, ByVal ColumnOf As Func(Of Integer, Integer),
                                 ByVal VehTypes As SortedDictionary(Of Integer, Integer()))
-        Dim DataNr As Integer = GetUnitNr(U.entityType - 100)
+        Dim DataNr As Integer = GetUnitNr(U.entityType - ENTITY_TYPE_OFFSET)
         If DataNr < 0 Or DataNr >= UnitDataEntries.Length Then Exit Sub
         Dim Team As Integer = GetTeamNr(U.owner)
         For slot As Integer = 0 To UnitDataEntries(DataNr).VehicleType.Length - 1

@@ -98,7 +98,7 @@ Partial Public Class fclsMain
             m_MsaFeatures = FeatureEntryDataTable
             If FeatureEntryDataTable IsNot Nothing Then
                 For Each obj As Objective In ObjectiveTable
-                    Dim objData As F4Structs.ObjClassDataType = ObjectDataEntries(classTableEntries(obj.entityType - 100).dataType)
+                    Dim objData As F4Structs.ObjClassDataType = ObjectDataEntries(classTableEntries(obj.entityType - ENTITY_TYPE_OFFSET).dataType)
                     For i As Integer = objData.FirstFeature To objData.FirstFeature + objData.Features - 1
                         If i < 0 Or i >= FeatureEntryDataTable.Length Then Continue For
                         Dim fe As F4Structs.FeatureEntry = FeatureEntryDataTable(i)

@@ -283,9 +283,9 @@ Partial Public Class fclsMain
     ''' taskforce whose first vehicle's HighAlt + 100 is that objective type, "" when none.
     ''' </summary>
     Public Function GetCarrierName(ByVal ClassNr As Integer) As String
-        Dim Nr As Integer = GetCarrierTfNr(ClassNr + 100)
+        Dim Nr As Integer = GetCarrierTfNr(ClassNr + ENTITY_TYPE_OFFSET)
         If Nr = -1 Then Return ""
-        Dim DataNr As Integer = GetUnitNr(TaskForceTable(Nr).entityType - 100)
+        Dim DataNr As Integer = GetUnitNr(TaskForceTable(Nr).entityType - ENTITY_TYPE_OFFSET)
         Return TaskForceTable(Nr).name_id & L.GetNumExt(TaskForceTable(Nr).name_id) & " " & L.FixName(New String(UnitDataEntries(DataNr).Name))
     End Function
 
@@ -300,12 +300,12 @@ Partial Public Class fclsMain
     ''' <summary>Taskforce whose first vehicle's HighAlt + 100 equals the objective entity type.</summary>
     Private Function GetCarrierTfNr(ByVal ObjEntityType As Integer) As Integer
         For i As Integer = 0 To TaskForceTable.Length - 1
-            Dim DataNr As Integer = GetUnitNr(TaskForceTable(i).entityType - 100)
+            Dim DataNr As Integer = GetUnitNr(TaskForceTable(i).entityType - ENTITY_TYPE_OFFSET)
             If DataNr >= 0 And DataNr < UnitDataEntries.Length Then
                 Dim VehCt As Integer = UnitDataEntries(DataNr).VehicleType(0)
                 If VehCt >= 0 And VehCt < classTableEntries.Length Then
                     Dim VehNr As Integer = classTableEntries(VehCt).dataType
-                    If VehNr >= 0 And VehNr < VehicleDataEntries.Length AndAlso VehicleDataEntries(VehNr).HighAlt + 100 = ObjEntityType Then Return i
+                    If VehNr >= 0 And VehNr < VehicleDataEntries.Length AndAlso VehicleDataEntries(VehNr).HighAlt + ENTITY_TYPE_OFFSET = ObjEntityType Then Return i
                 End If
             End If
         Next
@@ -345,7 +345,7 @@ Partial Public Class fclsMain
         If SqNr <> -1 Then
             CampaignTable(0).SquadInfo(Nr).nameId = SquadronTable(SqNr).name_id
             CampaignTable(0).SquadInfo(Nr).country = SquadronTable(SqNr).owner
-            CampaignTable(0).SquadInfo(Nr).descriptionIndex = CShort(SquadronTable(SqNr).entityType - 100)
+            CampaignTable(0).SquadInfo(Nr).descriptionIndex = CShort(SquadronTable(SqNr).entityType - ENTITY_TYPE_OFFSET)
         End If
         Dim ObjNr As Integer = GetObjNr(AirbaseId)
         If ObjNr <> -1 Then
@@ -420,7 +420,7 @@ Partial Public Class fclsMain
         Dim blnAd As Boolean = UnitIsSamOrAaa(ClassNr) > 0
         Dim Used(-1) As Integer
         For i As Integer = 0 To BattalionTable.Length - 1
-            If BattalionTable(i).owner = Owner AndAlso (UnitIsSamOrAaa(BattalionTable(i).entityType - 100) > 0) = blnAd Then AddTo(Used, BattalionTable(i).name_id)
+            If BattalionTable(i).owner = Owner AndAlso (UnitIsSamOrAaa(BattalionTable(i).entityType - ENTITY_TYPE_OFFSET) > 0) = blnAd Then AddTo(Used, BattalionTable(i).name_id)
         Next
         Return FirstFree(Used, 1)
     End Function
@@ -487,7 +487,7 @@ Partial Public Class fclsMain
         Dim Bat As New Battalion(bytes, 0, intFileVer)
         Bat.id = GetFreeUnitId()
         Bat.campId = GetFreeCampId()
-        Bat.entityType = CUShort(UnitType + 100)
+        Bat.entityType = CUShort(UnitType + ENTITY_TYPE_OFFSET)
         Bat.owner = CByte(Country)
         Bat.name_id = NameId
         Bat.x = CShort(X)
@@ -510,7 +510,7 @@ Partial Public Class fclsMain
         Dim Bri As New Brigade(bytes, 0, intFileVer)
         Bri.id = GetFreeUnitId()
         Bri.campId = GetFreeCampId()
-        Bri.entityType = CUShort(UnitDataEntries(UnitType).Index + 100)
+        Bri.entityType = CUShort(UnitDataEntries(UnitType).Index + ENTITY_TYPE_OFFSET)
         Bri.owner = CByte(Country)
         Bri.name_id = NameId
         Bri.x = CShort(X)
@@ -534,7 +534,7 @@ Partial Public Class fclsMain
         Dim Sq As New Squadron(bytes, 0, intFileVer, False)
         Sq.id = GetFreeUnitId()
         Sq.campId = GetFreeCampId()
-        Sq.entityType = CUShort(UnitDataEntries(UnitType).Index + 100)
+        Sq.entityType = CUShort(UnitDataEntries(UnitType).Index + ENTITY_TYPE_OFFSET)
         Sq.owner = CByte(Country)
         Sq.name_id = NameId
         Sq.squadron_patch = PatchNr
@@ -559,7 +559,7 @@ Partial Public Class fclsMain
         Dim Tf As New TaskForce(bytes, 0, intFileVer)
         Tf.id = GetFreeUnitId()
         Tf.campId = GetFreeCampId()
-        Tf.entityType = CUShort(UnitDataEntries(UnitType).Index + 100)
+        Tf.entityType = CUShort(UnitDataEntries(UnitType).Index + ENTITY_TYPE_OFFSET)
         Tf.owner = CByte(Country)
         Tf.name_id = NameId
         Tf.x = CShort(X)

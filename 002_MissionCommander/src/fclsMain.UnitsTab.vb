@@ -121,7 +121,7 @@ Partial Public Class fclsMain
 
     ''' <summary>Type name of a unit: the name of its unit class, "" outside the tables.</summary>
     Private Function GetUnitTypeName(ByVal U As Unit) As String
-        Dim DataNr As Integer = GetUnitNr(U.entityType - 100)
+        Dim DataNr As Integer = GetUnitNr(U.entityType - ENTITY_TYPE_OFFSET)
         If DataNr < 0 Or DataNr >= UnitDataEntries.Length Then Return ""
         Return L.FixName(New String(UnitDataEntries(DataNr).Name))
     End Function

@@ -64,7 +64,7 @@ Partial Public Class fclsMain
                 'get the type
                 ci = GetObjCt(ObjectiveTable(idx).id)
                 ' ci is range-checked before it indexes classTableEntries.
-                If ci >= 0 And ci < Me.classTableEntries.Length Then ct = Me.classTableEntries(ci).vuClassData.classInfo_(2)
+                If ci >= 0 And ci < Me.classTableEntries.Length Then ct = Me.classTableEntries(ci).vuClassData.classInfo_(VU_TYPE)
             Else
                 ct = 0
             End If

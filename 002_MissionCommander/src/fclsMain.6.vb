@@ -55,10 +55,10 @@ Partial Public Class fclsMain
 
             ' Air defence entries match the same first three bytes as the ground combat filters
             ' below, plus byte 3 equal to 1.
-            If Me.classTableEntries(ct).vuClassData.classInfo_(0) = CByte(3) AndAlso _
-                    Me.classTableEntries(ct).vuClassData.classInfo_(1) = CByte(6) AndAlso _
-                    Me.classTableEntries(ct).vuClassData.classInfo_(2) = CByte(1) AndAlso _
-                    Me.classTableEntries(ct).vuClassData.classInfo_(3) = CByte(1) Then
+            If Me.classTableEntries(ct).vuClassData.classInfo_(VU_DOMAIN) = CByte(3) AndAlso _
+                    Me.classTableEntries(ct).vuClassData.classInfo_(VU_CLASS) = CByte(6) AndAlso _
+                    Me.classTableEntries(ct).vuClassData.classInfo_(VU_TYPE) = CByte(1) AndAlso _
+                    Me.classTableEntries(ct).vuClassData.classInfo_(VU_STYPE) = CByte(1) Then
 
                 ' Only results 1 (SAM) and 2 (AAA) add an item. Any other value, including 0, is
                 ' skipped.
@@ -149,14 +149,14 @@ Partial Public Class fclsMain
         For ct = 0 To Me.classTableEntries.Length - 1
 
             ' Classtype for GROUND COMBAT vehs is 3600 0x0E10
-            If Me.classTableEntries(ct).vuClassData.classInfo_(0) = CByte(3) AndAlso _
-                    Me.classTableEntries(ct).vuClassData.classInfo_(1) = CByte(6) AndAlso _
-                    Me.classTableEntries(ct).vuClassData.classInfo_(2) = CByte(1) Then
+            If Me.classTableEntries(ct).vuClassData.classInfo_(VU_DOMAIN) = CByte(3) AndAlso _
+                    Me.classTableEntries(ct).vuClassData.classInfo_(VU_CLASS) = CByte(6) AndAlso _
+                    Me.classTableEntries(ct).vuClassData.classInfo_(VU_TYPE) = CByte(1) Then
 
                 ' Byte 3 picks the list. Value 1 belongs to the air defence lists and 5 and 13 to
                 ' the support lists, so they have no branch here. Any other unlisted value is
                 ' dropped.
-                If Me.classTableEntries(ct).vuClassData.classInfo_(3) = 2 Then
+                If Me.classTableEntries(ct).vuClassData.classInfo_(VU_STYPE) = 2 Then
 
                     dataPtr = Me.classTableEntries(ct).dataType
                     ausType = GetVehName(dataPtr)
@@ -165,7 +165,7 @@ Partial Public Class fclsMain
                         Me.cboAirmobileType.Items.Add(ausType & " " & sName & " (CT:" & CStr(ct) & ")")
                     End If
 
-                ElseIf Me.classTableEntries(ct).vuClassData.classInfo_(3) = 3 Then
+                ElseIf Me.classTableEntries(ct).vuClassData.classInfo_(VU_STYPE) = 3 Then
 
                     dataPtr = Me.classTableEntries(ct).dataType
                     ausType = GetVehName(dataPtr)
@@ -174,7 +174,7 @@ Partial Public Class fclsMain
                         Me.cboArmoredType.Items.Add(ausType & " " & sName & " (CT:" & CStr(ct) & ")")
                     End If
 
-                ElseIf Me.classTableEntries(ct).vuClassData.classInfo_(3) = 4 Then
+                ElseIf Me.classTableEntries(ct).vuClassData.classInfo_(VU_STYPE) = 4 Then
 
                     dataPtr = Me.classTableEntries(ct).dataType
                     ausType = GetVehName(dataPtr)
@@ -183,7 +183,7 @@ Partial Public Class fclsMain
                         Me.cboArmoredCavType.Items.Add(ausType & " " & sName & " (CT:" & CStr(ct) & ")")
                     End If
 
-                ElseIf Me.classTableEntries(ct).vuClassData.classInfo_(3) = 6 Then
+                ElseIf Me.classTableEntries(ct).vuClassData.classInfo_(VU_STYPE) = 6 Then
 
                     dataPtr = Me.classTableEntries(ct).dataType
                     ausType = GetVehName(dataPtr)
@@ -192,7 +192,7 @@ Partial Public Class fclsMain
                         Me.cboHqType.Items.Add(ausType & " " & sName & " (CT:" & CStr(ct) & ")")
                     End If
 
-                ElseIf Me.classTableEntries(ct).vuClassData.classInfo_(3) = 7 Then
+                ElseIf Me.classTableEntries(ct).vuClassData.classInfo_(VU_STYPE) = 7 Then
 
                     dataPtr = Me.classTableEntries(ct).dataType
                     ausType = GetVehName(dataPtr)
@@ -201,7 +201,7 @@ Partial Public Class fclsMain
                         Me.cboInfantryType.Items.Add(ausType & " " & sName & " (CT:" & CStr(ct) & ")")
                     End If
 
-                ElseIf Me.classTableEntries(ct).vuClassData.classInfo_(3) = 8 Then
+                ElseIf Me.classTableEntries(ct).vuClassData.classInfo_(VU_STYPE) = 8 Then
 
                     dataPtr = Me.classTableEntries(ct).dataType
                     ausType = GetVehName(dataPtr)
@@ -210,7 +210,7 @@ Partial Public Class fclsMain
                         Me.cboMarineType.Items.Add(ausType & " " & sName & " (CT:" & CStr(ct) & ")")
                     End If
 
-                ElseIf Me.classTableEntries(ct).vuClassData.classInfo_(3) = 9 Then
+                ElseIf Me.classTableEntries(ct).vuClassData.classInfo_(VU_STYPE) = 9 Then
 
                     dataPtr = Me.classTableEntries(ct).dataType
                     ausType = GetVehName(dataPtr)
@@ -219,7 +219,7 @@ Partial Public Class fclsMain
                         Me.cboMechType.Items.Add(ausType & " " & sName & " (CT:" & CStr(ct) & ")")
                     End If
 
-                ElseIf Me.classTableEntries(ct).vuClassData.classInfo_(3) = 10 Then
+                ElseIf Me.classTableEntries(ct).vuClassData.classInfo_(VU_STYPE) = 10 Then
 
                     dataPtr = Me.classTableEntries(ct).dataType
                     ausType = GetVehName(dataPtr)
@@ -228,7 +228,7 @@ Partial Public Class fclsMain
                         Me.cboMlrsType.Items.Add(ausType & " " & sName & " (CT:" & CStr(ct) & ")")
                     End If
 
-                ElseIf Me.classTableEntries(ct).vuClassData.classInfo_(3) = 11 Then
+                ElseIf Me.classTableEntries(ct).vuClassData.classInfo_(VU_STYPE) = 11 Then
 
                     dataPtr = Me.classTableEntries(ct).dataType
                     ausType = GetVehName(dataPtr)
@@ -237,7 +237,7 @@ Partial Public Class fclsMain
                         Me.cboSpArtType.Items.Add(ausType & " " & sName & " (CT:" & CStr(ct) & ")")
                     End If
 
-                ElseIf Me.classTableEntries(ct).vuClassData.classInfo_(3) = 12 Then
+                ElseIf Me.classTableEntries(ct).vuClassData.classInfo_(VU_STYPE) = 12 Then
 
                     dataPtr = Me.classTableEntries(ct).dataType
                     ausType = GetVehName(dataPtr)
@@ -246,7 +246,7 @@ Partial Public Class fclsMain
                         Me.cboMissileType.Items.Add(ausType & " " & sName & " (CT:" & CStr(ct) & ")")
                     End If
 
-                ElseIf Me.classTableEntries(ct).vuClassData.classInfo_(3) = 14 Then
+                ElseIf Me.classTableEntries(ct).vuClassData.classInfo_(VU_STYPE) = 14 Then
 
                     dataPtr = Me.classTableEntries(ct).dataType
                     ausType = GetVehName(dataPtr)
@@ -323,11 +323,11 @@ Partial Public Class fclsMain
         For ct = 0 To Me.classTableEntries.Length - 1
 
             ' Classtype for GROUND COMBAT vehs is 3600 0x0E10
-            If Me.classTableEntries(ct).vuClassData.classInfo_(0) = CByte(3) AndAlso _
-                    Me.classTableEntries(ct).vuClassData.classInfo_(1) = CByte(6) AndAlso _
-                    Me.classTableEntries(ct).vuClassData.classInfo_(2) = CByte(1) Then
+            If Me.classTableEntries(ct).vuClassData.classInfo_(VU_DOMAIN) = CByte(3) AndAlso _
+                    Me.classTableEntries(ct).vuClassData.classInfo_(VU_CLASS) = CByte(6) AndAlso _
+                    Me.classTableEntries(ct).vuClassData.classInfo_(VU_TYPE) = CByte(1) Then
 
-                If Me.classTableEntries(ct).vuClassData.classInfo_(3) = 5 Then
+                If Me.classTableEntries(ct).vuClassData.classInfo_(VU_STYPE) = 5 Then
 
                     dataPtr = Me.classTableEntries(ct).dataType
                     ausType = GetVehName(dataPtr)
@@ -336,7 +336,7 @@ Partial Public Class fclsMain
                         Me.cboEngineerType.Items.Add(ausType & " " & sName & " (CT:" & CStr(ct) & ")")
                     End If
 
-                ElseIf Me.classTableEntries(ct).vuClassData.classInfo_(3) = 13 Then
+                ElseIf Me.classTableEntries(ct).vuClassData.classInfo_(VU_STYPE) = 13 Then
 
                     dataPtr = Me.classTableEntries(ct).dataType
                     ausType = GetVehName(dataPtr)

@@ -119,7 +119,7 @@ Partial Public Class fclsMain
         If Nr <> -1 Then t = Sets(Nr)
         Dim Ct As Integer = CamoAircraftCt(t.SubType, t.Specific)
         Using frm As New fclsAddCamo With {.blnMode = (Nr = -1), .Country = t.team, .Sq = t.sq, .Tex = t.tex,
-                                           .Type = If(Ct = -1, -1, classTableEntries(Ct).vuClassData.classInfo_(2)), .SType = t.SubType, .Sp = t.Specific}
+                                           .Type = If(Ct = -1, -1, classTableEntries(Ct).vuClassData.classInfo_(VU_TYPE)), .SType = t.SubType, .Sp = t.Specific}
             If frm.ShowDialog() <> DialogResult.OK Then Exit Sub
             t.team = frm.Country : t.sq = frm.Sq : t.tex = frm.Tex : t.SubType = frm.SType : t.Specific = frm.Sp
         End Using

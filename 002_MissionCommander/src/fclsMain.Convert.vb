@@ -378,7 +378,7 @@ Partial Public Class fclsMain
     Private Function AirUnitCt(ByVal strVeh As String, ByVal intType As Integer) As Integer
         For Each u As F4Structs.UnitClassDataType In UnitDataEntries
             Dim c As F4Structs.VuEntityType = classTableEntries(u.Index).vuClassData
-            If c.classInfo_(0) = 2 AndAlso c.classInfo_(2) = intType AndAlso
+            If c.classInfo_(VU_DOMAIN) = 2 AndAlso c.classInfo_(VU_TYPE) = intType AndAlso
                CampLib.FixName(New String(VehicleDataEntries(classTableEntries(u.VehicleType(0)).dataType).Name)) = strVeh Then
                 Return u.Index
             End If
@@ -393,7 +393,7 @@ Partial Public Class fclsMain
     Private Function UnitCtByName(ByVal strName As String, ByVal intDomain As Integer, ByVal intType As Integer) As Integer
         For Each u As F4Structs.UnitClassDataType In UnitDataEntries
             Dim c As F4Structs.VuEntityType = classTableEntries(u.Index).vuClassData
-            If c.classInfo_(0) = intDomain AndAlso c.classInfo_(1) = 6 AndAlso (intType = 0 Or c.classInfo_(2) = intType) AndAlso
+            If c.classInfo_(VU_DOMAIN) = intDomain AndAlso c.classInfo_(VU_CLASS) = 6 AndAlso (intType = 0 Or c.classInfo_(VU_TYPE) = intType) AndAlso
                CampLib.FixName(New String(u.Name)) = strName Then
                 Return u.Index
             End If
@@ -449,8 +449,8 @@ Partial Public Class fclsMain
         For i As Integer = 0 To UnitTable.Length - 1
             NewType(i) = -1
             Dim ct As Integer = prevUnitTable(i).entityType - ENTITY_TYPE_OFFSET
-            Dim intType As Integer = prevClassTableEntries(ct).vuClassData.classInfo_(2)
-            If prevClassTableEntries(ct).vuClassData.classInfo_(0) <> 2 Then Continue For
+            Dim intType As Integer = prevClassTableEntries(ct).vuClassData.classInfo_(VU_TYPE)
+            If prevClassTableEntries(ct).vuClassData.classInfo_(VU_DOMAIN) <> 2 Then Continue For
             If intType = 2 Then NewType(i) = UnitCtByName(PrevUnitName(ct), 2, 2) : Continue For
             Dim strPrev As String = PrevUnitVehName(ct)
             Dim strNew As String = FindConv(arrAcConv, strPrev)
@@ -666,7 +666,7 @@ Partial Public Class fclsMain
             If NewType(i) = -1 Then
                 For Each o As F4Structs.ObjClassDataType In ObjectDataEntries
                     If CampLib.FixName(New String(o.Name)) = strPrev AndAlso
-                       classTableEntries(o.Index).vuClassData.classInfo_(2) = prevClassTableEntries(ct).vuClassData.classInfo_(2) Then
+                       classTableEntries(o.Index).vuClassData.classInfo_(VU_TYPE) = prevClassTableEntries(ct).vuClassData.classInfo_(VU_TYPE) Then
                         NewType(i) = o.Index
                         Exit For
                     End If

@@ -249,16 +249,16 @@ Partial Public Class fclsMain
     Public Function UnitShown(ByVal Ct As Integer) As Boolean
         If Ct < 0 Or Ct >= classTableEntries.Length Then Return False
         With classTableEntries(Ct).vuClassData
-        If .classInfo_(1) <> 6 Then Return False
+        If .classInfo_(VU_CLASS) <> 6 Then Return False
 
-        Select Case .classInfo_(0)
+        Select Case .classInfo_(VU_DOMAIN)
             Case 2 ' air: squadrons (type 3), flights and packages, each also by its role
-                If .classInfo_(2) = 3 Then Return chbSquadrons.Checked And AirRoleShown(Ct)
+                If .classInfo_(VU_TYPE) = 3 Then Return chbSquadrons.Checked And AirRoleShown(Ct)
                 Return chbFlights.Checked And AirRoleShown(Ct)
             Case 3 ' land: brigades (type 2) and battalions (type 1)
-                If .classInfo_(2) = 2 Then Return chbBrigade.Checked
+                If .classInfo_(VU_TYPE) = 2 Then Return chbBrigade.Checked
                 If Not chbBattalion.Checked Then Return False
-                Select Case .classInfo_(3)
+                Select Case .classInfo_(VU_STYPE)
                     Case 1
                         If UnitIsSamOrAaa(Ct) = 1 Then Return chbLandSam.Checked And TypeMatch(FilterSamCt, Ct)
                         Return chbLandAAA.Checked And TypeMatch(FilterAaaCt, Ct)
@@ -303,7 +303,7 @@ Partial Public Class fclsMain
         Dim Ucd As BMSUtils.F4Structs.UnitClassDataType = UnitDataEntries(classTableEntries(Ct).dataType)
         Dim blnAttack As Boolean = Array.IndexOf(New Integer() {3, 4, 6, 10, 12}, CInt(Ucd.Role)) >= 0
         Dim Veh As Integer = Ucd.VehicleType(0)
-        If Veh > 0 And Veh < classTableEntries.Length AndAlso classTableEntries(Veh).vuClassData.classInfo_(2) = 5 Then
+        If Veh > 0 And Veh < classTableEntries.Length AndAlso classTableEntries(Veh).vuClassData.classInfo_(VU_TYPE) = 5 Then
             Return If(blnAttack, chbAttackHeli.Checked, chbHeli.Checked)
         End If
         If blnAttack Then Return chbAttack.Checked
@@ -341,9 +341,9 @@ Partial Public Class fclsMain
         Dim u As Object = UnitTable(i)
         If chbShowInactiveOnly.Checked AndAlso (u.unit_flags And 131072) = 0 Then Return False
         With classTableEntries(UnitTable(i).entityType - ENTITY_TYPE_OFFSET).vuClassData
-            If .classInfo_(0) = 3 Then
+            If .classInfo_(VU_DOMAIN) = 3 Then
                 If chbFilterUnitsMoving.Checked AndAlso (u.unit_flags And 1024) = 0 Then Return False
-                If chbBatInBrigadeOnly.Checked AndAlso .classInfo_(2) = 1 AndAlso u.parent_id.num_ <= 0 Then Return False
+                If chbBatInBrigadeOnly.Checked AndAlso .classInfo_(VU_TYPE) = 1 AndAlso u.parent_id.num_ <= 0 Then Return False
             End If
         End With
         Return True
@@ -425,7 +425,7 @@ Partial Public Class fclsMain
         For i As Integer = 0 To UnitTable.Length - 1
             Dim Ct As Integer = UnitTable(i).entityType - ENTITY_TYPE_OFFSET
             If UnitShown(Ct) AndAlso UnitStateShown(i) Then
-                Select Case classTableEntries(Ct).vuClassData.classInfo_(0)
+                Select Case classTableEntries(Ct).vuClassData.classInfo_(VU_DOMAIN)
                     Case 4
                         bmp = DrawSeaUnits(bmp, i, blnNames, False)
                     Case 3
@@ -474,7 +474,7 @@ Partial Public Class fclsMain
         Dim Owner As Integer = GetObjCurrentOwner(ObjectiveTable(ObjNr).id)
         Dim Ct As Integer = ObjectiveTable(ObjNr).entityType - ENTITY_TYPE_OFFSET
         Dim ObjType As Integer = 0
-        If Ct >= 0 And Ct < classTableEntries.Length Then ObjType = classTableEntries(Ct).vuClassData.classInfo_(2)
+        If Ct >= 0 And Ct < classTableEntries.Length Then ObjType = classTableEntries(Ct).vuClassData.classInfo_(VU_TYPE)
 
         Using g As Graphics = Graphics.FromImage(bmp)
             If ObjType = 1 Or ObjType = 2 Then
@@ -554,7 +554,7 @@ Partial Public Class fclsMain
         Using g As Graphics = Graphics.FromImage(bmp)
             g.FillRectangle(OwnerBrush(UnitTable(UnitNr).owner), p.X - 6, p.Y - 4, 12, 8)
             g.DrawRectangle(Pens.Black, p.X - 6, p.Y - 4, 12, 8)
-            If Ct >= 0 And Ct < classTableEntries.Length AndAlso classTableEntries(Ct).vuClassData.classInfo_(2) = 2 Then
+            If Ct >= 0 And Ct < classTableEntries.Length AndAlso classTableEntries(Ct).vuClassData.classInfo_(VU_TYPE) = 2 Then
                 g.DrawLine(Pens.Black, p.X - 6, p.Y - 4, p.X + 6, p.Y + 4)
                 g.DrawLine(Pens.Black, p.X - 6, p.Y + 4, p.X + 6, p.Y - 4)
             End If

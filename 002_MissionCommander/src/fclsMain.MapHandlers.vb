@@ -416,7 +416,7 @@ Partial Public Class fclsMain
         For i As Integer = 0 To ObjectiveTable.Length - 1
             Dim Ct As Integer = ObjectiveTable(i).entityType - ENTITY_TYPE_OFFSET
             If Ct < 0 Or Ct >= classTableEntries.Length Then Continue For
-            If classTableEntries(Ct).vuClassData.classInfo_(2) <> 1 Or IsCarrierObjective(i) Then Continue For
+            If classTableEntries(Ct).vuClassData.classInfo_(VU_TYPE) <> 1 Or IsCarrierObjective(i) Then Continue For
             Dim strName As String = GetObjName(ObjectiveTable(i).id)
             Dim bmp As Bitmap = CreateAptChart(ObjectiveTable(i).x, ObjectiveTable(i).y, strName)
             SavePicture(bmp, ChartFileName(strName), Imaging.ImageFormat.Png)

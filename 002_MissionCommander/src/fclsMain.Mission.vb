@@ -411,8 +411,8 @@ Partial Public Class fclsMain
         Dim Pos As Integer = 0
         For i As Integer = 0 To unitCount - 1
             Dim ct As Integer = BitConverter.ToUInt16(uData, Pos) - ENTITY_TYPE_OFFSET
-            Dim Domain As Byte = classTableEntries(ct).vuClassData.classInfo_(0)
-            Dim UType As Byte = classTableEntries(ct).vuClassData.classInfo_(2)
+            Dim Domain As Byte = classTableEntries(ct).vuClassData.classInfo_(VU_DOMAIN)
+            Dim UType As Byte = classTableEntries(ct).vuClassData.classInfo_(VU_TYPE)
             Dim ThisUnit As Unit
             If Domain = 2 AndAlso UType = 3 Then
                 Dim Sq As New Squadron(uData, Pos, Mission.Version, False)
@@ -519,7 +519,7 @@ Partial Public Class fclsMain
         For i As Integer = 0 To VehicleDataEntries.Length - 1
             Dim ct As Integer = VehicleDataEntries(i).Index
             If ct >= 0 AndAlso ct < classTableEntries.Length Then
-                If classTableEntries(ct).vuClassData.classInfo_(0) = 4 AndAlso VehicleDataEntries(i).HighAlt = ObjType Then Return True
+                If classTableEntries(ct).vuClassData.classInfo_(VU_DOMAIN) = 4 AndAlso VehicleDataEntries(i).HighAlt = ObjType Then Return True
             End If
         Next
         Return False

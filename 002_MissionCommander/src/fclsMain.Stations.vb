@@ -468,7 +468,7 @@ Partial Public Class fclsMain
         If ObjectiveNr = -1 Then Return Rwys
         Dim etype As Integer = ObjectiveTable(ObjectiveNr).entityType - ENTITY_TYPE_OFFSET
         If etype <= 0 Or etype >= classTableEntries.Length Then Return Rwys
-        Dim classnr As Integer = classTableEntries(etype).vuClassData.classInfo_(2)
+        Dim classnr As Integer = classTableEntries(etype).vuClassData.classInfo_(VU_TYPE)
         If classnr <> 1 And classnr <> 2 Then Return Rwys
         Dim ptDataIdx As Integer = ObjectDataEntries(classTableEntries(etype).dataType).PtDataIndex
         If ptDataIdx < 0 Then Return Rwys

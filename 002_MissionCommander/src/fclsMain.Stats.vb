@@ -62,7 +62,7 @@ Partial Public Class fclsMain
         For Each Sq As Squadron In SquadronTable.Where(Function(u) u IsNot Nothing)
             Dim Row As Integer() = StatRow(Air, Sq.owner, dgvStatAir, Teams)
             Row(1) += 1
-            AddStatVehicles(Sq, Row, 2, Function(ct) StatColumn(StatAirColumns, classTableEntries(ct).vuClassData.classInfo_(3)), AirVeh)
+            AddStatVehicles(Sq, Row, 2, Function(ct) StatColumn(StatAirColumns, classTableEntries(ct).vuClassData.classInfo_(VU_STYPE)), AirVeh)
         Next
         For Each Bri As Brigade In BrigadeTable.Where(Function(u) u IsNot Nothing)
             StatRow(Gnd, Bri.owner, dgvStatGnd, Teams)(2) += 1
@@ -124,7 +124,7 @@ Partial Public Class fclsMain
     Private Function UnitSubType(ByVal U As Unit) As Integer
         Dim ct As Integer = U.entityType - ENTITY_TYPE_OFFSET
         If ct < 0 Or ct >= classTableEntries.Length Then Return -1
-        Return classTableEntries(ct).vuClassData.classInfo_(3)
+        Return classTableEntries(ct).vuClassData.classInfo_(VU_STYPE)
     End Function
 
     ''' <summary>

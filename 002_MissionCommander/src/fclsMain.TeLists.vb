@@ -226,8 +226,8 @@ Partial Public Class fclsMain
         If IsNothing(classTableEntries) Then Return -1
         For index As Integer = 0 To classTableEntries.Length - 1
             With classTableEntries(index).vuClassData
-                If .classInfo_(0) = Domain AndAlso .classInfo_(1) = 6 AndAlso .classInfo_(2) = Type AndAlso
-                   .classInfo_(3) = SubType AndAlso .classInfo_(4) = Specific Then
+                If .classInfo_(VU_DOMAIN) = Domain AndAlso .classInfo_(VU_CLASS) = 6 AndAlso .classInfo_(VU_TYPE) = Type AndAlso
+                   .classInfo_(VU_STYPE) = SubType AndAlso .classInfo_(VU_SPTYPE) = Specific Then
                     Return classTableEntries(index).dataType
                 End If
             End With

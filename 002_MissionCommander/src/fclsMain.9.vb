@@ -18,13 +18,13 @@ Partial Public Class fclsMain
         Dim f As Single
         Dim m As Single
         Dim sb As New SolidBrush(Color.White)
-        Dim i2 As Integer
-        Dim i3 As Integer
-        Dim i4 As Integer
-        Dim i95 As Integer
-        Dim i98 As Integer
-        Dim x As Integer
-        Dim y As Integer
+        Dim intEast As Integer
+        Dim intMapCols As Integer
+        Dim intAlpha As Integer
+        Dim intWest As Integer
+        Dim intTeam As Integer
+        Dim intNorth As Integer
+        Dim intSouth As Integer
         Dim bck As Color
         Dim t As Integer
         Dim p As Integer
@@ -36,7 +36,7 @@ Partial Public Class fclsMain
         Dim bol As Boolean
         Dim cx As Integer
         Dim cy As Integer
-        Dim i24 As Integer
+        Dim intObjRange As Integer
 
         If IsNothing(picCampMap.BackgroundImage) = False Then
             If blnMissionLoaded = False Then Exit Sub
@@ -67,57 +67,57 @@ Partial Public Class fclsMain
 
             lblCampGameX.Text = mp.X
             lblCampGameY.Text = mp.Y
-            i98 = GetTeamNrByName(cboPaintTeam.SelectedItem)
+            intTeam = GetTeamNrByName(cboPaintTeam.SelectedItem)
             ' Leaves before anything is written when the selected team name matches no TeamTable
             ' entry.
-            If i98 < 0 Or i98 >= TeamTable.Length Then Exit Sub
-            bck = GetTeamColor(TeamTable(i98).teamColor)
+            If intTeam < 0 Or intTeam >= TeamTable.Length Then Exit Sub
+            bck = GetTeamColor(TeamTable(intTeam).teamColor)
 
             'Byte test
-            i4 = trbCampMapAlpha.Value
-            i4 = 255
+            intAlpha = trbCampMapAlpha.Value
+            intAlpha = 255
             If cboBrush.SelectedIndex = 0 Then
-                i24 = 4
+                intObjRange = 4
             ElseIf cboBrush.SelectedIndex = 1 Then
-                i24 = 10
+                intObjRange = 10
             ElseIf cboBrush.SelectedIndex = 2 Then
-                i24 = 20
+                intObjRange = 20
             End If
             If e.Button = Windows.Forms.MouseButtons.Left Then
                 t = ObjectiveTable.Length - 1
                 For i = 0 To t
-                    ' The objective window is a square of ±i24 miles around mp, edges included. If
-                    ' no brush is selected, i24 stays 0 and only an objective exactly at mp
+                    ' The objective window is a square of ±intObjRange miles around mp, edges included. If
+                    ' no brush is selected, intObjRange stays 0 and only an objective exactly at mp
                     ' matches.
-                    If ObjectiveTable(i).x >= mp.X - i24 And ObjectiveTable(i).x <= mp.X + i24 Then
-                        If ObjectiveTable(i).y >= mp.Y - i24 And ObjectiveTable(i).y <= mp.Y + i24 Then
+                    If ObjectiveTable(i).x >= mp.X - intObjRange And ObjectiveTable(i).x <= mp.X + intObjRange Then
+                        If ObjectiveTable(i).y >= mp.Y - intObjRange And ObjectiveTable(i).y <= mp.Y + intObjRange Then
                             If Not IsCarrierObjective(i) Then
                                 ' Objectives already held by the team are left alone, so no delta
                                 ' is created for them.
-                                If GetObjCurrentOwner(ObjectiveTable(i).id) <> i98 Then
+                                If GetObjCurrentOwner(ObjectiveTable(i).id) <> intTeam Then
                                     p = CheckForObjDelta(ObjectiveTable(i).id)
                                     ' With no delta yet, scenario files take the new owner in the
                                     ' objective itself, and other files get a new delta that
                                     ' carries it.
                                     If p = -1 Then
                                         If IsScenario Then
-                                            ObjectiveTable(i).owner = CByte(i98)
+                                            ObjectiveTable(i).owner = CByte(intTeam)
                                         Else
                                             p = CreateObjDelta(ObjectiveTable(i).id)
-                                            ObjectiveDeltaTable(p).owner = CByte(i98)
+                                            ObjectiveDeltaTable(p).owner = CByte(intTeam)
                                         End If
                                     Else
                                         ' When the base owner already is the painted team, the
                                         ' delta is rewritten only for damaged objectives.
-                                        If ObjectiveTable(i).owner = i98 Then
+                                        If ObjectiveTable(i).owner = intTeam Then
                                             If ObjHasDamage(ObjectiveTable(i).id) Then
-                                                ObjectiveDeltaTable(p).owner = CByte(i98)
+                                                ObjectiveDeltaTable(p).owner = CByte(intTeam)
                                             End If
                                         Else
                                             If IsScenario Then
-                                                ObjectiveTable(i).owner = CByte(i98)
+                                                ObjectiveTable(i).owner = CByte(intTeam)
                                             Else
-                                                ObjectiveDeltaTable(p).owner = CByte(i98)
+                                                ObjectiveDeltaTable(p).owner = CByte(intTeam)
                                             End If
                                         End If
                                     End If
@@ -129,35 +129,35 @@ Partial Public Class fclsMain
 
                 '"""""converts coordinates map coordinate -> cam map
                 'makes 1mile coordinate -> 12x12Mile coordinate. Bits have to be at certain position in array according to miles
-                i3 = Math.Floor(CampaignTable(0).TheaterSizeX / MAP_RATIO)
+                intMapCols = Math.Floor(CampaignTable(0).TheaterSizeX / MAP_RATIO)
                 'Calculates All the others Coords according to selectet Brush size
 
 
                 If cboBrush.SelectedIndex = 0 Then
-                    i95 = 0
-                    i2 = 0
-                    x = 0
-                    y = 0
+                    intWest = 0
+                    intEast = 0
+                    intNorth = 0
+                    intSouth = 0
                 ElseIf cboBrush.SelectedIndex = 1 Then
-                    i95 = 10
-                    i2 = 4
-                    x = 6
-                    y = 10
+                    intWest = 10
+                    intEast = 4
+                    intNorth = 6
+                    intSouth = 10
                 ElseIf cboBrush.SelectedIndex = 2 Then
-                    i95 = 20
-                    i2 = 15
-                    x = 20
-                    y = 15
+                    intWest = 20
+                    intEast = 15
+                    intNorth = 20
+                    intSouth = 15
                 End If
 
-                ' Columns run from mp.X - i95 to mp.X + i2 and rows from mp.Y - y to mp.Y + x.
+                ' Columns run from mp.X - intWest to mp.X + intEast and rows from mp.Y - intSouth to mp.Y + intNorth.
                 ' Brush 1 covers X -10..+4 and Y -10..+6, and brush 2 covers X -20..+15 and Y
                 ' -15..+20 miles around mp.
-                For cx = mp.X - i95 To mp.X + i2
+                For cx = mp.X - intWest To mp.X + intEast
                     ' Columns below 0 or within the last 5 miles of TheaterSizeX are never
                     ' written, and rows within the last 4 miles of TheaterSizeY are never written.
                     If cx < 0 Or cx >= CampaignTable(0).TheaterSizeX - 5 Then GoTo nextX
-                    For cy = mp.Y - y To mp.Y + x
+                    For cy = mp.Y - intSouth To mp.Y + intNorth
                         If cy < 0 Or cy >= CampaignTable(0).TheaterSizeY - 4 Then GoTo nextY
                         'CampMap index MUST ne calculated according to Degrees
                         'SortOffSet  1 mile Top Left Corner Coord
@@ -166,7 +166,7 @@ Partial Public Class fclsMain
                         SortShift = cy / MAP_RATIO
                         'Byte offset (i.e. 12 miles * bytes per Entry
                         'To calculates the cammap array ID
-                        AbsMC = SortShift * i3 + SortOffset
+                        AbsMC = SortShift * intMapCols + SortOffset
 
                         'Byte shift
                         MBIT = 4 * (AbsMC Mod 2)
@@ -192,14 +192,14 @@ Partial Public Class fclsMain
                                 ' sets, are skipped without notice.
                                 If AbsMC >= 0 And AbsMC < CampaignTable(0).CampMap.Length Then
                                     CampaignTable(0).CampMap(AbsMC) = CampaignTable(0).CampMap(AbsMC) And Not (15 << MBIT)
-                                    CampaignTable(0).CampMap(AbsMC) = CampaignTable(0).CampMap(AbsMC) Or (i98 << MBIT)
+                                    CampaignTable(0).CampMap(AbsMC) = CampaignTable(0).CampMap(AbsMC) Or (intTeam << MBIT)
                                 End If
                             End If
 
                         Else
                             If AbsMC >= 0 And AbsMC < CampaignTable(0).CampMap.Length Then
                                 CampaignTable(0).CampMap(AbsMC) = CampaignTable(0).CampMap(AbsMC) And Not (15 << MBIT)
-                                CampaignTable(0).CampMap(AbsMC) = CampaignTable(0).CampMap(AbsMC) Or (i98 << MBIT)
+                                CampaignTable(0).CampMap(AbsMC) = CampaignTable(0).CampMap(AbsMC) Or (intTeam << MBIT)
                             End If
                         End If
 nextY:
@@ -224,7 +224,7 @@ nextX:
                     Dim bmp As Bitmap = picCampMap.BackgroundImage
                     Dim flagGraphics As Graphics = Graphics.FromImage(bmp)
 
-                    sb.Color = Color.FromArgb(i4, bck)
+                    sb.Color = Color.FromArgb(intAlpha, bck)
 
                     If cboBrush.SelectedIndex = 0 Then
                         ' Preview squares are 2, 4 and 8 image pixels wide, unrelated to the mile

@@ -170,8 +170,7 @@ Partial Public Class fclsMain
         ' numEmbeddedFiles entries are searched.
         For i = 0 To numEmbeddedFiles - 1
             If extention = EmbeddedFileInfoTabel(i).Ext Then
-                tmp = i
-                Return tmp
+                Return i
             End If
         Next
         Return tmp

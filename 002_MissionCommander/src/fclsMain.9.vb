@@ -558,8 +558,7 @@ nextX:
 
     Private Sub btnAsTeNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAsTeNew.Click
         ' Only Yes runs ExpandTeams. No and Cancel do nothing.
-        Dim f As DialogResult = MessageBox.Show("Do Not use yet!" & vbCrLf & "continue anyway?", "Caution", MessageBoxButtons.YesNoCancel)
-        If f = DialogResult.Yes Then ExpandTeams()
+        If MessageBox.Show("Do Not use yet!" & vbCrLf & "continue anyway?", "Caution", MessageBoxButtons.YesNoCancel) = DialogResult.Yes Then ExpandTeams()
     End Sub
 
     Private Sub btnReassignPilots_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReassignPilots.Click

@@ -249,16 +249,16 @@ Partial Public Class fclsMain
     Public Function UnitShown(ByVal Ct As Integer) As Boolean
         If Ct < 0 Or Ct >= classTableEntries.Length Then Return False
         With classTableEntries(Ct).vuClassData
-        If .classInfo_(1) <> 6 Then Return False
+        If .classInfo_(VU_CLASS) <> 6 Then Return False
 
-        Select Case .classInfo_(0)
+        Select Case .classInfo_(VU_DOMAIN)
             Case 2 ' air: squadrons (type 3), flights and packages, each also by its role
-                If .classInfo_(2) = 3 Then Return chbSquadrons.Checked And AirRoleShown(Ct)
+                If .classInfo_(VU_TYPE) = 3 Then Return chbSquadrons.Checked And AirRoleShown(Ct)
                 Return chbFlights.Checked And AirRoleShown(Ct)
             Case 3 ' land: brigades (type 2) and battalions (type 1)
-                If .classInfo_(2) = 2 Then Return chbBrigade.Checked
+                If .classInfo_(VU_TYPE) = 2 Then Return chbBrigade.Checked
                 If Not chbBattalion.Checked Then Return False
-                Select Case .classInfo_(3)
+                Select Case .classInfo_(VU_STYPE)
                     Case 1
                         If UnitIsSamOrAaa(Ct) = 1 Then Return chbLandSam.Checked And TypeMatch(FilterSamCt, Ct)
                         Return chbLandAAA.Checked And TypeMatch(FilterAaaCt, Ct)
@@ -303,7 +303,7 @@ Partial Public Class fclsMain
         Dim Ucd As BMSUtils.F4Structs.UnitClassDataType = UnitDataEntries(classTableEntries(Ct).dataType)
         Dim blnAttack As Boolean = Array.IndexOf(New Integer() {3, 4, 6, 10, 12}, CInt(Ucd.Role)) >= 0
         Dim Veh As Integer = Ucd.VehicleType(0)
-        If Veh > 0 And Veh < classTableEntries.Length AndAlso classTableEntries(Veh).vuClassData.classInfo_(2) = 5 Then
+        If Veh > 0 And Veh < classTableEntries.Length AndAlso classTableEntries(Veh).vuClassData.classInfo_(VU_TYPE) = 5 Then
             Return If(blnAttack, chbAttackHeli.Checked, chbHeli.Checked)
         End If
         If blnAttack Then Return chbAttack.Checked
@@ -340,10 +340,10 @@ Partial Public Class fclsMain
     Private Function UnitStateShown(ByVal i As Integer) As Boolean
         Dim u As Object = UnitTable(i)
         If chbShowInactiveOnly.Checked AndAlso (u.unit_flags And 131072) = 0 Then Return False
-        With classTableEntries(UnitTable(i).entityType - 100).vuClassData
-            If .classInfo_(0) = 3 Then
+        With classTableEntries(UnitTable(i).entityType - ENTITY_TYPE_OFFSET).vuClassData
+            If .classInfo_(VU_DOMAIN) = 3 Then
                 If chbFilterUnitsMoving.Checked AndAlso (u.unit_flags And 1024) = 0 Then Return False
-                If chbBatInBrigadeOnly.Checked AndAlso .classInfo_(2) = 1 AndAlso u.parent_id.num_ <= 0 Then Return False
+                If chbBatInBrigadeOnly.Checked AndAlso .classInfo_(VU_TYPE) = 1 AndAlso u.parent_id.num_ <= 0 Then Return False
             End If
         End With
         Return True
@@ -423,9 +423,9 @@ Partial Public Class fclsMain
         lblTotalObjShown.Text = "Total Obj Shown: " & CStr(TotalMapObjCount)
 
         For i As Integer = 0 To UnitTable.Length - 1
-            Dim Ct As Integer = UnitTable(i).entityType - 100
+            Dim Ct As Integer = UnitTable(i).entityType - ENTITY_TYPE_OFFSET
             If UnitShown(Ct) AndAlso UnitStateShown(i) Then
-                Select Case classTableEntries(Ct).vuClassData.classInfo_(0)
+                Select Case classTableEntries(Ct).vuClassData.classInfo_(VU_DOMAIN)
                     Case 4
                         bmp = DrawSeaUnits(bmp, i, blnNames, False)
                     Case 3
@@ -472,9 +472,9 @@ Partial Public Class fclsMain
         If ObjNr < 0 Or ObjNr >= ObjectiveTable.Length Then Return bmp
         Dim p As Point = ObjectivePos(ObjNr)
         Dim Owner As Integer = GetObjCurrentOwner(ObjectiveTable(ObjNr).id)
-        Dim Ct As Integer = ObjectiveTable(ObjNr).entityType - 100
+        Dim Ct As Integer = ObjectiveTable(ObjNr).entityType - ENTITY_TYPE_OFFSET
         Dim ObjType As Integer = 0
-        If Ct >= 0 And Ct < classTableEntries.Length Then ObjType = classTableEntries(Ct).vuClassData.classInfo_(2)
+        If Ct >= 0 And Ct < classTableEntries.Length Then ObjType = classTableEntries(Ct).vuClassData.classInfo_(VU_TYPE)
 
         Using g As Graphics = Graphics.FromImage(bmp)
             If ObjType = 1 Or ObjType = 2 Then
@@ -515,7 +515,7 @@ Partial Public Class fclsMain
     ''' </summary>
     Public Function DrawSeaUnits(ByVal bmp As Bitmap, ByVal UnitNr As Integer, ByVal Names As Boolean, ByVal Selected As Boolean) As Bitmap
         If UnitNr < 0 Or UnitNr >= UnitTable.Length Then Return bmp
-        Dim Ct As Integer = UnitTable(UnitNr).entityType - 100
+        Dim Ct As Integer = UnitTable(UnitNr).entityType - ENTITY_TYPE_OFFSET
         Dim IconIndex As Integer = 0
         If Ct >= 0 And Ct < classTableEntries.Length Then IconIndex = UnitDataEntries(classTableEntries(Ct).dataType).IconIndex
         Dim strName As String = ""
@@ -550,11 +550,11 @@ Partial Public Class fclsMain
     Public Function DrawGndUnitsLoc(ByVal bmp As Bitmap, ByVal UnitNr As Integer, ByVal X As Integer, ByVal Y As Integer, ByVal Names As Boolean, ByVal Selected As Boolean) As Bitmap
         If UnitNr < 0 Or UnitNr >= UnitTable.Length Then Return bmp
         Dim p As Point = MapPos(X, Y)
-        Dim Ct As Integer = UnitTable(UnitNr).entityType - 100
+        Dim Ct As Integer = UnitTable(UnitNr).entityType - ENTITY_TYPE_OFFSET
         Using g As Graphics = Graphics.FromImage(bmp)
             g.FillRectangle(OwnerBrush(UnitTable(UnitNr).owner), p.X - 6, p.Y - 4, 12, 8)
             g.DrawRectangle(Pens.Black, p.X - 6, p.Y - 4, 12, 8)
-            If Ct >= 0 And Ct < classTableEntries.Length AndAlso classTableEntries(Ct).vuClassData.classInfo_(2) = 2 Then
+            If Ct >= 0 And Ct < classTableEntries.Length AndAlso classTableEntries(Ct).vuClassData.classInfo_(VU_TYPE) = 2 Then
                 g.DrawLine(Pens.Black, p.X - 6, p.Y - 4, p.X + 6, p.Y + 4)
                 g.DrawLine(Pens.Black, p.X - 6, p.Y + 4, p.X + 6, p.Y - 4)
             End If
@@ -675,7 +675,7 @@ Partial Public Class fclsMain
             SelObj = -1
         Else
             selObjective = Found(0)
-            Dim Ct As Integer = ObjectiveTable(selObjective).entityType - 100
+            Dim Ct As Integer = ObjectiveTable(selObjective).entityType - ENTITY_TYPE_OFFSET
             If Ct >= 0 And Ct < classTableEntries.Length Then SelObj = classTableEntries(Ct).dataType
             lblInfo0.Text = GetObjName(ObjectiveTable(selObjective).id)
             lblInfo0.Visible = True
@@ -819,7 +819,7 @@ Partial Public Class fclsMain
             SelectList.Add(New KeyValuePair(Of String, Integer)("O", i))
         Next
         For Each i As Integer In UnitsAt(MapClick, ClickRadius())
-            Dim Ct As Integer = UnitTable(i).entityType - 100
+            Dim Ct As Integer = UnitTable(i).entityType - ENTITY_TYPE_OFFSET
             Dim strName As String = CStr(UnitTable(i).name_id)
             If Ct >= 0 And Ct < classTableEntries.Length Then strName = L.FixName(CStr(UnitDataEntries(classTableEntries(Ct).dataType).Name)) & " " & strName
             lsbSelect.Items.Add(strName)

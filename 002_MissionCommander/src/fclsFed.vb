@@ -1023,14 +1023,14 @@ Public Class fclsFed
         Dim DoRotate As Boolean = True
         Dim fontsize As Integer = 8
         Dim MyFont As New Font("Microsoft Sans Serif", fontsize, FontStyle.Regular)
-        Dim Sharp As Color = Color.Black
+        Dim Black As Color = Color.Black
         Dim White As Color = Color.White
-        Dim Yelloww As Color = Color.Red
-        Dim Blackr As Color = Color.Red
-        Dim RedPen As New Pen(Yelloww, 3)
-        Dim GreenPen As New Pen(Blackr, 1)
-        Dim BlackPen As New Pen(Sharp, 1)
-        Dim whitebrush As New SolidBrush(Sharp)
+        Dim Red As Color = Color.Red
+        Dim BoxColor As Color = Color.Red
+        Dim RedPen As New Pen(Red, 3)
+        Dim BoxPen As New Pen(BoxColor, 1)
+        Dim BlackPen As New Pen(Black, 1)
+        Dim blackbrush As New SolidBrush(Black)
         Dim R, G, B As Byte
         Dim MapSizeXY As Integer = SetMapSize
         Dim vis As Integer
@@ -1189,7 +1189,7 @@ Public Class fclsFed
                     gp.Dispose()
 
                     If chbNr.Checked Then
-                        g3.DrawString(SearchType, MyFont, whitebrush, cX + 4, cY - 6)
+                        g3.DrawString(SearchType, MyFont, blackbrush, cX + 4, cY - 6)
                     End If
 
                 End If
@@ -1206,7 +1206,7 @@ Public Class fclsFed
             cY = cY + SetMapSize / 2
 
             cY = SetMapSize - cY
-            g3.DrawRectangle(GreenPen, cX - 8, cY - 8, 16, 16)
+            g3.DrawRectangle(BoxPen, cX - 8, cY - 8, 16, 16)
             g3.DrawLine(BlackPen, cX - 6, cY - 6, cX + 6, cY + 6)
             g3.DrawLine(BlackPen, cX - 6, cY + 6, cX + 6, cY - 6)
         End If

@@ -1367,7 +1367,7 @@ Public Class fclsFed
     ''' fclsMain.MapZoom.
     ''' </summary>
     Private Sub SetMapLocation(ByVal CenterX As Single, ByVal CenterY As Single)
-        Dim CF67 As New PointF
+        Dim CenterPt As New PointF
         Dim cP As New Point
         Dim BottomRight As Point
         Dim Breedte As Integer
@@ -1380,8 +1380,8 @@ Public Class fclsFed
         Dim PosM As Point
 
         GridScale = Grootte / Grid
-        CF67.Y = CSng(Grootte - CenterY * GridScale)
-        CF67.X = CSng(CenterX * GridScale)
+        CenterPt.Y = CSng(Grootte - CenterY * GridScale)
+        CenterPt.X = CSng(CenterX * GridScale)
         cP.X = CInt(CenterX - 35)
         cP.Y = CInt(CenterY + 35)
         BottomRight.X = CInt(CenterX + 35)
@@ -1418,8 +1418,8 @@ Public Class fclsFed
         W2 = Breedte * ZFact
         H2 = Hoogte * ZFact
 
-        PosM.X = CInt(CF67.X + W2 * 0.5)
-        PosM.Y = CInt(CF67.Y - H2 * 0.5)
+        PosM.X = CInt(CenterPt.X + W2 * 0.5)
+        PosM.Y = CInt(CenterPt.Y - H2 * 0.5)
         If PosM.X < 0 Then PosM.X = 0
         If PosM.Y < 0 Then PosM.Y = 0
 

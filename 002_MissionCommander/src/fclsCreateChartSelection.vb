@@ -192,38 +192,38 @@ Public Class fclsCreateChartSelection
         ' The airport may move at most half the area minus 2 nm from centre, so the marker stays
         ' at least 2 nm inside the edge. For 20x20 nm the limit is ±8 nm. Negative vertical shift
         ' means up.
-        Dim foo As Integer = CInt(((m_AreaH * P.FT_TO_NM / 2) - 2) * -1)
+        Dim ShiftLimit As Integer = CInt(((m_AreaH * P.FT_TO_NM / 2) - 2) * -1)
         m_LocShiftVert -= 1
-        If m_LocShiftVert <= foo Then
-            m_LocShiftVert = foo
+        If m_LocShiftVert <= ShiftLimit Then
+            m_LocShiftVert = ShiftLimit
         End If
         CreateLocPic()
     End Sub
 
     Private Sub btnDown_Click(sender As Object, e As EventArgs) Handles btnDown.Click
-        Dim foo As Integer = CInt((m_AreaH * P.FT_TO_NM / 2) - 2)
+        Dim ShiftLimit As Integer = CInt((m_AreaH * P.FT_TO_NM / 2) - 2)
         m_LocShiftVert += 1
-        If m_LocShiftVert >= foo Then
-            m_LocShiftVert = foo
+        If m_LocShiftVert >= ShiftLimit Then
+            m_LocShiftVert = ShiftLimit
         End If
         CreateLocPic()
     End Sub
 
     Private Sub btnRight_Click(sender As Object, e As EventArgs) Handles btnRight.Click
         ' Same limit on the horizontal axis. Positive shift means right.
-        Dim foo As Integer = CInt((m_AreaW * P.FT_TO_NM / 2) - 2)
+        Dim ShiftLimit As Integer = CInt((m_AreaW * P.FT_TO_NM / 2) - 2)
         m_LocShiftHorz += 1
-        If m_LocShiftHorz >= foo Then
-            m_LocShiftHorz = foo
+        If m_LocShiftHorz >= ShiftLimit Then
+            m_LocShiftHorz = ShiftLimit
         End If
         CreateLocPic()
     End Sub
 
     Private Sub btnLeft_Click(sender As Object, e As EventArgs) Handles btnLeft.Click
-        Dim foo As Integer = CInt(((m_AreaW * P.FT_TO_NM / 2) - 2) * -1)
+        Dim ShiftLimit As Integer = CInt(((m_AreaW * P.FT_TO_NM / 2) - 2) * -1)
         m_LocShiftHorz -= 1
-        If m_LocShiftHorz <= foo Then
-            m_LocShiftHorz = foo
+        If m_LocShiftHorz <= ShiftLimit Then
+            m_LocShiftHorz = ShiftLimit
         End If
         CreateLocPic()
     End Sub

@@ -133,7 +133,7 @@ Public Class fclsAddCamo
         ' first vehicles
         Dim N, I, j As Integer
         Dim vehName As String
-        Dim dum() As String = {}
+        Dim AcNames() As String = {}
         Dim DataEntry As Integer
         Dim Type As Byte
         Dim subType As Integer
@@ -156,18 +156,18 @@ Public Class fclsAddCamo
                         vehName = New String(fclsMain.VehicleDataEntries(I).Name)
                         ' Grows the array by one per match; with no matches only "No Specific" is
                         ' listed.
-                        ReDim Preserve dum(dum.Length)
-                        dum(dum.Length - 1) = vehName
+                        ReDim Preserve AcNames(AcNames.Length)
+                        AcNames(AcNames.Length - 1) = vehName
                     End If
                 End If
             End If
         Next I
-        Array.Sort(dum)
+        Array.Sort(AcNames)
         ' put an entry "no specific at index 0"
         cboAircraft.Items.Add("No Specific")
-        N = dum.Length - 1
+        N = AcNames.Length - 1
         For j = 0 To N
-            cboAircraft.Items.Add(dum(j))
+            cboAircraft.Items.Add(AcNames(j))
         Next j
 
     End Sub
@@ -214,8 +214,8 @@ Public Class fclsAddCamo
         Dim classIndex As Integer
         Dim vehicle As String = cboAircraft.Text
         For i As Integer = 0 To fclsMain.VehicleDataEntries.Length - 1
-            Dim dum As String = New String(fclsMain.VehicleDataEntries(i).Name)
-            If vehicle = dum Then
+            Dim vehName As String = New String(fclsMain.VehicleDataEntries(i).Name)
+            If vehicle = vehName Then
                 AcIndex = i
                 Exit For
             End If

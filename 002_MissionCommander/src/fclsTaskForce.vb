@@ -104,10 +104,10 @@ Public Class fclsTaskForce
         ' Load changed the width and height.
         CenterScreen.X = fclsMain.Location.X + (fclsMain.Width / 2)
         CenterScreen.Y = fclsMain.Location.Y + (fclsMain.Height / 2)
-        Dim ppp As Point
-        ppp.X = CenterScreen.X - (Me.Width / 2)
-        ppp.Y = CenterScreen.Y - (Me.Height / 2)
-        Me.Location = ppp
+        Dim FormLocation As Point
+        FormLocation.X = CenterScreen.X - (Me.Width / 2)
+        FormLocation.Y = CenterScreen.Y - (Me.Height / 2)
+        Me.Location = FormLocation
     End Sub
 
     Private Sub fclsTaskForce_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing

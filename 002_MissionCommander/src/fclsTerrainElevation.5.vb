@@ -776,10 +776,10 @@ Partial Public Class fclsTerrainElevation
 
 		' Scales the correction by pixsize relative to a third of the width, which equals 3 /
 		' Grid. Grid 5 gives 0.6.
-		Dim tj As Single = pixsize / tpixsize
+		Dim PixRatio As Single = pixsize / tpixsize
 
-		CorrX = CorrX * tj
-		CorrY = CorrY * tj
+		CorrX = CorrX * PixRatio
+		CorrY = CorrY * PixRatio
 
 		' Math.Floor keeps this at 2 for Grid 5. Y counts from the top. numX 100, numY 200, Grid
 		' 5, TheaterSize 1024 give X = 98 and Y = 822.
@@ -874,10 +874,10 @@ Partial Public Class fclsTerrainElevation
 
 		tpixsize = (w / 3)
 
-		Dim tj As Single = pixsize / tpixsize
+		Dim PixRatio As Single = pixsize / tpixsize
 
-		CorrX = CorrX * tj
-		CorrY = CorrY * tj
+		CorrX = CorrX * PixRatio
+		CorrY = CorrY * PixRatio
 
 		X = (numX.Value - Math.Floor(Grid / 2))
 		Y = (TheaterSize - (numY.Value + Math.Floor(Grid / 2)))

@@ -982,21 +982,21 @@ Friend Class WaypointEditor
 
     Friend Shared Function StatusText(ByVal Status As Integer) As String
 
-        Dim intd As String = ""
+        Dim strStatus As String = ""
         Select Case Status
             Case Is = 0
-                intd = ""
+                strStatus = ""
             Case Is = 1
-                intd = "REPAIRED"
+                strStatus = "REPAIRED"
             Case Is = 2
-                intd = "DAMAGED"
+                strStatus = "DAMAGED"
             Case Is = 3
-                intd = "DESTROYED"
+                strStatus = "DESTROYED"
             ' Any value other than 0..3, negatives included, shows NO_DAMAGE.
             Case Else
-                intd = "NO_DAMAGE"
+                strStatus = "NO_DAMAGE"
         End Select
-        StatusText = intd
+        StatusText = strStatus
 
     End Function
 

@@ -115,7 +115,7 @@ Partial Public Class fclsTerrainElevation
         ' out. Example: m_X 10 and Grid 3 give X = 10.5 * KM_TO_FT and MinFeetX = 9 * KM_TO_FT.
         ' CInt rounds to nearest, with halves going to even.
         Y = ((CInt(m_Y) + 0.5!) * L.KM_TO_FT)
-        X = ((CInt(lngX) + 0.5!) * L.KM_TO_FT)
+        X = ((lngX + 0.5!) * L.KM_TO_FT)
         MinFeetX = X - ((Grid / 2) * L.KM_TO_FT)
         MaxFeetY = Y + ((Grid / 2) * L.KM_TO_FT)
         ' Loc is the first window cell; the scans below add J to its X and K to its Y.

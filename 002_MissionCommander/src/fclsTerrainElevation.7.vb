@@ -344,8 +344,8 @@ Partial Public Class fclsTerrainElevation
 
                             ' The first index of elvCell is the screen row, so BigCellY gives x
                             ' and BigCellX gives y.
-                            Dim tmp_X As Integer = CInt(CInt(BigCellY) * ScaleSmallToBigCell)
-                            Dim tmp_Y As Integer = CInt(CInt(BigCellX) * ScaleSmallToBigCell)
+                            Dim tmp_X As Integer = CInt(BigCellY * ScaleSmallToBigCell)
+                            Dim tmp_Y As Integer = CInt(BigCellX * ScaleSmallToBigCell)
 
                             'Make terrain elevation bitmap
                             If chbElvColors.Checked Then
@@ -418,8 +418,8 @@ Partial Public Class fclsTerrainElevation
                             tmpElv = elvCell(CellX, CellY)
                         End If
 
-                        Dim tmp_X As Integer = CInt(CInt(CellY) * ScaleSmallToBigTile)
-                        Dim tmp_Y As Integer = CInt(CInt(CellX) * ScaleSmallToBigTile)
+                        Dim tmp_X As Integer = CInt(CellY * ScaleSmallToBigTile)
+                        Dim tmp_Y As Integer = CInt(CellX * ScaleSmallToBigTile)
 
                         '-----------------------Forest Map Color HiRes
                         Dim blnShowTrees As Boolean = False
@@ -504,8 +504,8 @@ Partial Public Class fclsTerrainElevation
             If chbShowRawWater.Checked Then
                 For Y1 = 0 To MaxBlock * 2
                     For X1 = 0 To MaxBlock * 2
-                        Dim tmp_X As Integer = CInt(CInt(X1) * (ScaleSmallToBigTile / 2))
-                        Dim tmp_Y As Integer = CInt(CInt(Y1) * (ScaleSmallToBigTile / 2))
+                        Dim tmp_X As Integer = CInt(X1 * (ScaleSmallToBigTile / 2))
+                        Dim tmp_Y As Integer = CInt(Y1 * (ScaleSmallToBigTile / 2))
 
                         Dim blnShowRawGreen As Boolean = False
                         Dim blnShowRawDarkGreen As Boolean = False
@@ -555,8 +555,8 @@ Partial Public Class fclsTerrainElevation
             If chbShowCoastline.Checked Then
                 For Y1 = 0 To MaxBlock * 2
                     For X1 = 0 To MaxBlock * 2
-                        Dim tmp_X As Integer = CInt(CInt(X1) * (ScaleSmallToBigTile / 2))
-                        Dim tmp_Y As Integer = CInt(CInt(Y1) * (ScaleSmallToBigTile / 2))
+                        Dim tmp_X As Integer = CInt(X1 * (ScaleSmallToBigTile / 2))
+                        Dim tmp_Y As Integer = CInt(Y1 * (ScaleSmallToBigTile / 2))
 
                         Dim blnShowCoastline As Boolean = False
                         If CoastCell IsNot Nothing Then
@@ -589,8 +589,8 @@ Partial Public Class fclsTerrainElevation
                 End If
                 For Y1 = 0 To MaxBlock
                     For X1 = 0 To MaxBlock
-                        Dim tmp_X As Integer = CInt(CInt(X1) * (ScaleSmallToBigTile))
-                        Dim tmp_Y As Integer = CInt(CInt(Y1) * (ScaleSmallToBigTile))
+                        Dim tmp_X As Integer = CInt(X1 * (ScaleSmallToBigTile))
+                        Dim tmp_Y As Integer = CInt(Y1 * (ScaleSmallToBigTile))
                         ' Blend squares are offset one cell right and one cell up relative to the
                         ' other overlays.
                         tmp_X = CInt(tmp_X + 1 * (ScaleSmallToBigTile))

@@ -736,8 +736,8 @@ Partial Public Class fclsAddSquadron
                     If Name = OffMapAbList(i).Name Then
                         m_X = OffMapAbList(i).X
                         m_Y = OffMapAbList(i).Y
-                        numX.Value = CInt(m_X)
-                        numY.Value = CInt(m_Y)
+                        numX.Value = m_X
+                        numY.Value = m_Y
                         Exit Sub
                     End If
                 Next
@@ -819,8 +819,8 @@ Partial Public Class fclsAddSquadron
                     If Name = OffMapAbList(i).Name Then
                         m_X = OffMapAbList(i).X
                         m_Y = OffMapAbList(i).Y
-                        numX.Value = CInt(m_X)
-                        numY.Value = CInt(m_Y)
+                        numX.Value = m_X
+                        numY.Value = m_Y
                         Exit Sub
                     End If
                 Next

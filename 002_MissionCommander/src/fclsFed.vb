@@ -992,7 +992,7 @@ Public Class fclsFed
         X = X - deltaX
         Y = Y + (deltaY - 1)
 
-        Dim TilePart As New Rectangle(CInt(X), CInt(Y), CInt(mstX), CInt(mstY))
+        Dim TilePart As New Rectangle(X, Y, CInt(mstX), CInt(mstY))
 
 
         ' Bitmap.Clone throws when TilePart reaches outside the loaded bitmap, so the crop must

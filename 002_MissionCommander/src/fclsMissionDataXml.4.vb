@@ -62,7 +62,7 @@ Partial Public Class fclsMissionDataXml
         m_arrMissionData(m_ThisTeam).MissionData(m_ThisAmis).formationSpacingPostSplit = CShort(numFormationSpacingPostSplit.Value)
         m_arrMissionData(m_ThisTeam).MissionData(m_ThisAmis).specialCapabilities = CByte(txtSpecialCapapilities.Text)
         ' Flags are kept as text, so this is the only field here that cannot fail to convert.
-        m_arrMissionData(m_ThisTeam).MissionData(m_ThisAmis).flags = CStr(txtFlags.Text)
+        m_arrMissionData(m_ThisTeam).MissionData(m_ThisAmis).flags = txtFlags.Text
         m_arrMissionData(m_ThisTeam).MissionData(m_ThisAmis).maxAirThreat = CShort(numMaxAirThreat.Value)
         m_arrMissionData(m_ThisTeam).MissionData(m_ThisAmis).maxGndThreat = CShort(numMaxGndThreat.Value)
         m_arrMissionData(m_ThisTeam).MissionData(m_ThisAmis).minDistToFlot = CShort(numMinDistToFlot.Value)

@@ -222,11 +222,11 @@ Friend Class WaypointEditor
         ' Action 8 marks that a departure time is needed (haves bit 1) and sets flag &H800. Any
         ' other action clears bit 1 and keeps only the target bit 2 if it was set.
         If intAction = 8 Then
-            m_Waypoints(m_SelWpt).haves = m_Waypoints(m_SelWpt).haves Or 1
+            m_Waypoints(m_SelWpt).haves = m_Waypoints(m_SelWpt).haves Or BMSUtils.Waypoint.WP_HAVE_DEPTIME
             m_Waypoints(m_SelWpt).Flags = m_Waypoints(m_SelWpt).Flags Or 2048
-        ElseIf (m_Waypoints(m_SelWpt).haves And 2) <> 0 Then
+        ElseIf (m_Waypoints(m_SelWpt).haves And BMSUtils.Waypoint.WP_HAVE_TARGET) <> 0 Then
             m_Waypoints(m_SelWpt).haves = 0
-            m_Waypoints(m_SelWpt).haves = m_Waypoints(m_SelWpt).haves Or 2
+            m_Waypoints(m_SelWpt).haves = m_Waypoints(m_SelWpt).haves Or BMSUtils.Waypoint.WP_HAVE_TARGET
         Else
             m_Waypoints(m_SelWpt).haves = 0
         End If
@@ -482,7 +482,7 @@ Friend Class WaypointEditor
 
         ' Station time counts only when haves bit 1 is set. A departure earlier than the arrival
         ' gives 0, because the UInteger subtraction cannot go negative.
-        If (m_Waypoints(wp).haves And 1) <> 0 Then
+        If (m_Waypoints(wp).haves And BMSUtils.Waypoint.WP_HAVE_DEPTIME) <> 0 Then
             If m_Waypoints(wp).Depart < m_Waypoints(wp).Arrive Then
                 Stationtime = 0
             Else
@@ -715,13 +715,13 @@ Friend Class WaypointEditor
         End If
         cboFormation.Text = L.FormationString(formation)
         numFormationSpacing.Value = spacing
-        If (m_Waypoints(m_SelWpt).haves And 1) <> 0 Then
+        If (m_Waypoints(m_SelWpt).haves And BMSUtils.Waypoint.WP_HAVE_DEPTIME) <> 0 Then
             lblHaveDepTimeVal.Text = "YES"
         Else
             lblHaveDepTimeVal.Text = "NO"
         End If
 
-        If (m_Waypoints(m_SelWpt).haves And 2) <> 0 Then
+        If (m_Waypoints(m_SelWpt).haves And BMSUtils.Waypoint.WP_HAVE_TARGET) <> 0 Then
             lblHaveTargetVal.Text = "YES"
         Else
             lblHaveTargetVal.Text = "NO"
@@ -1011,7 +1011,7 @@ Friend Class WaypointEditor
         dgvTarget.Rows.Clear()
         Call SetArriveTime()
         Call ArriveMin()
-        If (m_Waypoints(m_SelWpt).haves And 1) <> 0 Then
+        If (m_Waypoints(m_SelWpt).haves And BMSUtils.Waypoint.WP_HAVE_DEPTIME) <> 0 Then
             'departure time needs to be entered
             lblPatrol.Visible = True
             lblPatrolSymbol.Visible = True

@@ -825,7 +825,7 @@ Public Class fclsTaskForce
             DepDay = L.GetTimeDay(ThisTaskforce.waypoints(iWpt).Depart)
             ' Depart is shown only when bit 0 of haves is set and it falls on a different day from
             ' Arrive.
-            If ThisTaskforce.waypoints(iWpt).haves And 1 Then
+            If ThisTaskforce.waypoints(iWpt).haves And Waypoint.WP_HAVE_DEPTIME Then
                 If ArrDay = DepDay Then
                     DepDay = ""
                 End If

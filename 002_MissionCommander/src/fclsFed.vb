@@ -1047,8 +1047,8 @@ Public Class fclsFed
         Dim ColorB As String
 
         Dim cX, cY As Single
-        Dim Falconkm1 As Single
-        Dim cntp As Single
+        Dim Xfeet As Single
+        Dim Yfeet As Single
 
         Dim NewBack As Bitmap = New Bitmap(MapSizeXY, MapSizeXY)
         Dim g3 As Graphics = Graphics.FromImage(NewBack)
@@ -1063,10 +1063,10 @@ Public Class fclsFed
         Dim s As Double = fclsMain.CampaignTable(0).TheaterSizeX * P.FEET_PER_KM / 16
         Dim km As Double = s / w
 
-        Falconkm1 = (Math.Floor(m_ObjX) + 0.5) * P.FEET_PER_KM
-        cntp = (Math.Floor(m_ObjY) + 0.5) * P.FEET_PER_KM
+        Xfeet = (Math.Floor(m_ObjX) + 0.5) * P.FEET_PER_KM
+        Yfeet = (Math.Floor(m_ObjY) + 0.5) * P.FEET_PER_KM
 
-        lntn.GetNewTileXY(Falconkm1, cntp, tX, tY)
+        lntn.GetNewTileXY(Xfeet, Yfeet, tX, tY)
 
         GC.Collect()
 

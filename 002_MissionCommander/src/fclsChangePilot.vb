@@ -135,8 +135,7 @@ Public Class fclsChangePilot
                 ' Only PCX resources are shown; any error is ignored and the previous picture
                 ' stays.
                 If rsb.GetResourceType(ResourceRow) = F4ResourceType.RT_PCX Then ' 100 für pcx
-                    Dim pc As Bitmap = rsb.GetImageResource(ResourceRow)
-                    picPilot.Image = pc
+                    picPilot.Image = rsb.GetImageResource(ResourceRow)
                     picPilot.Refresh()
                 End If
             Catch ex As Exception

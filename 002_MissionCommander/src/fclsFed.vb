@@ -1159,8 +1159,7 @@ Public Class fclsFed
                         B = 255
                     End If
 
-                    Dim c1 As Color = Color.FromArgb(R, G, B)
-                    Dim brush1 As New SolidBrush(c1)
+                    Dim brush1 As New SolidBrush(Color.FromArgb(R, G, B))
 
                     Dim gp As Drawing2D.GraphicsPath
                     ' The path is built around (0,0) in pixels, from the HDR parent's bounding

@@ -613,8 +613,7 @@ Partial Public Class fclsSquadron
             Try
                 ' Non-image resources leave the previous picture in place.
                 If Reader.GetResourceType(ResourceNr) = F4ResourceType.ImageResource Then
-                    Dim bmpPilot As Bitmap = Reader.GetImageResource(ResourceNr)
-                    picPilot.Image = bmpPilot
+                    picPilot.Image = Reader.GetImageResource(ResourceNr)
                     picPilot.Refresh()
                 End If
             Catch ex As Exception

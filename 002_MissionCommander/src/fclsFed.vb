@@ -992,7 +992,7 @@ Public Class fclsFed
         X = X - deltaX
         Y = Y + (deltaY - 1)
 
-        Dim TilePart As New Rectangle(CInt(X), CInt(Y), CInt(mstX), CInt(mstY))
+        Dim TilePart As New Rectangle(X, Y, CInt(mstX), CInt(mstY))
 
 
         ' Bitmap.Clone throws when TilePart reaches outside the loaded bitmap, so the crop must
@@ -1023,14 +1023,14 @@ Public Class fclsFed
         Dim DoRotate As Boolean = True
         Dim fontsize As Integer = 8
         Dim MyFont As New Font("Microsoft Sans Serif", fontsize, FontStyle.Regular)
-        Dim Sharp As Color = Color.Black
+        Dim Black As Color = Color.Black
         Dim White As Color = Color.White
-        Dim Yelloww As Color = Color.Red
-        Dim Blackr As Color = Color.Red
-        Dim RedPen As New Pen(Yelloww, 3)
-        Dim GreenPen As New Pen(Blackr, 1)
-        Dim BlackPen As New Pen(Sharp, 1)
-        Dim whitebrush As New SolidBrush(Sharp)
+        Dim Red As Color = Color.Red
+        Dim BoxColor As Color = Color.Red
+        Dim RedPen As New Pen(Red, 3)
+        Dim BoxPen As New Pen(BoxColor, 1)
+        Dim BlackPen As New Pen(Black, 1)
+        Dim blackbrush As New SolidBrush(Black)
         Dim R, G, B As Byte
         Dim MapSizeXY As Integer = SetMapSize
         Dim vis As Integer
@@ -1047,8 +1047,8 @@ Public Class fclsFed
         Dim ColorB As String
 
         Dim cX, cY As Single
-        Dim Falconkm1 As Single
-        Dim cntp As Single
+        Dim Xfeet As Single
+        Dim Yfeet As Single
 
         Dim NewBack As Bitmap = New Bitmap(MapSizeXY, MapSizeXY)
         Dim g3 As Graphics = Graphics.FromImage(NewBack)
@@ -1063,10 +1063,10 @@ Public Class fclsFed
         Dim s As Double = fclsMain.CampaignTable(0).TheaterSizeX * P.FEET_PER_KM / 16
         Dim km As Double = s / w
 
-        Falconkm1 = (Math.Floor(m_ObjX) + 0.5) * P.FEET_PER_KM
-        cntp = (Math.Floor(m_ObjY) + 0.5) * P.FEET_PER_KM
+        Xfeet = (Math.Floor(m_ObjX) + 0.5) * P.FEET_PER_KM
+        Yfeet = (Math.Floor(m_ObjY) + 0.5) * P.FEET_PER_KM
 
-        lntn.GetNewTileXY(Falconkm1, cntp, tX, tY)
+        lntn.GetNewTileXY(Xfeet, Yfeet, tX, tY)
 
         GC.Collect()
 
@@ -1159,8 +1159,7 @@ Public Class fclsFed
                         B = 255
                     End If
 
-                    Dim c1 As Color = Color.FromArgb(R, G, B)
-                    Dim brush1 As New SolidBrush(c1)
+                    Dim brush1 As New SolidBrush(Color.FromArgb(R, G, B))
 
                     Dim gp As Drawing2D.GraphicsPath
                     ' The path is built around (0,0) in pixels, from the HDR parent's bounding
@@ -1189,7 +1188,7 @@ Public Class fclsFed
                     gp.Dispose()
 
                     If chbNr.Checked Then
-                        g3.DrawString(SearchType, MyFont, whitebrush, cX + 4, cY - 6)
+                        g3.DrawString(SearchType, MyFont, blackbrush, cX + 4, cY - 6)
                     End If
 
                 End If
@@ -1206,7 +1205,7 @@ Public Class fclsFed
             cY = cY + SetMapSize / 2
 
             cY = SetMapSize - cY
-            g3.DrawRectangle(GreenPen, cX - 8, cY - 8, 16, 16)
+            g3.DrawRectangle(BoxPen, cX - 8, cY - 8, 16, 16)
             g3.DrawLine(BlackPen, cX - 6, cY - 6, cX + 6, cY + 6)
             g3.DrawLine(BlackPen, cX - 6, cY + 6, cX + 6, cY - 6)
         End If
@@ -1367,7 +1366,7 @@ Public Class fclsFed
     ''' fclsMain.MapZoom.
     ''' </summary>
     Private Sub SetMapLocation(ByVal CenterX As Single, ByVal CenterY As Single)
-        Dim CF67 As New PointF
+        Dim CenterPt As New PointF
         Dim cP As New Point
         Dim BottomRight As Point
         Dim Breedte As Integer
@@ -1380,8 +1379,8 @@ Public Class fclsFed
         Dim PosM As Point
 
         GridScale = Grootte / Grid
-        CF67.Y = CSng(Grootte - CenterY * GridScale)
-        CF67.X = CSng(CenterX * GridScale)
+        CenterPt.Y = CSng(Grootte - CenterY * GridScale)
+        CenterPt.X = CSng(CenterX * GridScale)
         cP.X = CInt(CenterX - 35)
         cP.Y = CInt(CenterY + 35)
         BottomRight.X = CInt(CenterX + 35)
@@ -1418,8 +1417,8 @@ Public Class fclsFed
         W2 = Breedte * ZFact
         H2 = Hoogte * ZFact
 
-        PosM.X = CInt(CF67.X + W2 * 0.5)
-        PosM.Y = CInt(CF67.Y - H2 * 0.5)
+        PosM.X = CInt(CenterPt.X + W2 * 0.5)
+        PosM.Y = CInt(CenterPt.Y - H2 * 0.5)
         If PosM.X < 0 Then PosM.X = 0
         If PosM.Y < 0 Then PosM.Y = 0
 

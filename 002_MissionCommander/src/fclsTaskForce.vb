@@ -104,10 +104,10 @@ Public Class fclsTaskForce
         ' Load changed the width and height.
         CenterScreen.X = fclsMain.Location.X + (fclsMain.Width / 2)
         CenterScreen.Y = fclsMain.Location.Y + (fclsMain.Height / 2)
-        Dim ppp As Point
-        ppp.X = CenterScreen.X - (Me.Width / 2)
-        ppp.Y = CenterScreen.Y - (Me.Height / 2)
-        Me.Location = ppp
+        Dim FormLocation As Point
+        FormLocation.X = CenterScreen.X - (Me.Width / 2)
+        FormLocation.Y = CenterScreen.Y - (Me.Height / 2)
+        Me.Location = FormLocation
     End Sub
 
     Private Sub fclsTaskForce_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
@@ -825,7 +825,7 @@ Public Class fclsTaskForce
             DepDay = L.GetTimeDay(ThisTaskforce.waypoints(iWpt).Depart)
             ' Depart is shown only when bit 0 of haves is set and it falls on a different day from
             ' Arrive.
-            If ThisTaskforce.waypoints(iWpt).haves And 1 Then
+            If ThisTaskforce.waypoints(iWpt).haves And Waypoint.WP_HAVE_DEPTIME Then
                 If ArrDay = DepDay Then
                     DepDay = ""
                 End If

@@ -82,7 +82,7 @@ Public Class clsLoadNewTile
         Dim TileX As Integer
         Dim TileY As Integer
 
-        Dim NumTilesWide As Integer
+        Dim NumTilesWide As Integer = If(fclsMain.CampaignTable(0).TheaterSizeX = 2048, 32, 16)
         Dim TileFeetWide As Single
 
         Dim thickness As Single
@@ -104,7 +104,9 @@ Public Class clsLoadNewTile
         Try
             ' On failure a message is shown and the blank 2048 bitmap from above is drawn instead.
             ' It is transparent, so the white background shows through.
+            Dim BlankTile As Bitmap = TileCenter
             TileCenter = GetSubTile(CtrX, CtrY, 5)
+            BlankTile.Dispose()
         Catch ex As Exception
             GetNewTileXY(CtrX, CtrY, TileX, TileY)
             TileX += 1
@@ -114,6 +116,7 @@ Public Class clsLoadNewTile
 
         If TileCenter IsNot Nothing Then
             g.DrawImage(TileCenter, BufferHalf, BufferHalf, TileBuffer, TileBuffer)
+            DisposeBitmap(TileCenter)
         End If
 
         'Find the Tile Numbers for this Grid & the dimensions.
@@ -206,8 +209,8 @@ Public Class clsLoadNewTile
                     TeMinimap = TileCenter.Clone(cropRect, pix)
                     g.DrawImage(TeMinimap, DstX, DstY, BufferHalf, BufferHalf)
                 End If
-                TileCenter = Nothing
-                TeMinimap = Nothing
+                DisposeBitmap(TileCenter)
+                DisposeBitmap(TeMinimap)
             Catch ex As Exception
                 GetNewTileXY(CtrX, CtrY, TileX, TileY)
                 TileX += 1
@@ -226,8 +229,8 @@ Public Class clsLoadNewTile
                     TeMinimap = TileCenter.Clone(cropRect, pix)
                     g.DrawImage(TeMinimap, DstX, DstY, TileBuffer, BufferHalf)
                 End If
-                TileCenter = Nothing
-                TeMinimap = Nothing
+                DisposeBitmap(TileCenter)
+                DisposeBitmap(TeMinimap)
             Catch ex As Exception
                 GetNewTileXY(CtrX, CtrY, TileX, TileY)
                 TileX += 1
@@ -246,8 +249,8 @@ Public Class clsLoadNewTile
                     TeMinimap = TileCenter.Clone(cropRect, pix)
                     g.DrawImage(TeMinimap, DstX, DstY, BufferHalf, BufferHalf)
                 End If
-                TileCenter = Nothing
-                TeMinimap = Nothing
+                DisposeBitmap(TileCenter)
+                DisposeBitmap(TeMinimap)
             Catch ex As Exception
                 GetNewTileXY(CtrX, CtrY, TileX, TileY)
                 TileX += 1
@@ -269,8 +272,8 @@ Public Class clsLoadNewTile
                     TeMinimap = TileCenter.Clone(cropRect, pix)
                     g.DrawImage(TeMinimap, DstX, DstY, BufferHalf, TileBuffer)
                 End If
-                TileCenter = Nothing
-                TeMinimap = Nothing
+                DisposeBitmap(TileCenter)
+                DisposeBitmap(TeMinimap)
             Catch ex As Exception
                 GetNewTileXY(CtrX, CtrY, TileX, TileY)
                 TileX += 1
@@ -289,8 +292,8 @@ Public Class clsLoadNewTile
                     TeMinimap = TileCenter.Clone(cropRect, pix)
                     g.DrawImage(TeMinimap, DstX, DstY, BufferHalf, TileBuffer)
                 End If
-                TileCenter = Nothing
-                TeMinimap = Nothing
+                DisposeBitmap(TileCenter)
+                DisposeBitmap(TeMinimap)
             Catch ex As Exception
                 GetNewTileXY(CtrX, CtrY, TileX, TileY)
                 TileX += 1
@@ -312,8 +315,8 @@ Public Class clsLoadNewTile
                     TeMinimap = TileCenter.Clone(cropRect, pix)
                     g.DrawImage(TeMinimap, DstX, DstY, BufferHalf, BufferHalf)
                 End If
-                TileCenter = Nothing
-                TeMinimap = Nothing
+                DisposeBitmap(TileCenter)
+                DisposeBitmap(TeMinimap)
             Catch ex As Exception
                 GetNewTileXY(CtrX, CtrY, TileX, TileY)
                 TileX += 1
@@ -332,8 +335,8 @@ Public Class clsLoadNewTile
                     TeMinimap = TileCenter.Clone(cropRect, pix)
                     g.DrawImage(TeMinimap, DstX, DstY, TileBuffer, BufferHalf)
                 End If
-                TileCenter = Nothing
-                TeMinimap = Nothing
+                DisposeBitmap(TileCenter)
+                DisposeBitmap(TeMinimap)
             Catch ex As Exception
                 GetNewTileXY(CtrX, CtrY, TileX, TileY)
                 TileX += 1
@@ -352,8 +355,8 @@ Public Class clsLoadNewTile
                     TeMinimap = TileCenter.Clone(cropRect, pix)
                     g.DrawImage(TeMinimap, DstX, DstY, BufferHalf, BufferHalf)
                 End If
-                TileCenter = Nothing
-                TeMinimap = Nothing
+                DisposeBitmap(TileCenter)
+                DisposeBitmap(TeMinimap)
             Catch ex As Exception
                 GetNewTileXY(CtrX, CtrY, TileX, TileY)
                 TileX += 1
@@ -370,11 +373,19 @@ Public Class clsLoadNewTile
         End If
 
         g.Dispose()
-        ' Reclaims the 2048 bitmaps dropped by setting references to Nothing above.
+        ' Reclaims any memory still held after the 2048 bitmaps above.
         GC.Collect()
         Return TileImage
 
     End Function
+
+    ''' <summary>
+    ''' Disposes the bitmap, if any, and clears the reference.
+    ''' </summary>
+    Private Sub DisposeBitmap(ByRef bmp As Bitmap)
+        If bmp IsNot Nothing Then bmp.Dispose()
+        bmp = Nothing
+    End Sub
 
     ''' <summary>
     ''' Returns TileY * NumTilesWide + TileX + 1. For example, column 3 and row 2 in a 16-wide
@@ -429,7 +440,7 @@ Public Class clsLoadNewTile
         Dim failedCopy As String
         Dim TileX As Integer
         Dim TileY As Integer
-        Dim NumTilesWide As Integer
+        Dim NumTilesWide As Integer = If(fclsMain.CampaignTable(0).TheaterSizeX = 2048, 32, 16)
         Dim leftEdge As Boolean = False
         Dim topEdge As Boolean = False
         Dim TexDate As Date
@@ -449,24 +460,24 @@ Public Class clsLoadNewTile
             Else
                 leftEdge = True
             End If
-            If TileY <> 1 Then
+            If TileY <> 0 Then
                 TileY -= 1
             Else
                 topEdge = True
             End If
         ElseIf Location = 2 Then
-            If TileY <> 1 Then
+            If TileY <> 0 Then
                 TileY -= 1
             Else
                 topEdge = True
             End If
         ElseIf Location = 3 Then
-            If TileX <> 16 Then
+            If TileX <> NumTilesWide Then
                 TileX += 1
             Else
                 leftEdge = True
             End If
-            If TileY <> 1 Then
+            If TileY <> 0 Then
                 TileY -= 1
             Else
                 topEdge = True
@@ -480,7 +491,7 @@ Public Class clsLoadNewTile
         ElseIf Location = 5 Then
             'Do nothing - same tile.
         ElseIf Location = 6 Then
-            If TileX <> 16 Then
+            If TileX <> NumTilesWide Then
                 TileX += 1
             Else
                 leftEdge = True
@@ -491,24 +502,24 @@ Public Class clsLoadNewTile
             Else
                 leftEdge = True
             End If
-            If TileY <> 16 Then
+            If TileY <> NumTilesWide - 1 Then
                 TileY += 1
             Else
                 topEdge = True
             End If
         ElseIf Location = 8 Then
-            If TileY <> 16 Then
+            If TileY <> NumTilesWide - 1 Then
                 TileY += 1
             Else
                 topEdge = True
             End If
         ElseIf Location = 9 Then
-            If TileX <> 16 Then
+            If TileX <> NumTilesWide Then
                 TileX += 1
             Else
                 leftEdge = True
             End If
-            If TileY <> 16 Then
+            If TileY <> NumTilesWide - 1 Then
                 TileY += 1
             Else
                 topEdge = True
@@ -573,7 +584,9 @@ Public Class clsLoadNewTile
                         NewSize.Width = TexSize
                         NewSize.Height = TexSize
 
+                        Dim srcTile As Bitmap = subTile
                         subTile = fclsMain.ResizeImage(subTile, NewSize, True)
+                        srcTile.Dispose()
 
                         Dim NewFileName As String
                         NewFileName = TargetNameHiRes & ".temp"
@@ -687,7 +700,10 @@ Public Class clsLoadNewTile
                     NewSize.Width = TexSize
                     NewSize.Height = TexSize
 
+                    Dim barebonesClone As Bitmap = barebonesTile
                     barebonesTile = fclsMain.ResizeImage(barebonesTile, NewSize, True)
+                    barebonesClone.Dispose()
+                    barebonesBmp.Dispose()
                     barebonesTile.Save(TargetNameHiRes, ImageFormat.Jpeg)
                 End If
 
@@ -761,7 +777,10 @@ Public Class clsLoadNewTile
                     NewSize.Width = TexSize
                     NewSize.Height = TexSize
 
+                    Dim bareNewHiresClone As Bitmap = bareNewHiresTile
                     bareNewHiresTile = fclsMain.ResizeImage(bareNewHiresTile, NewSize, True)
+                    bareNewHiresClone.Dispose()
+                    bareNewHiresBmp.Dispose()
                     bareNewHiresTile.Save(TargetNameHiRes, ImageFormat.Jpeg)
                 End If
 

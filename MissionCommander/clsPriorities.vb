@@ -22,6 +22,10 @@ Public Class clsPriorities
         ' Lines whose first character is ";" are skipped. Tabs become spaces so the word splitting
         ' below also works on tab-separated columns.
         Do
+            If Pos >= arrLines.Length Then
+                FirstNr = -1
+                Exit Function
+            End If
             strLoadLine = Trim(arrLines(Pos))
             strLoadLine = strLoadLine.Replace(vbTab, " ")
             If Mid(strLoadLine, 1, 1) <> ";" Then
@@ -86,6 +90,7 @@ Public Class clsPriorities
         Dim strPriFile() As String = OpenPriFile(strDefault, "pri")
 
         Dim intObjtype, intUnittype, intMissiontype As Integer
+        Pos = 0
 
         ' The file holds three sections in this order: target types, unit types, mission types.
         ' The -1 line that ends a section is consumed, so the next section starts on the following

@@ -402,6 +402,13 @@ Partial Public Class fclsAddBattalion
             dBDT = m_classTableEntries(ownerCl).vuClassData.classInfo_(3)
             lw = m_classTableEntries(ownerCl).vuClassData.classInfo_(4)
             owner = fclsMain.GetObjCurrentOwner(m_ObjectiveTable(i).ID)
+            If fclsMain.MinorPart >= 35 And fclsMain.Build >= 20434 And fclsMain.intFileVer >= 103 Then
+                X = CInt(m_ObjectiveTable(i).simPostion.x / L.FEET_PER_KM - 0.5) * 2
+                Y = bmpStart.Height - (CInt(m_ObjectiveTable(i).simPostion.y / L.FEET_PER_KM - 0.5) * 2)
+            Else
+                X = m_ObjectiveTable(i).x * 2
+                Y = bmpStart.Height - (m_ObjectiveTable(i).y * 2)
+            End If
 
             '-------------------------------------FOR THIS VERSION - ADD CITIES, TOWNS AND MAYBE VILLAGES-------------------------------------
 
@@ -481,6 +488,10 @@ Partial Public Class fclsAddBattalion
         '-----------------------------------------
         bmpStart.Dispose()
         g.Dispose()
+        drawFont.Dispose() : WPen.Dispose() : WText.Dispose()
+        BText.Dispose() : BluText.Dispose() : WCapsText.Dispose() : YText.Dispose() : BrText.Dispose()
+        OText.Dispose() : RText.Dispose() : GText.Dispose() : BText2.Dispose() : LBlText.Dispose()
+        LCText.Dispose() : MBrText.Dispose() : DGText3.Dispose() : DTText.Dispose() : DGrText2.Dispose()
         System.GC.Collect()
 
     End Sub

@@ -395,11 +395,11 @@ Partial Public Class fclsAddBrigade
         If IO.File.Exists(fclsMain.LastBrigadeSaveFile) Then
             strFName = fclsMain.LastBrigadeSaveFile
         Else
-            strFName = fclsMain.ProgramPath & "\Brigades\"
+            strFName = fclsMain.ProgramPath & "\Brigade\"
         End If
 
         ' GetDirectoryName on a path ending in "\" returns that folder itself, so the fallback
-        ' opens inside Brigades.
+        ' opens inside Brigade.
         strDir = IO.Path.GetDirectoryName(strFName)
 
         objDialog.InitialDirectory = strDir

@@ -323,6 +323,20 @@ Partial Public Class fclsAddBrigade
         Return 0
     End Function
 
+    Private Sub GetObjPixelPos(ByVal ob As Integer, ByVal mapHeight As Integer, ByRef px As Integer, ByRef py As Integer)
+        Dim ox As Double
+        Dim oy As Double
+        If fclsMain.MinorPart >= 35 And fclsMain.Build >= 20434 And fclsMain.intFileVer >= 103 Then
+            ox = fclsMain.ObjectiveTable(ob).simPostion.x / L.FEET_PER_KM
+            oy = fclsMain.ObjectiveTable(ob).simPostion.y / L.FEET_PER_KM
+        Else
+            ox = fclsMain.ObjectiveTable(ob).x
+            oy = fclsMain.ObjectiveTable(ob).y
+        End If
+        px = CInt(ox * 2)
+        py = CInt(mapHeight - (oy * 2))
+    End Sub
+
     Private Sub Draw()
         ' updates map
 
@@ -578,6 +592,7 @@ Partial Public Class fclsAddBrigade
 
                                 If chbNames.Checked Then
                                     strName = fclsMain.GetObjName(fclsMain.ObjectiveTable(ob).id)
+                                    GetObjPixelPos(ob, TmpMap.Height, pb_posx, pb_posy)
                                     g.DrawString(strName, NameFont, Brushes.White, pb_posx, pb_posy)
                                 End If
                             End If
@@ -591,6 +606,7 @@ Partial Public Class fclsAddBrigade
                                 TmpMap = fclsMain.DrawObjective(TmpMap, ob, CBool(chbNames.CheckState))
                                 If chbNames.Checked Then
                                     strName = fclsMain.GetObjName(fclsMain.ObjectiveTable(ob).id)
+                                    GetObjPixelPos(ob, TmpMap.Height, pb_posx, pb_posy)
                                     g.DrawString(strName, NameFont, Brushes.White, pb_posx, pb_posy)
                                 End If
                             End If

@@ -207,7 +207,7 @@ Public Class fclsAddCamo
     End Sub
     ''' <summary>
     ''' Maps the shown name back to a vehicle entry, then through its Index to the class table. "No
-    ''' Specific" matches no vehicle, so Type, SType and Sp keep their previous values.
+    ''' Specific" matches no vehicle, so Type, SType and Sp are set to -1.
     ''' </summary>
     Private Sub GetSelVehicle()
         Dim AcIndex As Integer = -1
@@ -228,6 +228,11 @@ Public Class fclsAddCamo
                 m_Sp = fclsMain.classTableEntries(classIndex).vuClassData.classInfo_(4)
                 lblAcValues.Text = "Type: " & m_Type & ", subType: " & m_SType & ", Special: " & m_Sp
             End If
+        Else
+            m_Type = -1
+            m_SType = -1
+            m_Sp = -1
+            lblAcValues.Text = "Type: " & m_Type & ", subType: " & m_SType & ", Special: " & m_Sp
         End If
     End Sub
 

@@ -197,16 +197,16 @@ Partial Public Class fclsAddSquadron
 
         Objective = cboAirbase.Text
         If Objective Is Nothing Then
-            ID = 0
+            ID = CStr(UInt32.MaxValue)
         Else
             Dim startpos As Integer = Objective.LastIndexOf("(")
             ' startpos must be at least 1, so a name must come before the "(". Text without "("
-            ' falls back to ID 0.
+            ' counts as no selection.
             If startpos >= 1 And startpos < Objective.Length Then
                 ID = Mid(Objective, startpos + 2, Objective.Length)
                 ID = Mid(ID, 1, ID.Length - 1)
             Else
-                ID = 0
+                ID = CStr(UInt32.MaxValue)
             End If
 
         End If
@@ -218,7 +218,7 @@ Partial Public Class fclsAddSquadron
             If m_Airbase.num_ = 0 Then
                 m_X = CInt(numX.Value)
                 m_Y = CInt(numY.Value)
-            ElseIf m_Airbase.num_ = ULong.MaxValue Then
+            ElseIf m_Airbase.num_ = UInt32.MaxValue Then
                 MessageBox.Show("Select an Airbase before you continue.", "Caution", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Exit Sub
             End If
@@ -1149,6 +1149,24 @@ Partial Public Class fclsAddSquadron
         cntAddSqMap.ZoomFactor = fclsMain.MapZoom
         cntAddSqMap.DrawingBoard1.Origin = fclsMain.MapPoint
         Debug.Print("ZF:" & fclsMain.MapZoom & "   Map: " & cntAddSqMap.PreferredSize.ToString)
+        drawFont.Dispose()
+        drawBrush.Dispose()
+        drawPen.Dispose()
+        brushTextBackColor.Dispose()
+        brushNoOwnerColor.Dispose()
+        textBrushNeutColor.Dispose()
+        textBrushSelNeutColor.Dispose()
+        textBrushAlliedColor.Dispose()
+        textBrushSelAlliedColor.Dispose()
+        textBrushEnemyColor.Dispose()
+        textBrushSelEnemyColor.Dispose()
+        textBrushAlly1Color.Dispose()
+        brushNavalGroupBackColor.Dispose()
+        brushObjNeutColor.Dispose()
+        brushObjAlliedColor.Dispose()
+        brushObjSelAlliedColor.Dispose()
+        brushObjEnemyColor.Dispose()
+        brushObjSelEnemyColor.Dispose()
         bmpNew.Dispose()
         gNew.Dispose()
         GC.Collect()
@@ -1227,20 +1245,20 @@ Partial Public Class fclsAddSquadron
         Zoom = imageSize / CDbl(fclsMain.CampaignTable(0).TheaterSizeX)
 
         ' Off-map points are pulled back to the image edge, so the view still lands near the base.
-        ' A negative coordinate becomes 10, and one above imageSize (e.g. 5000 with a 4096 image)
-        ' becomes imageSize.
+        ' A negative coordinate becomes 10, and one above the theater size (e.g. 1030 with a 1024
+        ' theater) becomes the theater size.
         If CheckOffMap() = True Then
             If m_X < 0 Then
                 PX.X = 10.0F
-            ElseIf m_X > imageSize Then
-                PX.X = imageSize
+            ElseIf m_X > fclsMain.CampaignTable(0).TheaterSizeX Then
+                PX.X = fclsMain.CampaignTable(0).TheaterSizeX
             Else
                 PX.X = m_X
             End If
             If m_Y < 0 Then
                 PX.Y = 10.0F
-            ElseIf m_Y > imageSize Then
-                PX.Y = imageSize
+            ElseIf m_Y > fclsMain.CampaignTable(0).TheaterSizeY Then
+                PX.Y = fclsMain.CampaignTable(0).TheaterSizeY
             Else
                 PX.Y = m_Y
             End If

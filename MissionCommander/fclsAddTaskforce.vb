@@ -464,7 +464,9 @@ Public Class fclsAddTaskforce
 
         ' Team 1 is preselected only when there are more than two teams.
         If cboCountry.Items.Count > 2 Then
+            Dim iKeepCountry As Integer = m_Country
             cboCountry.SelectedIndex = 1
+            m_Country = iKeepCountry
         End If
 
     End Sub
@@ -671,6 +673,7 @@ Public Class fclsAddTaskforce
 
         For i = 0 To m_UnitDataEntries.Length - 1
             vehtype = m_UnitDataEntries(i).Index
+            If vehtype < 0 OrElse vehtype > m_classTableEntries.Length - 1 Then Continue For
             domain = m_classTableEntries(vehtype).vuClassData.classInfo_(0)
             entityClassType = m_classTableEntries(vehtype).vuClassData.classInfo_(2)
             Dim entityType As Integer = m_classTableEntries(CInt(m_UnitDataEntries(i).Index)).vuClassData.classInfo_(3)
@@ -834,6 +837,10 @@ Public Class fclsAddTaskforce
 
         gTmp.DrawRectangle(Pens.Black, PosX - 2, PosY - 2, 4, 4)
         gTmp.DrawRectangle(Pens.Blue, PosX - 1, PosY - 1, 2, 2)
+        gTmp.Dispose()
+        MyFont.Dispose()
+        myBrush.Dispose()
+        myPen.Dispose()
 
         Dim entityType As Integer = m_classTableEntries(CInt(m_UnitDataEntries(UnitNr).Index)).vuClassData.classInfo_(3)
 

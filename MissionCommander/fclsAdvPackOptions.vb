@@ -262,7 +262,7 @@ Partial Public Class fclsAdvPackOptions
     Private Sub Apply()
         ' Fields whose text is not numeric keep their current package value. The point coordinates
         ' below are the exception: they are reset to 0.
-        If IsNumeric(txtBaseFlagVal.Text) Then thisPackage.baseFlags = CShort(txtBaseFlagVal.Text)
+        If IsNumeric(txtBaseFlagVal.Text) AndAlso Math.Round(CDbl(txtBaseFlagVal.Text)) >= Short.MinValue AndAlso Math.Round(CDbl(txtBaseFlagVal.Text)) <= Short.MaxValue Then thisPackage.baseFlags = CShort(txtBaseFlagVal.Text)
 
         ' txtUnitFlags is disabled and only SetUnitFlags writes it. If no unit flag box was
         ' clicked, unit_flags keeps whatever value the text box already held.
@@ -368,7 +368,7 @@ Partial Public Class fclsAdvPackOptions
         End If
 
         ' The range and in-use checks and the campId update run only when MinorPart is below 33.
-        ' Otherwise any integer is taken as the name.
+        ' Otherwise any integer within the Short range is taken as the name.
         If (fclsMain.MinorPart < 33) Then
             Dim FIRST_LOW_VOLITILE_VU_ID_NUMBER As Integer = fclsMain.FIRST_LOW_VOLITILE_VU_ID_NUMBER
 
@@ -390,8 +390,13 @@ Partial Public Class fclsAdvPackOptions
             thisPackage.campId = CType(value, Short)
         End If
 
-        ' The conversion to Short throws for values outside -32768..32767, and in this path
-        ' nothing has limited the value to that range.
+        ' The conversion to Short throws for values outside -32768..32767, so such values
+        ' are rejected here and the old value is restored.
+        If (value < Short.MinValue OrElse value > Short.MaxValue) Then
+            MessageBox.Show("Nr is out of range." & vbNewLine & "old value is set.", "Caution", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            txtUnitName.Text = thisPackage.name_id
+            Return
+        End If
         thisPackage.name_id = CType(value, Short)
 
         LoadData()

@@ -105,7 +105,14 @@ Public Class fclsAptSchedule
         mapGr.Clear(Color.White)
         If DepNr <> -1 Then
             ' Leaves before any image is assigned, so the panel stays white.
-            If fclsMain.FlightTable Is Nothing Then Exit Sub
+            If fclsMain.FlightTable Is Nothing Then
+                mapGr.Dispose()
+                blackBrush.Dispose()
+                font.Dispose()
+                fontBold.Dispose()
+                font2.Dispose()
+                Exit Sub
+            End If
             Dim name As String = fclsMain.GetAirbaseName(fclsMain.ObjectiveTable(DepNr).id)
             Airport = name
             ' Strips the base type words so only the place name is left in the title.
@@ -269,6 +276,11 @@ Public Class fclsAptSchedule
             ' down.
             pnlSchedule.BackgroundImage = map
         End If
+        mapGr.Dispose()
+        blackBrush.Dispose()
+        font.Dispose()
+        fontBold.Dispose()
+        font2.Dispose()
     End Sub
 
 End Class

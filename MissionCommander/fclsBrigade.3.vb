@@ -29,6 +29,7 @@ Partial Public Class fclsBrigade
         If m_BriNr = -1 Then
             MessageBox.Show("Brigade not found...", "Message", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.Close()
+            Exit Sub
         End If
 
         ' This stays True for the whole fill sequence and is cleared only after every fill step

@@ -76,9 +76,9 @@ Partial Public Class fclsBrigade
     Private Sub numDivision_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numDivision.ValueChanged
         ' The division is written to thisBrigade on every step of the control, and division data
         ' is rebuilt each time.
+        Dim oldDiv As Integer = thisBrigade.division
         thisBrigade.division = CShort(numDivision.Value)
         lblDivisionVal.Text = fclsMain.GetDivisionName(thisBrigade.division)
-        Dim oldDiv As Integer
         If oldDiv <> thisBrigade.division Then DivChanged = True Else DivChanged = False
         fclsMain.BuildDivisionData()
     End Sub
@@ -328,7 +328,7 @@ Partial Public Class fclsBrigade
         ' Each element must resolve in BattalionTable for its division to be set.
         For i As Integer = 0 To thisBrigade.elements - 1
             BattNr = fclsMain.GetBattalionNr(thisBrigade.element(i))
-            fclsMain.BattalionTable(BattNr).division = thisBrigade.division
+            If BattNr <> -1 Then fclsMain.BattalionTable(BattNr).division = thisBrigade.division
         Next
     End Sub
 
@@ -493,7 +493,7 @@ Partial Public Class fclsBrigade
                 ' Each element must resolve in BattalionTable for its owner to be changed.
                 For i As Integer = 0 To thisBrigade.element.Length - 1
                     BattNr = fclsMain.GetBattalionNr(thisBrigade.element(i))
-                    fclsMain.BattalionTable(BattNr).owner = thisBrigade.owner
+                    If BattNr <> -1 Then fclsMain.BattalionTable(BattNr).owner = thisBrigade.owner
                 Next
             End If
         End If

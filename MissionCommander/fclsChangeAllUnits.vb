@@ -197,7 +197,7 @@ Public Class fclsChangeAllUnits
 
             For i As Integer = 0 To .UnitDataEntries.Length - 1
 
-                Vname = New String(.UnitDataEntries(i).Name)
+                Vname = L.FixName(New String(.UnitDataEntries(i).Name))
                 CT = .UnitDataEntries(i).Index
 
 
@@ -301,6 +301,7 @@ Public Class fclsChangeAllUnits
             For n As Integer = 0 To .UnitDataEntries.Length - 1
 
                 CT = .UnitDataEntries(n).Index
+                If CT < 0 Or CT >= .classTableEntries.Length Then Continue For
 
                 If m_ChangeWhat = 0 Then
 
@@ -386,10 +387,10 @@ Public Class fclsChangeAllUnits
     ''' </summary>
     Private Function getCt(Value As String) As Integer
 
-        Dim lpCt As Integer = Value.LastIndexOf("(")
+        Dim lpCt As Integer = If(Value, "").LastIndexOf("(")
         Dim CT As Integer
 
-        If lpCt > 0 And lpCt < Value.Length Then
+        If lpCt > 0 AndAlso lpCt < Value.Length Then
 
             ' Mid is 1-based and "(CT:" is four characters long, so the digits start at lpCt + 5.
             Value = Mid(Value, lpCt + 5, Value.Length)

@@ -67,6 +67,8 @@ Public Class fclsChangeFlight
             Me.Width = 220
             Me.Height = 160
 
+            ' Setting the year refills the list and selects its first type, which VehName follows.
+            Dim strVehName As String = VehName
             ' The year filter exists only from MinorPart 38 and Build 43800125. Otherwise it is
             ' hidden and unchecked, so FillTypeList never applies InTimeSlot.
             If (fclsMain.MinorPart >= 38) And (fclsMain.Build >= 43800125) Then
@@ -86,6 +88,7 @@ Public Class fclsChangeFlight
                 chbYearFilter.Visible = False
                 numYearSelected.Visible = False
             End If
+            VehName = strVehName
 
             FillTypeList(CT)
 
@@ -224,7 +227,11 @@ Public Class fclsChangeFlight
 
         ' Handlers can run before the caller assigns classTableEntries, and FillTypeList indexes
         ' it.
-        If Not m_classTableEntries Is Nothing Then FillTypeList(CT)
+        If Not m_classTableEntries Is Nothing Then
+            FillTypeList(CT)
+
+            If cboAircraft.Items.Count > 0 Then cboAircraft.SelectedIndex = 0
+        End If
     End Sub
     Private Sub chbAllTypes_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chbAllTypes.CheckedChanged
         If Not m_classTableEntries Is Nothing Then
@@ -238,7 +245,11 @@ Public Class fclsChangeFlight
 
         m_YearSelected = Convert.ToInt32(numYearSelected.Value)
 
-        If Not m_classTableEntries Is Nothing Then FillTypeList(CT)
+        If Not m_classTableEntries Is Nothing Then
+            FillTypeList(CT)
+
+            If cboAircraft.Items.Count > 0 Then cboAircraft.SelectedIndex = 0
+        End If
     End Sub
 
     ''' <summary>
@@ -332,11 +343,11 @@ Public Class fclsChangeFlight
     End Sub
     ''' <summary>
     ''' Checks the last other unit whose first vehicle type equals FlightUnit's. If no other unit
-    ''' shares it, FittingUnit stays 0 and unit 0 is checked.
+    ''' shares it, FlightUnit itself is checked.
     ''' </summary>
     Private Function ValidAcCheck(ByVal FlightUnit As Integer) As Boolean
 
-        Dim FittingUnit As Integer
+        Dim FittingUnit As Integer = FlightUnit
         Dim VehTypeNr As Integer
 
         VehTypeNr = fclsMain.UnitDataEntries(FlightUnit).VehicleType(0)

@@ -74,6 +74,17 @@ Public Class fclsChangePilot
         Dim n, SpacePos As Integer, Row, PilotPhoto As Integer ' Row = IDS array row
         Dim ResourceID As String, ResourceRow As Integer
 
+        ' PilotNr is set here and read by SetPilotRecord on Apply, so it follows whatever the
+        ' combo showed at the last picture refresh.
+        PilotNr = -1
+        For n = 0 To fclsMain.PilotsTable.Length - 1
+            If cboPilots.Text = fclsMain.PilotsTable(n).Name Then
+                PilotNr = n
+                PilotPhoto = fclsMain.PilotsTable(n).Photo
+                Exit For
+            End If
+        Next n
+
         If File.Exists(dxfile) = True Then
             rsb = New F4ResourceBundleReader
             rsb.Load(dxfile)
@@ -90,6 +101,7 @@ Public Class fclsChangePilot
                         nStr = L.FixName(idReader.ReadLine)
                         nStr = nStr.Replace(Chr(9), " ")
                         SpacePos = nStr.IndexOf(" ")
+                        If SpacePos = -1 Then SpacePos = nStr.Length
                         dArr(Row, 0) = Mid(nStr, 1, SpacePos)
                         dArr(Row, 1) = Trim(Mid(nStr, SpacePos + 1, nStr.Length))
                         Row = Row + 1
@@ -106,16 +118,6 @@ Public Class fclsChangePilot
                 Exit Sub
             End If
 
-            ' PilotNr is set here and read by SetPilotRecord on Apply, so it follows whatever the
-            ' combo showed at the last picture refresh.
-            PilotNr = -1
-            For n = 0 To fclsMain.PilotsTable.Length - 1
-                If cboPilots.Text = fclsMain.PilotsTable(n).Name Then
-                    PilotNr = n
-                    PilotPhoto = fclsMain.PilotsTable(n).Photo
-                    Exit For
-                End If
-            Next n
             ' Photo 0 reads row 0 of the id script; any other photo skips one row, so Photo 3
             ' reads row 4.
             If PilotPhoto = 0 Then

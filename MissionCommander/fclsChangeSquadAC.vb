@@ -229,10 +229,10 @@ Public Class fclsChangeSquadAC
 
     ''' <summary>
     ''' Uses the last other unit whose first vehicle has the same class entry. If none exists,
-    ''' UnitNr stays 0.
+    ''' UnitNr stays SquadronUnit.
     ''' </summary>
     Private Function ValidAcCheck(SquadronUnit As Integer) As Boolean
-        Dim UnitNr As Integer
+        Dim UnitNr As Integer = SquadronUnit
         Dim ctNr As Integer = fclsMain.UnitDataEntries(SquadronUnit).VehicleType(0)
 
         For I = 0 To fclsMain.UnitDataEntries.Length - 1

@@ -347,7 +347,7 @@ Public Class fclsChangeTePlane
     End Sub
 
     Private Function GetVehName() As String
-        Dim VehIdx As Integer
+        Dim VehIdx As Integer = -1
         Dim vehName As String = ""
 
         If IsNothing(m_classTableEntries) Then Return vehName

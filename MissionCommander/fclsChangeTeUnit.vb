@@ -456,7 +456,7 @@ Public Class fclsChangeTeUnit
         If UnitNr >= 0 And UnitNr < m_UnitDataEntries.Length Then
             vehId = m_UnitDataEntries(UnitNr).VehicleType(0)
         End If
-        Dim vehType As Integer
+        Dim vehType As Integer = -1
         If vehId > 0 And vehId < m_classTableEntries.Length Then
             vehType = m_classTableEntries(vehId).dataType
         End If

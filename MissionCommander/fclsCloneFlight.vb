@@ -82,7 +82,7 @@ Public Class fclsCloneFlight
         If blnLoaded Then
             If Not CheckCallsign(fclsMain.GetCallsignID(CStr(cboCallsign.SelectedItem)), CInt(numCallSign.Value)) Then
                 MessageBox.Show("Callsign: " & cboCallsign.SelectedItem & " " & numCallSign.Value & " is already in use" & vbNewLine & "Select another Callsign number", "Warning", MessageBoxButtons.OK)
-                numCallSign.Value = CDec(FlightTab(0).callsign_num)
+                numCallSign.Value = Math.Min(numCallSign.Maximum, CDec(FlightTab(0).callsign_num))
             End If
             Callsign_Num = CInt(numCallSign.Value)
         End If

@@ -527,7 +527,7 @@ Public Class fclsCreateChartSelection
         Else
             'default
             cboSize.SelectedIndex = 3
-            m_AreaW = CInt(60 * P.NM_TO_FT)
+            m_AreaW = CInt(20 * P.NM_TO_FT)
             m_AreaH = m_AreaW
         End If
 
@@ -786,11 +786,11 @@ Public Class fclsCreateChartSelection
                             ' down from the top. With stepx 2048, YY = CampH / 4 lands on row
                             ' 1536. Both indices are clamped so points past the map edge do not
                             ' index beyond the last row or column.
-                            startx = CUInt(((fclsMain.CampH - YY) / fclsMain.CampH) * stepx)
+                            startx = CUInt(Max(0, ((fclsMain.CampH - YY) / fclsMain.CampH) * stepx))
                             ctrx = CUInt(XX / fclsMain.CampW * stepx)
 
-                            If startx > stepx Then startx = stepx
-                            If ctrx > stepx Then ctrx = stepx
+                            If startx > stepx - 1UI Then startx = stepx - 1UI
+                            If ctrx > stepx - 1UI Then ctrx = stepx - 1UI
 
                             ' Byte offset of the sample, two bytes each. Row 10, column 5 with
                             ' stepx 2048 gives 10*2048*2 + 5*2 = 40970.
@@ -874,16 +874,16 @@ Public Class fclsCreateChartSelection
         ' Starts from HighElev, so the high scan has to run first. If no sample is lower, LowElev
         ' stays equal to HighElev and LowElvLoc is left unchanged.
         LowElev = HighElev
-        Dim tmpCenterX As Integer = CInt(CenterX + m_LocShiftHorz * P.NM_TO_KM)
+        Dim tmpCenterX As Integer = CInt(CenterX - m_LocShiftHorz * P.NM_TO_KM)
         Dim tmpCenterY As Integer = CInt(CenterY + m_LocShiftVert * P.NM_TO_KM)
         Dim TopYFeet As Single = (tmpCenterY + 0.5F) * P.KM_TO_FT
         Dim LeftXFeet As Single = (tmpCenterX + 0.5F) * P.KM_TO_FT
         Dim TopYFeet2 As Single = TopYFeet + (m_AreaH / 2)
         Dim LeftXFeet2 As Single = LeftXFeet - (m_AreaW / 2)
 
-        For X = 0 To pSizeW - 1
+        For X = 0 To pSizeH - 1
             fclsMain.tlsProgress.Value = CInt(X)
-            For Y = 0 To pSizeH - 1
+            For Y = 0 To pSizeW - 1
                 YY = TopYFeet2 - X * Factor
                 XX = LeftXFeet2 + Y * Factor
 
@@ -943,7 +943,7 @@ Public Class fclsCreateChartSelection
         fclsMain.Refresh()
 
         LowElev = HighElev
-        Dim tmpCenterX As Integer = CInt(CenterX + m_LocShiftHorz * P.NM_TO_KM)
+        Dim tmpCenterX As Integer = CInt(CenterX - m_LocShiftHorz * P.NM_TO_KM)
         Dim tmpCenterY As Integer = CInt(CenterY + m_LocShiftVert * P.NM_TO_KM)
         Dim TopYFeet As Single = (tmpCenterY + 0.5F) * P.KM_TO_FT
         Dim LeftXFeet As Single = (tmpCenterX + 0.5F) * P.KM_TO_FT
@@ -962,17 +962,17 @@ Public Class fclsCreateChartSelection
 
                 stepx = CUInt(Sqrt(CUInt(b.BaseStream.Length) / 2))
 
-                For X = 0 To pSizeW - 1
+                For X = 0 To pSizeH - 1
 
                     fclsMain.tlsProgress.Value = CInt(X)
 
-                    For Y = 0 To pSizeH - 1
+                    For Y = 0 To pSizeW - 1
                         YY = TopYFeet2 - X * Factor
                         XX = LeftXFeet2 + Y * Factor
 
                         If YY >= 0 And XX >= 0 Then
 
-                            startx = CUInt(((fclsMain.CampH - YY) / fclsMain.CampH) * stepx)
+                            startx = CUInt(Max(0, ((fclsMain.CampH - YY) / fclsMain.CampH) * stepx))
                             x2 = CUInt(XX / fclsMain.CampW * stepx)
 
                             If startx > stepx Then startx = stepx
@@ -1114,8 +1114,12 @@ Public Class fclsCreateChartSelection
 
         Dim W_MSA As Integer = CInt(50 * P.NM_TO_FT / Factor)
         picgraph.DrawEllipse(airPen, XX, YY, W_MSA, W_MSA)
+        airPen.Dispose()
+        picgraph.Dispose()
 
+        Dim oldImage As Image = picLocation.BackgroundImage
         picLocation.BackgroundImage = myBitmap
+        If oldImage IsNot Nothing Then oldImage.Dispose()
 
         If m_LocShiftVert = 0 Then
             lblUpDown.Text = CStr(m_LocShiftVert) & " nm"

@@ -874,9 +874,9 @@ Public Class fclsCreateLowL
 
         If Ignore Then Exit Sub
 
-        ' These gaps differ from CheckHeights and SetDefaults: 100 ft up to band 10, then 500,
-        ' 500, 1000, 1000 and 1000. With the 2345 defaults, raising the base by 10 lifts band 10
-        ' to 3210 and band 11 from 3300 to 3710.
+        ' These gaps match SetDefaults and differ from CheckHeights: 100 ft up to band 12, then
+        ' 500, 500 and 1000. With the 2345 defaults, raising the base by 10 lifts band 10
+        ' to 3210 and band 11 from 3300 to 3310.
         Min = numBase.Value + 100
         ' Values lifted here fire their own ValueChanged, so CheckHeights may afterwards reset
         ' these floors to 10 ft gaps. The lifted values stay.
@@ -899,13 +899,13 @@ Public Class fclsCreateLowL
         numHeight9.Minimum = Min
         Min = numHeight9.Value + 100
         numHeight10.Minimum = Min
-        Min = numHeight10.Value + 500
+        Min = numHeight10.Value + 100
         numHeight11.Minimum = Min
-        Min = numHeight11.Value + 500
+        Min = numHeight11.Value + 100
         numHeight12.Minimum = Min
-        Min = numHeight12.Value + 1000
+        Min = numHeight12.Value + 500
         numHeight13.Minimum = Min
-        Min = numHeight13.Value + 1000
+        Min = numHeight13.Value + 500
         numHeight14.Minimum = Min
         Min = numHeight14.Value + 1000
         numHeight15.Minimum = Min

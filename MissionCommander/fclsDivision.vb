@@ -325,7 +325,7 @@ Public Class fclsDivision
             End If
         ElseIf SubType = 2 Then
             If teamColor = 0 Then
-                Icon = fclsMain.IconAirMobileBlue
+                Icon = fclsMain.IconAirMobileWhite
             ElseIf teamColor = 1 Then
                 Icon = fclsMain.IconAirMobileGreen
             ElseIf teamColor = 2 Then

@@ -43,7 +43,7 @@ Partial Public Class fclsFlight
                 ' found as an objective, TargetID is used instead.
                 If m_FileVer >= 104 Then
                     index = fclsMain.GetObjNr(m_thisFlight.waypoints(wpnr).DesignatedTargetID(0))
-                    If index <= 0 Then index = fclsMain.GetObjNr(m_thisFlight.waypoints(wpnr).TargetID)
+                    If index < 0 Then index = fclsMain.GetObjNr(m_thisFlight.waypoints(wpnr).TargetID)
                 Else
                     index = fclsMain.GetObjNr(m_thisFlight.waypoints(wpnr).TargetID)
                 End If

@@ -243,6 +243,22 @@ Partial Public Class fclsFlight
                 Slot14 = ""
                 Slot15 = ""
                 Slot16 = ""
+                SymbolError01 = False
+                SymbolError02 = False
+                SymbolError03 = False
+                SymbolError04 = False
+                SymbolError05 = False
+                SymbolError06 = False
+                SymbolError07 = False
+                SymbolError08 = False
+                SymbolError09 = False
+                SymbolError10 = False
+                SymbolError11 = False
+                SymbolError12 = False
+                SymbolError13 = False
+                SymbolError14 = False
+                SymbolError15 = False
+                SymbolError16 = False
 
                 If m_thisFlight.loadout(I).WeaponCount(0) <> 0 Then
                     Slot01 = CStr(m_thisFlight.loadout(I).WeaponCount(0)) & "x " & fclsMain.GetWpnName(m_thisFlight.loadout(I).WeaponID(0))

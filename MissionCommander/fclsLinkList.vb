@@ -88,9 +88,12 @@ Partial Public Class fclsLinkList
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         Dim id1 As New BMSUtils.F4Structs.VU_ID
-        id1.num_ = CUInt(GetIDfromCombo(CStr(cboObj1ID.SelectedItem)))
+        Dim num1 As Integer = GetIDfromCombo(CStr(cboObj1ID.SelectedItem))
+        Dim num2 As Integer = GetIDfromCombo(CStr(cboObj2ID.SelectedItem))
+        If num1 < 0 Or num2 < 0 Then Exit Sub
+        id1.num_ = CUInt(num1)
         Dim Id2 As New BMSUtils.F4Structs.VU_ID
-        Id2.num_ = CType(GetIDfromCombo(CStr(cboObj2ID.SelectedItem)), UInt32)
+        Id2.num_ = CType(num2, UInt32)
         Dim ForceDeny As Boolean
 
         ' Index 0 of cboType is Deny, any other index is Force.
@@ -113,7 +116,8 @@ Partial Public Class fclsLinkList
     End Sub
 
     Private Sub btnDelSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelSet.Click
-        ' SetButtons runs before FillData, so SelNr still holds the old index at that point.
+        ' DeleteSet puts SelNr on the first set, the row the rebuilt grid shows selected.
+        If SelNr < 0 Or SelNr >= m_ForceDenyList.Length Then Exit Sub
         DeleteSet(SelNr)
         SetButtons()
         FillData()
@@ -139,6 +143,7 @@ Partial Public Class fclsLinkList
             End If
         End If
         Dim iLine As Integer
+        If dgvList.CurrentCell Is Nothing Then Exit Sub
         iLine = dgvList.CurrentCell.RowIndex
         ' SelNr is the position in m_ForceDenyList, not a stable key. It refers to a different set
         ' once the list is rebuilt.
@@ -245,12 +250,12 @@ Partial Public Class fclsLinkList
         Next
 
         Try
-            Using fs = New IO.FileStream(fName, IO.FileMode.OpenOrCreate)
+            Using fs = New IO.FileStream(fName, IO.FileMode.Create)
                 fs.Write(FDLdata, 0, FDLdata.Length)
                 fs.Close()
             End Using
         Catch ex As Exception
-
+            MessageBox.Show("The list could not be saved." & vbCrLf & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -288,9 +293,9 @@ Partial Public Class fclsLinkList
         Catch ex As Exception
             cboObj2ID.SelectedIndex = 0
         End Try
-        ' cboType is only set when there is at least one set, because m_ForceDenyList(SelNr)
+        ' cboType is only set when SelNr is an index into the list, because m_ForceDenyList(SelNr)
         ' cannot be read otherwise.
-        If m_ForceDenyList.Length > 0 Then
+        If SelNr >= 0 AndAlso SelNr < m_ForceDenyList.Length Then
             If m_ForceDenyList(SelNr).ForceDeny = True Then
                 cboType.SelectedIndex = 1
             Else
@@ -305,16 +310,18 @@ Partial Public Class fclsLinkList
         End If
 
         Dim id1 As New BMSUtils.F4Structs.VU_ID
-        id1.num_ = CUInt(GetIDfromCombo(CStr(cboObj1ID.SelectedItem)))
+        Dim num1 As Integer = GetIDfromCombo(CStr(cboObj1ID.SelectedItem))
         Dim Id2 As New BMSUtils.F4Structs.VU_ID
-        Id2.num_ = CType(GetIDfromCombo(CStr(cboObj2ID.SelectedItem)), UInt32)
+        Dim num2 As Integer = GetIDfromCombo(CStr(cboObj2ID.SelectedItem))
 
         Dim ObjOK As Boolean = True
 
-        If id1.num_ = ULong.MaxValue Or Id2.num_ = ULong.MaxValue Then
+        If num1 < 0 Or num2 < 0 Or Nr < 0 Or Nr >= m_ForceDenyList.Length Then
             ObjOK = False
         End If
         If ObjOK Then
+            id1.num_ = CUInt(num1)
+            Id2.num_ = CType(num2, UInt32)
             ' cboType index 0 means Deny and 1 means Force: -(1) is -1, which converts to True,
             ' and -(0) converts to False.
             m_ForceDenyList(Nr).ForceDeny = CType(-(cboType.SelectedIndex), Boolean)
@@ -342,6 +349,7 @@ Partial Public Class fclsLinkList
 
         Array.Resize(NewSet, NewLen)
         m_ForceDenyList = NewSet
+        SelNr = 0
     End Sub
     Private Sub RemoveAllForce()
         ' Walking backwards keeps the indices still to be visited valid, because DeleteSet shifts

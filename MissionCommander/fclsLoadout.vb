@@ -1163,10 +1163,10 @@ Public Class fclsLoadout
 
                 If Writable = True Then
                     Dim gatter() As String = {}
-                    ' The array must hold exactly one value per grid column. The match is made on
-                    ' the column count alone, which assumes the hardpoint columns RemoveHpts took
-                    ' away are the highest-numbered ones. The values run from the highest
-                    ' hardpoint down to 1, as the columns do.
+                    ' The array must hold exactly one value per grid column. Its length is chosen by
+                    ' the column count, and each hardpoint cell is then set from its column header,
+                    ' since RemoveHpts may take away any hardpoint column. The values run from the
+                    ' highest hardpoint down to 1, as the columns do.
                     If dgvLoadOut.Columns.Count = 19 Then
                         gatter = New String() {NewWpnName, "", HPt15, HPt14, HPt13, HPt12, HPt11, HPt10, HPt9, HPt8, HPt7, HPt6, HPt5, HPt4, HPt3, HPt2, HPt1, StoresList(I).ID, I}
                     ElseIf dgvLoadOut.Columns.Count = 18 Then
@@ -1200,6 +1200,13 @@ Public Class fclsLoadout
                     ElseIf dgvLoadOut.Columns.Count = 4 Then
                         gatter = New String() {NewWpnName, "", StoresList(I).ID, I}
                     End If
+                    Dim hptVals() As String = {"", HPt1, HPt2, HPt3, HPt4, HPt5, HPt6, HPt7, HPt8, HPt9, HPt10, HPt11, HPt12, HPt13, HPt14, HPt15}
+                    For c As Integer = 2 To dgvLoadOut.Columns.Count - 3
+                        Dim hdr As String = dgvLoadOut.Columns(c).HeaderText
+                        If IsNumeric(hdr) AndAlso CDbl(hdr) > 0 AndAlso CDbl(hdr) < 16 Then
+                            gatter(c) = hptVals(CInt(hdr))
+                        End If
+                    Next c
                     dgvLoadOut.Rows.Add(gatter)
                 End If
 
@@ -1451,7 +1458,7 @@ Public Class fclsLoadout
 
         RowIndex = dgvLoadOut.CurrentCell.RowIndex
         ColumnIndex = dgvLoadOut.CurrentCell.ColumnIndex
-        If ColumnIndex > 0 Then
+        If ColumnIndex > 1 Then
             ActiveRow = RowIndex
             ActiveHpt = ColumnIndex
             ' Column indexes shift once RemoveHpts has run, so the hardpoint number is read from
@@ -1494,7 +1501,7 @@ Public Class fclsLoadout
         End If
 
         WpnName = dgvLoadOut.Item(0, RowIndex).Value
-        WpnID = GetWpnIdName(WpnName)
+        WpnID = CInt(dgvLoadOut.Item(Me.dgvLoadOut.Columns.Count - 2, RowIndex).Value)
 
         ' get maximum allowable occurences of these weapons for this specific Hardpoint
         Count = Me.dgvLoadOut.Columns.Count
@@ -1603,8 +1610,7 @@ Public Class fclsLoadout
         ' hidden columns.
         For i = 2 To MaxColumn - 3
             For j = 0 To MaxRow - 1
-                dgvLoadOut.Rows(j).Cells(i).Selected = True
-                TextContent = dgvLoadOut.CurrentCell.Value
+                TextContent = dgvLoadOut.Rows(j).Cells(i).Value
                 If TextContent = "X" Then
                     dgvLoadOut.Rows(j).Cells(i).Style = LightBlue
                 ElseIf IsNumeric(TextContent) Then
@@ -1784,13 +1790,25 @@ Public Class fclsLoadout
     End Sub
 
     ''' <summary>
-    ''' Totals come from the class-level LoadoutTable, slots 1 to 15. WeaponDataEntries needs an
+    ''' Totals come from the lowest selected seat, copied into the class-level LoadoutTable, slots 1
+    ''' to 15. WeaponDataEntries needs an
     ''' entry at index 0, because empty slots point to it.
     ''' </summary>
     Private Sub WeightsDragsFuel()
         EmptyWeight = CInt(Me.m_VehicleDataEntries(m_AcNr).EmptyWt)
         MaxWeight = CInt(Me.m_VehicleDataEntries(m_AcNr).MaxWt)
         IntFuel = CInt(Me.m_VehicleDataEntries(m_AcNr).FuelWt)
+        Dim Ac As Integer
+        If blnLead = True Then
+            Ac = 0
+        ElseIf blnWing = True Then
+            Ac = 1
+        ElseIf blnElmLead = True Then
+            Ac = 2
+        ElseIf blnElmWing = True Then
+            Ac = 3
+        End If
+        Array.Copy(Aircraft(Ac).LoadoutTable, LoadoutTable, LoadoutTable.Length)
         LoadWeight = 0
         LoadDrag = 0
         ' start at 1, index 0 has ACRP in it

@@ -105,6 +105,7 @@ Partial Public Class fclsMain
     End Sub
 
     Private Sub lblGndEndTimeDay_Click(sender As Object, e As EventArgs) Handles lblGndEndTimeDay.Click
+        Dim dayText As String = lblGndEndTimeDay.Text
         lblGndEndTimeDay.ForeColor = TimeColor
         lblGndEndTimeHour.ForeColor = Color.Black
         lblGndEndTimeMin.ForeColor = Color.Black
@@ -114,7 +115,7 @@ Partial Public Class fclsMain
         numGndEndTime.Maximum = 15
         ' Day labels hold unpadded text, such as "3", which converts back the same way as padded
         ' text.
-        numGndEndTime.Value = lblGndEndTimeDay.Text
+        numGndEndTime.Value = dayText
         numGndEndTime.Focus()
     End Sub
 
@@ -122,13 +123,14 @@ Partial Public Class fclsMain
     ''' Hours use -1..24 so that 24 and -1 act as the wrap points for 0..23.
     ''' </summary>
     Private Sub lblGndEndTimeHour_Click(sender As Object, e As EventArgs) Handles lblGndEndTimeHour.Click
+        Dim hourText As String = lblGndEndTimeHour.Text
         lblGndEndTimeDay.ForeColor = Color.Black
         lblGndEndTimeHour.ForeColor = TimeColor
         lblGndEndTimeMin.ForeColor = Color.Black
         lblGndEndTimeSec.ForeColor = Color.Black
         numGndEndTime.Minimum = -1
         numGndEndTime.Maximum = 24
-        numGndEndTime.Value = lblGndEndTimeHour.Text
+        numGndEndTime.Value = hourText
         numGndEndTime.Focus()
     End Sub
 

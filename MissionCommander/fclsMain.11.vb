@@ -61,6 +61,7 @@ Partial Public Class fclsMain
             ' When idx is 0 or -1, ct is set to 0, which turns off frequency coloring for that
             ' row. Index 0 still gets a name from the check below.
             If idx > 0 Then
+                ct = 0
                 'get the type
                 ci = GetObjCt(ObjectiveTable(idx).id)
                 ' ci is range-checked before it indexes classTableEntries.

@@ -58,7 +58,7 @@ Partial Public Class fclsMain
         Else
             OFD.InitialDirectory = "C:\"
             OFD.FileName = "Launcher.exe"
-            OFD.InitialDirectory = CStr(Me.Focused)
+            OFD.InitialDirectory = "C:\"
         End If
 
         If OFD.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -271,7 +271,7 @@ Partial Public Class fclsMain
             'Open the file.
             Dim line1 As String
             Dim curtPos As Integer
-            Dim optfile As New FileStream(str1, FileMode.Open)
+            Dim optfile As New FileStream(str1, FileMode.Open, FileAccess.Read)
             Dim optfilereader As New StreamReader(optfile)
 
             Do While Not optfilereader.EndOfStream                       ' Search control file for this value
@@ -347,7 +347,7 @@ Partial Public Class fclsMain
         ' Find the campaigndir for the previous version selected
         If PrevCurTheater = "" Then
             ' CampaignTable must hold at least one entry, or indexing element 0 throws.
-            If CampaignTable(0).TheaterName = Nothing Then
+            If CampaignTable(0).TheaterName Is Nothing Then
                 ' If there is no top level reg key, search for what mission file is using and assume those directories
                 prevObjectdir = prevFalconDir & "\data\terrdata\objects\"
                 prevTheater = "korea"
@@ -456,7 +456,7 @@ Partial Public Class fclsMain
 
         ' Open the file.
         If File.Exists(TDF) = True Then
-            Dim fs As New FileStream(TDF, FileMode.Open)
+            Dim fs As New FileStream(TDF, FileMode.Open, FileAccess.Read)
             Dim strmReader As New StreamReader(fs)
 
             ' Size the array.
@@ -548,7 +548,7 @@ Partial Public Class fclsMain
                 i1 += 1
 
                 ' Open the file.
-                Dim fs As New FileStream(tFilePath, FileMode.Open)
+                Dim fs As New FileStream(tFilePath, FileMode.Open, FileAccess.Read)
                 Dim strmReader As New StreamReader(fs)
 
                 Try
@@ -612,7 +612,7 @@ Partial Public Class fclsMain
                             artString1 = arrPrevTheaters(i1).artdir & "resource\campmap.idx"
                             ' Get last part of artstring - first guess
                             If arrPrevTheaters(i1).artdir.Length > 4 Then
-                                artString2 = Mid(arrPrevTheaters(i1).artdir, arrPrevTheaters(i1).artdir.Length - 4, 4)
+                                artString2 = Mid(arrPrevTheaters(i1).artdir, arrPrevTheaters(i1).artdir.Length - 3, 4)
                             ElseIf arrPrevTheaters(i1).artdir.Length <= 4 Then
                                 artString2 = Mid(arrPrevTheaters(i1).artdir, arrPrevTheaters(i1).artdir.Length - 3, 3)
                             End If

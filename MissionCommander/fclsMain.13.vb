@@ -195,12 +195,13 @@ Partial Public Class fclsMain
           u = u + 1
         Loop While u <= 5
         Try
-          Dim objWriter As System.IO.StreamWriter = System.IO.File.CreateText(fn)
-          objWriter.Write(tmpContents)
-          objWriter.Flush()
-          objWriter.Dispose()
+          Using objWriter As System.IO.StreamWriter = System.IO.File.CreateText(fn)
+            objWriter.Write(tmpContents)
+            objWriter.Flush()
+          End Using
           MessageBox.Show(fn & " Saved OK", "Message", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
+          MessageBox.Show(fn & " could not be saved:" & vbNewLine & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
       End If
     End If
@@ -402,7 +403,7 @@ Partial Public Class fclsMain
     Dim bEnabled As Boolean
 
     ' Subtype and specific are read back from grid columns 2 and 3, not from the array.
-    If RowIndex < dgvTeNavalUnits.Rows.Count - 1 Then
+    If RowIndex < dgvTeNavalUnits.Rows.Count Then
       dgvTeNavalUnits.CurrentCell = dgvTeNavalUnits.Item(2, RowIndex)
       subtype = CInt(dgvTeNavalUnits.CurrentCell.Value)
       dgvTeNavalUnits.CurrentCell = dgvTeNavalUnits.Item(3, RowIndex)
@@ -580,7 +581,7 @@ Partial Public Class fclsMain
       Try
         For i = 0 To RowList.Length - 1
           CurRow = RowList(i) - 1
-          dgvTeNavalUnits.Rows(CurRow).Selected = True
+          If CurRow >= 0 Then dgvTeNavalUnits.Rows(CurRow).Selected = True
         Next
         dgvTeNavalUnits.FirstDisplayedScrollingRowIndex = FirstRow
       Catch ex As Exception
@@ -730,14 +731,14 @@ Partial Public Class fclsMain
         tmpContents = tmpContents & vbNewLine
 
         Try
-          Dim objWriter As System.IO.StreamWriter = System.IO.File.CreateText(fn)
+          Using objWriter As System.IO.StreamWriter = System.IO.File.CreateText(fn)
 
-          objWriter.Write(tmpContents)
-          objWriter.Flush()
-          objWriter.Dispose()
+            objWriter.Write(tmpContents)
+            objWriter.Flush()
+          End Using
           MessageBox.Show(fn & " Saved OK", "Message", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
-
+          MessageBox.Show(fn & " could not be saved:" & vbNewLine & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
       End If
     End If

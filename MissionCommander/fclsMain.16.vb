@@ -63,11 +63,21 @@ Partial Public Class fclsMain
                 ' is decoded.
                 cFlags = Replace(Me.arrMissionData(Team).MissionData(i).flags, "0x", "")
 
+                bAIRCSAR = "" : bEWarning = "" : bICR = "" : bASTANKER = "" : bMED = "" : bSE = "" : bPOSTSTRIKE = "" : bDSEADESCORT = ""
+                bSSEADESCORT = "" : bNEARFLOT = "" : bASTANKERJET = "" : bSWINGROLE = "" : bNOCHUTE = "" : IN_SOCCER = "" : bCARGOEF = ""
+                b3DNAV = "" : bHIGHSTRENGTH = "" : bFLOTSTRIKE = "" : bCARRIERPRIMARY = "" : bKEEPFORMATION = "" : bGROUNDTAXI = ""
+                bSSIMINTERCEPT = "" : bLOROSCHECK = "" : bNOPAKBAI = "" : bPINPOINT = "" : bFLAG25 = "" : bFLAG26 = "" : bFLAG27 = ""
+                bFLAG28 = "" : bFLAG29 = "" : bFLAG30 = ""
+
                 If IsNumeric(cFlags) Then
 
                     Dim lFlags As UInteger
 
-                    lFlags = cFlags
+                    If Me.arrMissionData(Team).MissionData(i).flags.StartsWith("0x") Then
+                        lFlags = Convert.ToUInt32(cFlags, 16)
+                    Else
+                        lFlags = cFlags
+                    End If
 
                     ' One grid column per bit, bits 0 to 30 in rising order, in the same order as
                     ' the flag columns follow Flags. For example, flags 5 sets bits 0 and 2, so
@@ -131,9 +141,8 @@ Partial Public Class fclsMain
 
                 ColIdx += 1
 
-                ' Cells are later colored by fixed position (4, 14, 26), so adding or moving a
-                ' column in either layout changes which values get marked. Cell 4 is the role text
-                ' in both layouts.
+                ' Cell 4 is later colored by position, so adding or moving a column before it
+                ' changes which value gets marked. Cell 4 is the role text in both layouts.
                 If Me.MinorPart >= 36 And Me.Build >= 21278 Then
                     Me.dgvMissionData.Rows.Add( _
                             Me.arrMissionData(Team).MissionData(i).misIndex, _
@@ -303,11 +312,11 @@ Partial Public Class fclsMain
                 ' colored.
                 If Me.arrMissionData(Team).MissionData(i).misRole = 12 Or Me.arrMissionData(Team).MissionData(i).misRole = 14 Then
                     If Me.arrMissionData(Team).MissionData(i).minTimeSimilar < Me.arrMissionData(Team).MissionData(i).loiterTime Then
-                        Me.dgvMissionData.Item(14, ColIdx).Style.BackColor = Color.Red
-                        Me.dgvMissionData.Item(26, ColIdx).Style.BackColor = Color.Red
+                        Me.dgvMissionData.Item("LoiterTime", ColIdx).Style.BackColor = Color.Red
+                        Me.dgvMissionData.Item("MinTimeSimilar", ColIdx).Style.BackColor = Color.Red
                     Else
-                        Me.dgvMissionData.Item(14, ColIdx).Style.BackColor = Color.White
-                        Me.dgvMissionData.Item(26, ColIdx).Style.BackColor = Color.White
+                        Me.dgvMissionData.Item("LoiterTime", ColIdx).Style.BackColor = Color.White
+                        Me.dgvMissionData.Item("MinTimeSimilar", ColIdx).Style.BackColor = Color.White
                     End If
                 End If
 
@@ -563,14 +572,14 @@ Partial Public Class fclsMain
         If FileDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
 
             Dim cText As String = txtCheckResults.Text
-            ' Any exception during the write is caught and ignored, so a failed save shows no
-            ' message.
+            ' Any exception during the write is caught and its message is shown to the user.
             Try
                 Dim fs As StreamWriter = File.CreateText(FileDialog.FileName)
                 fs.Write(cText)
                 fs.Flush()
                 fs.Dispose()
             Catch ex As Exception
+                System.Windows.Forms.MessageBox.Show(ex.Message)
             End Try
 
         End If

@@ -61,7 +61,9 @@ Partial Public Class fclsMain
 
     Private Sub numEnterCampMap_ValueChanged(sender As Object, e As EventArgs) Handles numEnterCampMap.ValueChanged
         ' Caps the spinner at the last byte of the map so its value can index map_data.
-        numEnterCampMap.Maximum = CampaignTable(0).CampMap.Length - 1
+        If CampaignTable(0).CampMap IsNot Nothing Then
+            numEnterCampMap.Maximum = CampaignTable(0).CampMap.Length - 1
+        End If
         lblReturnCampMap.Text = CStr(ReturnFromCampMap(CampaignTable(0).CampMap, numEnterCampMap.Value))
     End Sub
     Private Function ReturnFromCampMap(ByVal map_data() As Byte, ByVal Insert As Integer) As Integer

@@ -680,9 +680,9 @@ Partial Public Class fclsMain
 
 
             ' The success message, file label and recent-file update happen only if the write does
-            ' not throw. On failure only the cursor is reset.
+            ' not throw. On failure the cursor is reset, the error is shown and the save stops.
             Try
-                Using objWriter As New System.IO.FileStream(temp, FileMode.OpenOrCreate)
+                Using objWriter As New System.IO.FileStream(temp, FileMode.Create)
                     objWriter.Write(fil0a, 0, fil0a.Length)
 					objWriter.Close()
 					Cursor = Cursors.Arrow
@@ -692,6 +692,8 @@ Partial Public Class fclsMain
 				End Using
 			Catch ex As Exception
 				Cursor = Cursors.Arrow
+				MessageBox.Show(temp & vbNewLine & vbNewLine & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+				Exit Sub
 			End Try
 
 			' The XML objective data is written only when both version fields meet their
@@ -703,8 +705,8 @@ Partial Public Class fclsMain
 
             End If
 
-            ' Force-deny links are saved only when marked, and this happens after the archive
-            ' write whether or not it succeeded.
+            ' Force-deny links are saved only when marked, and this happens only after the archive
+            ' write succeeded.
             If MarkForceDenyForSave Then
                 SaveForceDenyLink(ForceDenyFile)
             End If

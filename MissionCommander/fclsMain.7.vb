@@ -470,6 +470,12 @@ Partial Public Class fclsMain
             Next
         End If
         '
+        g.Dispose()
+        Pr.Dispose()
+        Pp.Dispose()
+        BrFill.Dispose()
+        FontEast.Dispose()
+        FontNorth.Dispose()
         Return Map
 
     End Function
@@ -666,6 +672,7 @@ Partial Public Class fclsMain
                     '
                 End If
                 lblIdCheck.Text = "Creating Mag Var Tile " & Tile + 1 & "/" & Tiles & " time to go " & S_totalTime
+                statusBar.Refresh()
                 '
                 For Y As Single = TileY0 To TileY1
                     '
@@ -695,6 +702,8 @@ Partial Public Class fclsMain
             ' Any exception in the loop ends drawing early, and the bitmap is returned with the
             ' dots drawn so far.
             Return Map
+        Finally
+            g.Dispose()
         End Try
         '
         Return Map

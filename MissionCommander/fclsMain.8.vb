@@ -16,9 +16,10 @@ Partial Public Class fclsMain
         lblCurrTimeSec.ForeColor = Color.Black
         ' The range is set before Value because Value must lie within Minimum and Maximum. The
         ' label must hold a number from 1 to 48, or CDec or the Value assignment throws.
+        Dim day As Decimal = CDec(lblCurrTimeDay.Text)
         numCurrTime.Minimum = 1
         numCurrTime.Maximum = 48
-        numCurrTime.Value = CDec(lblCurrTimeDay.Text)
+        numCurrTime.Value = day
         numCurrTime.Focus()
     End Sub
 
@@ -29,9 +30,10 @@ Partial Public Class fclsMain
         lblCurrTimeSec.ForeColor = Color.Black
         ' -1 and 24 only serve as wrap points; numCurrTime_ValueChanged turns them into 23 and 0,
         ' so the label only ever shows 00 to 23.
+        Dim hour As Decimal = CDec(lblCurrTimeHour.Text)
         numCurrTime.Minimum = -1
         numCurrTime.Maximum = 24
-        numCurrTime.Value = CDec(lblCurrTimeHour.Text)
+        numCurrTime.Value = hour
         numCurrTime.Focus()
     End Sub
 
@@ -108,9 +110,10 @@ Partial Public Class fclsMain
         lblStartTimeHour.ForeColor = Color.Black
         lblStartTimeMin.ForeColor = Color.Black
         lblStartTimeSec.ForeColor = Color.Black
+        Dim day As Decimal = CDec(lblStartTimeDay.Text)
         numStartTime.Minimum = 1
         numStartTime.Maximum = 48
-        numStartTime.Value = CDec(lblStartTimeDay.Text)
+        numStartTime.Value = day
         numStartTime.Focus()
     End Sub
 
@@ -119,9 +122,10 @@ Partial Public Class fclsMain
         lblStartTimeHour.ForeColor = TimeColor
         lblStartTimeMin.ForeColor = Color.Black
         lblStartTimeSec.ForeColor = Color.Black
+        Dim hour As Decimal = CDec(lblStartTimeHour.Text)
         numStartTime.Minimum = -1
         numStartTime.Maximum = 24
-        numStartTime.Value = CDec(lblStartTimeHour.Text)
+        numStartTime.Value = hour
         numStartTime.Focus()
     End Sub
 
@@ -187,9 +191,10 @@ Partial Public Class fclsMain
         lblEndTimeHour.ForeColor = Color.Black
         lblEndTimeMin.ForeColor = Color.Black
         lblEndTimeSec.ForeColor = Color.Black
+        Dim day As Decimal = CDec(lblEndTimeDay.Text)
         numEndTime.Minimum = 1
         numEndTime.Maximum = 48
-        numEndTime.Value = CDec(lblEndTimeDay.Text)
+        numEndTime.Value = day
         numEndTime.Focus()
     End Sub
 
@@ -198,9 +203,10 @@ Partial Public Class fclsMain
         lblEndTimeHour.ForeColor = TimeColor
         lblEndTimeMin.ForeColor = Color.Black
         lblEndTimeSec.ForeColor = Color.Black
+        Dim hour As Decimal = CDec(lblEndTimeHour.Text)
         numEndTime.Minimum = -1
         numEndTime.Maximum = 24
-        numEndTime.Value = CDec(lblEndTimeHour.Text)
+        numEndTime.Value = hour
         numEndTime.Focus()
     End Sub
 
@@ -279,9 +285,12 @@ Partial Public Class fclsMain
         lblHour.ForeColor = TimeColor
         lblMin.ForeColor = Color.Black
         lblSec.ForeColor = Color.Black
+        Dim hour As Decimal = CDec(lblHour.Text)
+        Dim sign As String = lblAddDeduct.Text
         numTime.Minimum = -1
         numTime.Maximum = 24
-        numTime.Value = CDec(lblHour.Text)
+        numTime.Value = hour
+        lblAddDeduct.Text = sign
         numTime.Focus()
     End Sub
 

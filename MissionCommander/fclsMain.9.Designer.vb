@@ -1138,7 +1138,7 @@ Partial Class fclsMain
         'btnSaveL2O2
         '
         Me.btnSaveL2O2.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnSaveL2O2.Location = New System.Drawing.Point(111, WM_COPYDATA)
+        Me.btnSaveL2O2.Location = New System.Drawing.Point(111, 74)
         Me.btnSaveL2O2.Name = "btnSaveL2O2"
         Me.btnSaveL2O2.Size = New System.Drawing.Size(94, 24)
         Me.btnSaveL2O2.TabIndex = 533

@@ -225,13 +225,15 @@ Partial Public Class fclsMissionDataXml
     End Sub
 
     Private Sub SetFlags()
-        ' Only the "0x" prefix is stripped, and the remaining digits go through IsNumeric and
+        ' A "0x" prefix marks hexadecimal digits. Text without it goes through IsNumeric and
         ' CUInt.
         Dim Flags As String = Replace(m_arrMissionData(m_ThisTeam).MissionData(m_ThisAmis).flags, "0x", "")
 
-        ' If the text is not numeric, intFlag keeps whatever value it already held, and the boxes
+        ' If decimal text is not numeric, intFlag keeps whatever value it already held, and the boxes
         ' below show that value.
-        If IsNumeric(Flags) Then
+        If Flags <> m_arrMissionData(m_ThisTeam).MissionData(m_ThisAmis).flags Then
+            intFlag = Convert.ToUInt32(Flags, 16)
+        ElseIf IsNumeric(Flags) Then
             intFlag = CUInt(Flags)
         End If
 

@@ -334,7 +334,7 @@ Partial Class fclsMoveSquad
         'lblAbX
         '
         Me.lblAbX.AutoSize = True
-        Me.lblAbX.Location = New System.Drawing.Point(32, 269)
+        Me.lblAbX.Location = New System.Drawing.Point(32, 347)
         Me.lblAbX.Name = "lblAbX"
         Me.lblAbX.Size = New System.Drawing.Size(17, 13)
         Me.lblAbX.TabIndex = 507

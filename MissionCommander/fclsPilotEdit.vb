@@ -134,6 +134,7 @@ Public Class fclsPilotEdit
                         ' Tabs are already spaces, so this splits at the first space. For example,
                         ' "abc 12" gives Name "abc" and ID "12".
                         len = tmpStr.IndexOf(" ")
+                        If len < 0 Then len = tmpStr.Length
                         ImageId(NrPilot).Name = Mid$(tmpStr, 1, len)
                         ImageId(NrPilot).ID = Trim(Mid$(tmpStr, len + 1, tmpStr.Length))
                         NrPilot += 1
@@ -158,6 +159,7 @@ Public Class fclsPilotEdit
             Else
                 PicNr += 1
             End If
+            If PicNr >= ImageId.Length Then Exit Sub
             ' Looks up the resource by the name from imageids.id. With no match, PicNr itself is
             ' used as the resource index.
             Dim strImgID As String = ImageId(PicNr).Name

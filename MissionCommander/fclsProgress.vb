@@ -12,14 +12,15 @@ Public Class fclsProgress
         Dim CenterHeight As Integer = fclsMain.Height
         Dim ptTopLeft As New Point(fclsMain.Location)
 
-        ptTopLeft.X = (ptCenter.X + CenterWidth / 2) - (Me.Width / 2)
-        ptTopLeft.Y = (ptCenter.Y + CenterHeight / 2) - (Me.Height / 2)
-
-        Location = ptTopLeft
         ' Sizes follow the controls: 28 + 23 + 45 gives height 96, and 649 + 39 + 20 gives width
         ' 708.
         Me.Height = Me.pgrPercent.Location.Y + Me.pgrPercent.Height + 45
         Me.Width = Me.lblProcent.Location.X + Me.lblProcent.Width + 20
+
+        ptTopLeft.X = (ptCenter.X + CenterWidth / 2) - (Me.Width / 2)
+        ptTopLeft.Y = (ptCenter.Y + CenterHeight / 2) - (Me.Height / 2)
+
+        Location = ptTopLeft
 
     End Sub
 

@@ -319,12 +319,15 @@ Public Class fclsRadio
             m_FltRadio(m_Nr).Vhf = Vhf
         End If
 
-        UhfBackupValeurInMHz = mxtUHFBackup.Text
-        UhfBackup = UhfBackupValeurInMHz * 1000
-        If UhfBackup = 0 Then
-            m_FltRadio(m_Nr).UhfBackup = "NONE"
-        Else
-            m_FltRadio(m_Nr).UhfBackup = UhfBackup
+        'disabled Uhf Backup for AF 1.2
+        If m_AddNew Or (fclsMain.MinorPart >= 36 And fclsMain.Build >= 23140) Then
+            UhfBackupValeurInMHz = mxtUHFBackup.Text
+            UhfBackup = UhfBackupValeurInMHz * 1000
+            If UhfBackup = 0 Then
+                m_FltRadio(m_Nr).UhfBackup = "NONE"
+            Else
+                m_FltRadio(m_Nr).UhfBackup = UhfBackup
+            End If
         End If
     End Sub
 

@@ -193,6 +193,7 @@ Public Class fclsSelObject
             lblPrevCt.BackColor = Color.LightGreen
             lblNewCt.BackColor = Color.LightGreen
             chbAlways.Checked = True
+            m_Ct = m_newCt
             ' Setting DialogResult while loading a modal dialog closes it as soon as it is shown,
             ' so a name match with the proposal is accepted without user input.
             Me.DialogResult = Windows.Forms.DialogResult.OK
@@ -206,7 +207,7 @@ Public Class fclsSelObject
         End If
 
         ' bypass dialog entirely
-        If Not m_AlwaysAsk Then
+        If Not m_AlwaysAsk And cboSubType.SelectedIndex >= 0 Then
             ' m_newCt comes from whichever subtype is selected by now: the match, or the first
             ' item of the list.
             m_Ct = m_newCt
@@ -283,7 +284,7 @@ Public Class fclsSelObject
         Dim c As String
 
         s = cboSubType.Text
-        idx = s.IndexOf("(")
+        idx = s.LastIndexOf("(")
         If idx <> -1 Then
             ' idx is 0-based, so the 1-based Mid start includes the character before "(".
             newCt = Mid$(s, idx, s.Length)
@@ -397,8 +398,8 @@ Public Class fclsSelObject
         Dim subType As Integer
         Dim vType, vCla, vDom, lDataType As Integer
 
-        ' Only entries 1 to Length - 2 are read. Otherwise this returns an empty string.
-        If ct > 0 And ct < fclsMain.prevClassTableEntries.Length - 1 Then
+        ' Only entries 1 to Length - 1 are read. Otherwise this returns an empty string.
+        If ct > 0 And ct < fclsMain.prevClassTableEntries.Length Then
             vDom = fclsMain.prevClassTableEntries(ct).vuClassData.classInfo_(0)
             vCla = fclsMain.prevClassTableEntries(ct).vuClassData.classInfo_(1)
             vType = fclsMain.prevClassTableEntries(ct).vuClassData.classInfo_(2)
@@ -408,7 +409,7 @@ Public Class fclsSelObject
             lDataType = fclsMain.prevClassTableEntries(ct).dataType
 
             ' The object data name replaces the subtype name when dataType is in range.
-            If lDataType >= 0 And lDataType < fclsMain.prevObjectDataEntries.Length - 1 Then
+            If lDataType >= 0 And lDataType < fclsMain.prevObjectDataEntries.Length Then
                 retVal = L.FixName(fclsMain.prevObjectDataEntries(lDataType).Name)
             End If
         End If

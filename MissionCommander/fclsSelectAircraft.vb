@@ -83,12 +83,15 @@ Public Class fclsSelectAircraft
         m_Ct = -1
 
         For I = 0 To fclsMain.VehicleDataEntries.Length - 1
-            If cboAc.SelectedItem = L.FixName(fclsMain.VehicleDataEntries(I).Name) Then
-                'found the selected vehicle
-                m_VehNr = I
-                m_Ct = fclsMain.VehicleDataEntries(I).Index
-                ' With duplicate names the first matching entry wins.
-                Exit For
+            Dim C As Integer = fclsMain.VehicleDataEntries(I).Index
+            If C >= 0 AndAlso C < fclsMain.classTableEntries.Length AndAlso fclsMain.classTableEntries(C).vuClassData.classInfo_(0) = 2 AndAlso fclsMain.classTableEntries(C).vuClassData.classInfo_(1) = 7 Then
+                If cboAc.SelectedItem = L.FixName(fclsMain.VehicleDataEntries(I).Name) Then
+                    'found the selected vehicle
+                    m_VehNr = I
+                    m_Ct = fclsMain.VehicleDataEntries(I).Index
+                    ' With duplicate names the first matching entry wins.
+                    Exit For
+                End If
             End If
         Next
 

@@ -122,7 +122,7 @@ Public Class fclsSelectObj
         Dim PrevDataEnt As Integer
         Dim ObjName As String
 
-        If (PrevNr >= 0) And (PrevNr < fclsMain.prevObjectiveTable.Length - 1) Then
+        If (PrevNr >= 0) And (PrevNr < fclsMain.prevObjectiveTable.Length) Then
 
             ' Class table index is the entity type minus 100, e.g. entityType 105 gives entry 5.
             PrevEnt = CType(fclsMain.prevObjectiveTable(PrevNr), BMSUtils.CampaignBase).entityType - 100

@@ -122,7 +122,7 @@ Ende:
         End If
 
         ' Hpt indexes Weapon(), so it must lie within that array.
-        If Not (Hpt = -1) Or Hpt <= fclsMain.VehicleDataEntries(AcNr).Weapon.Length - 1 Then
+        If Not (Hpt = -1) AndAlso Hpt <= fclsMain.VehicleDataEntries(AcNr).Weapon.Length - 1 Then
             Dim idWpn As Integer = fclsMain.VehicleDataEntries(AcNr).Weapon(Hpt)
             Dim WpnCt As Integer = fclsMain.WpnCountOnHpt(idWpn, WpnId)
 

@@ -138,10 +138,9 @@ Public Class fclsSkins
             textNr(texcount) = BitConverter.ToInt32(value, headeroffset)
             headeroffset = headeroffset + 4
         Next
-        ' VB "/" divides as floating point and the Integer assignment rounds half to even: 10 / 4
-        ' = 2.5 gives 2, and 14 / 4 = 3.5 gives 4. TextSets must be set before Load and be
-        ' nonzero. Otherwise the division gives infinity and the conversion throws.
-        TexPerModel = nText / TextSets
+        ' VB "\" divides as integers and truncates: 10 \ 4 gives 2, and 14 \ 4 gives 3.
+        ' TextSets must be set before Load and be nonzero. Otherwise the division throws.
+        TexPerModel = nText \ TextSets
     End Sub
     ''' <summary>
     ''' Shows the DDS texture FileName in Pic, scaled to the box. A missing or unreadable file

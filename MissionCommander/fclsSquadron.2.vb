@@ -297,6 +297,7 @@ Partial Public Class fclsSquadron
         ' below.
         Dim intSqdEntity As Integer = ThisSquadron.entityType - 100
         Dim intSqdClass As Integer = m_classTableEntries(intSqdEntity).dataType
+        If dgvRoster.CurrentRow Is Nothing Then Exit Sub
         Dim intSlot As Integer = dgvRoster.CurrentRow.Index
         Dim intPilotSlot As Integer = m_UnitDataEntries(intSqdClass).VehicleType(intSlot)
 
@@ -346,7 +347,6 @@ Partial Public Class fclsSquadron
             Dim OglLod As New clsModelInBms
             OglLod.FalconDir = fclsMain.strFalconDir
             OglLod.Theater = fclsMain.Theater
-            OglLod.ViewModel(intStoresVisEntry, 0)
             Dim UseSet = 0
             If ThisSquadron.texSet = -1 Then
                 UseSet = 0
@@ -460,22 +460,22 @@ Partial Public Class fclsSquadron
     End Sub
 
     Private Sub lblDay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblDay.Click
-        lblDay.ForeColor = fclsMain.TimeColor
         lblHour.ForeColor = Color.Black
         lblMin.ForeColor = Color.Black
         lblSec.ForeColor = Color.Black
         ' Maximum is set before Value, so the label's value is checked against the limit of the
         ' field just selected: days 15, hours 24, minutes and seconds 59.
         numTime.Maximum = 15
+        lblDay.ForeColor = fclsMain.TimeColor
         numTime.Value = lblDay.Text
     End Sub
 
     Private Sub lblHour_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblHour.Click
         lblDay.ForeColor = Color.Black
-        lblHour.ForeColor = fclsMain.TimeColor
         lblMin.ForeColor = Color.Black
         lblSec.ForeColor = Color.Black
         numTime.Maximum = 24
+        lblHour.ForeColor = fclsMain.TimeColor
         numTime.Value = lblHour.Text
     End Sub
 

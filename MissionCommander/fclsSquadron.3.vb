@@ -328,7 +328,7 @@ Partial Public Class fclsSquadron
                     ' effective rating, which is the lower of the two.
                     Dim CampaignMax As Integer = CInt(dgvCampSpecificRating.CurrentRow.Cells(3).Value)
                     Dim tmpValue As Integer = Math.Min(CampaignSpecific, CampaignMax)
-                    If CampaignSpecific < CampaignMax Then
+                    If tmpValue <> CInt(dgvCampSpecificRating.CurrentRow.Cells(4).Value) Then
                         dgvCampSpecificRating.CurrentRow.Cells(4).Value = tmpValue
                     End If
                 End If

@@ -123,7 +123,7 @@ Partial Public Class fclsSquadron
     End Sub
 
     ''' <summary>
-    ''' Sums a roster from the high byte of each of the 16 NumElements entries.
+    ''' Packs a roster from the high byte of each of the 16 NumElements entries.
     ''' </summary>
     Private Function GetMaxRoster(ByVal UnitNr As Integer) As Integer
 
@@ -152,10 +152,9 @@ Partial Public Class fclsSquadron
         'Calculate the 16 blocks using the 2 first bits of numelements
         roster = 0
         For increment = 0 To 15
-            ' The / here is floating division, and the result is rounded to the nearest whole
-            ' number when stored, ties to even. So 640 / 256 = 2.5 gives 2. A value other than 0
-            ' to 3 leaves pow1 and pow2 as the previous element set them.
-            temp = m_UnitDataEntries(UnitNr).NumElements(increment) / 256
+            ' The \ here is integer division, so the low byte is dropped. So 640 \ 256 gives 2.
+            ' A value other than 0 to 3 leaves pow1 and pow2 as the previous element set them.
+            temp = m_UnitDataEntries(UnitNr).NumElements(increment) \ 256
             If temp = 0 Then
                 pow1 = False
                 pow2 = False
@@ -220,12 +219,11 @@ Partial Public Class fclsSquadron
                 bitArray.Set(31, pow2)
             End If
             ' CopyTo packs bit 0 as the lowest bit of byte 0, and ToInt32 reads the first four
-            ' bytes. On a little-endian machine bit 31 therefore makes the added value negative.
+            ' bytes. On a little-endian machine bit 31 therefore makes the value negative.
             bitArray.CopyTo(byteArray, 0)
-            ' bitArray is never cleared between passes, so each pass adds the value of every bit
-            ' set so far, not just this element's two bits. Example: if only element 0 gives temp
-            ' = 1, bit 0 stays set through all 16 passes and the roster comes to 16.
-            roster = roster + BitConverter.ToInt32(byteArray, 0)
+            ' Each pass replaces roster with the value of every bit set so far, so after the
+            ' last pass it holds the packed value of all 16 elements.
+            roster = BitConverter.ToInt32(byteArray, 0)
 
         Next increment
 

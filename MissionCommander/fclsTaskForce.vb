@@ -289,7 +289,7 @@ Public Class fclsTaskForce
             ' keep the array and numWaypoints in step.
             If numSTPT.Value > ThisTaskforce.waypoints.Length Then
                 AddSTPT()
-            Else
+            ElseIf numSTPT.Value < ThisTaskforce.waypoints.Length Then
                 RemoveSTPT()
             End If
         End If
@@ -530,6 +530,8 @@ Public Class fclsTaskForce
                 Next
             Catch ex As Exception
             End Try
+
+            If Value = "" Then Exit Sub
 
             Dim frmWaypoint As New fclsWaypointsSea
 
@@ -960,7 +962,7 @@ Public Class fclsTaskForce
 
         ' The first waypoint starts at the task force's position. Later ones start on top of the
         ' previous waypoint.
-        If numSTPT.Value = 1 Then
+        If ThisTaskforce.waypoints.Length = 1 Then
             ThisTaskforce.waypoints(0) = NextWpt
         Else
             NextWpt.GridX = ThisTaskforce.waypoints(ThisTaskforce.waypoints.Length - 2).GridX
@@ -995,6 +997,7 @@ Public Class fclsTaskForce
         Dim _format As System.Drawing.Imaging.PixelFormat = Imaging.PixelFormat.Format32bppRgb
         Dim _bmp As Bitmap = fclsMain.Map.Clone(_rect, _format)
         Dim _tmpmap As New Bitmap(_bmp, fclsMain.Map.Width, fclsMain.Map.Height)
+        _bmp.Dispose()
         Dim G As Graphics = Graphics.FromImage(_tmpmap)
 
         Dim FontSIze As Integer = 10
@@ -1050,6 +1053,11 @@ Public Class fclsTaskForce
         VehicleSlot = fclsMain.GetUnitNrinUnitTable(ThisTaskforce.id)
         _tmpmap = fclsMain.DrawSeaUnits(_tmpmap, VehicleSlot, True, False)
 
+
+        G.Dispose()
+        Fnt.Dispose()
+        SolidBrush.Dispose()
+        Pen.Dispose()
 
         ' The zoom is held at 1 or more before it is applied to the map control.
         If fclsMain.MapZoom < 1 Then
@@ -1219,6 +1227,7 @@ Public Class fclsTaskForce
                 CoOrds = objC.FeetToCoordsBoth(Y, X)
                 lblCoordinates.Text = "N" & objC.GetNorthDeg(CoOrds) & " / E" & objC.GetEastDeg(CoOrds)
                 Draw()
+                Me.Cursor = Cursors.Arrow
             Else
                 ' Requires a current row in the waypoint grid.
                 SelWpt = dgvWpt.CurrentRow.Index

@@ -91,6 +91,10 @@ Public Class fclsTeamUpdate
     End Sub
     Private Sub btnApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApply.Click
         ' CByte accepts only 0 to 255.
+        If cboNewTeam0.SelectedIndex < 0 OrElse cboNewTeam1.SelectedIndex < 0 OrElse _
+           cboNewTeam2.SelectedIndex < 0 OrElse cboNewTeam3.SelectedIndex < 0 OrElse _
+           cboNewTeam4.SelectedIndex < 0 OrElse cboNewTeam5.SelectedIndex < 0 OrElse _
+           cboNewTeam6.SelectedIndex < 0 OrElse cboNewTeam7.SelectedIndex < 0 Then Exit Sub
         m_arrTeams(0) = CByte(cboNewTeam0.SelectedIndex)
         m_arrTeams(1) = CByte(cboNewTeam1.SelectedIndex)
         m_arrTeams(2) = CByte(cboNewTeam2.SelectedIndex)
@@ -160,12 +164,12 @@ Public Class fclsTeamUpdate
             Exit Sub
         End If
 
-        ' Resizing to NewTeams.Length drops any extra passed-in entries.
-        Array.Resize(Me.m_arrTeams, Me.m_NewTeams.Length)
+        ' Resizing to NewTeams.Length, but to no fewer than eight, drops any extra passed-in entries.
+        Array.Resize(Me.m_arrTeams, Math.Max(8, Me.m_NewTeams.Length))
 
-        ' Fill Teams with new Index
+        ' Fill Teams with new Index; slots past the last new team take the last new team.
         For i = 0 To Me.m_arrTeams.Length - 1
-            Me.m_arrTeams(i) = CType(i, Byte)
+            Me.m_arrTeams(i) = CType(Math.Min(i, Me.m_NewTeams.Length - 1), Byte)
         Next i
 
         For i = 0 To Me.m_NewTeams.Length - 1
@@ -192,7 +196,7 @@ Public Class fclsTeamUpdate
 
         Next i
 
-        ' Needs at least eight entries, which holds only when NewTeams has eight or more teams.
+        ' Needs at least eight entries, which the resize above ensures.
         ' Each assignment raises SelectedIndexChanged, which refreshes the matching Sel label.
         cboNewTeam0.SelectedIndex = Me.m_arrTeams(0)
         cboNewTeam1.SelectedIndex = Me.m_arrTeams(1)

@@ -296,11 +296,17 @@ Partial Public Class fclsTerrainElevation
         Try
             For i As Integer = 0 To ArraySize - 1
                 For j As Integer = 0 To ArraySize - 1
-                    ' The whole tile grid is rewritten from offset 0 as 2-byte entries. This is
-                    ' the layout GetTexIdRowsCol reads when the 32-bit build test fails.
-                    iPos = i * ArraySize * 2 + j * 2
-                    objWriter.Seek(iPos, SeekOrigin.Begin)
-                    objWriter.Write(CShort(Tiles(i, j)))
+                    ' The whole tile grid is rewritten from offset 0 in the entry size
+                    ' GetTexIdRowsCol reads: 4 bytes when the 32-bit build test holds, else 2.
+                    If m_MinorPart >= 37 And m_Build >= 24465 Then
+                        iPos = i * ArraySize * 4 + j * 4
+                        objWriter.Seek(iPos, SeekOrigin.Begin)
+                        objWriter.Write(CInt(Tiles(i, j)))
+                    Else
+                        iPos = i * ArraySize * 2 + j * 2
+                        objWriter.Seek(iPos, SeekOrigin.Begin)
+                        objWriter.Write(CShort(Tiles(i, j)))
+                    End If
                 Next
             Next
         Finally
@@ -854,7 +860,7 @@ Partial Public Class fclsTerrainElevation
         Dim rNorth As Integer = CInt(Math.Ceiling((m_CampH - FeetNorth) / CampH * ElevationRows))
         Dim rEast As Integer = CInt(Math.Floor(FeetEast / m_CampH * ElevationRows))
         If rNorth > ElevationRows Then rNorth = ElevationRows
-        If rEast > ElevationRows Then rEast = ElevationRows
+        If rEast > ElevationRows - 1 Then rEast = ElevationRows - 1
         ' A rejected location leaves r at its default (0, 0), which callers cannot tell apart from
         ' the top-left cell.
         If rNorth * rEast < ElevationRows ^ 2 And rNorth >= 0 And rEast >= 0 Then
@@ -942,9 +948,9 @@ Partial Public Class fclsTerrainElevation
 
         For i = 0 To FlatData.Length - 1
             sTmp = Trim(New String(FlatData(i).Name))
-            ' Only thisName is trimmed; the stored name is compared untrimmed, ignoring case. The
-            ' first match wins, and -1 means none.
-            If LCase(New String(FlatData(i).Name)) = LCase(thisName) Then
+            ' Both names are trimmed and compared ignoring case. The first match wins, and -1
+            ' means none.
+            If LCase(sTmp) = LCase(thisName) Then
                 Return i
             End If
         Next

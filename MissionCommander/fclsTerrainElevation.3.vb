@@ -341,9 +341,11 @@ Partial Public Class fclsTerrainElevation
             ' handlers can tell code-driven changes from user edits.
             blnLoading = True
             ' This is the remainder against the floored origin, e.g. 10.3 - Floor(9.8) = 1.3. It
-            ' indexes m_ObjectiveTable with m_ObjNr, which must be in range here as well.
-            OrigRemainX = m_ObjectiveTable(m_ObjNr).simPostion.x / FEET_PER_KM - Math.Floor(m_X)
-            OrigRemainY = m_ObjectiveTable(m_ObjNr).simPostion.y / FEET_PER_KM - Math.Floor(m_Y)
+            ' is computed only when m_ObjNr is a valid index into m_ObjectiveTable.
+            If m_ObjNr >= 0 And m_ObjNr < m_ObjectiveTable.Length Then
+                OrigRemainX = m_ObjectiveTable(m_ObjNr).simPostion.x / FEET_PER_KM - Math.Floor(m_X)
+                OrigRemainY = m_ObjectiveTable(m_ObjNr).simPostion.y / FEET_PER_KM - Math.Floor(m_Y)
+            End If
             ' Math.Round uses banker's rounding (9.8 -> 10, 10.5 -> 10). A NumericUpDown throws if
             ' the value is outside its Minimum/Maximum.
             Me.numX.Value = CType(Math.Round(m_X), Decimal)
@@ -577,6 +579,10 @@ Partial Public Class fclsTerrainElevation
 
             Me.Cursor = Cursors.WaitCursor
             ImportFlat = OpenFlatFile(ImportFlatDialog1.FileName)
+            If FileVer < 3 AndAlso ImportFlat IsNot Nothing Then
+                ImportFlat = ConvertArea(ImportFlat)
+            End If
+            If ImportFlat Is Nothing Then Array.Resize(ImportFlat, 0)
 
             ' Imported areas are merged by name. Entries with no locations are skipped. A new name
             ' is appended, an existing empty area is replaced without asking, and otherwise the

@@ -879,7 +879,20 @@ Partial Public Class fclsTerrainElevation
 
         ' Tree mode is forced while flat areas are hidden, and terrain mode is locked out.
         ' Changing Checked in code skips the mode Click handlers, so their flush of pending edits
-        ' does not run. SetDrawMode is called directly instead.
+        ' is repeated here. SetDrawMode is called directly instead.
+        If SaveForest = True Then
+            ProcessTreesCells()
+        End If
+        If SaveWaterMap = True Then
+            ProcessWaterMapCells()
+        End If
+        If SaveCoastline = True Then
+            ProcessCoastCells()
+        End If
+        If SaveGlobalAlphaRed = True Then
+            ProcessGlobalAlphaRed()
+        End If
+
         If chbHideFlatArea.Checked = True Then
             rbnTreeMode.Checked = True
             rbnTerrainMode.Checked = False
@@ -1158,6 +1171,10 @@ Partial Public Class fclsTerrainElevation
 
             If SaveWaterMap = True Then
                 ProcessWaterMapCells()
+            End If
+
+            If SaveCoastline = True Then
+                ProcessCoastCells()
             End If
 
             If SaveGlobalAlphaRed = True Then

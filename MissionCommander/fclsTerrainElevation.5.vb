@@ -140,10 +140,13 @@ Partial Public Class fclsTerrainElevation
 		Dim rect As New Rectangle(Xcorr, Ycorr, newGridMx, newGridMy)
 		Dim Pix As Imaging.PixelFormat = Imaging.PixelFormat.Format32bppRgb
 		Dim cropped As Bitmap = bmp.Clone(rect, Pix)
+		bmp.Dispose()
 		Dim Size As New Size
 		Size.Width = picTerrainElevation.Width
 		Size.Height = picTerrainElevation.Height
+		Dim unsized As Bitmap = cropped
 		cropped = ResizeImage(cropped, Size, True)
+		unsized.Dispose()
 
 		' Gittertest
 		Dim g As Graphics = Graphics.FromImage(cropped)
@@ -157,6 +160,8 @@ Partial Public Class fclsTerrainElevation
 		For i As Integer = 0 To Grid + 1
 			g.DrawLine(line, (i * griddiv), 0, (i * griddiv), cropped.Width)
 		Next
+		g.Dispose()
+		line.Dispose()
 		StoredBmp = cropped.Clone
 
 		picTerrainElevation.BackgroundImage = cropped
@@ -290,16 +295,21 @@ Partial Public Class fclsTerrainElevation
 
 			GetElvCorrection(m_X, m_Y, CorrX, CorrY)
 			Try
+				For x = 0 To rowsize
+					For y = 0 To rowsize
+						elvCell(x, y) = -999
+					Next
+				Next
 				Using reader As BinaryReader = New BinaryReader(File.Open(m_HeightmapFile, FileMode.Open))
 					For x = 0 To rowsize
 						For y = 0 To rowsize
-							Dim intFileOffset As UInteger
+							Dim intFileOffset As Long
 							Dim Row As Integer = StartRow + x + CorrY
 							ColumnNr = startCol + y + CorrX
 
 							' Heightmap samples are 16-bit and stored row by row. With
 							' ElevationRows 1024, row 3 column 5 starts at 3*1024*2 + 5*2 = 6154.
-							intFileOffset = CUInt(Row * ElevationRows * 2 + ColumnNr * 2)
+							intFileOffset = CLng(Row) * ElevationRows * 2 + CLng(ColumnNr) * 2
 
 							If intFileOffset >= 0 And intFileOffset < reader.BaseStream.Length Then
 								reader.BaseStream.Position = intFileOffset
@@ -337,7 +347,7 @@ Partial Public Class fclsTerrainElevation
 
 		' Unlike the forest and elevation readers, this has no Try, so read errors reach the
 		' caller.
-		Using reader As BinaryReader = New BinaryReader(File.Open(WatermapFile, FileMode.Open))
+		Using reader As BinaryReader = New BinaryReader(File.Open(WatermapFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
 			For x = 0 To rowsize
 				For y = 0 To rowsize
 					Dim intFileOffset As UInteger
@@ -451,11 +461,11 @@ Partial Public Class fclsTerrainElevation
 		Using reader As BinaryReader = New BinaryReader(File.Open(GlobalAlphaRedFile, FileMode.Open))
 			For x = 0 To rowsize
 				For y = 0 To rowsize
-					Dim intFileOffset As UInteger
+					Dim intFileOffset As Long
 					Dim Row As Integer = StartRow + x + CorrY
 					ColumnNr = startCol + y + CorrX
 
-					intFileOffset = CUInt(Row * GlobalAlphaRedRows + ColumnNr)
+					intFileOffset = CLng(Row) * GlobalAlphaRedRows + ColumnNr
 
 					If intFileOffset >= 0 And intFileOffset < reader.BaseStream.Length Then
 						reader.BaseStream.Position = intFileOffset
@@ -553,7 +563,9 @@ Partial Public Class fclsTerrainElevation
 
 		If blnHiRes Then
 			If chbShowHiResTiles.Checked Then
+				Dim oldBmp As Bitmap = bmp
 				bmp = DrawHiresTiles(bmp)
+				oldBmp.Dispose()
 				GC.Collect()
 			End If
 
@@ -614,7 +626,7 @@ Partial Public Class fclsTerrainElevation
 
 					GC.Collect()
 					g.DrawImage(bmp2, 0, 0)
-					' g is disposed only on this path.
+					' g is disposed here and again after the features block.
 					g.Dispose()
 					bmp2.Dispose()
 					GC.Collect()
@@ -622,6 +634,10 @@ Partial Public Class fclsTerrainElevation
 			End If
 
 		End If
+
+		g.Dispose()
+		myPen.Dispose()
+		myTrPen.Dispose()
 
 		' Ende Optionale Markierungen
 
@@ -632,7 +648,9 @@ Partial Public Class fclsTerrainElevation
 			' cleared so it reflects what is shown.
 			If chbSetHiresTile.Checked Then
 				If TileDataLoaded Then
+					Dim prevBmp As Bitmap = bmp
 					bmp = DrawHiResActive(bmp)
+					prevBmp.Dispose()
 				Else
 					chbSetHiresTile.Checked = False
 				End If
@@ -642,6 +660,7 @@ Partial Public Class fclsTerrainElevation
 
 		picTerrainElevation.BackgroundImage = bmp.Clone()
 		picTerrainElevation.Refresh()
+		bmp.Dispose()
 
 		GC.Collect()
 
@@ -795,10 +814,14 @@ Partial Public Class fclsTerrainElevation
 					Ycorr = (X + i)
 					Xcorr = (Y + j)
 					Ycorr = Ycorr + 1
+					If actTile IsNot Nothing Then actTile.Dispose()
 					actTile = clsHAT.LoadNewHiResTile(Xcorr, Ycorr)
 				Else
 					TileNr = GetTexIdRowsCol(R, C, TexIdNr)
-					If TileNr > 0 Then actTile = clsHAT.LoadOldHiResTile(TileNr)
+					If TileNr > 0 Then
+						If actTile IsNot Nothing Then actTile.Dispose()
+						actTile = clsHAT.LoadOldHiResTile(TileNr)
+					End If
 				End If
 
 				' If a load yields Nothing, actTile still holds the previous tile, which is drawn
@@ -806,7 +829,9 @@ Partial Public Class fclsTerrainElevation
 				If actTile IsNot Nothing Then
 					hiresSize.Width = (pixsize)
 					hiresSize.Height = hiresSize.Width
+					Dim loadedTile As Bitmap = actTile
 					actTile = fclsMain.ResizeImage(actTile, hiresSize, True)
+					loadedTile.Dispose()
 					Dim msX As Integer = i * (pixsize)
 					Dim msY As Integer = j * (pixsize)
 					msX = msX + CorrX

@@ -157,6 +157,7 @@ Partial Public Class fclsTerrainElevation
                 ' is set. Every other feature is filled and outlined.
                 If TileFeatureType <> 30 Then TerrainGraphic.FillPath(FeatureBrush, FeaturePath)
                 TerrainGraphic.DrawPath(borderPen, FeaturePath)
+                FeatureBrush.Dispose()
 
                 Featurematrix.Dispose()
                 FeaturePath.Dispose()
@@ -166,6 +167,7 @@ Partial Public Class fclsTerrainElevation
         Next
 
         TerrainGraphic.Dispose()
+        borderPen.Dispose()
 
         GC.Collect()
 

@@ -364,7 +364,7 @@ Partial Public Class fclsTerrainElevation
                                     clrPenRedLightCell.Color = Color.FromArgb(Transparency2, Color.DarkBlue)
                                 ElseIf tmpElvDiff >= CInt(-2 * ColorMeterDivider) And tmpElvDiff < CInt(-1 * ColorMeterDivider) Then 'blue
                                     clrPenRedLightCell.Color = Color.FromArgb(Transparency2, Color.Blue)
-                                ElseIf tmpElvDiff >= CInt(-1 * ColorMeterDivider) And tmpElvDiff < CInt(-1) Then 'skyblue
+                                ElseIf tmpElvDiff >= CInt(-1 * ColorMeterDivider) And tmpElvDiff < CInt(0) Then 'skyblue
                                     clrPenRedLightCell.Color = Color.FromArgb(Transparency2, Color.SkyBlue)
                                 ElseIf tmpElvDiff >= CInt(0) And tmpElvDiff < CInt(1 * ColorMeterDivider) Then 'magenta
                                     clrPenRedLightCell.Color = Color.FromArgb(Transparency2, LightMagenta)
@@ -636,8 +636,17 @@ Partial Public Class fclsTerrainElevation
                 End If
             End If
 
+            Dim OldBackground As Image = picTerrainElevation.BackgroundImage
             picTerrainElevation.BackgroundImage = PicOrg
+            If OldBackground IsNot Nothing AndAlso OldBackground IsNot StoredBmp AndAlso OldBackground IsNot PicOrg Then
+                OldBackground.Dispose()
+            End If
             g.Dispose()
+            clrPenMissionLocMagenta.Dispose()
+            clrPenFlattenLocBlue.Dispose()
+            clrPenLoc2LightYellow.Dispose()
+            clrPenLoc3LightPink.Dispose()
+            clrPenRedLightCell.Dispose()
             Me.Cursor = Cursors.Arrow
             picTerrainElevation.Refresh()
         End If
@@ -750,10 +759,11 @@ Partial Public Class fclsTerrainElevation
 
                 ' Cancelling the dialog unchecks the box and nothing is redrawn.
                 If fd.ShowDialog() = DialogResult.OK Then
-                    If Not File.Exists(GlobalAlphaRedFile) Then
+                    If Not File.Exists(fd.FileName) Then
                         chbShowGlobalAlphaRed.Checked = False
                         Exit Sub
                     End If
+                    GlobalAlphaRedFile = fd.FileName
                 Else
                     chbShowGlobalAlphaRed.Checked = False
                     Exit Sub
@@ -825,7 +835,7 @@ Partial Public Class fclsTerrainElevation
             For i = 0 To SelectedRowIndexes.Length - 1
                 Dim CorIndex As Integer = SelectedRowIndexes(i)
 
-                ' Row 0 and the last grid row are never moved, in either direction.
+                ' Row 0 is never moved up, and the last grid row is never moved in either direction.
                 If CorIndex <> 0 And CorIndex < dgvFlattening.RowCount - 1 Then
                     Dim CurrentIndex As Integer = CorIndex
                     If CurrentIndex <> -1 Then
@@ -844,7 +854,7 @@ Partial Public Class fclsTerrainElevation
             For i = SelectedRowIndexes.Length - 1 To 0 Step -1
                 Dim CorIndex As Integer = SelectedRowIndexes(i)
 
-                If CorIndex <> 0 And CorIndex < dgvFlattening.RowCount - 1 Then
+                If CorIndex < dgvFlattening.RowCount - 1 Then
                     Dim CurrentIndex As Integer = CorIndex
                     If CurrentIndex <> -1 Then
                         CurrentItem = FlatData(CurrentIndex)

@@ -423,8 +423,8 @@ Partial Public Class fclsTerrainElevation
         RealLoc = GetElvGrid(wKmPBaseY, wKmPBaseX)
         Loc = RealLoc
         Dim wAbout As Integer
-        wAbout = CInt(Math.Sqrt(cell.Length))
-        wAbout = CInt(Math.Sqrt(elvCell.Length))
+        If cell IsNot Nothing Then wAbout = CInt(Math.Sqrt(cell.Length))
+        If elvCell IsNot Nothing Then wAbout = CInt(Math.Sqrt(elvCell.Length))
 
 
         '********************************************************************************
@@ -508,7 +508,7 @@ Partial Public Class fclsTerrainElevation
         lblLocX.Text = "X: " & ElvLoc.X
         lblLocY.Text = "Y: " & ElvLoc.Y
 
-        wAbout = CInt(Math.Sqrt(elvCell.Length))
+        If elvCell IsNot Nothing Then wAbout = CInt(Math.Sqrt(elvCell.Length))
         If elvCell IsNot Nothing Then
             If elvCell.Length >= Row * Col And elvCell.Length > 1 Then
                 ' Row and Col are checked against the side of a square array. Example: 1024
@@ -529,7 +529,7 @@ Partial Public Class fclsTerrainElevation
         lblWaterMapLocX.Text = "X: " & WaterRawLoc.X
         lblWaterMapLocY.Text = "Y: " & WaterRawLoc.Y
 
-        Dim about As Integer = CInt(Math.Sqrt(waterCell.Length))
+        Dim about As Integer = If(waterCell IsNot Nothing, CInt(Math.Sqrt(waterCell.Length)), 0)
 
         If waterCell IsNot Nothing Then
             If waterCell.Length >= Row * Col And waterCell.Length > 1 Then
@@ -724,14 +724,17 @@ Partial Public Class fclsTerrainElevation
 
         ElseIf m.Msg() = WM_KEYDOWN Then
 
-            ' Any key press drops the size flags. Ctrl marks blnCtlPushed, and Shift gives a
+            ' A key press outside the numeric boxes drops the size flags. Ctrl marks blnCtlPushed, and Shift gives a
             ' temporary 3 brush until key up.
-            blnNine = False
-            blnSeven = False
-            blnFive = False
-            blnFour = False
-            blnThree = False
-            blnTwo = False
+            If Not (numX.Focused = True Or numY.Focused = True Or numElevation.Focused = True Or numTreeDrawValue.Focused = True Or numWaterDrawValue.Focused = True _
+                Or numGlobalAlphaRed.Focused = True Or numHiResTile.Focused = True Or numCampId.Focused = True) Then
+                blnNine = False
+                blnSeven = False
+                blnFive = False
+                blnFour = False
+                blnThree = False
+                blnTwo = False
+            End If
 
             If m.WParam = CType(Keys.ControlKey, System.IntPtr) Then
                 blnCtlPushed = True
@@ -752,7 +755,7 @@ Partial Public Class fclsTerrainElevation
 
             ' Alt combinations arrive here. Alt selects the 5 brush, and Alt with A/D/W/S steps
             ' the map through StepLeft/StepRight/StepUp/StepDown.
-            If m.WParam = CType(Keys.Alt, System.IntPtr) Or Keys.Alt Then
+            If (Control.ModifierKeys And Keys.Alt) = Keys.Alt Then
                 blnFive = True
             End If
 

@@ -280,8 +280,8 @@ Partial Public Class fclsTerrainElevation
               ' Y is taken one row lower in the file than in the point data. Every pass in both
               ' write methods applies the same shift.
               jIntSampleY = FlatData(cb).LocSoft3(i).Y - 1
-              If jIntSampleX >= 0 And jIntSampleX <= FileRows Then
-                If jIntSampleY >= 0 And jIntSampleY <= FileRows Then
+              If jIntSampleX >= 0 And jIntSampleX < FileRows Then
+                If jIntSampleY >= 0 And jIntSampleY < FileRows Then
                   'get the original elevation
                   filePos = jIntSampleY * ElevationRows * 2 + (jIntSampleX * 2)
                   If filePos >= 0 And filePos < br.BaseStream.Length Then
@@ -478,8 +478,8 @@ Partial Public Class fclsTerrainElevation
             MSG.Refresh()
             jIntSampleX = FlatData(SelArea).LocSoft3(i).X
             jIntSampleY = FlatData(SelArea).LocSoft3(i).Y - 1
-            If jIntSampleX >= 0 And jIntSampleX <= FileRows Then
-              If jIntSampleY >= 0 And jIntSampleY <= FileRows Then
+            If jIntSampleX >= 0 And jIntSampleX < FileRows Then
+              If jIntSampleY >= 0 And jIntSampleY < FileRows Then
                 'get the original elevation
                 lastpos = jIntSampleY * ElevationRows * 2 + (jIntSampleX * 2)
                 If lastpos >= 0 And lastpos < br.BaseStream.Length Then

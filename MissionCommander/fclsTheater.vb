@@ -29,9 +29,9 @@ Public Class fclsTheater
     Private Sub SetFileName()
         ' Without a browsed, existing file, objectdir stays unchanged.
         If Not IO.File.Exists(FileName) Then Exit Sub
-        ' Cuts the 10 characters of "Falcon4.ct", e.g. "C:\T\objects\Falcon4.ct" becomes
+        ' Cuts the file name, e.g. "C:\T\objects\Falcon4.ct" becomes
         ' "C:\T\objects\".
-        fclsMain.objectdir = Mid(FileName, 1, FileName.Length - 10)
+        fclsMain.objectdir = Mid(FileName, 1, FileName.Length - IO.Path.GetFileName(FileName).Length)
     End Sub
 
     Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOk.Click

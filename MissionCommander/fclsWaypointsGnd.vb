@@ -142,7 +142,7 @@ Public Class fclsWaypointsGnd
             chbReqHelp.Checked = False
         End If
         If myBitArray(18) = True Then
-            chbCriticalMask.Checked = False
+            chbCriticalMask.Checked = True
         Else
             chbCriticalMask.Checked = False
         End If
@@ -162,12 +162,12 @@ Public Class fclsWaypointsGnd
     ''' </summary>
     Private Function SetFlag(ByVal Flag As UInt32, ByVal Nr As Integer, ByVal Value As Boolean) As UInt32
         Dim myPA(0) As Int32
-        myPA(0) = Flag
+        myPA(0) = BitConverter.ToInt32(BitConverter.GetBytes(Flag), 0)
         Dim myBA As New BitArray(myPA)
         myBA(Nr) = Value
         Dim myBA2(4) As Byte
         myBA.CopyTo(myBA2, 0)
-        Return BitConverter.ToInt32(myBA2, 0)
+        Return BitConverter.ToUInt32(myBA2, 0)
     End Function
 
     ''' <summary>

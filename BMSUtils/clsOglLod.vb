@@ -78,7 +78,9 @@ Public Class clsOglLod
         ' existing process.  This new window cannot read the registry because it is a security dialog!
         If m_Build < 16826 AndAlso CheckOglLodReg(Lodpath) = False Then Exit Sub
 
-        Lastcar = Mid(Lodpath, Lodpath.Length - 2, 2)
+        ' The folder ends in two backslashes, so the closing quote of /basedir below is not read
+        ' as an escaped quote.
+        Lastcar = Mid(Lodpath, Lodpath.Length - 1, 2)
         If Lastcar <> "\\" Then
             Lodpath = Lodpath + "\"
         End If
@@ -99,6 +101,7 @@ Public Class clsOglLod
         psi.UseShellExecute = True    'required to change process window properties such as the following
         psi.WindowStyle = ProcessWindowStyle.Normal 'required with useshellexecute to show window
         Dim p As Process = Process.Start(psi)
+        If p IsNot Nothing Then p.Dispose()
         ' User closing or killing oglod.exe will cause next call to viewmodel to generate a new
         ' process.
 
@@ -118,8 +121,9 @@ Public Class clsOglLod
             regPaths = Registry.CurrentUser.OpenSubKey("Software\BaldEagle\LODEditor\Paths\", True)
             If IsNothing(regPaths) Then
                 ' registry entry is missing or not writeable, or both
-                regPaths = Registry.CurrentUser.OpenSubKey("SOFTWARE", True)
-                regPaths.CreateSubKey("BaldEagle\LODEditor\Paths")
+                Using swKey As RegistryKey = Registry.CurrentUser.OpenSubKey("SOFTWARE", True)
+                    swKey.CreateSubKey("BaldEagle\LODEditor\Paths").Close()
+                End Using
                 regPaths = Registry.CurrentUser.OpenSubKey("Software\BaldEagle\LODEditor\Paths\", True)
                 regPaths.SetValue("FalconObjects", m_objectdir)
             End If

@@ -274,9 +274,10 @@ Partial Public Class fclsMain
         lblSec.ForeColor = Color.Black
         ' The shift allows -1 to 48 days. Unlike the campaign times, days -1 and 0 are accepted,
         ' and the day field never wraps or changes the sign.
+        Dim day As Decimal = CDec(lblDay.Text)
         numTime.Minimum = -1
         numTime.Maximum = 48
-        numTime.Value = CDec(lblDay.Text)
+        numTime.Value = day
         numTime.Focus()
     End Sub
 

@@ -211,24 +211,26 @@ Partial Public Class fclsMain
     ''' ground groups.
     ''' </summary>
     Private Sub lblDefStartTimeDay_Click(sender As Object, e As EventArgs) Handles lblDefStartTimeDay.Click
+        Dim dayText As String = lblDefStartTimeDay.Text
         lblDefStartTimeDay.ForeColor = TimeColor
         lblDefStartTimeHour.ForeColor = Color.Black
         lblDefStartTimeMin.ForeColor = Color.Black
         lblDefStartTimeSec.ForeColor = Color.Black
         numDefStartTime.Minimum = 1
         numDefStartTime.Maximum = 15
-        numDefStartTime.Value = lblDefStartTimeDay.Text
+        numDefStartTime.Value = dayText
         numDefStartTime.Focus()
     End Sub
 
     Private Sub lblDefStartTimeHour_Click(sender As Object, e As EventArgs) Handles lblDefStartTimeHour.Click
+        Dim hourText As String = lblDefStartTimeHour.Text
         lblDefStartTimeDay.ForeColor = Color.Black
         lblDefStartTimeHour.ForeColor = TimeColor
         lblDefStartTimeMin.ForeColor = Color.Black
         lblDefStartTimeSec.ForeColor = Color.Black
         numDefStartTime.Minimum = -1
         numDefStartTime.Maximum = 24
-        numDefStartTime.Value = lblDefStartTimeHour.Text
+        numDefStartTime.Value = hourText
         numDefStartTime.Focus()
     End Sub
 
@@ -306,24 +308,26 @@ Partial Public Class fclsMain
     End Sub
 
     Private Sub lblDefEndTimeDay_Click(sender As Object, e As EventArgs) Handles lblDefEndTimeDay.Click
+        Dim dayText As String = lblDefEndTimeDay.Text
         lblDefEndTimeDay.ForeColor = TimeColor
         lblDefEndTimeHour.ForeColor = Color.Black
         lblDefEndTimeMin.ForeColor = Color.Black
         lblDefEndTimeSec.ForeColor = Color.Black
         numDefEndTime.Minimum = 1
         numDefEndTime.Maximum = 15
-        numDefEndTime.Value = lblDefEndTimeDay.Text
+        numDefEndTime.Value = dayText
         numDefEndTime.Focus()
     End Sub
 
     Private Sub lblDefEndTimeHour_Click(sender As Object, e As EventArgs) Handles lblDefEndTimeHour.Click
+        Dim hourText As String = lblDefEndTimeHour.Text
         lblDefEndTimeDay.ForeColor = Color.Black
         lblDefEndTimeHour.ForeColor = TimeColor
         lblDefEndTimeMin.ForeColor = Color.Black
         lblDefEndTimeSec.ForeColor = Color.Black
         numDefEndTime.Minimum = -1
         numDefEndTime.Maximum = 24
-        numDefEndTime.Value = lblDefEndTimeHour.Text
+        numDefEndTime.Value = hourText
         numDefEndTime.Focus()
     End Sub
 
@@ -398,24 +402,26 @@ Partial Public Class fclsMain
     End Sub
 
     Private Sub lblOffStartTimeDay_Click(sender As Object, e As EventArgs) Handles lblOffStartTimeDay.Click
+        Dim dayText As String = lblOffStartTimeDay.Text
         lblOffStartTimeDay.ForeColor = TimeColor
         lblOffStartTimeHour.ForeColor = Color.Black
         lblOffStartTimeMin.ForeColor = Color.Black
         lblOffStartTimeSec.ForeColor = Color.Black
         numOffStartTime.Minimum = 1
         numOffStartTime.Maximum = 15
-        numOffStartTime.Value = lblOffStartTimeDay.Text
+        numOffStartTime.Value = dayText
         numOffStartTime.Focus()
     End Sub
 
     Private Sub lblOffStartTimeHour_Click(sender As Object, e As EventArgs) Handles lblOffStartTimeHour.Click
+        Dim hourText As String = lblOffStartTimeHour.Text
         lblOffStartTimeDay.ForeColor = Color.Black
         lblOffStartTimeHour.ForeColor = TimeColor
         lblOffStartTimeMin.ForeColor = Color.Black
         lblOffStartTimeSec.ForeColor = Color.Black
         numOffStartTime.Minimum = -1
         numOffStartTime.Maximum = 24
-        numOffStartTime.Value = lblOffStartTimeHour.Text
+        numOffStartTime.Value = hourText
         numOffStartTime.Focus()
     End Sub
 
@@ -489,24 +495,26 @@ Partial Public Class fclsMain
     End Sub
 
     Private Sub lblOffEndTimeDay_Click(sender As Object, e As EventArgs) Handles lblOffEndTimeDay.Click
+        Dim dayText As String = lblOffEndTimeDay.Text
         lblOffEndTimeDay.ForeColor = TimeColor
         lblOffEndTimeHour.ForeColor = Color.Black
         lblOffEndTimeMin.ForeColor = Color.Black
         lblOffEndTimeSec.ForeColor = Color.Black
         numOffEndTime.Minimum = 1
         numOffEndTime.Maximum = 15
-        numOffEndTime.Value = lblOffEndTimeDay.Text
+        numOffEndTime.Value = dayText
         numOffEndTime.Focus()
     End Sub
 
     Private Sub lblOffEndTimeHour_Click(sender As Object, e As EventArgs) Handles lblOffEndTimeHour.Click
+        Dim hourText As String = lblOffEndTimeHour.Text
         lblOffEndTimeDay.ForeColor = Color.Black
         lblOffEndTimeHour.ForeColor = TimeColor
         lblOffEndTimeMin.ForeColor = Color.Black
         lblOffEndTimeSec.ForeColor = Color.Black
         numOffEndTime.Minimum = -1
         numOffEndTime.Maximum = 24
-        numOffEndTime.Value = lblOffEndTimeHour.Text
+        numOffEndTime.Value = hourText
         numOffEndTime.Focus()
     End Sub
 

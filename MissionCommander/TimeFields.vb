@@ -11,12 +11,13 @@ Friend Module TimeFields
     ''' </summary>
     Friend Sub SelectTimeField(ByVal Field As Label, ByVal Fields() As Label, ByVal Mark As Color,
                                ByVal Num As NumericUpDown, ByVal Min As Integer, ByVal Max As Integer)
+        Dim Value As Integer = CInt(Field.Text)
         For Each lbl As Label In Fields
             lbl.ForeColor = If(lbl Is Field, Mark, Color.Black)
         Next
         Num.Minimum = Min
         Num.Maximum = Max
-        Num.Value = CInt(Field.Text)
+        Num.Value = Value
         Num.Focus()
     End Sub
 

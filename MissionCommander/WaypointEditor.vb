@@ -356,31 +356,33 @@ Friend Class WaypointEditor
     End Sub
 
     Private Sub lblArriveDay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblArriveDay.Click
+        Dim dayText As String = lblArriveDay.Text
         lblArriveDay.ForeColor = fclsMain.TimeColor
         lblArriveHour.ForeColor = Color.Black
         lblArriveMin.ForeColor = Color.Black
         lblArriveSec.ForeColor = Color.Black
         lblArriveMilSec.ForeColor = Color.Black
-        numArrive.Minimum = 1
-        numArrive.Maximum = 15
         ' Recalculation is suspended while numArrive is loaded with the clicked field, so
         ' selecting a field does not rewrite the arrival.
         blnAllowRecalc = False
-        numArrive.Value = lblArriveDay.Text
+        numArrive.Minimum = 1
+        numArrive.Maximum = 15
+        numArrive.Value = dayText
         numArrive.Focus()
         blnAllowRecalc = True
     End Sub
 
     Private Sub lblArriveHour_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblArriveHour.Click
+        Dim hourText As String = lblArriveHour.Text
         lblArriveDay.ForeColor = Color.Black
         lblArriveHour.ForeColor = fclsMain.TimeColor
         lblArriveMin.ForeColor = Color.Black
         lblArriveSec.ForeColor = Color.Black
         lblArriveMilSec.ForeColor = Color.Black
+        blnAllowRecalc = False
         numArrive.Minimum = -1
         numArrive.Maximum = 24
-        blnAllowRecalc = False
-        numArrive.Value = lblArriveHour.Text
+        numArrive.Value = hourText
         numArrive.Focus()
         blnAllowRecalc = True
 
@@ -392,6 +394,7 @@ Friend Class WaypointEditor
         blnAllowRecalc = True
     End Sub
     Private Sub ArriveMin()
+        Dim minText As String = lblArriveMin.Text
         lblArriveDay.ForeColor = Color.Black
         lblArriveHour.ForeColor = Color.Black
         lblArriveMin.ForeColor = fclsMain.TimeColor
@@ -399,7 +402,7 @@ Friend Class WaypointEditor
         lblArriveMilSec.ForeColor = Color.Black
         numArrive.Minimum = -1
         numArrive.Maximum = 60
-        numArrive.Value = lblArriveMin.Text
+        numArrive.Value = minText
         numArrive.Focus()
     End Sub
     Private Sub lblArriveSec_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblArriveSec.Click
@@ -409,6 +412,7 @@ Friend Class WaypointEditor
 
     End Sub
     Private Sub ArriveSec()
+        Dim secText As String = lblArriveSec.Text
         lblArriveDay.ForeColor = Color.Black
         lblArriveHour.ForeColor = Color.Black
         lblArriveMin.ForeColor = Color.Black
@@ -416,7 +420,7 @@ Friend Class WaypointEditor
         lblArriveMilSec.ForeColor = Color.Black
         numArrive.Minimum = -1
         numArrive.Maximum = 60
-        numArrive.Value = lblArriveSec.Text
+        numArrive.Value = secText
         numArrive.Focus()
 
     End Sub
@@ -502,23 +506,25 @@ Friend Class WaypointEditor
         lblPatrolVal.Text = PatrolTime
     End Sub
     Private Sub lblPatrolDay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblPatrolDay.Click
+        Dim dayText As String = lblPatrolDay.Text
         lblPatrolDay.ForeColor = fclsMain.TimeColor
         lblPatrolHour.ForeColor = Color.Black
         lblPatrolMin.ForeColor = Color.Black
         lblPatrolSec.ForeColor = Color.Black
         numPatrol.Minimum = 1
         numPatrol.Maximum = 15
-        numPatrol.Value = lblPatrolDay.Text
+        numPatrol.Value = dayText
         numPatrol.Focus()
     End Sub
     Private Sub lblPatrolHour_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblPatrolHour.Click
+        Dim hourText As String = lblPatrolHour.Text
         lblPatrolDay.ForeColor = Color.Black
         lblPatrolHour.ForeColor = fclsMain.TimeColor
         lblPatrolMin.ForeColor = Color.Black
         lblPatrolSec.ForeColor = Color.Black
         numPatrol.Minimum = -1
         numPatrol.Maximum = 24
-        numPatrol.Value = lblPatrolHour.Text
+        numPatrol.Value = hourText
         numPatrol.Focus()
 
     End Sub

@@ -53,6 +53,24 @@ Public Class MissionFileTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' A save over a longer file leaves none of its old bytes behind.
+    ''' </summary>
+    <Fact>
+    Public Sub Save_OverALongerFile_WritesOnlyTheNewArchive()
+        Using frm As fclsMain = OpenStandIn(m_Dir)
+            Dim strFresh As String = m_Dir & "\fresh.tac"
+            frm.SaveFile = strFresh
+            CloseMessages(Sub() frm.SaveTE())
+            Dim strOld As String = m_Dir & "\old.tac"
+            File.WriteAllBytes(strOld.Replace("\", "/"), New Byte(File.ReadAllBytes(strFresh.Replace("\", "/")).Length + 99) {})
+            frm.SaveFile = strOld
+            CloseMessages(Sub() frm.SaveTE())
+
+            Assert.Equal(File.ReadAllBytes(strFresh.Replace("\", "/")), File.ReadAllBytes(strOld.Replace("\", "/")))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Open_TruncatedArchive_KeepsTheOpenMission()
         Using frm As fclsMain = OpenStandIn(m_Dir)

@@ -143,6 +143,22 @@ Public Class TeamsTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Selecting the shift's hour after its minutes keeps the hour and the direction.
+    ''' </summary>
+    <Fact>
+    Public Sub ShiftHour_SelectedAfterTheMinutes_KeepsHourAndSign()
+        Using frm As fclsMain = NewMain()
+            Ctl(Of Label)(frm, "lblHour").Text = "05"
+            Ctl(Of Label)(frm, "lblMin").Text = "30"
+            Ctl(Of Label)(frm, "lblAddDeduct").Text = "-"
+            Run(frm, "lblMin_Click", frm, EventArgs.Empty)
+            Run(frm, "lblHour_Click", frm, EventArgs.Empty)
+
+            Assert.Equal({"05", "30", "-"}, {Ctl(Of Label)(frm, "lblHour").Text, Ctl(Of Label)(frm, "lblMin").Text, Ctl(Of Label)(frm, "lblAddDeduct").Text})
+        End Using
+    End Sub
+
     <Fact>
     Public Sub ShiftTime_MovesCampaignTimeAndSteerpointsByADay()
         Using frm As fclsMain = NewMain()

@@ -40,7 +40,7 @@ Partial Public Class fclsMain
             Dim origInfo As New FileInfo(OrigFileName)
             ' The whole archive is held in one array, so CInt limits it to files under 2 GB.
             Dim TeBuf(0 To CInt(origInfo.Length - 1)) As Byte
-            Using fs As New FileStream(OrigFileName, FileMode.Open)
+            Using fs As New FileStream(OrigFileName, FileMode.Open, FileAccess.Read)
                 fs.Seek(0, SeekOrigin.Begin)
                 fs.Read(TeBuf, 0, TeBuf.Length)
                 fs.Close()

@@ -563,7 +563,7 @@ Partial Public Class fclsSquadron
             LineNr = 0
 
             If File.Exists(IdFile) Then
-                Dim fs As New FileStream(IdFile, FileMode.Open)
+                Dim fs As New FileStream(IdFile, FileMode.Open, FileAccess.Read)
                 Dim sr As New StreamReader(fs)
                 Try
                     While Not sr.EndOfStream

@@ -144,6 +144,35 @@ Public Class StationsRadioStatsTests
     End Sub
 
     ''' <summary>
+    ''' Flags stored as hex (0x10: bit 4) show bit 4; a click that adds bit 0 saves 17.
+    ''' </summary>
+    <Fact>
+    Public Sub MissionData_HexFlagsAreEditedAsHex()
+        OnStandInMain(m_Dir, Sub(frm)
+                                 Dim fName As String = frm.campaigndir & "MissionData.xml"
+                                 File.WriteAllText(fName, "<MissionData><Team Num=""-1""><AMIS_BARCAP><Flags>0x10</Flags></AMIS_BARCAP></Team></MissionData>")
+                                 Run(frm, "LoadMissionData", fName)
+                                 Dim Slot As Integer = BMSUtils.CampLib.AmisInteger("AMIS_BARCAP", frm.MinorPart, frm.Build)
+                                 Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvMissionData")
+                                 dgv.Height = 2000
+                                 dgv.CreateControl()
+                                 dgv.FirstDisplayedScrollingRowIndex = 0
+                                 DoubleClickRow(frm, dgv, Slot, Sub(d)
+                                                                    If TypeOf d IsNot fclsMissionDataXml Then
+                                                                        d.Close()
+                                                                        Exit Sub
+                                                                    End If
+                                                                    Ctl(Of CheckBox)(d, "chbBit_0").Checked = True
+                                                                    Run(d, "chbBit_24_Click", d, EventArgs.Empty)
+                                                                    Ctl(Of Button)(d, "btnSave").PerformClick()
+                                                                End Sub)
+                                 Assert.True(CBool(Run(frm, "ReadMissionData", fName)))
+                                 Dim Data As fclsMain.MissionDataTeams() = Fld(Of fclsMain.MissionDataTeams())(frm, "arrMissionData")
+                                 Assert.Equal("17", Data(8).MissionData(Slot).flags)
+                             End Sub)
+    End Sub
+
+    ''' <summary>
     ''' A focus return to the Station ILS tab keeps the row clicked: Move Up and Delete act on it,
     ''' Move Up on the top row changes nothing.
     ''' </summary>

@@ -379,6 +379,23 @@ Public Class UnitsTabTests
                                                 End Sub))
     End Sub
 
+    ''' <summary>
+    ''' The stand-in taskforce has no waypoints; a count of 2 typed into its editor adds one waypoint
+    ''' and stops there (the removals that followed ended in a resize to -1).
+    ''' </summary>
+    <Fact>
+    Public Sub TaskForceWaypointCount_ATypedJumpAddsOneWaypoint()
+        WithInstall(Sub(dir) OnInstallMain(dir, Sub(main)
+                                                    Using frm As New fclsTaskForce With {.TaskforceNr = 0, .ThisTaskforce = main.TaskForceTable(0), .classTableEntries = main.classTableEntries,
+                                                                                        .UnitDataEntries = main.UnitDataEntries, .VehicleDataEntries = main.VehicleDataEntries}
+                                                        frm.Show()
+                                                        Application.DoEvents()
+                                                        Ctl(Of NumericUpDown)(frm, "numSTPT").Value = 2
+                                                        Assert.Equal(1, main.TaskForceTable(0).waypoints.Length)
+                                                    End Using
+                                                End Sub))
+    End Sub
+
     <Fact>
     Public Sub SquadronStores_AnEditedCountIsKeptAndATextGetsTheWarning()
         WithInstall(Sub(dir) OnInstallMain(dir, Sub(main)

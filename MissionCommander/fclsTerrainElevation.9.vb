@@ -320,8 +320,8 @@ Partial Public Class fclsTerrainElevation
             For i As Integer = 0 To FlatData(cb).LocSoft2.Length - 1
               jIntSampleX = FlatData(cb).LocSoft2(i).X
               jIntSampleY = FlatData(cb).LocSoft2(i).Y - 1
-              If jIntSampleX >= 0 And jIntSampleX <= FileRows Then
-                If jIntSampleY >= 0 And jIntSampleY <= FileRows Then
+              If jIntSampleX >= 0 And jIntSampleX < FileRows Then
+                If jIntSampleY >= 0 And jIntSampleY < FileRows Then
                   'get the original elevation
                   filePos = jIntSampleY * ElevationRows * 2 + (jIntSampleX * 2)
                   If filePos >= 0 And filePos < br.BaseStream.Length Then
@@ -354,8 +354,8 @@ Partial Public Class fclsTerrainElevation
             For i As Integer = 0 To FlatData(cb).LocSoft1.Length - 1
               jIntSampleX = FlatData(cb).LocSoft1(i).X
               jIntSampleY = FlatData(cb).LocSoft1(i).Y - 1
-              If jIntSampleX >= 0 And jIntSampleX <= FileRows Then
-                If jIntSampleY >= 0 And jIntSampleY <= FileRows Then
+              If jIntSampleX >= 0 And jIntSampleX < FileRows Then
+                If jIntSampleY >= 0 And jIntSampleY < FileRows Then
                   'get the original elevation
                   filePos = jIntSampleY * ElevationRows * 2 + (jIntSampleX * 2)
                   If filePos >= 0 And filePos < br.BaseStream.Length Then
@@ -387,8 +387,8 @@ Partial Public Class fclsTerrainElevation
           For i As Integer = 0 To FlatData(cb).Locations.Length - 1
             jIntSampleX = FlatData(cb).Locations(i).X
             jIntSampleY = FlatData(cb).Locations(i).Y - 1
-            If jIntSampleX >= 0 And jIntSampleX <= FileRows Then
-              If jIntSampleY >= 0 And jIntSampleY <= FileRows Then
+            If jIntSampleX >= 0 And jIntSampleX < FileRows Then
+              If jIntSampleY >= 0 And jIntSampleY < FileRows Then
                 filePos = GetIntMapPos(fName, jIntSampleY, jIntSampleX)
                 jConvElev = FlatData(cb).Elevation
                 fsWriter.Seek(CType(filePos, Integer), SeekOrigin.Begin)
@@ -515,8 +515,8 @@ Partial Public Class fclsTerrainElevation
             MSG.Refresh()
             jIntSampleX = FlatData(SelArea).LocSoft2(i).X
             jIntSampleY = FlatData(SelArea).LocSoft2(i).Y - 1
-            If jIntSampleX >= 0 And jIntSampleX <= FileRows Then
-              If jIntSampleY >= 0 And jIntSampleY <= FileRows Then
+            If jIntSampleX >= 0 And jIntSampleX < FileRows Then
+              If jIntSampleY >= 0 And jIntSampleY < FileRows Then
                 'get the original elevation
                 lastpos = jIntSampleY * ElevationRows * 2 + (jIntSampleX * 2)
                 If lastpos >= 0 And lastpos < br.BaseStream.Length Then
@@ -552,8 +552,8 @@ Partial Public Class fclsTerrainElevation
             MSG.Refresh()
             jIntSampleX = FlatData(SelArea).LocSoft1(i).X
             jIntSampleY = FlatData(SelArea).LocSoft1(i).Y - 1
-            If jIntSampleX >= 0 And jIntSampleX <= FileRows Then
-              If jIntSampleY >= 0 And jIntSampleY <= FileRows Then
+            If jIntSampleX >= 0 And jIntSampleX < FileRows Then
+              If jIntSampleY >= 0 And jIntSampleY < FileRows Then
                 'get the original elevation
                 lastpos = jIntSampleY * ElevationRows * 2 + (jIntSampleX * 2)
                 If lastpos >= 0 And lastpos < br.BaseStream.Length Then
@@ -586,8 +586,8 @@ Partial Public Class fclsTerrainElevation
           MSG.Refresh()
           jIntSampleX = FlatData(SelArea).Locations(i).X
           jIntSampleY = FlatData(SelArea).Locations(i).Y - 1
-          If jIntSampleX >= 0 And jIntSampleX <= FileRows Then
-            If jIntSampleY >= 0 And jIntSampleY <= FileRows Then
+          If jIntSampleX >= 0 And jIntSampleX < FileRows Then
+            If jIntSampleY >= 0 And jIntSampleY < FileRows Then
               lastpos = GetIntMapPos(fName, jIntSampleY, jIntSampleX)
               jConvElev = FlatData(SelArea).Elevation
               fsWriter.Seek(CType(lastpos, Integer), SeekOrigin.Begin)

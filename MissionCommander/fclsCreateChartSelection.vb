@@ -975,8 +975,8 @@ Public Class fclsCreateChartSelection
                             startx = CUInt(Max(0, ((fclsMain.CampH - YY) / fclsMain.CampH) * stepx))
                             x2 = CUInt(XX / fclsMain.CampW * stepx)
 
-                            If startx > stepx Then startx = stepx
-                            If x2 > stepx Then x2 = stepx
+                            If startx > stepx - 1UI Then startx = stepx - 1UI
+                            If x2 > stepx - 1UI Then x2 = stepx - 1UI
 
                             bits = startx * stepx * 2 + x2 * 2
 

@@ -121,6 +121,19 @@ Public Class TerrainToolTests
     End Sub
 
     <Fact>
+    Public Sub ProcessFlattening_RingPointPastTheLastRowLeavesTheMapAlone()
+        Dim strMap As String = NewHeightmap()
+        Dim frm As New fclsTerrainElevation
+        Dim a As Flat = Area(7, 500, {New Point(10, 21)}, Nothing)
+        a.LocSoft3 = {New Point(10, ROWS + 1)} : a.numSoft3 = 1
+        Assert.True(CBool(Run(frm, "ProcessFlattening", New Flat() {a}, strMap)))
+        Assert.Equal(500S, HeightAt(strMap, 20, 10))
+        Assert.Equal(300S, HeightAt(strMap, 0, 0))
+        frm.Dispose()
+        File.Delete(strMap)
+    End Sub
+
+    <Fact>
     Public Sub SavedAreaList_OpensWithItsAreasListed()
         Dim strMap As String = NewHeightmap()
         Dim strFlat As String = NewAreaList(strMap, {Area(7, 420, {New Point(5, 6), New Point(6, 6)}, {New Point(7, 6)}), Area(9, 80, {}, {})})
@@ -208,6 +221,18 @@ Public Class TerrainToolTests
         End Using
         frm.Dispose()
         Directory.Delete(strDir, True)
+    End Sub
+
+    <Fact>
+    Public Sub LowLevelChart_RaisingTheBaseKeepsTheDefaultBandGaps()
+        Dim frm As New fclsCreateLowL
+        frm.TgtElv = 2345
+        frm.Show()
+        Dim numBase As NumericUpDown = Ctl(Of NumericUpDown)(frm, "numBase")
+        numBase.Value += 10
+        Assert.Equal(3310D, Ctl(Of NumericUpDown)(frm, "numHeight11").Value)
+        Assert.Equal(3910D, Ctl(Of NumericUpDown)(frm, "numHeight13").Value)
+        frm.Close()
     End Sub
 
     <Fact>

@@ -300,7 +300,7 @@ Partial Public Class fclsTerrainElevation
 						elvCell(x, y) = -999
 					Next
 				Next
-				Using reader As BinaryReader = New BinaryReader(File.Open(m_HeightmapFile, FileMode.Open))
+				Using reader As BinaryReader = New BinaryReader(File.Open(m_HeightmapFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
 					For x = 0 To rowsize
 						For y = 0 To rowsize
 							Dim intFileOffset As Long
@@ -381,7 +381,7 @@ Partial Public Class fclsTerrainElevation
 		Dim ColumnNr As Integer
 
 		If File.Exists(CoastFile) Then
-			Using reader As BinaryReader = New BinaryReader(File.Open(CoastFile, FileMode.Open))
+			Using reader As BinaryReader = New BinaryReader(File.Open(CoastFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
 				For x = 0 To rowsize
 					For y = 0 To rowsize
 						Dim intFileOffset As UInteger
@@ -458,7 +458,7 @@ Partial Public Class fclsTerrainElevation
 
 		GetHiResCorrection(m_X, m_Y, CorrX, CorrY)
 
-		Using reader As BinaryReader = New BinaryReader(File.Open(GlobalAlphaRedFile, FileMode.Open))
+		Using reader As BinaryReader = New BinaryReader(File.Open(GlobalAlphaRedFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
 			For x = 0 To rowsize
 				For y = 0 To rowsize
 					Dim intFileOffset As Long

@@ -197,7 +197,7 @@ Partial Public Class fclsTerrainElevation
 		' ReDim.
 		Try
 			If IO.File.Exists(m_ForestmapFile) Then
-				Using reader As BinaryReader = New BinaryReader(IO.File.Open(m_ForestmapFile, FileMode.Open))
+				Using reader As BinaryReader = New BinaryReader(IO.File.Open(m_ForestmapFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
 					For x = 0 To rowsize
 						For y = 0 To rowsize
 							Dim intFileOffset As UInteger
@@ -231,7 +231,7 @@ Partial Public Class fclsTerrainElevation
 			' forest read is not applied here.
 			Dim factor As Single = WaterRows / ForestRows
 			Try
-				Using wreader As BinaryReader = New BinaryReader(File.Open(m_WaterHeightmapFile, FileMode.Open))
+				Using wreader As BinaryReader = New BinaryReader(File.Open(m_WaterHeightmapFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
 					For x = 0 To rowsize
 						For y = 0 To rowsize
 							Dim intWaterOffset As UInteger

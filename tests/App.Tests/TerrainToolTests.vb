@@ -61,6 +61,36 @@ Public Class TerrainToolTests
         Return f
     End Function
 
+    ''' <summary>
+    ''' The sat background of km cell X/Y with the grid intGrid, on a theater intKm wide whose only
+    ''' cached tile is intTile, all red.
+    ''' </summary>
+    Private Shared Function SatBackground(ByVal intKm As Integer, ByVal intTile As Integer, ByVal X As Integer, ByVal Y As Integer, ByVal intGrid As Integer) As Bitmap
+        Dim strDir As String = Path.Combine(Path.GetTempPath(), "L_" & Guid.NewGuid().ToString("N"))
+        Dim bmp As Bitmap = Nothing
+        OnDefaultMain(Sub(unused)
+                          Dim f As fclsMain = TheaterMain()
+                          f.CampaignTable(0).TheaterSizeX = intKm
+                          f.CampaignTable(0).TheaterSizeY = intKm
+                          f.CampH = intKm * CampLib.FEET_PER_KM
+                          f.CampaignTable(0).TheaterName = "T"
+                          f.ProgramPath = Path.Combine(strDir, "p")
+                          f.terraindir = strDir & Path.DirectorySeparatorChar
+                          Directory.CreateDirectory(Path.Combine(f.ProgramPath, "TexturesNew", "T"))
+                          Using bmpTile As New Bitmap(2048, 2048)
+                              Using g As Graphics = Graphics.FromImage(bmpTile)
+                                  g.Clear(Color.Red)
+                              End Using
+                              ' The tile's path as the program joins it, with and without backslash mapping.
+                              bmpTile.Save(Path.Combine(f.ProgramPath, "TexturesNew", "T", intTile & ".jpg"), Imaging.ImageFormat.Jpeg)
+                              bmpTile.Save(f.ProgramPath & "\TexturesNew\T\" & intTile & ".jpg", Imaging.ImageFormat.Jpeg)
+                          End Using
+                          bmp = New clsLoadNewTile().LoadNewTile(X, Y, intGrid)
+                      End Sub)
+        Directory.Delete(strDir, True)
+        Return bmp
+    End Function
+
     Private Shared Function NewObjective(ByVal intCampId As Short, ByVal intCt As Integer, ByVal intKm As Integer) As Objective
         Dim obj As New Objective(New Byte(1300) {}, 0, 109, 0)
         obj.campId = intCampId : obj.entityType = CUShort(ENTITY_TYPE_OFFSET + intCt) : obj.x = CShort(intKm) : obj.y = CShort(intKm)
@@ -190,6 +220,24 @@ Public Class TerrainToolTests
         Assert.Equal(9, CInt(dgv.Item(1, 1).Value))
         frm.Close()
         File.Delete(strFlat) : File.Delete(strMap)
+    End Sub
+
+    <Fact>
+    Public Sub SatBackground_JoinsTheTileAboveACentreInTheSecondTileRow()
+        ' 16 tiles of 2 km a row: km cell 5/28 lies in tile 19, below tile 3.
+        Using bmp As Bitmap = SatBackground(KM, 3, 5, 28, 5)
+            Dim c As Color = bmp.GetPixel(2048, 512)
+            Assert.True(c.R > 200 And c.G < 60)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SatBackground_JoinsTheTileRightOfTheSixteenthColumnOfA2048KmTheater()
+        ' 32 tiles of 64 km a row: km cell 1020/2000 lies in tile 16, left of tile 17.
+        Using bmp As Bitmap = SatBackground(2048, 17, 1020, 2000, 13)
+            Dim c As Color = bmp.GetPixel(3500, 2048)
+            Assert.True(c.R > 200 And c.G < 60)
+        End Using
     End Sub
 
     <Fact>

@@ -304,9 +304,10 @@ Partial Public Class fclsTerrainElevation
             ' Cleared after filling the list so that the selection made below is treated
             ' separately from the fill.
             UpdateDgvFlatlist = False
-            ' m_ObjNr must be a valid index into m_ObjectiveTable here; this branch does not test
-            ' the range.
-            SetSelectedArea(m_ObjectiveTable(m_ObjNr).campId)
+            ' The area is selected only when m_ObjNr is a valid index into m_ObjectiveTable.
+            If m_ObjNr >= 0 And m_ObjNr < m_ObjectiveTable.Length Then
+                SetSelectedArea(m_ObjectiveTable(m_ObjNr).campId)
+            End If
             SetObjective()
 
             ' With no matching area, selection falls back to index 0 and colouring switches to

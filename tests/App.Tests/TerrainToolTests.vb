@@ -105,6 +105,11 @@ Public Class TerrainToolTests
     ''' may follow the airbase.
     ''' </summary>
     Private Shared Function OpenTool(ByVal strFlatFile As String, ByVal strHeightmap As String, ByVal ParamArray aMore() As Objective) As fclsTerrainElevation
+        Return OpenTool(strFlatFile, strHeightmap, 0, aMore)
+    End Function
+
+    ''' <summary>The tool as above, started on the objective intObjNr.</summary>
+    Private Shared Function OpenTool(ByVal strFlatFile As String, ByVal strHeightmap As String, ByVal intObjNr As Integer, ByVal ParamArray aMore() As Objective) As fclsTerrainElevation
         Dim ct(2) As F4Structs.Falcon4EntityClassType
         ct(1).vuClassData.classInfo_ = New Byte() {3, 4, 1, 1, 1, 0, 0, 0}
         ct(2).vuClassData.classInfo_ = New Byte() {3, 4, 8, 1, 1, 0, 0, 0}
@@ -120,7 +125,7 @@ Public Class TerrainToolTests
         frm.ObjectDataEntries = New F4Structs.ObjClassDataType() {New F4Structs.ObjClassDataType}
         frm.FeatureEntryDataTable = New F4Structs.FeatureEntry() {}
         frm.ObjectiveTable = main.ObjectiveTable
-        frm.ObjNr = 0
+        frm.ObjNr = intObjNr
         frm.TerrainFlatFile = strFlatFile
         frm.HeightmapFile = strHeightmap
         frm.Show()
@@ -178,6 +183,17 @@ Public Class TerrainToolTests
         Assert.Equal(1, CInt(dgv.Item(6, 0).Value))
         ' The open area is the one of the airbase the tool was started on.
         Assert.Equal("420", Ctl(Of TextBox)(frm, "txtElevation").Text)
+        frm.Close()
+        File.Delete(strFlat) : File.Delete(strMap)
+    End Sub
+
+    <Fact>
+    Public Sub OpenedForANewObjective_ListsTheAreas()
+        Dim strMap As String = NewHeightmap()
+        Dim strFlat As String = NewAreaList(strMap, {Area(7, 420, {}, {})})
+        ' The objective window's new objective has no number yet (-1).
+        Dim frm As fclsTerrainElevation = OpenTool(strFlat, strMap, -1)
+        Assert.Equal(1, Ctl(Of DataGridView)(frm, "dgvFlattening").Rows.Count)
         frm.Close()
         File.Delete(strFlat) : File.Delete(strMap)
     End Sub

@@ -125,6 +125,7 @@ Public Class fclsChangePilot
             Else
                 PilotPhoto = PilotPhoto + 1
             End If
+            If PilotPhoto >= rsb.NumResources Then Exit Sub
             ResourceID = dArr(PilotPhoto, 0)
             ' If no ID matches, ResourceRow stays 0 and the first resource is tried.
             For n = 0 To rsb.NumResources - 1

@@ -571,9 +571,9 @@ Partial Public Class fclsSquadron
                         Dim TabChar As Char = ControlChars.Tab
                         strLine = strLine.Replace(TabChar.ToString(), " ")
                         ' Tabs become spaces, then the line splits at the first space into id and
-                        ' remainder. A line with no space gives SpacePos -1, Mid throws, and
-                        ' reading stops with the error message.
+                        ' remainder. A line with no space is all id.
                         SpacePos = strLine.IndexOf(" ")
+                        If SpacePos = -1 Then SpacePos = strLine.Length
                         ImageIds(LineNr, 0) = Mid(strLine, 1, SpacePos)
                         ImageIds(LineNr, 1) = Trim(Mid(strLine, SpacePos + 1, strLine.Length))
                         LineNr += 1

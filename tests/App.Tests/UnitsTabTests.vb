@@ -503,4 +503,25 @@ Public Class UnitsTabTests
                                                 End Sub))
     End Sub
 
+    ''' <summary>
+    ''' Change Pilot without the pilot pictures (no pilots.idx in the stand-in): Apply gives the
+    ''' squadron the pilot picked in the list.
+    ''' </summary>
+    <Fact>
+    Public Sub ChangePilot_WithoutPicturesGivesThePickedPilot()
+        WithInstall(Sub(dir) OnInstallMain(dir, Sub(main)
+                                                    ' A rank before the name: the list offers pilots of that rank.
+                                                    For i As Integer = 0 To main.PilotsTable.Length - 1
+                                                        main.PilotsTable(i).Name = "Lt " & main.PilotsTable(i).Name
+                                                    Next
+                                                    Using frm As New fclsChangePilot With {.Nr = main.SquadronTable(0).pilots(0).pilot_id, .SquadNr = 0}
+                                                        frm.Show()
+                                                        Dim cbo As ComboBox = Ctl(Of ComboBox)(frm, "cboPilots")
+                                                        cbo.SelectedIndex = cbo.Items.Count - 1
+                                                        Ctl(Of Button)(frm, "btnApply").PerformClick()
+                                                        Assert.Equal(cbo.Text, main.PilotsTable(frm.PilotNr).Name)
+                                                    End Using
+                                                End Sub))
+    End Sub
+
 End Class

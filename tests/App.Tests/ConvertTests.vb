@@ -330,6 +330,27 @@ Public Class ConvertTests
     End Sub
 
     ''' <summary>
+    ''' The current object's name differs from the earlier one in case only: Select Object finds
+    ''' it and closes by itself, and the objective gets its class entry (CT 8).
+    ''' </summary>
+    <Fact>
+    Public Sub TransObj_NameMatchInSelectObjectGivesTheNewType()
+        OnNewMain(Sub(frm)
+                      Dim obj = New BMSUtils.Objective(New Byte(8191) {}, 0, 109)
+                      Dim prevObj = New BMSUtils.Objective(New Byte(8191) {}, 0, 109)
+                      obj.entityType = 106 : prevObj.entityType = 106
+                      frm.ObjectiveTable = {obj}
+                      frm.prevObjectiveTable = {prevObj}
+                      frm.prevObjectDataEntries(0).Name = "AIRBASE".ToCharArray()
+                      Dim ok As Boolean
+                      CloseMessages(Sub() ok = frm.TransObj())
+                      Assert.True(ok)
+                      Assert.Equal(108, CInt(obj.entityType))
+                      Directory.Delete(frm.ConvPath.Replace("\", "/"), True)
+                  End Sub)
+    End Sub
+
+    ''' <summary>
     ''' The objective (earlier CT 6, the airbase) is still of the earlier numbering while
     ''' Select Objective asks for a squadron's airbase; the dialog shows the type it gets (CT 8).
     ''' </summary>

@@ -314,4 +314,26 @@ Public Class FlightTests
         Assert.Equal({32767, 41, 255}, {CInt(f.dest_x), CInt(f.dest_y), CInt(f.losses)})
     End Sub
 
+    ''' <summary>
+    ''' Change Aircraft Type of the F-16C flight on an install with the year filter (4.38) and no
+    ''' valid aircraft list: the MiG-29 is offered, and after the year is changed Apply still
+    ''' gives a type of the list.
+    ''' </summary>
+    <Fact>
+    Public Sub ChangeAircraft_AfterAYearChangeApplyGivesAType()
+        WithInstall(Sub(dir) OnStandInMain(dir, Sub(main)
+                                                    File.Delete((main.campaigndir & "ValidAc.act").Replace("\", "/"))
+                                                    main.MinorPart = 38 : main.Build = 43800125
+                                                    Using frm As New fclsChangeFlight With {.ChangeWhat = "Aircraft", .VehName = "F-16C", .CT = main.FlightTable(0).entityType - ENTITY_TYPE_OFFSET, .YearSelected = 2000,
+                                                                                            .classTableEntries = main.classTableEntries, .UnitDataEntries = main.UnitDataEntries}
+                                                        frm.Show()
+                                                        Dim cbo As ComboBox = Ctl(Of ComboBox)(frm, "cboAircraft")
+                                                        Assert.Equal({"MiG-29"}, cbo.Items.Cast(Of String)())
+                                                        Ctl(Of NumericUpDown)(frm, "numYearSelected").Value = 2001
+                                                        Ctl(Of Button)(frm, "btnApply").PerformClick()
+                                                        Assert.Contains(frm.VehName, cbo.Items.Cast(Of String)())
+                                                    End Using
+                                                End Sub))
+    End Sub
+
 End Class

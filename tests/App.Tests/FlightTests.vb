@@ -336,4 +336,29 @@ Public Class FlightTests
                                                 End Sub))
     End Sub
 
+    ''' <summary>
+    ''' A click on the quantity of the stand-in flight's Mk-82 row loads nothing: hardpoint 1 keeps
+    ''' its two AIM-9M and hardpoint 2 its two Mk-82.
+    ''' </summary>
+    <Fact>
+    Public Sub Loadout_ClickOnTheQuantityChangesNoHardpoint()
+        WithInstall(Sub(dir)
+                        Using main As fclsMain = OpenStandIn(dir)
+                            Using frm As New fclsLoadout With {.Loadout = main.FlightTable(0).loadout, .ClassTableEntries = main.classTableEntries,
+                                                               .WeaponDataEntries = main.WeaponDataEntries, .WeaponListDataTable = main.WeaponListDataTable,
+                                                               .SimWeaponDataEntries = main.SimWeaponDataEntries, .UnitDataEntries = main.UnitDataEntries,
+                                                               .VehicleDataEntries = main.VehicleDataEntries, .AcNr = 0, .NrOfAc = 2, .PilotSeat = 1}
+                                frm.Show()
+                                Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvLoadOut")
+                                Dim row As Integer = dgv.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(0).Value).Contains("Mk-82")).Index
+                                dgv.CurrentCell = dgv(1, row)
+                                Run(frm, "dgvLoadOut_CellClick", dgv, New DataGridViewCellEventArgs(1, row))
+                                Ctl(Of Button)(frm, "btnApply").PerformClick()
+                                Dim ld As BMSUtils.F4Structs.LoadoutStruct = frm.Loadout(0)
+                                Assert.Equal({1, 2, 2, 2}, {CInt(ld.WeaponID(1)), CInt(ld.WeaponCount(1)), CInt(ld.WeaponID(2)), CInt(ld.WeaponCount(2))})
+                            End Using
+                        End Using
+                    End Sub)
+    End Sub
+
 End Class

@@ -524,4 +524,21 @@ Public Class UnitsTabTests
                                                 End Sub))
     End Sub
 
+    ''' <summary>
+    ''' The retask time of the stand-in's first squadron: 45 minutes set, then a click on the day
+    ''' to edit it keeps the day and the minutes.
+    ''' </summary>
+    <Fact>
+    Public Sub SquadronRetaskTime_AClickOnTheDayKeepsTheMinutesAndTheDay()
+        WithInstall(Sub(dir) OnInstallMain(dir, Sub(main)
+                                                    Using frm As fclsSquadron = ShowSquadron(main, 0)
+                                                        Dim Day As String = Ctl(Of Label)(frm, "lblDay").Text
+                                                        Run(frm, "lblMin_Click", frm, EventArgs.Empty)
+                                                        Ctl(Of NumericUpDown)(frm, "numTime").Value = 45
+                                                        Run(frm, "lblDay_Click", frm, EventArgs.Empty)
+                                                        Assert.Equal({Day, "45"}, {Ctl(Of Label)(frm, "lblDay").Text, Ctl(Of Label)(frm, "lblMin").Text})
+                                                    End Using
+                                                End Sub))
+    End Sub
+
 End Class

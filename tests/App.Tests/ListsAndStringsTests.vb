@@ -337,4 +337,20 @@ Public Class ListsAndStringsTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Delete on the force/deny link list of the stand-in mission deletes its one link, and a
+    ''' second Delete on the empty list deletes nothing.
+    ''' </summary>
+    <Fact>
+    Public Sub ForceDenyList_DeleteOnTheEmptyListKeepsItEmpty()
+        WithInstall(Sub(strDir) OnStandInMain(strDir, Sub(main)
+                                                          Using frm As New fclsLinkList With {.ForceDenyFile = "", .ForceDenyList = {New fclsMain.ForceDenyLink With {.ID_one = Id(4), .ID_two = Id(5)}}}
+                                                              frm.Show()
+                                                              Ctl(Of Button)(frm, "btnDelSet").PerformClick()
+                                                              Ctl(Of Button)(frm, "btnDelSet").PerformClick()
+                                                              Assert.Empty(frm.ForceDenyList)
+                                                          End Using
+                                                      End Sub))
+    End Sub
+
 End Class

@@ -365,7 +365,7 @@ Partial Public Class fclsTerrainElevation
         End If
 
         Try
-            Using FS As New BinaryReader(File.Open(MapFile, FileMode.Open))
+            Using FS As New BinaryReader(File.Open(MapFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
                 ' Square map of 2-byte cells, so rows = sqrt(length / 2). A 2,097,152-byte file
                 ' holds 1,048,576 cells, giving 1024 rows. A missing or unreadable file gives 0.
                 ERows = CInt(Math.Sqrt(FS.BaseStream.Length / 2))
@@ -394,7 +394,7 @@ Partial Public Class fclsTerrainElevation
         End If
 
         Try
-            Using FS As New BinaryReader(File.Open(MapFile, FileMode.Open))
+            Using FS As New BinaryReader(File.Open(MapFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
                 ' Same rule for 4-byte cells: a 4,194,304-byte file gives 1024 rows.
                 ERows = CInt(Math.Sqrt(FS.BaseStream.Length / 4))
                 FS.Close()
@@ -418,7 +418,7 @@ Partial Public Class fclsTerrainElevation
         End If
 
         Try
-            Using FS As New BinaryReader(File.Open(MapFile, FileMode.Open))
+            Using FS As New BinaryReader(File.Open(MapFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
                 ERows = CInt(Math.Sqrt(FS.BaseStream.Length))
                 FS.Close()
             End Using
@@ -540,7 +540,7 @@ Partial Public Class fclsTerrainElevation
 
         'Get elev
         Try
-            Using objReader As New BinaryReader(File.Open(m_HeightmapFile, FileMode.Open))
+            Using objReader As New BinaryReader(File.Open(m_HeightmapFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
                 ' pos is unsigned. A negative row or column makes the Integer product fail to
                 ' convert and throw, and the Catch turns that into -999 while pos keeps its
                 ' previous value.
@@ -594,7 +594,7 @@ Partial Public Class fclsTerrainElevation
 
         'Get elev
         Try
-            Using objReader As New BinaryReader(File.Open(fName, FileMode.Open))
+            Using objReader As New BinaryReader(File.Open(fName, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
                 pos = (R * ElevationRows * 2) + (C * 2)
                 If pos >= 0 And pos < objReader.BaseStream.Length Then
                     objReader.BaseStream.Position = pos
@@ -630,7 +630,7 @@ Partial Public Class fclsTerrainElevation
 
         'Get elev
         If Not File.Exists(m_WaterHeightmapFile) Then Return -999
-        Using objReader As New BinaryReader(File.Open(m_WaterHeightmapFile, FileMode.Open))
+        Using objReader As New BinaryReader(File.Open(m_WaterHeightmapFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
 
             pos = (R * WaterRows * 2) + (C * 2)
             If pos >= 0 And pos < objReader.BaseStream.Length Then
@@ -658,7 +658,7 @@ Partial Public Class fclsTerrainElevation
 
         'Get elev
         If Not File.Exists(WatermapFile) Then Return -999
-        Using objReader As New BinaryReader(File.Open(WatermapFile, FileMode.Open))
+        Using objReader As New BinaryReader(File.Open(WatermapFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
 
             pos = (R * WaterMapRows) + (C)
             If pos >= 0 And pos < objReader.BaseStream.Length Then
@@ -686,7 +686,7 @@ Partial Public Class fclsTerrainElevation
 
         'Get elev
         If Not File.Exists(CoastFile) Then Return -999
-        Using objReader As New BinaryReader(File.Open(CoastFile, FileMode.Open))
+        Using objReader As New BinaryReader(File.Open(CoastFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
 
             pos = (R * CoastRows) + (C)
             If pos >= 0 And pos < objReader.BaseStream.Length Then
@@ -712,7 +712,7 @@ Partial Public Class fclsTerrainElevation
 
         'Get elev
         If Not File.Exists(m_ForestmapFile) Then Return -999
-        Using objReader As New BinaryReader(File.Open(m_ForestmapFile, FileMode.Open))
+        Using objReader As New BinaryReader(File.Open(m_ForestmapFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
 
             pos = (R * ForestRows) + (C)
             If pos >= 0 And pos < objReader.BaseStream.Length Then
@@ -740,7 +740,7 @@ Partial Public Class fclsTerrainElevation
 
         'Get elev
         If Not File.Exists(GlobalAlphaRedFile) Then Return -999
-        Using objReader As New BinaryReader(File.Open(GlobalAlphaRedFile, FileMode.Open))
+        Using objReader As New BinaryReader(File.Open(GlobalAlphaRedFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
 
             pos = (R * GlobalAlphaRedRows) + (C)
             If pos >= 0 And pos < objReader.BaseStream.Length Then
@@ -788,7 +788,7 @@ Partial Public Class fclsTerrainElevation
         ' If this trial open fails, for instance on a locked file, the method returns -999 instead
         ' of throwing.
         Try
-            objReader = New BinaryReader(File.Open(TexIdFile, FileMode.Open))
+            objReader = New BinaryReader(File.Open(TexIdFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
             objReader.Close()
         Catch ex As Exception
             blnCorruptFile = True
@@ -797,7 +797,7 @@ Partial Public Class fclsTerrainElevation
         If Not blnCorruptFile Then
 
             'Read value
-            objReader = New BinaryReader(File.Open(TexIdFile, FileMode.Open))
+            objReader = New BinaryReader(File.Open(TexIdFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
             Using objReader
                 'Load 32 bit values?
                 If m_MinorPart >= 37 And m_Build >= 24465 Then

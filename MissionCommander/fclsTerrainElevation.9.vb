@@ -196,7 +196,7 @@ Partial Public Class fclsTerrainElevation
     'feed a TileData array and info about the TexID.BIN we are reading from
     If File.Exists(fName) = False Then Return False
     Dim bit4 As UInteger
-    Using br As New BinaryReader(File.Open(fName, FileMode.Open))
+    Using br As New BinaryReader(File.Open(fName, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
       TexIdRowsNew = Math.Sqrt(br.BaseStream.Length)
       For iRow As Integer = 0 To TheaterSize - 1
         For iCol As Integer = 0 To TheaterSize - 1

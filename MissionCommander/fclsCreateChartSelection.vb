@@ -764,7 +764,7 @@ Public Class fclsCreateChartSelection
             Dim stepx As UInt32
             Dim startx As UInt32
             Dim bits As UInt32
-            Using b As New BinaryReader(File.Open(tmpFileName, FileMode.Open))
+            Using b As New BinaryReader(File.Open(tmpFileName, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
 
                 ' Skip the first element because it is useless
                 b.ReadUInt16()
@@ -955,7 +955,7 @@ Public Class fclsCreateChartSelection
             Dim stepx As UInt32
             Dim startx As UInt32
             Dim bits As UInt32
-            Using b As New BinaryReader(File.Open(tmpFileName, FileMode.Open))
+            Using b As New BinaryReader(File.Open(tmpFileName, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
 
                 ' Skip the first element because it is useless
                 b.ReadUInt16()

@@ -123,7 +123,7 @@ Public Class fclsPilotEdit
             Dim tmpStr As String
 
             If IO.File.Exists(IDdir) Then
-                Dim fs As New IO.FileStream(IDdir, IO.FileMode.Open)
+                Dim fs As New IO.FileStream(IDdir, IO.FileMode.Open, IO.FileAccess.Read)
                 Dim sr As New IO.StreamReader(fs)
 
                 Try

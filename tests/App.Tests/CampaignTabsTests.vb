@@ -62,6 +62,25 @@ Public Class CampaignTabsTests
     End Sub
 
     <Fact>
+    Public Sub SkinEntry_SetBackToNoSpecific_TakesAnyAircraft()
+        OnStandInMain(m_Dir, Sub(frm)
+                                 Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvSkin")
+                                 dgv.CurrentCell = dgv.Rows(0).Cells(0)
+                                 ' A build that offers the aircraft: the entry's MiG-29 is preselected, "No Specific" is item 0.
+                                 frm.MinorPart = 34
+                                 frm.Build = 17716
+                                 AnswerDialogs(Of fclsAddCamo)(Sub(dlg)
+                                                                   Ctl(Of ComboBox)(dlg, "cboAircraft").SelectedIndex = 0
+                                                                   Ctl(Of Button)(dlg, "btnOk").PerformClick()
+                                                               End Sub,
+                                                               Sub() Handler(frm, "btnSkinAdd_Click", "btnSkinEdit", EventArgs.Empty))
+
+                                 Assert.Equal({-1, -1}, {frm.MissionSqTexSets(0).SubType, frm.MissionSqTexSets(0).Specific})
+                                 Assert.Equal("No Specific", CStr(dgv.Rows(0).Cells(4).Value))
+                             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub PolPriority_ChangedThroughFclsPolitical_IsKeptThroughSave()
         Dim strCopy As String = m_Dir & "\copy.tac"
         OnStandInMain(m_Dir, Sub(frm)

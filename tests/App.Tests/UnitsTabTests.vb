@@ -350,6 +350,25 @@ Public Class UnitsTabTests
     End Sub
 
     <Fact>
+    Public Sub AddSquadron_WithNoAirbaseChosen_AddsNoSquadron()
+        WithInstall(Sub(dir)
+                        OnInstallMain(dir, Sub(main)
+                                               Dim blnAnswered As Boolean = False
+                                               ' The airbase box emptied, Apply; the dialog is then cancelled.
+                                               AnswerDialogs(Of fclsAddSquadron)(Sub(f)
+                                                                                     If blnAnswered Then Return
+                                                                                     blnAnswered = True
+                                                                                     Ctl(Of ComboBox)(f, "cboAirbase").Text = ""
+                                                                                     CloseMessages(Sub() Ctl(Of Button)(f, "btnApply").PerformClick())
+                                                                                     If f.DialogResult <> DialogResult.OK Then f.Close()
+                                                                                 End Sub,
+                                                                                 Sub() Run(main, "btnAddSquadron_Click", main, EventArgs.Empty))
+                                               Assert.Equal(2, main.SquadronTable.Length)
+                                           End Sub)
+                    End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ValidAcCheck_ASquadronTypeAndItsFlightTypeGetOneAnswer()
         WithInstall(Sub(dir)
                         Using frm As fclsMain = OpenStandIn(dir)

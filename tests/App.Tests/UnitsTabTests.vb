@@ -369,6 +369,24 @@ Public Class UnitsTabTests
     End Sub
 
     <Fact>
+    Public Sub PackageOptions_BaseFlagBeyondAShort_ApplyKeepsTheOldFlags()
+        WithInstall(Sub(dir)
+                        OnInstallMain(dir, Sub(main)
+                                               Run(main, "SetUnitFilter", "Packages")
+                                               Dim dgvUnits As DataGridView = Ctl(Of DataGridView)(main, "dgvUnits")
+                                               dgvUnits.CurrentCell = dgvUnits.Rows(0).Cells(1)
+                                               Dim flags As Short = main.PackageTable(0).baseFlags
+                                               AnswerDialogs(Of fclsAdvPackOptions)(Sub(f)
+                                                                                        Ctl(Of TextBox)(f, "txtBaseFlagVal").Text = "40000"
+                                                                                        Ctl(Of Button)(f, "btnApply").PerformClick()
+                                                                                    End Sub,
+                                                                                    Sub() Run(main, "btnAdvUnitOpt_Click", main, EventArgs.Empty))
+                                               Assert.Equal(flags, main.PackageTable(0).baseFlags)
+                                           End Sub)
+                    End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ValidAcCheck_ASquadronTypeAndItsFlightTypeGetOneAnswer()
         WithInstall(Sub(dir)
                         Using frm As fclsMain = OpenStandIn(dir)

@@ -105,6 +105,7 @@ Partial Public Class fclsMain
     End Sub
 
     Private Sub lblGndEndTimeDay_Click(sender As Object, e As EventArgs) Handles lblGndEndTimeDay.Click
+        Dim dayText As String = lblGndEndTimeDay.Text
         lblGndEndTimeDay.ForeColor = TimeColor
         lblGndEndTimeHour.ForeColor = Color.Black
         lblGndEndTimeMin.ForeColor = Color.Black
@@ -114,7 +115,7 @@ Partial Public Class fclsMain
         numGndEndTime.Maximum = 15
         ' Day labels hold unpadded text, such as "3", which converts back the same way as padded
         ' text.
-        numGndEndTime.Value = lblGndEndTimeDay.Text
+        numGndEndTime.Value = dayText
         numGndEndTime.Focus()
     End Sub
 
@@ -122,13 +123,14 @@ Partial Public Class fclsMain
     ''' Hours use -1..24 so that 24 and -1 act as the wrap points for 0..23.
     ''' </summary>
     Private Sub lblGndEndTimeHour_Click(sender As Object, e As EventArgs) Handles lblGndEndTimeHour.Click
+        Dim hourText As String = lblGndEndTimeHour.Text
         lblGndEndTimeDay.ForeColor = Color.Black
         lblGndEndTimeHour.ForeColor = TimeColor
         lblGndEndTimeMin.ForeColor = Color.Black
         lblGndEndTimeSec.ForeColor = Color.Black
         numGndEndTime.Minimum = -1
         numGndEndTime.Maximum = 24
-        numGndEndTime.Value = lblGndEndTimeHour.Text
+        numGndEndTime.Value = hourText
         numGndEndTime.Focus()
     End Sub
 
@@ -209,24 +211,26 @@ Partial Public Class fclsMain
     ''' ground groups.
     ''' </summary>
     Private Sub lblDefStartTimeDay_Click(sender As Object, e As EventArgs) Handles lblDefStartTimeDay.Click
+        Dim dayText As String = lblDefStartTimeDay.Text
         lblDefStartTimeDay.ForeColor = TimeColor
         lblDefStartTimeHour.ForeColor = Color.Black
         lblDefStartTimeMin.ForeColor = Color.Black
         lblDefStartTimeSec.ForeColor = Color.Black
         numDefStartTime.Minimum = 1
         numDefStartTime.Maximum = 15
-        numDefStartTime.Value = lblDefStartTimeDay.Text
+        numDefStartTime.Value = dayText
         numDefStartTime.Focus()
     End Sub
 
     Private Sub lblDefStartTimeHour_Click(sender As Object, e As EventArgs) Handles lblDefStartTimeHour.Click
+        Dim hourText As String = lblDefStartTimeHour.Text
         lblDefStartTimeDay.ForeColor = Color.Black
         lblDefStartTimeHour.ForeColor = TimeColor
         lblDefStartTimeMin.ForeColor = Color.Black
         lblDefStartTimeSec.ForeColor = Color.Black
         numDefStartTime.Minimum = -1
         numDefStartTime.Maximum = 24
-        numDefStartTime.Value = lblDefStartTimeHour.Text
+        numDefStartTime.Value = hourText
         numDefStartTime.Focus()
     End Sub
 
@@ -304,24 +308,26 @@ Partial Public Class fclsMain
     End Sub
 
     Private Sub lblDefEndTimeDay_Click(sender As Object, e As EventArgs) Handles lblDefEndTimeDay.Click
+        Dim dayText As String = lblDefEndTimeDay.Text
         lblDefEndTimeDay.ForeColor = TimeColor
         lblDefEndTimeHour.ForeColor = Color.Black
         lblDefEndTimeMin.ForeColor = Color.Black
         lblDefEndTimeSec.ForeColor = Color.Black
         numDefEndTime.Minimum = 1
         numDefEndTime.Maximum = 15
-        numDefEndTime.Value = lblDefEndTimeDay.Text
+        numDefEndTime.Value = dayText
         numDefEndTime.Focus()
     End Sub
 
     Private Sub lblDefEndTimeHour_Click(sender As Object, e As EventArgs) Handles lblDefEndTimeHour.Click
+        Dim hourText As String = lblDefEndTimeHour.Text
         lblDefEndTimeDay.ForeColor = Color.Black
         lblDefEndTimeHour.ForeColor = TimeColor
         lblDefEndTimeMin.ForeColor = Color.Black
         lblDefEndTimeSec.ForeColor = Color.Black
         numDefEndTime.Minimum = -1
         numDefEndTime.Maximum = 24
-        numDefEndTime.Value = lblDefEndTimeHour.Text
+        numDefEndTime.Value = hourText
         numDefEndTime.Focus()
     End Sub
 
@@ -396,24 +402,26 @@ Partial Public Class fclsMain
     End Sub
 
     Private Sub lblOffStartTimeDay_Click(sender As Object, e As EventArgs) Handles lblOffStartTimeDay.Click
+        Dim dayText As String = lblOffStartTimeDay.Text
         lblOffStartTimeDay.ForeColor = TimeColor
         lblOffStartTimeHour.ForeColor = Color.Black
         lblOffStartTimeMin.ForeColor = Color.Black
         lblOffStartTimeSec.ForeColor = Color.Black
         numOffStartTime.Minimum = 1
         numOffStartTime.Maximum = 15
-        numOffStartTime.Value = lblOffStartTimeDay.Text
+        numOffStartTime.Value = dayText
         numOffStartTime.Focus()
     End Sub
 
     Private Sub lblOffStartTimeHour_Click(sender As Object, e As EventArgs) Handles lblOffStartTimeHour.Click
+        Dim hourText As String = lblOffStartTimeHour.Text
         lblOffStartTimeDay.ForeColor = Color.Black
         lblOffStartTimeHour.ForeColor = TimeColor
         lblOffStartTimeMin.ForeColor = Color.Black
         lblOffStartTimeSec.ForeColor = Color.Black
         numOffStartTime.Minimum = -1
         numOffStartTime.Maximum = 24
-        numOffStartTime.Value = lblOffStartTimeHour.Text
+        numOffStartTime.Value = hourText
         numOffStartTime.Focus()
     End Sub
 
@@ -487,24 +495,26 @@ Partial Public Class fclsMain
     End Sub
 
     Private Sub lblOffEndTimeDay_Click(sender As Object, e As EventArgs) Handles lblOffEndTimeDay.Click
+        Dim dayText As String = lblOffEndTimeDay.Text
         lblOffEndTimeDay.ForeColor = TimeColor
         lblOffEndTimeHour.ForeColor = Color.Black
         lblOffEndTimeMin.ForeColor = Color.Black
         lblOffEndTimeSec.ForeColor = Color.Black
         numOffEndTime.Minimum = 1
         numOffEndTime.Maximum = 15
-        numOffEndTime.Value = lblOffEndTimeDay.Text
+        numOffEndTime.Value = dayText
         numOffEndTime.Focus()
     End Sub
 
     Private Sub lblOffEndTimeHour_Click(sender As Object, e As EventArgs) Handles lblOffEndTimeHour.Click
+        Dim hourText As String = lblOffEndTimeHour.Text
         lblOffEndTimeDay.ForeColor = Color.Black
         lblOffEndTimeHour.ForeColor = TimeColor
         lblOffEndTimeMin.ForeColor = Color.Black
         lblOffEndTimeSec.ForeColor = Color.Black
         numOffEndTime.Minimum = -1
         numOffEndTime.Maximum = 24
-        numOffEndTime.Value = lblOffEndTimeHour.Text
+        numOffEndTime.Value = hourText
         numOffEndTime.Focus()
     End Sub
 

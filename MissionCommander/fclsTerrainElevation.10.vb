@@ -296,11 +296,17 @@ Partial Public Class fclsTerrainElevation
         Try
             For i As Integer = 0 To ArraySize - 1
                 For j As Integer = 0 To ArraySize - 1
-                    ' The whole tile grid is rewritten from offset 0 as 2-byte entries. This is
-                    ' the layout GetTexIdRowsCol reads when the 32-bit build test fails.
-                    iPos = i * ArraySize * 2 + j * 2
-                    objWriter.Seek(iPos, SeekOrigin.Begin)
-                    objWriter.Write(CShort(Tiles(i, j)))
+                    ' The whole tile grid is rewritten from offset 0 in the entry size
+                    ' GetTexIdRowsCol reads: 4 bytes when the 32-bit build test holds, else 2.
+                    If m_MinorPart >= 37 And m_Build >= 24465 Then
+                        iPos = i * ArraySize * 4 + j * 4
+                        objWriter.Seek(iPos, SeekOrigin.Begin)
+                        objWriter.Write(CInt(Tiles(i, j)))
+                    Else
+                        iPos = i * ArraySize * 2 + j * 2
+                        objWriter.Seek(iPos, SeekOrigin.Begin)
+                        objWriter.Write(CShort(Tiles(i, j)))
+                    End If
                 Next
             Next
         Finally
@@ -359,7 +365,7 @@ Partial Public Class fclsTerrainElevation
         End If
 
         Try
-            Using FS As New BinaryReader(File.Open(MapFile, FileMode.Open))
+            Using FS As New BinaryReader(File.Open(MapFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
                 ' Square map of 2-byte cells, so rows = sqrt(length / 2). A 2,097,152-byte file
                 ' holds 1,048,576 cells, giving 1024 rows. A missing or unreadable file gives 0.
                 ERows = CInt(Math.Sqrt(FS.BaseStream.Length / 2))
@@ -388,7 +394,7 @@ Partial Public Class fclsTerrainElevation
         End If
 
         Try
-            Using FS As New BinaryReader(File.Open(MapFile, FileMode.Open))
+            Using FS As New BinaryReader(File.Open(MapFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
                 ' Same rule for 4-byte cells: a 4,194,304-byte file gives 1024 rows.
                 ERows = CInt(Math.Sqrt(FS.BaseStream.Length / 4))
                 FS.Close()
@@ -412,7 +418,7 @@ Partial Public Class fclsTerrainElevation
         End If
 
         Try
-            Using FS As New BinaryReader(File.Open(MapFile, FileMode.Open))
+            Using FS As New BinaryReader(File.Open(MapFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
                 ERows = CInt(Math.Sqrt(FS.BaseStream.Length))
                 FS.Close()
             End Using
@@ -534,7 +540,7 @@ Partial Public Class fclsTerrainElevation
 
         'Get elev
         Try
-            Using objReader As New BinaryReader(File.Open(m_HeightmapFile, FileMode.Open))
+            Using objReader As New BinaryReader(File.Open(m_HeightmapFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
                 ' pos is unsigned. A negative row or column makes the Integer product fail to
                 ' convert and throw, and the Catch turns that into -999 while pos keeps its
                 ' previous value.
@@ -588,7 +594,7 @@ Partial Public Class fclsTerrainElevation
 
         'Get elev
         Try
-            Using objReader As New BinaryReader(File.Open(fName, FileMode.Open))
+            Using objReader As New BinaryReader(File.Open(fName, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
                 pos = (R * ElevationRows * 2) + (C * 2)
                 If pos >= 0 And pos < objReader.BaseStream.Length Then
                     objReader.BaseStream.Position = pos
@@ -624,7 +630,7 @@ Partial Public Class fclsTerrainElevation
 
         'Get elev
         If Not File.Exists(m_WaterHeightmapFile) Then Return -999
-        Using objReader As New BinaryReader(File.Open(m_WaterHeightmapFile, FileMode.Open))
+        Using objReader As New BinaryReader(File.Open(m_WaterHeightmapFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
 
             pos = (R * WaterRows * 2) + (C * 2)
             If pos >= 0 And pos < objReader.BaseStream.Length Then
@@ -652,7 +658,7 @@ Partial Public Class fclsTerrainElevation
 
         'Get elev
         If Not File.Exists(WatermapFile) Then Return -999
-        Using objReader As New BinaryReader(File.Open(WatermapFile, FileMode.Open))
+        Using objReader As New BinaryReader(File.Open(WatermapFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
 
             pos = (R * WaterMapRows) + (C)
             If pos >= 0 And pos < objReader.BaseStream.Length Then
@@ -680,7 +686,7 @@ Partial Public Class fclsTerrainElevation
 
         'Get elev
         If Not File.Exists(CoastFile) Then Return -999
-        Using objReader As New BinaryReader(File.Open(CoastFile, FileMode.Open))
+        Using objReader As New BinaryReader(File.Open(CoastFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
 
             pos = (R * CoastRows) + (C)
             If pos >= 0 And pos < objReader.BaseStream.Length Then
@@ -706,7 +712,7 @@ Partial Public Class fclsTerrainElevation
 
         'Get elev
         If Not File.Exists(m_ForestmapFile) Then Return -999
-        Using objReader As New BinaryReader(File.Open(m_ForestmapFile, FileMode.Open))
+        Using objReader As New BinaryReader(File.Open(m_ForestmapFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
 
             pos = (R * ForestRows) + (C)
             If pos >= 0 And pos < objReader.BaseStream.Length Then
@@ -734,7 +740,7 @@ Partial Public Class fclsTerrainElevation
 
         'Get elev
         If Not File.Exists(GlobalAlphaRedFile) Then Return -999
-        Using objReader As New BinaryReader(File.Open(GlobalAlphaRedFile, FileMode.Open))
+        Using objReader As New BinaryReader(File.Open(GlobalAlphaRedFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
 
             pos = (R * GlobalAlphaRedRows) + (C)
             If pos >= 0 And pos < objReader.BaseStream.Length Then
@@ -782,7 +788,7 @@ Partial Public Class fclsTerrainElevation
         ' If this trial open fails, for instance on a locked file, the method returns -999 instead
         ' of throwing.
         Try
-            objReader = New BinaryReader(File.Open(TexIdFile, FileMode.Open))
+            objReader = New BinaryReader(File.Open(TexIdFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
             objReader.Close()
         Catch ex As Exception
             blnCorruptFile = True
@@ -791,7 +797,7 @@ Partial Public Class fclsTerrainElevation
         If Not blnCorruptFile Then
 
             'Read value
-            objReader = New BinaryReader(File.Open(TexIdFile, FileMode.Open))
+            objReader = New BinaryReader(File.Open(TexIdFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
             Using objReader
                 'Load 32 bit values?
                 If m_MinorPart >= 37 And m_Build >= 24465 Then
@@ -854,7 +860,7 @@ Partial Public Class fclsTerrainElevation
         Dim rNorth As Integer = CInt(Math.Ceiling((m_CampH - FeetNorth) / CampH * ElevationRows))
         Dim rEast As Integer = CInt(Math.Floor(FeetEast / m_CampH * ElevationRows))
         If rNorth > ElevationRows Then rNorth = ElevationRows
-        If rEast > ElevationRows Then rEast = ElevationRows
+        If rEast > ElevationRows - 1 Then rEast = ElevationRows - 1
         ' A rejected location leaves r at its default (0, 0), which callers cannot tell apart from
         ' the top-left cell.
         If rNorth * rEast < ElevationRows ^ 2 And rNorth >= 0 And rEast >= 0 Then
@@ -942,9 +948,9 @@ Partial Public Class fclsTerrainElevation
 
         For i = 0 To FlatData.Length - 1
             sTmp = Trim(New String(FlatData(i).Name))
-            ' Only thisName is trimmed; the stored name is compared untrimmed, ignoring case. The
-            ' first match wins, and -1 means none.
-            If LCase(New String(FlatData(i).Name)) = LCase(thisName) Then
+            ' Both names are trimmed and compared ignoring case. The first match wins, and -1
+            ' means none.
+            If LCase(sTmp) = LCase(thisName) Then
                 Return i
             End If
         Next

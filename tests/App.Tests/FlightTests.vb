@@ -314,4 +314,51 @@ Public Class FlightTests
         Assert.Equal({32767, 41, 255}, {CInt(f.dest_x), CInt(f.dest_y), CInt(f.losses)})
     End Sub
 
+    ''' <summary>
+    ''' Change Aircraft Type of the F-16C flight on an install with the year filter (4.38) and no
+    ''' valid aircraft list: the MiG-29 is offered, and after the year is changed Apply still
+    ''' gives a type of the list.
+    ''' </summary>
+    <Fact>
+    Public Sub ChangeAircraft_AfterAYearChangeApplyGivesAType()
+        WithInstall(Sub(dir) OnStandInMain(dir, Sub(main)
+                                                    File.Delete((main.campaigndir & "ValidAc.act").Replace("\", "/"))
+                                                    main.MinorPart = 38 : main.Build = 43800125
+                                                    Using frm As New fclsChangeFlight With {.ChangeWhat = "Aircraft", .VehName = "F-16C", .CT = main.FlightTable(0).entityType - ENTITY_TYPE_OFFSET, .YearSelected = 2000,
+                                                                                            .classTableEntries = main.classTableEntries, .UnitDataEntries = main.UnitDataEntries}
+                                                        frm.Show()
+                                                        Dim cbo As ComboBox = Ctl(Of ComboBox)(frm, "cboAircraft")
+                                                        Assert.Equal({"MiG-29"}, cbo.Items.Cast(Of String)())
+                                                        Ctl(Of NumericUpDown)(frm, "numYearSelected").Value = 2001
+                                                        Ctl(Of Button)(frm, "btnApply").PerformClick()
+                                                        Assert.Contains(frm.VehName, cbo.Items.Cast(Of String)())
+                                                    End Using
+                                                End Sub))
+    End Sub
+
+    ''' <summary>
+    ''' A click on the quantity of the stand-in flight's Mk-82 row loads nothing: hardpoint 1 keeps
+    ''' its two AIM-9M and hardpoint 2 its two Mk-82.
+    ''' </summary>
+    <Fact>
+    Public Sub Loadout_ClickOnTheQuantityChangesNoHardpoint()
+        WithInstall(Sub(dir)
+                        Using main As fclsMain = OpenStandIn(dir)
+                            Using frm As New fclsLoadout With {.Loadout = main.FlightTable(0).loadout, .ClassTableEntries = main.classTableEntries,
+                                                               .WeaponDataEntries = main.WeaponDataEntries, .WeaponListDataTable = main.WeaponListDataTable,
+                                                               .SimWeaponDataEntries = main.SimWeaponDataEntries, .UnitDataEntries = main.UnitDataEntries,
+                                                               .VehicleDataEntries = main.VehicleDataEntries, .AcNr = 0, .NrOfAc = 2, .PilotSeat = 1}
+                                frm.Show()
+                                Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvLoadOut")
+                                Dim row As Integer = dgv.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(0).Value).Contains("Mk-82")).Index
+                                dgv.CurrentCell = dgv(1, row)
+                                Run(frm, "dgvLoadOut_CellClick", dgv, New DataGridViewCellEventArgs(1, row))
+                                Ctl(Of Button)(frm, "btnApply").PerformClick()
+                                Dim ld As BMSUtils.F4Structs.LoadoutStruct = frm.Loadout(0)
+                                Assert.Equal({1, 2, 2, 2}, {CInt(ld.WeaponID(1)), CInt(ld.WeaponCount(1)), CInt(ld.WeaponID(2)), CInt(ld.WeaponCount(2))})
+                            End Using
+                        End Using
+                    End Sub)
+    End Sub
+
 End Class

@@ -61,6 +61,36 @@ Public Class TerrainToolTests
         Return f
     End Function
 
+    ''' <summary>
+    ''' The sat background of km cell X/Y with the grid intGrid, on a theater intKm wide whose only
+    ''' cached tile is intTile, all red.
+    ''' </summary>
+    Private Shared Function SatBackground(ByVal intKm As Integer, ByVal intTile As Integer, ByVal X As Integer, ByVal Y As Integer, ByVal intGrid As Integer) As Bitmap
+        Dim strDir As String = Path.Combine(Path.GetTempPath(), "L_" & Guid.NewGuid().ToString("N"))
+        Dim bmp As Bitmap = Nothing
+        OnDefaultMain(Sub(unused)
+                          Dim f As fclsMain = TheaterMain()
+                          f.CampaignTable(0).TheaterSizeX = intKm
+                          f.CampaignTable(0).TheaterSizeY = intKm
+                          f.CampH = intKm * CampLib.FEET_PER_KM
+                          f.CampaignTable(0).TheaterName = "T"
+                          f.ProgramPath = Path.Combine(strDir, "p")
+                          f.terraindir = strDir & Path.DirectorySeparatorChar
+                          Directory.CreateDirectory(Path.Combine(f.ProgramPath, "TexturesNew", "T"))
+                          Using bmpTile As New Bitmap(2048, 2048)
+                              Using g As Graphics = Graphics.FromImage(bmpTile)
+                                  g.Clear(Color.Red)
+                              End Using
+                              ' The tile's path as the program joins it, with and without backslash mapping.
+                              bmpTile.Save(Path.Combine(f.ProgramPath, "TexturesNew", "T", intTile & ".jpg"), Imaging.ImageFormat.Jpeg)
+                              bmpTile.Save(f.ProgramPath & "\TexturesNew\T\" & intTile & ".jpg", Imaging.ImageFormat.Jpeg)
+                          End Using
+                          bmp = New clsLoadNewTile().LoadNewTile(X, Y, intGrid)
+                      End Sub)
+        Directory.Delete(strDir, True)
+        Return bmp
+    End Function
+
     Private Shared Function NewObjective(ByVal intCampId As Short, ByVal intCt As Integer, ByVal intKm As Integer) As Objective
         Dim obj As New Objective(New Byte(1300) {}, 0, 109, 0)
         obj.campId = intCampId : obj.entityType = CUShort(ENTITY_TYPE_OFFSET + intCt) : obj.x = CShort(intKm) : obj.y = CShort(intKm)
@@ -75,6 +105,11 @@ Public Class TerrainToolTests
     ''' may follow the airbase.
     ''' </summary>
     Private Shared Function OpenTool(ByVal strFlatFile As String, ByVal strHeightmap As String, ByVal ParamArray aMore() As Objective) As fclsTerrainElevation
+        Return OpenTool(strFlatFile, strHeightmap, 0, aMore)
+    End Function
+
+    ''' <summary>The tool as above, started on the objective intObjNr.</summary>
+    Private Shared Function OpenTool(ByVal strFlatFile As String, ByVal strHeightmap As String, ByVal intObjNr As Integer, ByVal ParamArray aMore() As Objective) As fclsTerrainElevation
         Dim ct(2) As F4Structs.Falcon4EntityClassType
         ct(1).vuClassData.classInfo_ = New Byte() {3, 4, 1, 1, 1, 0, 0, 0}
         ct(2).vuClassData.classInfo_ = New Byte() {3, 4, 8, 1, 1, 0, 0, 0}
@@ -90,7 +125,7 @@ Public Class TerrainToolTests
         frm.ObjectDataEntries = New F4Structs.ObjClassDataType() {New F4Structs.ObjClassDataType}
         frm.FeatureEntryDataTable = New F4Structs.FeatureEntry() {}
         frm.ObjectiveTable = main.ObjectiveTable
-        frm.ObjNr = 0
+        frm.ObjNr = intObjNr
         frm.TerrainFlatFile = strFlatFile
         frm.HeightmapFile = strHeightmap
         frm.Show()
@@ -121,6 +156,19 @@ Public Class TerrainToolTests
     End Sub
 
     <Fact>
+    Public Sub ProcessFlattening_RingPointPastTheLastRowLeavesTheMapAlone()
+        Dim strMap As String = NewHeightmap()
+        Dim frm As New fclsTerrainElevation
+        Dim a As Flat = Area(7, 500, {New Point(10, 21)}, Nothing)
+        a.LocSoft3 = {New Point(10, ROWS + 1)} : a.numSoft3 = 1
+        Assert.True(CBool(Run(frm, "ProcessFlattening", New Flat() {a}, strMap)))
+        Assert.Equal(500S, HeightAt(strMap, 20, 10))
+        Assert.Equal(300S, HeightAt(strMap, 0, 0))
+        frm.Dispose()
+        File.Delete(strMap)
+    End Sub
+
+    <Fact>
     Public Sub SavedAreaList_OpensWithItsAreasListed()
         Dim strMap As String = NewHeightmap()
         Dim strFlat As String = NewAreaList(strMap, {Area(7, 420, {New Point(5, 6), New Point(6, 6)}, {New Point(7, 6)}), Area(9, 80, {}, {})})
@@ -135,6 +183,17 @@ Public Class TerrainToolTests
         Assert.Equal(1, CInt(dgv.Item(6, 0).Value))
         ' The open area is the one of the airbase the tool was started on.
         Assert.Equal("420", Ctl(Of TextBox)(frm, "txtElevation").Text)
+        frm.Close()
+        File.Delete(strFlat) : File.Delete(strMap)
+    End Sub
+
+    <Fact>
+    Public Sub OpenedForANewObjective_ListsTheAreas()
+        Dim strMap As String = NewHeightmap()
+        Dim strFlat As String = NewAreaList(strMap, {Area(7, 420, {}, {})})
+        ' The objective window's new objective has no number yet (-1).
+        Dim frm As fclsTerrainElevation = OpenTool(strFlat, strMap, -1)
+        Assert.Equal(1, Ctl(Of DataGridView)(frm, "dgvFlattening").Rows.Count)
         frm.Close()
         File.Delete(strFlat) : File.Delete(strMap)
     End Sub
@@ -180,6 +239,24 @@ Public Class TerrainToolTests
     End Sub
 
     <Fact>
+    Public Sub SatBackground_JoinsTheTileAboveACentreInTheSecondTileRow()
+        ' 16 tiles of 2 km a row: km cell 5/28 lies in tile 19, below tile 3.
+        Using bmp As Bitmap = SatBackground(KM, 3, 5, 28, 5)
+            Dim c As Color = bmp.GetPixel(2048, 512)
+            Assert.True(c.R > 200 And c.G < 60)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SatBackground_JoinsTheTileRightOfTheSixteenthColumnOfA2048KmTheater()
+        ' 32 tiles of 64 km a row: km cell 1020/2000 lies in tile 16, left of tile 17.
+        Using bmp As Bitmap = SatBackground(2048, 17, 1020, 2000, 13)
+            Dim c As Color = bmp.GetPixel(3500, 2048)
+            Assert.True(c.R > 200 And c.G < 60)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CreateChart_DrawsTheChosenAreaWithWestOnTheLeft()
         ' A 1024 km theater, one height per km: sea (0 ft) west of km 512, hills (3000 ft) east.
         Dim f As New fclsMain()
@@ -208,6 +285,18 @@ Public Class TerrainToolTests
         End Using
         frm.Dispose()
         Directory.Delete(strDir, True)
+    End Sub
+
+    <Fact>
+    Public Sub LowLevelChart_RaisingTheBaseKeepsTheDefaultBandGaps()
+        Dim frm As New fclsCreateLowL
+        frm.TgtElv = 2345
+        frm.Show()
+        Dim numBase As NumericUpDown = Ctl(Of NumericUpDown)(frm, "numBase")
+        numBase.Value += 10
+        Assert.Equal(3310D, Ctl(Of NumericUpDown)(frm, "numHeight11").Value)
+        Assert.Equal(3910D, Ctl(Of NumericUpDown)(frm, "numHeight13").Value)
+        frm.Close()
     End Sub
 
     <Fact>

@@ -350,6 +350,43 @@ Public Class UnitsTabTests
     End Sub
 
     <Fact>
+    Public Sub AddSquadron_WithNoAirbaseChosen_AddsNoSquadron()
+        WithInstall(Sub(dir)
+                        OnInstallMain(dir, Sub(main)
+                                               Dim blnAnswered As Boolean = False
+                                               ' The airbase box emptied, Apply; the dialog is then cancelled.
+                                               AnswerDialogs(Of fclsAddSquadron)(Sub(f)
+                                                                                     If blnAnswered Then Return
+                                                                                     blnAnswered = True
+                                                                                     Ctl(Of ComboBox)(f, "cboAirbase").Text = ""
+                                                                                     CloseMessages(Sub() Ctl(Of Button)(f, "btnApply").PerformClick())
+                                                                                     If f.DialogResult <> DialogResult.OK Then f.Close()
+                                                                                 End Sub,
+                                                                                 Sub() Run(main, "btnAddSquadron_Click", main, EventArgs.Empty))
+                                               Assert.Equal(2, main.SquadronTable.Length)
+                                           End Sub)
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PackageOptions_BaseFlagBeyondAShort_ApplyKeepsTheOldFlags()
+        WithInstall(Sub(dir)
+                        OnInstallMain(dir, Sub(main)
+                                               Run(main, "SetUnitFilter", "Packages")
+                                               Dim dgvUnits As DataGridView = Ctl(Of DataGridView)(main, "dgvUnits")
+                                               dgvUnits.CurrentCell = dgvUnits.Rows(0).Cells(1)
+                                               Dim flags As Short = main.PackageTable(0).baseFlags
+                                               AnswerDialogs(Of fclsAdvPackOptions)(Sub(f)
+                                                                                        Ctl(Of TextBox)(f, "txtBaseFlagVal").Text = "40000"
+                                                                                        Ctl(Of Button)(f, "btnApply").PerformClick()
+                                                                                    End Sub,
+                                                                                    Sub() Run(main, "btnAdvUnitOpt_Click", main, EventArgs.Empty))
+                                               Assert.Equal(flags, main.PackageTable(0).baseFlags)
+                                           End Sub)
+                    End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ValidAcCheck_ASquadronTypeAndItsFlightTypeGetOneAnswer()
         WithInstall(Sub(dir)
                         Using frm As fclsMain = OpenStandIn(dir)
@@ -376,6 +413,23 @@ Public Class UnitsTabTests
                                                     Dim sq As BMSUtils.Squadron = main.SquadronTable(1)
                                                     Assert.Equal(4UI, sq.airbase_id.num_)
                                                     Assert.Equal({300, 400}, {CInt(sq.x), CInt(sq.y)})
+                                                End Sub))
+    End Sub
+
+    ''' <summary>
+    ''' The stand-in taskforce has no waypoints; a count of 2 typed into its editor adds one waypoint
+    ''' and stops there (the removals that followed ended in a resize to -1).
+    ''' </summary>
+    <Fact>
+    Public Sub TaskForceWaypointCount_ATypedJumpAddsOneWaypoint()
+        WithInstall(Sub(dir) OnInstallMain(dir, Sub(main)
+                                                    Using frm As New fclsTaskForce With {.TaskforceNr = 0, .ThisTaskforce = main.TaskForceTable(0), .classTableEntries = main.classTableEntries,
+                                                                                        .UnitDataEntries = main.UnitDataEntries, .VehicleDataEntries = main.VehicleDataEntries}
+                                                        frm.Show()
+                                                        Application.DoEvents()
+                                                        Ctl(Of NumericUpDown)(frm, "numSTPT").Value = 2
+                                                        Assert.Equal(1, main.TaskForceTable(0).waypoints.Length)
+                                                    End Using
                                                 End Sub))
     End Sub
 
@@ -483,6 +537,44 @@ Public Class UnitsTabTests
                                                     Dim Colours As Dictionary(Of String, Color) = dgvUnits.Rows.Cast(Of DataGridViewRow)().ToDictionary(Function(r) CStr(r.Cells(10).Value), Function(r) r.DefaultCellStyle.BackColor)
                                                     Assert.Equal({Color.Red, Color.Orange, Color.Red, Color.Orange, Color.White, Color.White, Color.White, Color.White},
                                                                  {"8005", "8006", CStr(Missing.id.num_), CStr(OtherTeam.id.num_), "8007", "8008", "8009", "8010"}.Select(Function(n) Colours(n & "/0")))
+                                                End Sub))
+    End Sub
+
+    ''' <summary>
+    ''' Change Pilot without the pilot pictures (no pilots.idx in the stand-in): Apply gives the
+    ''' squadron the pilot picked in the list.
+    ''' </summary>
+    <Fact>
+    Public Sub ChangePilot_WithoutPicturesGivesThePickedPilot()
+        WithInstall(Sub(dir) OnInstallMain(dir, Sub(main)
+                                                    ' A rank before the name: the list offers pilots of that rank.
+                                                    For i As Integer = 0 To main.PilotsTable.Length - 1
+                                                        main.PilotsTable(i).Name = "Lt " & main.PilotsTable(i).Name
+                                                    Next
+                                                    Using frm As New fclsChangePilot With {.Nr = main.SquadronTable(0).pilots(0).pilot_id, .SquadNr = 0}
+                                                        frm.Show()
+                                                        Dim cbo As ComboBox = Ctl(Of ComboBox)(frm, "cboPilots")
+                                                        cbo.SelectedIndex = cbo.Items.Count - 1
+                                                        Ctl(Of Button)(frm, "btnApply").PerformClick()
+                                                        Assert.Equal(cbo.Text, main.PilotsTable(frm.PilotNr).Name)
+                                                    End Using
+                                                End Sub))
+    End Sub
+
+    ''' <summary>
+    ''' The retask time of the stand-in's first squadron: 45 minutes set, then a click on the day
+    ''' to edit it keeps the day and the minutes.
+    ''' </summary>
+    <Fact>
+    Public Sub SquadronRetaskTime_AClickOnTheDayKeepsTheMinutesAndTheDay()
+        WithInstall(Sub(dir) OnInstallMain(dir, Sub(main)
+                                                    Using frm As fclsSquadron = ShowSquadron(main, 0)
+                                                        Dim Day As String = Ctl(Of Label)(frm, "lblDay").Text
+                                                        Run(frm, "lblMin_Click", frm, EventArgs.Empty)
+                                                        Ctl(Of NumericUpDown)(frm, "numTime").Value = 45
+                                                        Run(frm, "lblDay_Click", frm, EventArgs.Empty)
+                                                        Assert.Equal({Day, "45"}, {Ctl(Of Label)(frm, "lblDay").Text, Ctl(Of Label)(frm, "lblMin").Text})
+                                                    End Using
                                                 End Sub))
     End Sub
 

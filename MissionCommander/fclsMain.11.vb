@@ -74,27 +74,27 @@ Partial Public Class fclsMain
                 stroname = GetObjTName(ObjectiveTable(idx).id)
             End If
 
-            Dim v1 As Integer = CheckValidUHF(StationIls(n).UHF)
-            Dim v2 As Integer = CheckValidVHF(StationIls(n).VHF)
-            Dim v10 As Integer = CheckValidVHF(StationIls(n).ATIS_freq_VHF)
-            Dim v5 As Integer = CheckValidUHF(StationIls(n).GroundUHF)
-            Dim v6 As Integer = CheckValidUHF(StationIls(n).ApproachUHF)
-            Dim v7 As Integer = CheckValidUHF(StationIls(n).LsoUHF)
-            Dim v8 As Integer = CheckValidUHF(StationIls(n).OpsUHF)
-            Dim v3 As Integer = CheckValidILS(StationIls(n).ILS_1)
-            Dim v4 As Integer = CheckValidILS(StationIls(n).ILS_2)
-            Dim v11 As Integer = CheckValidILS(StationIls(n).ILS_3)
-            Dim v12 As Integer = CheckValidILS(StationIls(n).ILS_4)
+            Dim intUhfCheck As Integer = CheckValidUHF(StationIls(n).UHF)
+            Dim intVhfCheck As Integer = CheckValidVHF(StationIls(n).VHF)
+            Dim intAtisVhfCheck As Integer = CheckValidVHF(StationIls(n).ATIS_freq_VHF)
+            Dim intGndUhfCheck As Integer = CheckValidUHF(StationIls(n).GroundUHF)
+            Dim intAppUhfCheck As Integer = CheckValidUHF(StationIls(n).ApproachUHF)
+            Dim intLsoUhfCheck As Integer = CheckValidUHF(StationIls(n).LsoUHF)
+            Dim intOpsUhfCheck As Integer = CheckValidUHF(StationIls(n).OpsUHF)
+            Dim intIls1Check As Integer = CheckValidILS(StationIls(n).ILS_1)
+            Dim intIls2Check As Integer = CheckValidILS(StationIls(n).ILS_2)
+            Dim intIls3Check As Integer = CheckValidILS(StationIls(n).ILS_3)
+            Dim intIls4Check As Integer = CheckValidILS(StationIls(n).ILS_4)
             ' Duplicate checks run only when the range check returned 0. An out-of-range or
             ' reserved code therefore wins over a duplicate code for the same field. VHF passes
             ' kind 1 for the main frequency and 2 for ATIS, while every UHF field passes kind 1.
-            If v2 = 0 Then v2 = CheckDoubleVhf(1, n, StationIls(n).VHF)
-            If v10 = 0 Then v10 = CheckDoubleVhf(2, n, StationIls(n).ATIS_freq_VHF)
-            If v1 = 0 Then v1 = CheckDoubleUhf(1, n, StationIls(n).UHF)
-            If v5 = 0 Then v5 = CheckDoubleUhf(1, n, StationIls(n).GroundUHF)
-            If v6 = 0 Then v6 = CheckDoubleUhf(1, n, StationIls(n).ApproachUHF)
-            If v7 = 0 Then v7 = CheckDoubleUhf(1, n, StationIls(n).LsoUHF)
-            If v8 = 0 Then v8 = CheckDoubleUhf(1, n, StationIls(n).OpsUHF)
+            If intVhfCheck = 0 Then intVhfCheck = CheckDoubleVhf(1, n, StationIls(n).VHF)
+            If intAtisVhfCheck = 0 Then intAtisVhfCheck = CheckDoubleVhf(2, n, StationIls(n).ATIS_freq_VHF)
+            If intUhfCheck = 0 Then intUhfCheck = CheckDoubleUhf(1, n, StationIls(n).UHF)
+            If intGndUhfCheck = 0 Then intGndUhfCheck = CheckDoubleUhf(1, n, StationIls(n).GroundUHF)
+            If intAppUhfCheck = 0 Then intAppUhfCheck = CheckDoubleUhf(1, n, StationIls(n).ApproachUHF)
+            If intLsoUhfCheck = 0 Then intLsoUhfCheck = CheckDoubleUhf(1, n, StationIls(n).LsoUHF)
+            If intOpsUhfCheck = 0 Then intOpsUhfCheck = CheckDoubleUhf(1, n, StationIls(n).OpsUHF)
 
             If StationIls(n).UHF = 0 Then
                 strUHF = ""
@@ -268,137 +268,137 @@ Partial Public Class fclsMain
                 ' Code mapping for UHF fields: -1 gives LightYellow, 1 to 3 gives red (out of
                 ' range), 4 to 7 gives orange (reserved), 8 and 10 give LightSeaGreen, and 9 gives
                 ' LightGreen. Any other code leaves the cell uncolored.
-                If v1 = -1 Then
+                If intUhfCheck = -1 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(8, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = Color.LightYellow
-                ElseIf v1 > 0 And v1 <= 3 Then
+                ElseIf intUhfCheck > 0 And intUhfCheck <= 3 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(8, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = cellColor1
-                ElseIf v1 > 3 And v1 <= 7 Then
+                ElseIf intUhfCheck > 3 And intUhfCheck <= 7 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(8, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = Color.Orange
-                ElseIf v1 = 8 Then
+                ElseIf intUhfCheck = 8 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(8, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = cellColor4
-                ElseIf v1 = 9 Then
+                ElseIf intUhfCheck = 9 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(8, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = cellColor3
-                ElseIf v1 = 10 Then
+                ElseIf intUhfCheck = 10 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(8, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = cellColor4
                 End If
-                If v2 = -1 Then
+                If intVhfCheck = -1 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(9, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = Color.LightYellow
-                ElseIf v2 > 0 And v2 <= 3 Then
+                ElseIf intVhfCheck > 0 And intVhfCheck <= 3 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(9, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = cellColor1
-                ElseIf v2 > 3 And v2 <= 7 Then
+                ElseIf intVhfCheck > 3 And intVhfCheck <= 7 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(9, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = cellColor2
-                ElseIf v2 = 8 Then
+                ElseIf intVhfCheck = 8 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(9, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = cellColor4
-                ElseIf v2 = 9 Then
+                ElseIf intVhfCheck = 9 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(9, n)
                     ' For VHF, code 9 gives LightCoral instead of the LightGreen used for UHF, and
                     ' code 10 is not colored.
                     dgvStationsNew.CurrentCell.Style.BackColor = cellColor5
                 End If
                 'ground UHF
-                If v5 = -1 Then
+                If intGndUhfCheck = -1 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(10, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = Color.LightYellow
-                ElseIf v5 > 0 And v5 <= 3 Then
+                ElseIf intGndUhfCheck > 0 And intGndUhfCheck <= 3 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(10, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = cellColor1
-                ElseIf v5 > 3 And v5 <= 7 Then
+                ElseIf intGndUhfCheck > 3 And intGndUhfCheck <= 7 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(10, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = cellColor2
-                ElseIf v5 = 8 Then
+                ElseIf intGndUhfCheck = 8 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(10, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = cellColor4
-                ElseIf v5 = 9 Then
+                ElseIf intGndUhfCheck = 9 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(10, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = cellColor3
-                ElseIf v5 = 10 Then
+                ElseIf intGndUhfCheck = 10 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(10, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = cellColor4
                 End If
                 'approach UHF
-                If v6 = -1 Then
+                If intAppUhfCheck = -1 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(11, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = Color.LightYellow
-                ElseIf v6 > 0 And v6 <= 3 Then
+                ElseIf intAppUhfCheck > 0 And intAppUhfCheck <= 3 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(11, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = cellColor1
-                ElseIf v6 > 3 And v6 <= 7 Then
+                ElseIf intAppUhfCheck > 3 And intAppUhfCheck <= 7 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(11, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = cellColor2
-                ElseIf v6 = 8 Then
+                ElseIf intAppUhfCheck = 8 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(11, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = cellColor4
-                ElseIf v6 = 9 Then
+                ElseIf intAppUhfCheck = 9 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(11, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = cellColor3
-                ElseIf v6 = 10 Then
+                ElseIf intAppUhfCheck = 10 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(11, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = cellColor4
                 End If
                 'LSO UHF
-                If v7 = -1 Then
+                If intLsoUhfCheck = -1 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(12, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = Color.LightYellow
-                ElseIf v7 > 0 And v7 <= 3 Then
+                ElseIf intLsoUhfCheck > 0 And intLsoUhfCheck <= 3 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(12, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = cellColor1
-                ElseIf v7 > 3 And v7 <= 7 Then
+                ElseIf intLsoUhfCheck > 3 And intLsoUhfCheck <= 7 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(12, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = cellColor2
-                ElseIf v7 = 8 Then
+                ElseIf intLsoUhfCheck = 8 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(12, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = cellColor4
-                ElseIf v7 = 9 Then
+                ElseIf intLsoUhfCheck = 9 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(12, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = cellColor3
-                ElseIf v7 = 10 Then
+                ElseIf intLsoUhfCheck = 10 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(12, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = cellColor4
                 End If
                 'OPS UHF
-                If v8 = -1 Then
+                If intOpsUhfCheck = -1 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(13, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = Color.LightYellow
-                ElseIf v8 > 0 And v8 <= 3 Then
+                ElseIf intOpsUhfCheck > 0 And intOpsUhfCheck <= 3 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(13, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = cellColor1
-                ElseIf v8 > 3 And v8 <= 7 Then
+                ElseIf intOpsUhfCheck > 3 And intOpsUhfCheck <= 7 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(13, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = cellColor2
-                ElseIf v8 = 8 Then
+                ElseIf intOpsUhfCheck = 8 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(13, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = cellColor4
-                ElseIf v8 = 9 Then
+                ElseIf intOpsUhfCheck = 9 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(13, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = cellColor3
-                ElseIf v8 = 10 Then
+                ElseIf intOpsUhfCheck = 10 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(13, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = cellColor4
                 End If
                 'ATIS freq VHF
-                If v10 = -1 Then
+                If intAtisVhfCheck = -1 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(14, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = Color.LightYellow
-                ElseIf v10 > 0 And v10 <= 3 Then
+                ElseIf intAtisVhfCheck > 0 And intAtisVhfCheck <= 3 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(14, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = cellColor1
-                ElseIf v10 > 3 And v10 <= 7 Then
+                ElseIf intAtisVhfCheck > 3 And intAtisVhfCheck <= 7 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(14, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = cellColor2
-                ElseIf v10 = 8 Then
+                ElseIf intAtisVhfCheck = 8 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(14, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = cellColor4
-                ElseIf v10 = 9 Then
+                ElseIf intAtisVhfCheck = 9 Then
                     dgvStationsNew.CurrentCell = dgvStationsNew(14, n)
                     dgvStationsNew.CurrentCell.Style.BackColor = cellColor5
                 End If
@@ -420,19 +420,19 @@ Partial Public Class fclsMain
 
             ' Only ILS code 1 is colored. Other ILS results leave the cell as it is, and unlike
             ' the radio fields the ILS cells are checked regardless of ct.
-            If v3 = 1 Then
+            If intIls1Check = 1 Then
                 dgvStationsNew.CurrentCell = dgvStationsNew(15, n)
                 dgvStationsNew.CurrentCell.Style.BackColor = cellColor1
             End If
-            If v4 = 1 Then
+            If intIls2Check = 1 Then
                 dgvStationsNew.CurrentCell = dgvStationsNew(16, n)
                 dgvStationsNew.CurrentCell.Style.BackColor = cellColor1
             End If
-            If v11 = 1 Then
+            If intIls3Check = 1 Then
                 dgvStationsNew.CurrentCell = dgvStationsNew(17, n)
                 dgvStationsNew.CurrentCell.Style.BackColor = cellColor1
             End If
-            If v12 = 1 Then
+            If intIls4Check = 1 Then
                 dgvStationsNew.CurrentCell = dgvStationsNew(18, n)
                 dgvStationsNew.CurrentCell.Style.BackColor = cellColor1
             End If

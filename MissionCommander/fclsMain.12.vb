@@ -58,7 +58,6 @@ Partial Public Class fclsMain
         Else
             OFD.InitialDirectory = "C:\"
             OFD.FileName = "Launcher.exe"
-            OFD.InitialDirectory = "C:\"
         End If
 
         If OFD.ShowDialog = Windows.Forms.DialogResult.OK Then

@@ -189,7 +189,7 @@ Partial Public Class fclsMain
 					For i = 0 To ObjectiveTable.Length - 1
 						startpos = uData.Length
 						oData = CampCMImage.Objectives(ObjectiveTable(i), fVer, id)
-						Array.Resize(uData, CInt(startpos + oData.Length))
+						Array.Resize(uData, startpos + oData.Length)
 						Array.Copy(oData, 0, uData, startlength, oData.Length)
                         startlength = uData.Length
                     Next
@@ -224,7 +224,7 @@ Partial Public Class fclsMain
 
 
                     ' The section copied from the original is replaced below in both branches.
-                    Array.Resize(fil4, CInt(fSizeExp + 10))
+                    Array.Resize(fil4, fSizeExp + 10)
                     Array.Copy(TeBuf, FilePos, fil4, 0, fSizeExp + 10)
 
                     '*****************************
@@ -236,7 +236,7 @@ Partial Public Class fclsMain
                     For i = 0 To ObjectiveDeltaTable.Length - 1
                         startpos = uData.Length
                         oData = CampCMImage.ObjDeltas(ObjectiveDeltaTable(i), fVer)
-                        Array.Resize(uData, CInt(startpos + oData.Length))
+                        Array.Resize(uData, startpos + oData.Length)
                         Array.Copy(oData, 0, uData, startlength, oData.Length)
                         startlength = uData.Length
                     Next

@@ -80,7 +80,7 @@ Partial Public Class fclsMain
         ' Insert indexes bytes of map_data directly, not map cells.
         Dim packed_data As Byte = map_data(total_x)
         ' Only the low four bits are read as a team number.
-        out_x = CInt((packed_data And &HF))
+        out_x = packed_data And &HF
         ' Values outside 0 to NUM_TEAMS-1 fall back to team 0. With NUM_TEAMS 8, a nibble of 11
         ' returns 0.
         If out_x >= NUM_TEAMS Then

@@ -22,14 +22,14 @@ Public Module Flights
         Dim f = Function(n As String) Path.Combine(objDir, n)
         Dim ct = DB.ReadClassTable(f("Falcon4.ct")).ToList()
         Dim ucd = DB.ReadUnitData(f("Falcon4.ucd")).ToList()
-        Dim isFlight = Function(c As S.Falcon4EntityClassType) c.vuClassData.classInfo_(0) = 2 AndAlso c.vuClassData.classInfo_(1) = 6 AndAlso c.vuClassData.classInfo_(2) = 1
+        Dim isFlight = Function(c As S.Falcon4EntityClassType) c.vuClassData.classInfo_(VU_DOMAIN) = 2 AndAlso c.vuClassData.classInfo_(VU_CLASS) = 6 AndAlso c.vuClassData.classInfo_(VU_TYPE) = 1
         Dim flightCt As Integer = ct.FindIndex(Function(c) isFlight(c))
         ' An aircraft (domain 2, class 7) that no flight class flies gets one like the F-16C's,
         ' with the name and role of its squadron.
         For v As Integer = 0 To ct.Count - 1
             Dim info() As Byte = ct(v).vuClassData.classInfo_
             Dim veh As Integer = v
-            If info(0) <> 2 OrElse info(1) <> 7 OrElse ucd.Any(Function(u) u.VehicleType(0) = veh AndAlso isFlight(ct(u.Index))) Then Continue For
+            If info(VU_DOMAIN) <> 2 OrElse info(VU_CLASS) <> 7 OrElse ucd.Any(Function(u) u.VehicleType(0) = veh AndAlso isFlight(ct(u.Index))) Then Continue For
             Dim sq As S.UnitClassDataType = ucd.First(Function(u) u.VehicleType(0) = veh)
             Dim e As S.Falcon4EntityClassType = ct(flightCt)
             e.dataType = ucd.Count

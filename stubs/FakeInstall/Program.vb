@@ -147,7 +147,7 @@ Public Module Program
             Ct(3, 2, 1, 1, 0, 0), Ct(3, 2, 2, 1, 1, 1), Ct(2, 7, 1, 1, 0, 0),
             Ct(3, 6, 2, 1, 4, -1), Ct(3, 6, 2, 2, 5, -1), Ct(3, 6, 1, 1, 6, -1), Ct(3, 6, 1, 1, 7, -1),
             Ct(2, 6, 1, 1, 8, -1), Ct(2, 6, 2, 1, 9, -1)}
-        cts(5).vuClassData.classInfo_(4) = 2 ' the MiG-29 squadron type's own Specific (ValidAc.act tells the two apart)
+        cts(5).vuClassData.classInfo_(VU_SPTYPE) = 2 ' the MiG-29 squadron type's own Specific (ValidAc.act tells the two apart)
         F4Database.WriteClassTable(Path.Combine(objDir, "Falcon4.ct"), cts.ToArray())
 
         F4Database.WriteUnitData(Path.Combine(objDir, "Falcon4.ucd"), {

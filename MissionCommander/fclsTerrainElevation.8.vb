@@ -422,9 +422,6 @@ Partial Public Class fclsTerrainElevation
         '********************************************************************************
         RealLoc = GetElvGrid(wKmPBaseY, wKmPBaseX)
         Loc = RealLoc
-        Dim wAbout As Integer
-        If cell IsNot Nothing Then wAbout = CInt(Math.Sqrt(cell.Length))
-        If elvCell IsNot Nothing Then wAbout = CInt(Math.Sqrt(elvCell.Length))
 
 
         '********************************************************************************

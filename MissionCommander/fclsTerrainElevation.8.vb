@@ -500,17 +500,17 @@ Partial Public Class fclsTerrainElevation
 
     Private Sub SetCursorElv(ElvLoc As Point, Row As Integer, Col As Integer)
 
-        Dim wAbout As Integer
+        Dim wSide As Integer
 
         lblLocX.Text = "X: " & ElvLoc.X
         lblLocY.Text = "Y: " & ElvLoc.Y
 
-        If elvCell IsNot Nothing Then wAbout = CInt(Math.Sqrt(elvCell.Length))
+        If elvCell IsNot Nothing Then wSide = CInt(Math.Sqrt(elvCell.Length))
         If elvCell IsNot Nothing Then
             If elvCell.Length >= Row * Col And elvCell.Length > 1 Then
                 ' Row and Col are checked against the side of a square array. Example: 1024
                 ' elements gives a side of 32.
-                If Row < wAbout And Col < wAbout Then
+                If Row < wSide And Col < wSide Then
                     lblLocElv.Text = "Val: " & elvCell(Row, Col)
                 End If
             Else
@@ -526,11 +526,11 @@ Partial Public Class fclsTerrainElevation
         lblWaterMapLocX.Text = "X: " & WaterRawLoc.X
         lblWaterMapLocY.Text = "Y: " & WaterRawLoc.Y
 
-        Dim about As Integer = If(waterCell IsNot Nothing, CInt(Math.Sqrt(waterCell.Length)), 0)
+        Dim wSide As Integer = If(waterCell IsNot Nothing, CInt(Math.Sqrt(waterCell.Length)), 0)
 
         If waterCell IsNot Nothing Then
             If waterCell.Length >= Row * Col And waterCell.Length > 1 Then
-                If Row < about And Col < about Then
+                If Row < wSide And Col < wSide Then
                     Dim wWaterCell As Integer = waterCell(Row, Col)
                     Dim wWater As String
                     ' These codes must match GetWaterValue.

@@ -354,33 +354,33 @@ Partial Public Class fclsTerrainElevation
                                 ' Each band is one ColorMeterDivider wide around the reference.
                                 ' Example with 20: from -40 up to but not including -20 is blue, 0
                                 ' up to 20 is the magenta band, and 140 and above is orange-red.
-                                If tmpElvDiff < CInt(-5 * ColorMeterDivider) Then 'purple
+                                If tmpElvDiff < -5 * ColorMeterDivider Then 'purple
                                     clrPenRedLightCell.Color = Color.FromArgb(Transparency2, Color.Purple)
-                                ElseIf tmpElvDiff >= CInt(-5 * ColorMeterDivider) And tmpElvDiff < CInt(-4 * ColorMeterDivider) Then 'violet
+                                ElseIf tmpElvDiff >= -5 * ColorMeterDivider And tmpElvDiff < -4 * ColorMeterDivider Then 'violet
                                     clrPenRedLightCell.Color = Color.FromArgb(Transparency2, Color.Violet)
-                                ElseIf tmpElvDiff >= CInt(-4 * ColorMeterDivider) And tmpElvDiff < CInt(-3 * ColorMeterDivider) Then 'magenta
+                                ElseIf tmpElvDiff >= -4 * ColorMeterDivider And tmpElvDiff < -3 * ColorMeterDivider Then 'magenta
                                     clrPenRedLightCell.Color = Color.FromArgb(Transparency2, Color.Magenta)
-                                ElseIf tmpElvDiff >= CInt(-3 * ColorMeterDivider) And tmpElvDiff < CInt(-2 * ColorMeterDivider) Then 'darkblue
+                                ElseIf tmpElvDiff >= -3 * ColorMeterDivider And tmpElvDiff < -2 * ColorMeterDivider Then 'darkblue
                                     clrPenRedLightCell.Color = Color.FromArgb(Transparency2, Color.DarkBlue)
-                                ElseIf tmpElvDiff >= CInt(-2 * ColorMeterDivider) And tmpElvDiff < CInt(-1 * ColorMeterDivider) Then 'blue
+                                ElseIf tmpElvDiff >= -2 * ColorMeterDivider And tmpElvDiff < -1 * ColorMeterDivider Then 'blue
                                     clrPenRedLightCell.Color = Color.FromArgb(Transparency2, Color.Blue)
-                                ElseIf tmpElvDiff >= CInt(-1 * ColorMeterDivider) And tmpElvDiff < CInt(0) Then 'skyblue
+                                ElseIf tmpElvDiff >= -1 * ColorMeterDivider And tmpElvDiff < 0 Then 'skyblue
                                     clrPenRedLightCell.Color = Color.FromArgb(Transparency2, Color.SkyBlue)
-                                ElseIf tmpElvDiff >= CInt(0) And tmpElvDiff < CInt(1 * ColorMeterDivider) Then 'magenta
+                                ElseIf tmpElvDiff >= 0 And tmpElvDiff < 1 * ColorMeterDivider Then 'magenta
                                     clrPenRedLightCell.Color = Color.FromArgb(Transparency2, LightMagenta)
-                                ElseIf tmpElvDiff >= CInt(1 * ColorMeterDivider) And tmpElvDiff < CInt(2 * ColorMeterDivider) Then 'Green
+                                ElseIf tmpElvDiff >= 1 * ColorMeterDivider And tmpElvDiff < 2 * ColorMeterDivider Then 'Green
                                     clrPenRedLightCell.Color = Color.FromArgb(Transparency2, Color.Green)
-                                ElseIf tmpElvDiff >= CInt(2 * ColorMeterDivider) And tmpElvDiff < CInt(3 * ColorMeterDivider) Then 'yellow
+                                ElseIf tmpElvDiff >= 2 * ColorMeterDivider And tmpElvDiff < 3 * ColorMeterDivider Then 'yellow
                                     clrPenRedLightCell.Color = Color.FromArgb(Transparency2, Color.Yellow)
-                                ElseIf tmpElvDiff >= CInt(3 * ColorMeterDivider) And tmpElvDiff < CInt(4 * ColorMeterDivider) Then 'orange
+                                ElseIf tmpElvDiff >= 3 * ColorMeterDivider And tmpElvDiff < 4 * ColorMeterDivider Then 'orange
                                     clrPenRedLightCell.Color = Color.FromArgb(Transparency2, Color.Orange)
-                                ElseIf tmpElvDiff >= CInt(4 * ColorMeterDivider) And tmpElvDiff < CInt(5 * ColorMeterDivider) Then 'dark orange
+                                ElseIf tmpElvDiff >= 4 * ColorMeterDivider And tmpElvDiff < 5 * ColorMeterDivider Then 'dark orange
                                     clrPenRedLightCell.Color = Color.FromArgb(Transparency2, Color.DarkOrange)
-                                ElseIf tmpElvDiff >= CInt(5 * ColorMeterDivider) And tmpElvDiff < CInt(6 * ColorMeterDivider) Then 'dark red
+                                ElseIf tmpElvDiff >= 5 * ColorMeterDivider And tmpElvDiff < 6 * ColorMeterDivider Then 'dark red
                                     clrPenRedLightCell.Color = Color.FromArgb(Transparency2, Color.DarkRed)
-                                ElseIf tmpElvDiff >= CInt(6 * ColorMeterDivider) And tmpElvDiff < CInt(7 * ColorMeterDivider) Then 'red
+                                ElseIf tmpElvDiff >= 6 * ColorMeterDivider And tmpElvDiff < 7 * ColorMeterDivider Then 'red
                                     clrPenRedLightCell.Color = Color.FromArgb(Transparency2, Color.Red)
-                                ElseIf tmpElvDiff >= CInt(7 * ColorMeterDivider) Then 'end
+                                ElseIf tmpElvDiff >= 7 * ColorMeterDivider Then 'end
                                     clrPenRedLightCell.Color = Color.FromArgb(Transparency2, Color.OrangeRed)
                                 Else
                                     ' Any value outside the bands gets a fully transparent brush,

@@ -83,8 +83,8 @@ Public Class fclsSelectAircraft
         m_Ct = -1
 
         For I = 0 To fclsMain.VehicleDataEntries.Length - 1
-            Dim C As Integer = fclsMain.VehicleDataEntries(I).Index
-            If C >= 0 AndAlso C < fclsMain.classTableEntries.Length AndAlso fclsMain.classTableEntries(C).vuClassData.classInfo_(0) = 2 AndAlso fclsMain.classTableEntries(C).vuClassData.classInfo_(1) = 7 Then
+            Dim Ct As Integer = fclsMain.VehicleDataEntries(I).Index
+            If Ct >= 0 AndAlso Ct < fclsMain.classTableEntries.Length AndAlso fclsMain.classTableEntries(Ct).vuClassData.classInfo_(0) = 2 AndAlso fclsMain.classTableEntries(Ct).vuClassData.classInfo_(1) = 7 Then
                 If cboAc.SelectedItem = L.FixName(fclsMain.VehicleDataEntries(I).Name) Then
                     'found the selected vehicle
                     m_VehNr = I

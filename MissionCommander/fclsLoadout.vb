@@ -1791,8 +1791,7 @@ Public Class fclsLoadout
 
     ''' <summary>
     ''' Totals come from the lowest selected seat, copied into the class-level LoadoutTable, slots 1
-    ''' to 15. WeaponDataEntries needs an
-    ''' entry at index 0, because empty slots point to it.
+    ''' to 15. WeaponDataEntries needs an entry at index 0, because empty slots point to it.
     ''' </summary>
     Private Sub WeightsDragsFuel()
         EmptyWeight = CInt(Me.m_VehicleDataEntries(m_AcNr).EmptyWt)

@@ -755,7 +755,7 @@ Friend Class WaypointEditor
             ' The entity type minus 100 is used as the index into classTableEntries.
             If uVehclass Then intUnitNr = CType(fclsMain.UnitTable(intObj), BMSUtils.CampaignBase).entityType - 100
             If uVehclass Then intClass = fclsMain.classTableEntries(intUnitNr).dataType
-            If uVehclass Then numStatuses = fclsMain.classTableEntries(intUnitNr).vuClassData.classInfo_(3)
+            If uVehclass Then numStatuses = fclsMain.classTableEntries(intUnitNr).vuClassData.classInfo_(VU_STYPE)
             If uVehclass Then
                 strName = L.FixName(fclsMain.UnitDataEntries(intClass).Name)
                 strName = fclsMain.GetUnitVehName(intClass) & " - " & strName

@@ -112,8 +112,8 @@ Public Class clsSkinSet
             ' vehicle type supplies the SubType and Specific to compare.
             dataType = m_classTableEntries(Ct).dataType
             VehicleType0 = m_UnitDataEntries(dataType).VehicleType(0)
-            SubType = m_classTableEntries(VehicleType0).vuClassData.classInfo_(3)
-            Specific = m_classTableEntries(VehicleType0).vuClassData.classInfo_(4)
+            SubType = m_classTableEntries(VehicleType0).vuClassData.classInfo_(VU_STYPE)
+            Specific = m_classTableEntries(VehicleType0).vuClassData.classInfo_(VU_SPTYPE)
 
             ' The first entry matching team, squadron, SubType and Specific wins. If none matches,
             ' the first entry matching only team and squadron is used.
@@ -153,8 +153,8 @@ Public Class clsSkinSet
             Dim Found As Boolean = False
             dataType = m_classTableEntries(Ct).dataType
             VehicleType0 = m_UnitDataEntries(dataType).VehicleType(0)
-            SubType = m_classTableEntries(VehicleType0).vuClassData.classInfo_(3)
-            Specific = m_classTableEntries(VehicleType0).vuClassData.classInfo_(4)
+            SubType = m_classTableEntries(VehicleType0).vuClassData.classInfo_(VU_STYPE)
+            Specific = m_classTableEntries(VehicleType0).vuClassData.classInfo_(VU_SPTYPE)
 
             ' Unlike the mission search, this loop does not stop at a match, so the last exact
             ' match wins.
@@ -190,8 +190,8 @@ Public Class clsSkinSet
 
 
         Dim VehicleType0 As Integer = m_UnitDataEntries(UnitNr).VehicleType(0)
-        Dim subtype As Byte = m_classTableEntries(VehicleType0).vuClassData.classInfo_(3)
-        Dim specific As Integer = m_classTableEntries(VehicleType0).vuClassData.classInfo_(4)
+        Dim subtype As Byte = m_classTableEntries(VehicleType0).vuClassData.classInfo_(VU_STYPE)
+        Dim specific As Integer = m_classTableEntries(VehicleType0).vuClassData.classInfo_(VU_SPTYPE)
 
         ' Only units whose first vehicle has subtype 7 and specific 3 use the fixed list. Each of
         ' the six squadron ids maps to skin 0 to 5.

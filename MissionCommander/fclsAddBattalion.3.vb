@@ -163,8 +163,8 @@ Partial Public Class fclsAddBattalion
             ' Only classes whose first three class-info bytes are 3, 6 and 1 update orders,
             ' description and service date. The fourth byte chooses AIRDEFENSE (1) or RESERVE
             ' (anything else).
-            If m_classTableEntries(ClassNumber).vuClassData.classInfo_(0) = 3 AndAlso m_classTableEntries(ClassNumber).vuClassData.classInfo_(1) = 6 AndAlso m_classTableEntries(ClassNumber).vuClassData.classInfo_(2) = 1 Then
-                If m_classTableEntries(ClassNumber).vuClassData.classInfo_(3) = 1 Then
+            If m_classTableEntries(ClassNumber).vuClassData.classInfo_(VU_DOMAIN) = 3 AndAlso m_classTableEntries(ClassNumber).vuClassData.classInfo_(VU_CLASS) = 6 AndAlso m_classTableEntries(ClassNumber).vuClassData.classInfo_(VU_TYPE) = 1 Then
+                If m_classTableEntries(ClassNumber).vuClassData.classInfo_(VU_STYPE) = 1 Then
                     cboOrders.Text = "AIRDEFENSE"
                 Else
                     cboOrders.Text = "RESERVE"
@@ -396,11 +396,11 @@ Partial Public Class fclsAddBattalion
         For i = 0 To m_ObjectiveTable.Length - 1
 
             ownerCl = m_ObjectiveTable(i).entityType - ENTITY_TYPE_OFFSET
-            objectiveType = m_classTableEntries(ownerCl).vuClassData.classInfo_(0)
-            subObjectiveType = m_classTableEntries(ownerCl).vuClassData.classInfo_(1)
-            supportURCount = m_classTableEntries(ownerCl).vuClassData.classInfo_(2)
-            dBDT = m_classTableEntries(ownerCl).vuClassData.classInfo_(3)
-            lw = m_classTableEntries(ownerCl).vuClassData.classInfo_(4)
+            objectiveType = m_classTableEntries(ownerCl).vuClassData.classInfo_(VU_DOMAIN)
+            subObjectiveType = m_classTableEntries(ownerCl).vuClassData.classInfo_(VU_CLASS)
+            supportURCount = m_classTableEntries(ownerCl).vuClassData.classInfo_(VU_TYPE)
+            dBDT = m_classTableEntries(ownerCl).vuClassData.classInfo_(VU_STYPE)
+            lw = m_classTableEntries(ownerCl).vuClassData.classInfo_(VU_SPTYPE)
             owner = fclsMain.GetObjCurrentOwner(m_ObjectiveTable(i).ID)
             If fclsMain.MinorPart >= 35 And fclsMain.Build >= 20434 And fclsMain.intFileVer >= 103 Then
                 X = CInt(m_ObjectiveTable(i).simPostion.x / L.FEET_PER_KM - 0.5) * 2

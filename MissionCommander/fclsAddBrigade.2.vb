@@ -722,9 +722,9 @@ Partial Public Class fclsAddBrigade
 
             intCT = fclsMain.UnitDataEntries(i).Index
 
-            classInfo1 = fclsMain.classTableEntries(intCT).vuClassData.classInfo_(0)
-            classInfo2 = fclsMain.classTableEntries(intCT).vuClassData.classInfo_(1)
-            classInfo3 = fclsMain.classTableEntries(intCT).vuClassData.classInfo_(2)
+            classInfo1 = fclsMain.classTableEntries(intCT).vuClassData.classInfo_(VU_DOMAIN)
+            classInfo2 = fclsMain.classTableEntries(intCT).vuClassData.classInfo_(VU_CLASS)
+            classInfo3 = fclsMain.classTableEntries(intCT).vuClassData.classInfo_(VU_TYPE)
 
             If classInfo1 = 3 AndAlso classInfo2 = 6 AndAlso classInfo3 = 2 Then
 
@@ -806,9 +806,9 @@ Partial Public Class fclsAddBrigade
             ' Same class triple as FillType except the third value, 1 here and 2 there. Air
             ' defence units, dataTypes outside UnitDataEntries and anything DoNotAdd flags are
             ' left out.
-            If fclsMain.classTableEntries(i).vuClassData.classInfo_(0) = 3 Then
-                If fclsMain.classTableEntries(i).vuClassData.classInfo_(1) = 6 Then
-                    If fclsMain.classTableEntries(i).vuClassData.classInfo_(2) = 1 Then
+            If fclsMain.classTableEntries(i).vuClassData.classInfo_(VU_DOMAIN) = 3 Then
+                If fclsMain.classTableEntries(i).vuClassData.classInfo_(VU_CLASS) = 6 Then
+                    If fclsMain.classTableEntries(i).vuClassData.classInfo_(VU_TYPE) = 1 Then
                         If UnitIsAD(i) = False Then
                             intCT = fclsMain.classTableEntries(i).dataType
                             If intCT < fclsMain.UnitDataEntries.Length Then

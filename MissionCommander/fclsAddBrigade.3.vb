@@ -210,9 +210,9 @@ Partial Public Class fclsAddBrigade
             ' Index points into classTableEntries, while m_Type stores the position i in
             ' UnitDataEntries.
             classType = fclsMain.UnitDataEntries(i).Index
-            ClassDomain = fclsMain.classTableEntries(classType).vuClassData.classInfo_(0)
-            ClassCountry = fclsMain.classTableEntries(classType).vuClassData.classInfo_(1)
-            ClassClass = fclsMain.classTableEntries(classType).vuClassData.classInfo_(2)
+            ClassDomain = fclsMain.classTableEntries(classType).vuClassData.classInfo_(VU_DOMAIN)
+            ClassCountry = fclsMain.classTableEntries(classType).vuClassData.classInfo_(VU_CLASS)
+            ClassClass = fclsMain.classTableEntries(classType).vuClassData.classInfo_(VU_TYPE)
 
             ' Only classes with class info (3, 6, 2) are compared against the selected type name.
             ' m_Type stays -1 when no name matches.
@@ -267,7 +267,7 @@ Partial Public Class fclsAddBrigade
         UnitIsAD = False
 
         ' Class info slot 3 equal to 1 marks the unit as air defence here.
-        If fclsMain.classTableEntries(CT).vuClassData.classInfo_(3) = 1 Then
+        If fclsMain.classTableEntries(CT).vuClassData.classInfo_(VU_STYPE) = 1 Then
             UnitIsAD = True
         End If
     End Function
@@ -393,10 +393,10 @@ Partial Public Class fclsAddBrigade
 
             If vtype >= 0 And vtype < fclsMain.classTableEntries.Length Then
 
-                vdomain = fclsMain.classTableEntries(vtype).vuClassData.classInfo_(0)
-                vcountry = fclsMain.classTableEntries(vtype).vuClassData.classInfo_(1)
-                vClass = fclsMain.classTableEntries(vtype).vuClassData.classInfo_(2)
-                VStype = fclsMain.classTableEntries(vtype).vuClassData.classInfo_(3)
+                vdomain = fclsMain.classTableEntries(vtype).vuClassData.classInfo_(VU_DOMAIN)
+                vcountry = fclsMain.classTableEntries(vtype).vuClassData.classInfo_(VU_CLASS)
+                vClass = fclsMain.classTableEntries(vtype).vuClassData.classInfo_(VU_TYPE)
+                VStype = fclsMain.classTableEntries(vtype).vuClassData.classInfo_(VU_STYPE)
 
                 tmpCountry = fclsMain.GetObjCurrentOwner(fclsMain.ObjectiveTable(ob).id)
 
@@ -656,7 +656,7 @@ Partial Public Class fclsAddBrigade
         ' Index 0 is not checked. The message is only a warning and does not stop the battalion
         ' from being added.
         If Ct > 0 And Ct < fclsMain.classTableEntries.Length Then
-            If fclsMain.classTableEntries(Ct).vuClassData.classInfo_(2) = 1 And fclsMain.classTableEntries(Ct).vuClassData.classInfo_(3) = 5 Then
+            If fclsMain.classTableEntries(Ct).vuClassData.classInfo_(VU_TYPE) = 1 And fclsMain.classTableEntries(Ct).vuClassData.classInfo_(VU_STYPE) = 5 Then
                 MessageBox.Show("An Engineer battalion should not be included in a Brigade!", "Caution", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End If
         End If

@@ -145,9 +145,9 @@ Public Class fclsAddCamo
         For I = 0 To N
             DataEntry = fclsMain.VehicleDataEntries(I).Index
             If DataEntry >= 0 And DataEntry < fclsMain.classTableEntries.Length Then
-                Type = fclsMain.classTableEntries(DataEntry).vuClassData.classInfo_(0)
-                subType = fclsMain.classTableEntries(DataEntry).vuClassData.classInfo_(1)
-                special = fclsMain.classTableEntries(DataEntry).vuClassData.classInfo_(2)
+                Type = fclsMain.classTableEntries(DataEntry).vuClassData.classInfo_(VU_DOMAIN)
+                subType = fclsMain.classTableEntries(DataEntry).vuClassData.classInfo_(VU_CLASS)
+                special = fclsMain.classTableEntries(DataEntry).vuClassData.classInfo_(VU_TYPE)
                 ' save only AC with type = 2 and stype = 7 and sp = 1 or sp = 5
                 If Type = 2 And subType = 7 Then
                     If special = 1 Or special = 5 Then
@@ -181,11 +181,11 @@ Public Class fclsAddCamo
             Dim classIndex As Integer = -1
             ' The first class entry matching all five values wins.
             For i As Integer = 0 To fclsMain.classTableEntries.Length - 1
-                Dim unit As Byte = fclsMain.classTableEntries(i).vuClassData.classInfo_(0)
-                Dim dom As Integer = fclsMain.classTableEntries(i).vuClassData.classInfo_(1)
-                Dim Type As Integer = fclsMain.classTableEntries(i).vuClassData.classInfo_(2)
-                Dim subType As Integer = fclsMain.classTableEntries(i).vuClassData.classInfo_(3)
-                Dim special As Integer = fclsMain.classTableEntries(i).vuClassData.classInfo_(4)
+                Dim unit As Byte = fclsMain.classTableEntries(i).vuClassData.classInfo_(VU_DOMAIN)
+                Dim dom As Integer = fclsMain.classTableEntries(i).vuClassData.classInfo_(VU_CLASS)
+                Dim Type As Integer = fclsMain.classTableEntries(i).vuClassData.classInfo_(VU_TYPE)
+                Dim subType As Integer = fclsMain.classTableEntries(i).vuClassData.classInfo_(VU_STYPE)
+                Dim special As Integer = fclsMain.classTableEntries(i).vuClassData.classInfo_(VU_SPTYPE)
                 If unit = 2 And dom = 7 Then
                     If Type = m_Type And subType = m_SType And special = m_Sp Then
                         classIndex = i
@@ -223,9 +223,9 @@ Public Class fclsAddCamo
         If AcIndex >= 0 And AcIndex <= fclsMain.VehicleDataEntries.Length Then
             classIndex = fclsMain.VehicleDataEntries(AcIndex).Index
             If classIndex >= 0 And classIndex <= fclsMain.classTableEntries.Length Then
-                m_Type = fclsMain.classTableEntries(classIndex).vuClassData.classInfo_(2)
-                m_SType = fclsMain.classTableEntries(classIndex).vuClassData.classInfo_(3)
-                m_Sp = fclsMain.classTableEntries(classIndex).vuClassData.classInfo_(4)
+                m_Type = fclsMain.classTableEntries(classIndex).vuClassData.classInfo_(VU_TYPE)
+                m_SType = fclsMain.classTableEntries(classIndex).vuClassData.classInfo_(VU_STYPE)
+                m_Sp = fclsMain.classTableEntries(classIndex).vuClassData.classInfo_(VU_SPTYPE)
                 lblAcValues.Text = "Type: " & m_Type & ", subType: " & m_SType & ", Special: " & m_Sp
             End If
         Else

@@ -247,10 +247,10 @@ Public Class fclsAddSamOrAAA
 
         'AAA or SAM
         For n As Integer = 0 To (fclsMain.classTableEntries.Length - 1)
-            If fclsMain.classTableEntries(n).vuClassData.classInfo_(0) = 3 AndAlso _
-               fclsMain.classTableEntries(n).vuClassData.classInfo_(1) = 6 AndAlso _
-               fclsMain.classTableEntries(n).vuClassData.classInfo_(2) = 1 AndAlso _
-               fclsMain.classTableEntries(n).vuClassData.classInfo_(3) = 1 Then     '1 = SAM and 2 = AAA
+            If fclsMain.classTableEntries(n).vuClassData.classInfo_(VU_DOMAIN) = 3 AndAlso _
+               fclsMain.classTableEntries(n).vuClassData.classInfo_(VU_CLASS) = 6 AndAlso _
+               fclsMain.classTableEntries(n).vuClassData.classInfo_(VU_TYPE) = 1 AndAlso _
+               fclsMain.classTableEntries(n).vuClassData.classInfo_(VU_STYPE) = 1 Then     '1 = SAM and 2 = AAA
 
                 ' 0 means neither kind. The SetSam mode then keeps only SAM (1) or only AAA (2)
                 ' entries.
@@ -354,7 +354,7 @@ Public Class fclsAddSamOrAAA
             'Check the get obj class id
             If (ObjClassId >= 0) And (ObjClassId <= fclsMain.classTableEntries.Length) Then
                 'Get real class id of objective
-                ObjClass = fclsMain.classTableEntries(ObjClassId).vuClassData.classInfo_(2)
+                ObjClass = fclsMain.classTableEntries(ObjClassId).vuClassData.classInfo_(VU_TYPE)
                 'if class id matches get objectives owner
                 If ClassType = ObjClass Then
                     'if owner matches bild a unit
@@ -542,7 +542,7 @@ Public Class fclsAddSamOrAAA
             'Check the get obj class id
             If (ObjClassId >= 0) Or (ObjClassId < fclsMain.classTableEntries.Length) Then
                 'Get real class id of objective
-                ObjClass = fclsMain.classTableEntries(ObjClassId).vuClassData.classInfo_(2)
+                ObjClass = fclsMain.classTableEntries(ObjClassId).vuClassData.classInfo_(VU_TYPE)
                 'if class id matches get objectives owner
                 If ClassType = ObjClass Then
                     'if owner matches bild a unit
@@ -550,7 +550,7 @@ Public Class fclsAddSamOrAAA
                         If ObjHasSamAssigned(index) = False Then
 
                             'Sam Matches
-                            If fclsMain.classTableEntries(ObjClassId).vuClassData.classInfo_(3) = batSubTyp Then
+                            If fclsMain.classTableEntries(ObjClassId).vuClassData.classInfo_(VU_STYPE) = batSubTyp Then
                                 ' Reached only when the objective's class subtype equals
                                 ' batSubTyp, taken from the chosen battalion's vehicle name.
                                 ' Objectives of other subtypes are skipped and not counted, and

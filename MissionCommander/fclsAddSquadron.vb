@@ -387,9 +387,9 @@ Partial Public Class fclsAddSquadron
         cboAircraft.Items.Clear()
 
         For i = 0 To classTableEntries.Length - 1
-            If classTableEntries(i).vuClassData.classInfo_(0) = 2 Then
-                If classTableEntries(i).vuClassData.classInfo_(1) = 6 Then
-                    If classTableEntries(i).vuClassData.classInfo_(2) = 3 Then
+            If classTableEntries(i).vuClassData.classInfo_(VU_DOMAIN) = 2 Then
+                If classTableEntries(i).vuClassData.classInfo_(VU_CLASS) = 6 Then
+                    If classTableEntries(i).vuClassData.classInfo_(VU_TYPE) = 3 Then
                         DataNr = classTableEntries(i).dataType
                         If DataNr <= UnitDataEntries.Length Then
                             If fclsMain.ValidAcCheck(DataNr) Then
@@ -426,9 +426,9 @@ Partial Public Class fclsAddSquadron
         cboAircraft.Items.Clear()
 
         For i = 0 To classTableEntries.Length - 1
-            If classTableEntries(i).vuClassData.classInfo_(0) = 2 Then
-                If classTableEntries(i).vuClassData.classInfo_(1) = 6 Then
-                    If classTableEntries(i).vuClassData.classInfo_(2) = 3 Then
+            If classTableEntries(i).vuClassData.classInfo_(VU_DOMAIN) = 2 Then
+                If classTableEntries(i).vuClassData.classInfo_(VU_CLASS) = 6 Then
+                    If classTableEntries(i).vuClassData.classInfo_(VU_TYPE) = 3 Then
                         DataNr = classTableEntries(i).dataType
                         If DataNr <= UnitDataEntries.Length Then
                             If fclsMain.ValidAcCheck(DataNr) Then
@@ -437,7 +437,7 @@ Partial Public Class fclsAddSquadron
                                         name = fclsMain.GetVehName(DataNr)
                                         If DoNotAdd(name) = False Then
                                             classNr = UnitDataEntries(DataNr).VehicleType(0)
-                                            If Category = classTableEntries(classNr).vuClassData.classInfo_(2) Then
+                                            If Category = classTableEntries(classNr).vuClassData.classInfo_(VU_TYPE) Then
                                                 cboAircraft.Items.Add(fclsMain.GetVehName(DataNr))
                                             End If
                                         End If
@@ -446,7 +446,7 @@ Partial Public Class fclsAddSquadron
                                     name = fclsMain.GetVehName(DataNr)
                                     If DoNotAdd(name) = False Then
                                         classNr = UnitDataEntries(DataNr).VehicleType(0)
-                                        If Category = classTableEntries(classNr).vuClassData.classInfo_(2) Then
+                                        If Category = classTableEntries(classNr).vuClassData.classInfo_(VU_TYPE) Then
                                             cboAircraft.Items.Add(fclsMain.GetVehName(DataNr))
                                         End If
                                     End If
@@ -648,9 +648,9 @@ Partial Public Class fclsAddSquadron
             For i = 0 To UnitDataEntries.Length - 1
                 VehicleListNr = UnitDataEntries(i).Index
                 If VehicleListNr >= 0 And VehicleListNr < classTableEntries.Length Then
-                    UnitDomain = classTableEntries(VehicleListNr).vuClassData.classInfo_(0)
-                    UnitClass = classTableEntries(VehicleListNr).vuClassData.classInfo_(1)
-                    UnitType = classTableEntries(VehicleListNr).vuClassData.classInfo_(2)
+                    UnitDomain = classTableEntries(VehicleListNr).vuClassData.classInfo_(VU_DOMAIN)
+                    UnitClass = classTableEntries(VehicleListNr).vuClassData.classInfo_(VU_CLASS)
+                    UnitType = classTableEntries(VehicleListNr).vuClassData.classInfo_(VU_TYPE)
                     If L.TypeToString(CType(UnitDomain, Byte), CType(UnitClass, Byte), CType(UnitType, Byte)) = "Squadron" Then
                         classNr = UnitDataEntries(i).VehicleType(0)
                         If classNr >= 0 And classNr < classTableEntries.Length Then
@@ -662,7 +662,7 @@ Partial Public Class fclsAddSquadron
                                 VehName = L.FixName(CStr(VehicleDataEntries(DataNr).Name))
                                 If cboAircraft.SelectedItem = VehName Then
                                     Type = CUShort(i)
-                                    Category = classTableEntries(classNr).vuClassData.classInfo_(2)
+                                    Category = classTableEntries(classNr).vuClassData.classInfo_(VU_TYPE)
                                     ' Category 5 is the value Draw treats as an army base. Only it
                                     ' enables the army-base and other-ships options; other
                                     ' categories uncheck and lock them.
@@ -929,7 +929,7 @@ Partial Public Class fclsAddSquadron
         ' An entity type of 99 gives -1, which is treated as no class and returns False.
         unitTypeNr = TaskForceTable(uNr).entityType - 100
         If unitTypeNr <> -1 Then
-            If classTableEntries(unitTypeNr).vuClassData.classInfo_(3) = 2 Then
+            If classTableEntries(unitTypeNr).vuClassData.classInfo_(VU_STYPE) = 2 Then
                 UnitIsCarrier = True
             End If
         End If
@@ -1018,11 +1018,11 @@ Partial Public Class fclsAddSquadron
         For i = 0 To ObjectiveTable.Length - 1
 
             classNr = ObjectiveTable(i).entityType - 100
-            Dim DomainNr As Byte = classTableEntries(classNr).vuClassData.classInfo_(0)
-            Dim TypeNr As Integer = classTableEntries(classNr).vuClassData.classInfo_(1)
-            Dim objClass As Integer = classTableEntries(classNr).vuClassData.classInfo_(2)
-            Dim ObjectiveType As Integer = classTableEntries(classNr).vuClassData.classInfo_(3)
-            Dim ObjectiveStype As Integer = classTableEntries(classNr).vuClassData.classInfo_(4)
+            Dim DomainNr As Byte = classTableEntries(classNr).vuClassData.classInfo_(VU_DOMAIN)
+            Dim TypeNr As Integer = classTableEntries(classNr).vuClassData.classInfo_(VU_CLASS)
+            Dim objClass As Integer = classTableEntries(classNr).vuClassData.classInfo_(VU_TYPE)
+            Dim ObjectiveType As Integer = classTableEntries(classNr).vuClassData.classInfo_(VU_STYPE)
+            Dim ObjectiveStype As Integer = classTableEntries(classNr).vuClassData.classInfo_(VU_SPTYPE)
             ' This local OwnerNr hides the field of the same name for the rest of Draw.
             OwnerNr = fclsMain.GetObjCurrentOwner(ObjectiveTable(i).id)
             If DomainNr = 3 Then
@@ -1125,7 +1125,7 @@ Partial Public Class fclsAddSquadron
                         If UnitIsCarrier(i) = False Then
                             Dim objType As Integer = TaskForceTable(i).entityType - 100
                             If objType <> -1 Then
-                                Dim decktypeup As Integer = classTableEntries(objType).vuClassData.classInfo_(3) ' groundobjectiveentities classInfo_(3)
+                                Dim decktypeup As Integer = classTableEntries(objType).vuClassData.classInfo_(VU_STYPE) ' groundobjectiveentities classInfo_(VU_STYPE)
                             End If
                             Dim Nr As Integer = objType
                             If Nr > 0 And Nr < classTableEntries.Length Then

@@ -419,9 +419,9 @@ Public Class fclsAddTaskforce
             If vehicleClassNr < 0 Then Continue For
             If vehicleClassNr > m_classTableEntries.Length - 1 Then Continue For
 
-            ' Only groups whose class entry has classInfo_(0) = 4 and classInfo_(2) = 1 are
+            ' Only groups whose class entry has classInfo_(VU_DOMAIN) = 4 and classInfo_(VU_TYPE) = 1 are
             ' listed. SetTaskforce tests the same pair.
-            If (m_classTableEntries(vehicleClassNr).vuClassData.classInfo_(0) = 4) AndAlso (m_classTableEntries(vehicleClassNr).vuClassData.classInfo_(2) = 1) Then
+            If (m_classTableEntries(vehicleClassNr).vuClassData.classInfo_(VU_DOMAIN) = 4) AndAlso (m_classTableEntries(vehicleClassNr).vuClassData.classInfo_(VU_TYPE) = 1) Then
                 If chbYearFilter.Checked Then
                     If InTimeSlot(i) Then
                         Dim Description As String
@@ -674,9 +674,9 @@ Public Class fclsAddTaskforce
         For i = 0 To m_UnitDataEntries.Length - 1
             vehtype = m_UnitDataEntries(i).Index
             If vehtype < 0 OrElse vehtype > m_classTableEntries.Length - 1 Then Continue For
-            domain = m_classTableEntries(vehtype).vuClassData.classInfo_(0)
-            entityClassType = m_classTableEntries(vehtype).vuClassData.classInfo_(2)
-            Dim entityType As Integer = m_classTableEntries(CInt(m_UnitDataEntries(i).Index)).vuClassData.classInfo_(3)
+            domain = m_classTableEntries(vehtype).vuClassData.classInfo_(VU_DOMAIN)
+            entityClassType = m_classTableEntries(vehtype).vuClassData.classInfo_(VU_TYPE)
+            Dim entityType As Integer = m_classTableEntries(CInt(m_UnitDataEntries(i).Index)).vuClassData.classInfo_(VU_STYPE)
 
 
             If (domain = 4) AndAlso (entityClassType = 1) Then
@@ -842,7 +842,7 @@ Public Class fclsAddTaskforce
         myBrush.Dispose()
         myPen.Dispose()
 
-        Dim entityType As Integer = m_classTableEntries(CInt(m_UnitDataEntries(UnitNr).Index)).vuClassData.classInfo_(3)
+        Dim entityType As Integer = m_classTableEntries(CInt(m_UnitDataEntries(UnitNr).Index)).vuClassData.classInfo_(VU_STYPE)
 
         '' Draw map icon
 

@@ -15,10 +15,10 @@ Partial Public Class fclsAdvBatOptions
         txtClassId.Text = CStr(thisBattalion.entityType)
         Dim ClassNr As Integer = thisBattalion.entityType - 100
         If ClassNr >= 0 And ClassNr < fclsMain.classTableEntries.Length Then
-            txtDomain.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(0))
-            txtClass.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(1))
-            txtType.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(2))
-            txtSubType.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(3))
+            txtDomain.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(VU_DOMAIN))
+            txtClass.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(VU_CLASS))
+            txtType.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(VU_TYPE))
+            txtSubType.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(VU_STYPE))
         End If
         txtDestX.Text = CStr(thisBattalion.dest_x)
         txtDestY.Text = CStr(thisBattalion.dest_y)

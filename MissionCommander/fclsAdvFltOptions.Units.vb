@@ -15,10 +15,10 @@ Partial Public Class fclsAdvFltOptions
         txtClassId.Text = CStr(m_thisFlight.entityType)
         Dim ClassNr As Integer = m_thisFlight.entityType - 100
         If ClassNr >= 0 And ClassNr < fclsMain.classTableEntries.Length Then
-            txtDomain.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(0))
-            txtClass.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(1))
-            txtType.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(2))
-            txtSubType.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(3))
+            txtDomain.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(VU_DOMAIN))
+            txtClass.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(VU_CLASS))
+            txtType.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(VU_TYPE))
+            txtSubType.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(VU_STYPE))
         End If
         txtSquadron.Text = m_thisFlight.squadron.num_ & "/" & m_thisFlight.squadron.creator_
         txtPackage.Text = m_thisFlight.package.num_ & "/" & m_thisFlight.package.creator_

@@ -15,10 +15,10 @@ Partial Public Class fclsAdvTFOptions
         txtClassId.Text = CStr(thisTaskF.entityType)
         Dim ClassNr As Integer = thisTaskF.entityType - 100
         If ClassNr >= 0 And ClassNr < fclsMain.classTableEntries.Length Then
-            txtDomain.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(0))
-            txtClass.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(1))
-            txtType.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(2))
-            txtSubType.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(3))
+            txtDomain.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(VU_DOMAIN))
+            txtClass.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(VU_CLASS))
+            txtType.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(VU_TYPE))
+            txtSubType.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(VU_STYPE))
         End If
         txtCurrWpt.Text = CStr(thisTaskF.current_wp)
         txtWpts.Text = CStr(thisTaskF.numWaypoints)

@@ -195,9 +195,9 @@ Partial Public Class fclsBrigade
 
         For i = 0 To fclsMain.UnitDataEntries.Length - 1
             myClassNr = fclsMain.UnitDataEntries(i).Index
-            myDomain = fclsMain.classTableEntries(myClassNr).vuClassData.classInfo_(0)
-            [myClass] = fclsMain.classTableEntries(myClassNr).vuClassData.classInfo_(1)
-            myType = fclsMain.classTableEntries(myClassNr).vuClassData.classInfo_(2)
+            myDomain = fclsMain.classTableEntries(myClassNr).vuClassData.classInfo_(VU_DOMAIN)
+            [myClass] = fclsMain.classTableEntries(myClassNr).vuClassData.classInfo_(VU_CLASS)
+            myType = fclsMain.classTableEntries(myClassNr).vuClassData.classInfo_(VU_TYPE)
             ' Only unit data whose class has domain 3, class 6 and type 2 is listed as a brigade
             ' type.
             If myDomain = 3 AndAlso [myClass] = 6 AndAlso myType = 2 Then
@@ -510,8 +510,8 @@ Partial Public Class fclsBrigade
     Private Sub CheckForEngineer(ByVal Ct As Integer)
         Dim [myClass], myType As Integer
         If Ct > 0 And Ct < fclsMain.classTableEntries.Length Then
-            myType = fclsMain.classTableEntries(Ct).vuClassData.classInfo_(2)
-            [myClass] = fclsMain.classTableEntries(Ct).vuClassData.classInfo_(3)
+            myType = fclsMain.classTableEntries(Ct).vuClassData.classInfo_(VU_TYPE)
+            [myClass] = fclsMain.classTableEntries(Ct).vuClassData.classInfo_(VU_STYPE)
             If myType = 1 And [myClass] = 5 Then
                 MessageBox.Show("An Engineer battalion should not be included in a Brigade!", "Caution", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End If
@@ -532,9 +532,9 @@ Partial Public Class fclsBrigade
 
         For i = 0 To fclsMain.UnitDataEntries.Length - 1
             myClassNr = fclsMain.UnitDataEntries(i).Index
-            myDomain = fclsMain.classTableEntries(myClassNr).vuClassData.classInfo_(0)
-            [myClass] = fclsMain.classTableEntries(myClassNr).vuClassData.classInfo_(1)
-            myType = fclsMain.classTableEntries(myClassNr).vuClassData.classInfo_(2)
+            myDomain = fclsMain.classTableEntries(myClassNr).vuClassData.classInfo_(VU_DOMAIN)
+            [myClass] = fclsMain.classTableEntries(myClassNr).vuClassData.classInfo_(VU_CLASS)
+            myType = fclsMain.classTableEntries(myClassNr).vuClassData.classInfo_(VU_TYPE)
             If myDomain = 3 AndAlso [myClass] = 6 AndAlso myType = 2 Then
                 cboType.SelectedItem = L.FixName(New String(fclsMain.UnitDataEntries(i).Name))
                 retClassNr = myClassNr

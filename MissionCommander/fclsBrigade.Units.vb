@@ -16,10 +16,10 @@ Partial Public Class fclsBrigade
         Dim DataNr As Integer = fclsMain.GetUnitNr(ClassNr)
         txtClassId.Text = CStr(thisBrigade.entityType)
         If ClassNr >= 0 And ClassNr < fclsMain.classTableEntries.Length Then
-            txtDomain.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(0))
-            txtClass.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(1))
-            txtType.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(2))
-            txtSubType.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(3))
+            txtDomain.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(VU_DOMAIN))
+            txtClass.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(VU_CLASS))
+            txtType.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(VU_TYPE))
+            txtSubType.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(VU_STYPE))
         End If
         Dim TypeName As String = ""
         If DataNr >= 0 And DataNr < fclsMain.UnitDataEntries.Length Then

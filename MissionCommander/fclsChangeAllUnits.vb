@@ -205,9 +205,9 @@ Public Class fclsChangeAllUnits
                 ' range.
                 If CT > 0 And CT < .classTableEntries.Length - 1 Then
 
-                    [Type] = .classTableEntries(CT).vuClassData.classInfo_(0)
-                    [Class] = .classTableEntries(CT).vuClassData.classInfo_(1)
-                    SubClass = .classTableEntries(CT).vuClassData.classInfo_(2)
+                    [Type] = .classTableEntries(CT).vuClassData.classInfo_(VU_DOMAIN)
+                    [Class] = .classTableEntries(CT).vuClassData.classInfo_(VU_CLASS)
+                    SubClass = .classTableEntries(CT).vuClassData.classInfo_(VU_TYPE)
 
                     If m_ChangeWhat = 0 Then
 
@@ -305,12 +305,12 @@ Public Class fclsChangeAllUnits
 
                 If m_ChangeWhat = 0 Then
 
-                    [Class] = .classTableEntries(CT).vuClassData.classInfo_(0)
-                    SubClass = .classTableEntries(CT).vuClassData.classInfo_(2)
+                    [Class] = .classTableEntries(CT).vuClassData.classInfo_(VU_DOMAIN)
+                    SubClass = .classTableEntries(CT).vuClassData.classInfo_(VU_TYPE)
 
                     If [Class] = 3 And SubClass = 1 Then
 
-                        Country = .classTableEntries(CT).vuClassData.classInfo_(3)
+                        Country = .classTableEntries(CT).vuClassData.classInfo_(VU_STYPE)
 
                         Vname = L.FixName(New String(.UnitDataEntries(n).Name))
                         [type] = .classTableEntries(CT).dataType
@@ -337,12 +337,12 @@ Public Class fclsChangeAllUnits
                     End If
                 ElseIf m_ChangeWhat = 1 Then
 
-                    [Class] = .classTableEntries(CT).vuClassData.classInfo_(0)
-                    SubClass = .classTableEntries(CT).vuClassData.classInfo_(2)
+                    [Class] = .classTableEntries(CT).vuClassData.classInfo_(VU_DOMAIN)
+                    SubClass = .classTableEntries(CT).vuClassData.classInfo_(VU_TYPE)
 
                     If [Class] = 2 And SubClass = 3 Then
 
-                        Country = .classTableEntries(CT).vuClassData.classInfo_(3)
+                        Country = .classTableEntries(CT).vuClassData.classInfo_(VU_STYPE)
 
                         Vname = L.FixName(New String(.UnitDataEntries(n).Name))
                         [type] = .classTableEntries(CT).dataType

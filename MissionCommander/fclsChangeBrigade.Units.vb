@@ -40,7 +40,7 @@ Partial Public Class fclsChangeBrigade
         For i As Integer = 0 To fclsMain.ObjectiveTable.Length - 1
             Dim classNr As Integer = fclsMain.ObjectiveTable(i).entityType - 100
             If classNr < 0 Or classNr >= fclsMain.classTableEntries.Length Then Continue For
-            If cboType.SelectedIndex > 0 AndAlso fclsMain.classTableEntries(classNr).vuClassData.classInfo_(2) <> cboType.SelectedIndex Then Continue For
+            If cboType.SelectedIndex > 0 AndAlso fclsMain.classTableEntries(classNr).vuClassData.classInfo_(VU_TYPE) <> cboType.SelectedIndex Then Continue For
             If fclsMain.IsAllied(fclsMain.GetObjCurrentOwner(fclsMain.ObjectiveTable(i).id), m_OwnerNr) Then
                 cboBrigades.Items.Add(fclsMain.GetObjName(fclsMain.ObjectiveTable(i).id) & " (" & fclsMain.ObjectiveTable(i).id.num_ & ")")
             End If

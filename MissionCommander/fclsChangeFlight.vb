@@ -288,8 +288,8 @@ Public Class fclsChangeFlight
         Dim VehNr As Integer
         Dim searchStr As String
 
-        Dim Domain As Integer = m_classTableEntries(CT).vuClassData.classInfo_(2)
-        Dim subtype As Integer = m_classTableEntries(CT).vuClassData.classInfo_(3)
+        Dim Domain As Integer = m_classTableEntries(CT).vuClassData.classInfo_(VU_TYPE)
+        Dim subtype As Integer = m_classTableEntries(CT).vuClassData.classInfo_(VU_STYPE)
 
         cboAircraft.Items.Clear()
         ' The text is cleared too, because an editable combo keeps its typed text after
@@ -304,10 +304,10 @@ Public Class fclsChangeFlight
             VehNr = m_classTableEntries(Cnt).dataType
             searchStr = fclsMain.GetVehName(VehNr)
 
-            If (m_classTableEntries(Cnt).vuClassData.classInfo_(0) = 2) AndAlso
-                        (m_classTableEntries(Cnt).vuClassData.classInfo_(1) = 6) AndAlso
-                        (m_classTableEntries(Cnt).vuClassData.classInfo_(2) = 3) AndAlso
-                        ((m_classTableEntries(Cnt).vuClassData.classInfo_(3) = subtype) Or chbAllTypes.Checked) AndAlso
+            If (m_classTableEntries(Cnt).vuClassData.classInfo_(VU_DOMAIN) = 2) AndAlso
+                        (m_classTableEntries(Cnt).vuClassData.classInfo_(VU_CLASS) = 6) AndAlso
+                        (m_classTableEntries(Cnt).vuClassData.classInfo_(VU_TYPE) = 3) AndAlso
+                        ((m_classTableEntries(Cnt).vuClassData.classInfo_(VU_STYPE) = subtype) Or chbAllTypes.Checked) AndAlso
                         (VehNr <= m_UnitDataEntries.Length) Then
 
                 If chbYearFilter.Checked Then
@@ -388,7 +388,7 @@ Public Class fclsChangeFlight
     End Function
     ''' <summary>
     ''' Returns the first unit whose first vehicle type resolves to the named vehicle and whose own
-    ''' class entry has classInfo_(2) = 3, or -1.
+    ''' class entry has classInfo_(VU_TYPE) = 3, or -1.
     ''' </summary>
     Private Function GetSquadUnitNr(ByVal Name As String) As Integer
         Dim counter As Integer
@@ -407,7 +407,7 @@ Public Class fclsChangeFlight
             VehTypeNr = fclsMain.UnitDataEntries(counter).VehicleType(0)
             UnitIndex = fclsMain.UnitDataEntries(counter).Index
             VehEntNr = fclsMain.classTableEntries(VehTypeNr).dataType
-            If (VehNr = VehEntNr) AndAlso (fclsMain.classTableEntries(UnitIndex).vuClassData.classInfo_(2) = 3) Then
+            If (VehNr = VehEntNr) AndAlso (fclsMain.classTableEntries(UnitIndex).vuClassData.classInfo_(VU_TYPE) = 3) Then
                 Return (counter)
             End If
         Next
@@ -465,10 +465,10 @@ Public Class fclsChangeFlight
         If chbAllTypes.Checked Then
             lblAcType.Text = ""
         Else
-            Dim Domain As Integer = m_classTableEntries(CT).vuClassData.classInfo_(0)
-            Dim ftrClass As Integer = m_classTableEntries(CT).vuClassData.classInfo_(1)
-            Dim subtype As Integer = m_classTableEntries(CT).vuClassData.classInfo_(2)
-            Dim spectype As Integer = m_classTableEntries(CT).vuClassData.classInfo_(3)
+            Dim Domain As Integer = m_classTableEntries(CT).vuClassData.classInfo_(VU_DOMAIN)
+            Dim ftrClass As Integer = m_classTableEntries(CT).vuClassData.classInfo_(VU_CLASS)
+            Dim subtype As Integer = m_classTableEntries(CT).vuClassData.classInfo_(VU_TYPE)
+            Dim spectype As Integer = m_classTableEntries(CT).vuClassData.classInfo_(VU_STYPE)
             Dim SpTypeTxt As String
 
             SpTypeTxt = L.SubTypeToString(Domain, ftrClass, subtype, spectype)

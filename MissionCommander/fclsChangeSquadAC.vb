@@ -186,8 +186,8 @@ Public Class fclsChangeSquadAC
     End Sub
 
     Private Sub FillTypeList(CT As Integer)
-        Dim Class_2 As Integer = m_classTableEntries(CT).vuClassData.classInfo_(2)
-        Dim Class_3 As Integer = m_classTableEntries(CT).vuClassData.classInfo_(3)
+        Dim Class_2 As Integer = m_classTableEntries(CT).vuClassData.classInfo_(VU_TYPE)
+        Dim Class_3 As Integer = m_classTableEntries(CT).vuClassData.classInfo_(VU_STYPE)
         Dim AddEntry As Boolean
 
         cboAircraft.Items.Clear()
@@ -200,7 +200,7 @@ Public Class fclsChangeSquadAC
             uName = fclsMain.GetVehName(Nr)
             ' Keeps only entries whose classInfo_ starts 2, 6, 3 and whose fourth value matches
             ' the current type, unless All Types is checked. The current VehName is excluded.
-            If m_classTableEntries(I).vuClassData.classInfo_(0) = 2 AndAlso m_classTableEntries(I).vuClassData.classInfo_(1) = 6 AndAlso m_classTableEntries(I).vuClassData.classInfo_(2) = 3 AndAlso (m_classTableEntries(I).vuClassData.classInfo_(3) = Class_3 Or chbAllTypes.Checked) AndAlso Nr <= Me.m_UnitDataEntries.Length Then
+            If m_classTableEntries(I).vuClassData.classInfo_(VU_DOMAIN) = 2 AndAlso m_classTableEntries(I).vuClassData.classInfo_(VU_CLASS) = 6 AndAlso m_classTableEntries(I).vuClassData.classInfo_(VU_TYPE) = 3 AndAlso (m_classTableEntries(I).vuClassData.classInfo_(VU_STYPE) = Class_3 Or chbAllTypes.Checked) AndAlso Nr <= Me.m_UnitDataEntries.Length Then
                 If chbYearFilter.Checked Then
                     If InTimeSlot(Nr) AndAlso uName <> VehName AndAlso ValidAcCheck(Nr) Then
                         If Not DoNotAdd(uName) Then AddEntry = True
@@ -271,7 +271,7 @@ Public Class fclsChangeSquadAC
 
     ''' <summary>
     ''' Returns the first unit whose first vehicle maps to this name and whose own class entry has
-    ''' classInfo_(2) = 3, or -1.
+    ''' classInfo_(VU_TYPE) = 3, or -1.
     ''' </summary>
     Private Function GetSquadUnitNr(Name As String) As Integer
         Dim VehNr As Integer = GetVehNr(Name)
@@ -283,7 +283,7 @@ Public Class fclsChangeSquadAC
                 Dim uIndex As Integer = fclsMain.UnitDataEntries(I).Index
                 Dim dataType As Integer = fclsMain.classTableEntries(vehCt).dataType
                 If VehNr = dataType Then
-                    If fclsMain.classTableEntries(uIndex).vuClassData.classInfo_(2) = 3 Then
+                    If fclsMain.classTableEntries(uIndex).vuClassData.classInfo_(VU_TYPE) = 3 Then
                         Return I
                     End If
                 End If

@@ -266,13 +266,13 @@ Public Class fclsChangeTePlane
         If m_Ct <> -1 And m_Ct < m_classTableEntries.Length Then
             ' Only domain 2, class 7 entries of type 1 or 5 are copied; anything else keeps the
             ' defaults set below.
-            If m_classTableEntries(m_Ct).vuClassData.classInfo_(0) = 2 And m_classTableEntries(m_Ct).vuClassData.classInfo_(1) = 7 Then
+            If m_classTableEntries(m_Ct).vuClassData.classInfo_(VU_DOMAIN) = 2 And m_classTableEntries(m_Ct).vuClassData.classInfo_(VU_CLASS) = 7 Then
                 ' aircraft type
-                If m_classTableEntries(m_Ct).vuClassData.classInfo_(2) = 1 Or m_classTableEntries(m_Ct).vuClassData.classInfo_(2) = 5 Then
+                If m_classTableEntries(m_Ct).vuClassData.classInfo_(VU_TYPE) = 1 Or m_classTableEntries(m_Ct).vuClassData.classInfo_(VU_TYPE) = 5 Then
                     ' this is an aircraft or missile?
-                    m_TePlanes(m_Nr).Type = m_classTableEntries(m_Ct).vuClassData.classInfo_(2)
-                    m_TePlanes(m_Nr).SubType = m_classTableEntries(m_Ct).vuClassData.classInfo_(3)
-                    m_TePlanes(m_Nr).Specific = m_classTableEntries(m_Ct).vuClassData.classInfo_(4)
+                    m_TePlanes(m_Nr).Type = m_classTableEntries(m_Ct).vuClassData.classInfo_(VU_TYPE)
+                    m_TePlanes(m_Nr).SubType = m_classTableEntries(m_Ct).vuClassData.classInfo_(VU_STYPE)
+                    m_TePlanes(m_Nr).Specific = m_classTableEntries(m_Ct).vuClassData.classInfo_(VU_SPTYPE)
                     VehIdx = m_classTableEntries(m_Ct).dataType
 
                     ' try to find a name for the vehicle
@@ -296,7 +296,7 @@ Public Class fclsChangeTePlane
             m_TePlanes(m_Nr).UnitIcon = m_UnitDataEntries(SqdIdx).IconIndex
             unitCt = m_UnitDataEntries(SqdIdx).Index
             If unitCt > 0 And unitCt < m_classTableEntries.Length Then
-                m_TePlanes(m_Nr).UnitSubType = m_classTableEntries(unitCt).vuClassData.classInfo_(3)
+                m_TePlanes(m_Nr).UnitSubType = m_classTableEntries(unitCt).vuClassData.classInfo_(VU_STYPE)
             End If
         Else
             m_TePlanes(m_Nr).UnitIcon = 10065
@@ -315,7 +315,7 @@ Public Class fclsChangeTePlane
             Dim unitCt As Integer = Units(j).Index
             If Units(j).VehicleType(0) = Ct And unitCt > 0 And unitCt < Classes.Length Then
                 ' CLASS_TYPE (class byte 2): 1 is a flight, 3 a squadron
-                Select Case Classes(unitCt).vuClassData.classInfo_(2)
+                Select Case Classes(unitCt).vuClassData.classInfo_(VU_TYPE)
                     Case 1
                         FltIdx = j
                     Case 3
@@ -355,11 +355,11 @@ Public Class fclsChangeTePlane
         ' The first class entry matching type, subtype and specific wins.
         For i = 0 To m_classTableEntries.Length - 1
             ' this is an aircraft or missile?
-            If m_classTableEntries(i).vuClassData.classInfo_(0) = 2 AndAlso _
-                m_classTableEntries(i).vuClassData.classInfo_(1) = 7 Then
-                If m_classTableEntries(i).vuClassData.classInfo_(2) = numType.Value AndAlso _
-                m_classTableEntries(i).vuClassData.classInfo_(3) = numSubType.Value AndAlso _
-                m_classTableEntries(i).vuClassData.classInfo_(4) = numSpecific.Value Then
+            If m_classTableEntries(i).vuClassData.classInfo_(VU_DOMAIN) = 2 AndAlso _
+                m_classTableEntries(i).vuClassData.classInfo_(VU_CLASS) = 7 Then
+                If m_classTableEntries(i).vuClassData.classInfo_(VU_TYPE) = numType.Value AndAlso _
+                m_classTableEntries(i).vuClassData.classInfo_(VU_STYPE) = numSubType.Value AndAlso _
+                m_classTableEntries(i).vuClassData.classInfo_(VU_SPTYPE) = numSpecific.Value Then
 
                     'get the name of the vehicle
                     VehIdx = m_classTableEntries(i).dataType
@@ -380,11 +380,11 @@ Public Class fclsChangeTePlane
 
         For i = 0 To m_classTableEntries.Length - 1
             ' this is a squadron
-            If m_classTableEntries(i).vuClassData.classInfo_(0) = 2 AndAlso _
-                m_classTableEntries(i).vuClassData.classInfo_(1) = 6 Then
-                If m_classTableEntries(i).vuClassData.classInfo_(2) = 3 AndAlso _
-                m_classTableEntries(i).vuClassData.classInfo_(3) = numUnitSubType.Value AndAlso _
-                m_classTableEntries(i).vuClassData.classInfo_(4) = numSpecific.Value Then
+            If m_classTableEntries(i).vuClassData.classInfo_(VU_DOMAIN) = 2 AndAlso _
+                m_classTableEntries(i).vuClassData.classInfo_(VU_CLASS) = 6 Then
+                If m_classTableEntries(i).vuClassData.classInfo_(VU_TYPE) = 3 AndAlso _
+                m_classTableEntries(i).vuClassData.classInfo_(VU_STYPE) = numUnitSubType.Value AndAlso _
+                m_classTableEntries(i).vuClassData.classInfo_(VU_SPTYPE) = numSpecific.Value Then
 
                     'get the class table index of the squadron
                     SqID = i
@@ -402,11 +402,11 @@ Public Class fclsChangeTePlane
         If IsNothing(m_classTableEntries) Then Return FltID
         For i = 0 To m_classTableEntries.Length - 1
             ' this is a FLT
-            If m_classTableEntries(i).vuClassData.classInfo_(0) = 2 AndAlso _
-                m_classTableEntries(i).vuClassData.classInfo_(1) = 6 Then
-                If m_classTableEntries(i).vuClassData.classInfo_(2) = 1 AndAlso _
-                m_classTableEntries(i).vuClassData.classInfo_(3) = numUnitSubType.Value AndAlso _
-                m_classTableEntries(i).vuClassData.classInfo_(4) = numSpecific.Value Then
+            If m_classTableEntries(i).vuClassData.classInfo_(VU_DOMAIN) = 2 AndAlso _
+                m_classTableEntries(i).vuClassData.classInfo_(VU_CLASS) = 6 Then
+                If m_classTableEntries(i).vuClassData.classInfo_(VU_TYPE) = 1 AndAlso _
+                m_classTableEntries(i).vuClassData.classInfo_(VU_STYPE) = numUnitSubType.Value AndAlso _
+                m_classTableEntries(i).vuClassData.classInfo_(VU_SPTYPE) = numSpecific.Value Then
 
                     'get the class table index of the flight
                     FltID = i

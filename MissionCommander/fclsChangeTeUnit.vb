@@ -235,11 +235,11 @@ Public Class fclsChangeTeUnit
         For index As Integer = 0 To m_UnitDataEntries.Length - 1
             entity = m_UnitDataEntries(index).Index
             If entity > 0 And entity < m_classTableEntries.Length Then
-                If m_classTableEntries(entity).vuClassData.classInfo_(0) = m_Domain AndAlso _
-                    m_classTableEntries(entity).vuClassData.classInfo_(1) = 6 AndAlso _
-                    m_classTableEntries(entity).vuClassData.classInfo_(2) = m_Type Then
-                    subType = m_classTableEntries(entity).vuClassData.classInfo_(3)
-                    specific = m_classTableEntries(entity).vuClassData.classInfo_(4)
+                If m_classTableEntries(entity).vuClassData.classInfo_(VU_DOMAIN) = m_Domain AndAlso _
+                    m_classTableEntries(entity).vuClassData.classInfo_(VU_CLASS) = 6 AndAlso _
+                    m_classTableEntries(entity).vuClassData.classInfo_(VU_TYPE) = m_Type Then
+                    subType = m_classTableEntries(entity).vuClassData.classInfo_(VU_STYPE)
+                    specific = m_classTableEntries(entity).vuClassData.classInfo_(VU_SPTYPE)
                     If Domain = 3 Then
                         If Not CheckInList(subType, specific) Then
                             VehName = GetTeUnitVehName(index)
@@ -410,11 +410,11 @@ Public Class fclsChangeTeUnit
             Return Nr
         End If
         For index As Integer = 0 To m_classTableEntries.Length - 1
-            If m_classTableEntries(index).vuClassData.classInfo_(0) = Domain AndAlso _
-                m_classTableEntries(index).vuClassData.classInfo_(1) = 6 AndAlso _
-                m_classTableEntries(index).vuClassData.classInfo_(2) = Type AndAlso _
-                m_classTableEntries(index).vuClassData.classInfo_(3) = SubType AndAlso _
-                m_classTableEntries(index).vuClassData.classInfo_(4) = SpType Then
+            If m_classTableEntries(index).vuClassData.classInfo_(VU_DOMAIN) = Domain AndAlso _
+                m_classTableEntries(index).vuClassData.classInfo_(VU_CLASS) = 6 AndAlso _
+                m_classTableEntries(index).vuClassData.classInfo_(VU_TYPE) = Type AndAlso _
+                m_classTableEntries(index).vuClassData.classInfo_(VU_STYPE) = SubType AndAlso _
+                m_classTableEntries(index).vuClassData.classInfo_(VU_SPTYPE) = SpType Then
                 If Domain = 3 Then
                     Nr = m_classTableEntries(index).dataType
                     Exit For
@@ -534,8 +534,8 @@ Public Class fclsChangeTeUnit
                 UnitNr = m_classTableEntries(entity).dataType
                 If UnitNr >= 0 Then
                     FillElements()
-                    numSubType.Value = m_classTableEntries(entity).vuClassData.classInfo_(3)
-                    numSpecific.Value = m_classTableEntries(entity).vuClassData.classInfo_(4)
+                    numSubType.Value = m_classTableEntries(entity).vuClassData.classInfo_(VU_STYPE)
+                    numSpecific.Value = m_classTableEntries(entity).vuClassData.classInfo_(VU_SPTYPE)
                     SetName()
                 Else
                     dgvElements.Rows.Clear()

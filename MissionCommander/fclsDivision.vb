@@ -254,7 +254,7 @@ Public Class fclsDivision
 
 
     ''' <summary>
-    ''' Returns classInfo_(3) of the battalion's class entry as the subtype that GetIcon uses, or -1
+    ''' Returns classInfo_(VU_STYPE) of the battalion's class entry as the subtype that GetIcon uses, or -1
     ''' when the index test fails.
     ''' </summary>
     Private Function GetBatSubType(ByVal BatNr As Integer) As Integer
@@ -265,7 +265,7 @@ Public Class fclsDivision
         ' 150 reads entry 50.
         X = fclsMain.BattalionTable(BatNr).entityType - 100
         If X > 0 Or X < fclsMain.classTableEntries.Length Then
-            BatSubType = fclsMain.classTableEntries(X).vuClassData.classInfo_(3)
+            BatSubType = fclsMain.classTableEntries(X).vuClassData.classInfo_(VU_STYPE)
         End If
 
         Return BatSubType
@@ -285,7 +285,7 @@ Public Class fclsDivision
 
         If X > 0 Or X < fclsMain.classTableEntries.Length Then
 
-            BatSubType = fclsMain.classTableEntries(X).vuClassData.classInfo_(3)
+            BatSubType = fclsMain.classTableEntries(X).vuClassData.classInfo_(VU_STYPE)
 
         End If
 

@@ -1081,7 +1081,7 @@ Public Class fclsFed
                 If vis >= 0 And vis <= fclsMain.classTableEntries.Length Then
                     SearchClass = fclsMain.classTableEntries(vis).dataType
                     SearchType = L.FixName(New String(fclsMain.FeatureDataEntries(SearchClass).Name))
-                    facing = fclsMain.classTableEntries(vis).vuClassData.classInfo_(2)
+                    facing = fclsMain.classTableEntries(vis).vuClassData.classInfo_(VU_TYPE)
 
                     Dim VisType As Integer = fclsMain.classTableEntries(vis).visType(0)
 
@@ -1710,9 +1710,9 @@ Public Class fclsFed
             'STATIC CAMPAIGN DATA
             Dim ClassTable As Integer = fclsMain.FeatureEntryDataTable(i).Index
 
-            Dim DomainString As String = L.DomainToString(fclsMain.classTableEntries(ClassTable).vuClassData.classInfo_(0)) & " (" & fclsMain.classTableEntries(ClassTable).vuClassData.classInfo_(0) & ")"
-            Dim ClassString As String = L.ClassToString(fclsMain.classTableEntries(ClassTable).vuClassData.classInfo_(1)) & " (" & fclsMain.classTableEntries(ClassTable).vuClassData.classInfo_(1) & ")"
-            Dim TypeString As String = L.TypeToString(fclsMain.classTableEntries(ClassTable).vuClassData.classInfo_(0), fclsMain.classTableEntries(ClassTable).vuClassData.classInfo_(1), fclsMain.classTableEntries(ClassTable).vuClassData.classInfo_(2))
+            Dim DomainString As String = L.DomainToString(fclsMain.classTableEntries(ClassTable).vuClassData.classInfo_(VU_DOMAIN)) & " (" & fclsMain.classTableEntries(ClassTable).vuClassData.classInfo_(VU_DOMAIN) & ")"
+            Dim ClassString As String = L.ClassToString(fclsMain.classTableEntries(ClassTable).vuClassData.classInfo_(VU_CLASS)) & " (" & fclsMain.classTableEntries(ClassTable).vuClassData.classInfo_(VU_CLASS) & ")"
+            Dim TypeString As String = L.TypeToString(fclsMain.classTableEntries(ClassTable).vuClassData.classInfo_(VU_DOMAIN), fclsMain.classTableEntries(ClassTable).vuClassData.classInfo_(VU_CLASS), fclsMain.classTableEntries(ClassTable).vuClassData.classInfo_(VU_TYPE))
 
             North = ""
             East = ""

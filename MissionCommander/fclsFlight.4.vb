@@ -57,8 +57,8 @@ Partial Public Class fclsFlight
                         ' Unit entity types are offset by 100 from their class table index.
                         n = fclsMain.UnitTable(I).entityType - 100
                         dataType = fclsMain.classTableEntries(n).dataType
-                        Dim domain As Byte = fclsMain.classTableEntries(n).vuClassData.classInfo_(3)
-                        Dim cl As Integer = fclsMain.classTableEntries(n).vuClassData.classInfo_(4)
+                        Dim domain As Byte = fclsMain.classTableEntries(n).vuClassData.classInfo_(VU_STYPE)
+                        Dim cl As Integer = fclsMain.classTableEntries(n).vuClassData.classInfo_(VU_SPTYPE)
                         Dim ciType As Integer = fclsMain.UnitDataEntries(dataType).Fuel + 100
 
                         ' Air units show vehicle and unit name. Other units show number with
@@ -70,9 +70,9 @@ Partial Public Class fclsFlight
                         Else
                             tgtname2 = CStr(fclsMain.UnitTable(I).name_id) & L.GetNumExt(CInt(fclsMain.UnitTable(I).name_id)) & " " &
                             L.FixName(fclsMain.UnitDataEntries(dataType).Name) & " " &
-                            L.TypeToString(fclsMain.classTableEntries(n).vuClassData.classInfo_(0),
-                                    fclsMain.classTableEntries(n).vuClassData.classInfo_(1),
-                                    fclsMain.classTableEntries(n).vuClassData.classInfo_(2))
+                            L.TypeToString(fclsMain.classTableEntries(n).vuClassData.classInfo_(VU_DOMAIN),
+                                    fclsMain.classTableEntries(n).vuClassData.classInfo_(VU_CLASS),
+                                    fclsMain.classTableEntries(n).vuClassData.classInfo_(VU_TYPE))
                         End If
                     End If
                 ElseIf index >= 0 Then

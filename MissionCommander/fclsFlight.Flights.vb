@@ -243,7 +243,7 @@ Partial Public Class fclsFlight
             Dim Ct As Integer = fclsMain.WeaponDataEntries(Ld.WeaponID(h)).Index
             If Ct > 0 And Ct < fclsMain.classTableEntries.Length Then
                 ' Fuel tanks are weapons of class info 7/4; their Strength is the fuel they hold.
-                If fclsMain.classTableEntries(Ct).vuClassData.classInfo_(1) = 7 And fclsMain.classTableEntries(Ct).vuClassData.classInfo_(2) = 4 Then
+                If fclsMain.classTableEntries(Ct).vuClassData.classInfo_(VU_CLASS) = 7 And fclsMain.classTableEntries(Ct).vuClassData.classInfo_(VU_TYPE) = 4 Then
                     Fuel += fclsMain.WeaponDataEntries(Ld.WeaponID(h)).Strength * Ld.WeaponCount(h)
                 End If
             End If

@@ -954,8 +954,8 @@ Public Class fclsLoadout
                     ' -1 means the weapon has no class table entry. Type and sType then stay 0,
                     ' which GetWpnCat reports as Other.
                     If WpnType <> -1 And WpnType <= m_classTableEntries.Length Then
-                        StoresList(StoresListCount).Type = m_classTableEntries(WpnType).vuClassData.classInfo_(2)
-                        StoresList(StoresListCount).sType = m_classTableEntries(WpnType).vuClassData.classInfo_(3)
+                        StoresList(StoresListCount).Type = m_classTableEntries(WpnType).vuClassData.classInfo_(VU_TYPE)
+                        StoresList(StoresListCount).sType = m_classTableEntries(WpnType).vuClassData.classInfo_(VU_STYPE)
                     End If
                     StoresList(StoresListCount).Weight = m_WeaponDataEntries(I).Weight
                     StoresList(StoresListCount).DragFactor = m_WeaponDataEntries(I).DragIndex
@@ -1870,8 +1870,8 @@ Public Class fclsLoadout
 
         VCDID = m_WeaponDataEntries(WpnID).Index
         If VCDID > 0 And VCDID <= m_classTableEntries.Length Then
-            fType = m_classTableEntries(VCDID).vuClassData.classInfo_(1)
-            fsType = m_classTableEntries(VCDID).vuClassData.classInfo_(2)
+            fType = m_classTableEntries(VCDID).vuClassData.classInfo_(VU_CLASS)
+            fsType = m_classTableEntries(VCDID).vuClassData.classInfo_(VU_TYPE)
             If fType = 7 And fsType = 4 Then   ' Fuel Tanks that not fall of
                 GetExtFuel = m_WeaponDataEntries(WpnID).Strength
             End If

@@ -146,9 +146,9 @@ Public Class fclsObjLinks
         ' 5.
         Dim ObjClass As Integer = (CType(fclsMain.ObjectiveTable(ObjNr), CampaignBase).entityType - 100)
         Dim OBJClassString As String
-        OBJClassString = L.TypeToString(fclsMain.classTableEntries(ObjClass).vuClassData.classInfo_(0), _
-                                             fclsMain.classTableEntries(ObjClass).vuClassData.classInfo_(1), _
-                                             fclsMain.classTableEntries(ObjClass).vuClassData.classInfo_(2))
+        OBJClassString = L.TypeToString(fclsMain.classTableEntries(ObjClass).vuClassData.classInfo_(VU_DOMAIN), _
+                                             fclsMain.classTableEntries(ObjClass).vuClassData.classInfo_(VU_CLASS), _
+                                             fclsMain.classTableEntries(ObjClass).vuClassData.classInfo_(VU_TYPE))
 
         lblLinkName.Text = fclsMain.GetObjName(ID) + " " + OBJClassString
 

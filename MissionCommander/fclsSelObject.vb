@@ -112,9 +112,9 @@ Public Class fclsSelObject
         thisType = 1 ' Wing
 
         If m_Ct > 0 And m_Ct < fclsMain.prevClassTableEntries.Length Then
-            Dim Domain = fclsMain.prevClassTableEntries(m_Ct).vuClassData.classInfo_(0)
-            Dim Cls = fclsMain.prevClassTableEntries(m_Ct).vuClassData.classInfo_(1)
-            thisType = fclsMain.prevClassTableEntries(m_Ct).vuClassData.classInfo_(2)
+            Dim Domain = fclsMain.prevClassTableEntries(m_Ct).vuClassData.classInfo_(VU_DOMAIN)
+            Dim Cls = fclsMain.prevClassTableEntries(m_Ct).vuClassData.classInfo_(VU_CLASS)
+            thisType = fclsMain.prevClassTableEntries(m_Ct).vuClassData.classInfo_(VU_TYPE)
         End If
 
         ' Carriers are named by their subtype. OverruleWidth keeps the wide layout so the carrier
@@ -354,9 +354,9 @@ Public Class fclsSelObject
         Dim vtype As Integer
 
         If m_Ct > 0 And m_Ct < fclsMain.prevClassTableEntries.Length Then
-            Domain = fclsMain.prevClassTableEntries(m_Ct).vuClassData.classInfo_(0)
-            Cls = fclsMain.prevClassTableEntries(m_Ct).vuClassData.classInfo_(1)
-            vtype = fclsMain.prevClassTableEntries(m_Ct).vuClassData.classInfo_(2)
+            Domain = fclsMain.prevClassTableEntries(m_Ct).vuClassData.classInfo_(VU_DOMAIN)
+            Cls = fclsMain.prevClassTableEntries(m_Ct).vuClassData.classInfo_(VU_CLASS)
+            vtype = fclsMain.prevClassTableEntries(m_Ct).vuClassData.classInfo_(VU_TYPE)
         End If
 
         ' Selects a type only when the old entry's type string appears in this list.
@@ -378,7 +378,7 @@ Public Class fclsSelObject
 
             ' Item is type of current selection
             If newCt >= 0 And newCt < fclsMain.classTableEntries.Length Then
-                vSType = fclsMain.classTableEntries(newCt).vuClassData.classInfo_(2)
+                vSType = fclsMain.classTableEntries(newCt).vuClassData.classInfo_(VU_TYPE)
                 ' Only the type byte is compared, not domain or class.
                 If vSType = lSType Then
                     Name = L.FixName(fclsMain.ObjectDataEntries(idx).Name)
@@ -400,10 +400,10 @@ Public Class fclsSelObject
 
         ' Only entries 1 to Length - 1 are read. Otherwise this returns an empty string.
         If ct > 0 And ct < fclsMain.prevClassTableEntries.Length Then
-            vDom = fclsMain.prevClassTableEntries(ct).vuClassData.classInfo_(0)
-            vCla = fclsMain.prevClassTableEntries(ct).vuClassData.classInfo_(1)
-            vType = fclsMain.prevClassTableEntries(ct).vuClassData.classInfo_(2)
-            subType = fclsMain.prevClassTableEntries(ct).vuClassData.classInfo_(3)
+            vDom = fclsMain.prevClassTableEntries(ct).vuClassData.classInfo_(VU_DOMAIN)
+            vCla = fclsMain.prevClassTableEntries(ct).vuClassData.classInfo_(VU_CLASS)
+            vType = fclsMain.prevClassTableEntries(ct).vuClassData.classInfo_(VU_TYPE)
+            subType = fclsMain.prevClassTableEntries(ct).vuClassData.classInfo_(VU_STYPE)
 
             retVal = L.SubTypeToString(vDom, vCla, vType, subType)
             lDataType = fclsMain.prevClassTableEntries(ct).dataType

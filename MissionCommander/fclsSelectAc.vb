@@ -142,7 +142,7 @@ Public Class fclsSelectAc
         For i As Integer = 0 To fclsMain.VehicleDataEntries.Length - 1
             classIdx = fclsMain.VehicleDataEntries(i).Index
             ' Only entries whose class info starts with 2 are listed.
-            If fclsMain.classTableEntries(classIdx).vuClassData.classInfo_(0) = 2 Then
+            If fclsMain.classTableEntries(classIdx).vuClassData.classInfo_(VU_DOMAIN) = 2 Then
                 f = L.FixName(New String(fclsMain.VehicleDataEntries(i).Name))
                 If LCase(f) <> "_empty slot" Then
                     Me.cboAc.Items.Add(f)

@@ -63,7 +63,7 @@ Public Class fclsSelectAircraft
             'Get vehicle name
             Ct = fclsMain.VehicleDataEntries(I).Index
             If Ct >= 0 And Ct < fclsMain.classTableEntries.Length Then
-                If fclsMain.classTableEntries(Ct).vuClassData.classInfo_(0) = 2 AndAlso fclsMain.classTableEntries(Ct).vuClassData.classInfo_(1) = 7 Then
+                If fclsMain.classTableEntries(Ct).vuClassData.classInfo_(VU_DOMAIN) = 2 AndAlso fclsMain.classTableEntries(Ct).vuClassData.classInfo_(VU_CLASS) = 7 Then
                     'Aircraft
                     AcName = L.FixName(fclsMain.VehicleDataEntries(I).Name)
                     cboAc.Items.Add(AcName)
@@ -84,7 +84,7 @@ Public Class fclsSelectAircraft
 
         For I = 0 To fclsMain.VehicleDataEntries.Length - 1
             Dim Ct As Integer = fclsMain.VehicleDataEntries(I).Index
-            If Ct >= 0 AndAlso Ct < fclsMain.classTableEntries.Length AndAlso fclsMain.classTableEntries(Ct).vuClassData.classInfo_(0) = 2 AndAlso fclsMain.classTableEntries(Ct).vuClassData.classInfo_(1) = 7 Then
+            If Ct >= 0 AndAlso Ct < fclsMain.classTableEntries.Length AndAlso fclsMain.classTableEntries(Ct).vuClassData.classInfo_(VU_DOMAIN) = 2 AndAlso fclsMain.classTableEntries(Ct).vuClassData.classInfo_(VU_CLASS) = 7 Then
                 If cboAc.SelectedItem = L.FixName(fclsMain.VehicleDataEntries(I).Name) Then
                     'found the selected vehicle
                     m_VehNr = I

@@ -216,9 +216,9 @@ Public Class fclsSelectBat
             If l_iTypeNr >= 0 And l_iTypeNr < fclsMain.classTableEntries.Length Then
                 ' Only class table entries whose first three classInfo_ values are 3, 6 and 1 are
                 ' offered; each UnitDataEntries item is checked through its Index.
-                If fclsMain.classTableEntries(l_iTypeNr).vuClassData.classInfo_(0) = 3 Then
-                    If fclsMain.classTableEntries(l_iTypeNr).vuClassData.classInfo_(1) = 6 Then
-                        If fclsMain.classTableEntries(l_iTypeNr).vuClassData.classInfo_(2) = 1 Then
+                If fclsMain.classTableEntries(l_iTypeNr).vuClassData.classInfo_(VU_DOMAIN) = 3 Then
+                    If fclsMain.classTableEntries(l_iTypeNr).vuClassData.classInfo_(VU_CLASS) = 6 Then
+                        If fclsMain.classTableEntries(l_iTypeNr).vuClassData.classInfo_(VU_TYPE) = 1 Then
                             l_sVehicleName = fclsMain.GetBatVehName(l_iTypeNr)
                             ' The item text has the form "vehicle - unit (index)", where index is
                             ' the position in UnitDataEntries. cboBat_SelectedIndexChanged and

@@ -126,9 +126,9 @@ Public Class fclsSelectObj
 
             ' Class table index is the entity type minus 100, e.g. entityType 105 gives entry 5.
             PrevEnt = CType(fclsMain.prevObjectiveTable(PrevNr), BMSUtils.CampaignBase).entityType - 100
-            PrevType = fclsMain.prevClassTableEntries(PrevEnt).vuClassData.classInfo_(2)
+            PrevType = fclsMain.prevClassTableEntries(PrevEnt).vuClassData.classInfo_(VU_TYPE)
 
-            Prev = L.TypeToString(CType(fclsMain.prevClassTableEntries(PrevEnt).vuClassData.classInfo_(0), Byte), CType(fclsMain.prevClassTableEntries(PrevEnt).vuClassData.classInfo_(1), Byte), CType(fclsMain.prevClassTableEntries(PrevEnt).vuClassData.classInfo_(2), Byte))
+            Prev = L.TypeToString(CType(fclsMain.prevClassTableEntries(PrevEnt).vuClassData.classInfo_(VU_DOMAIN), Byte), CType(fclsMain.prevClassTableEntries(PrevEnt).vuClassData.classInfo_(VU_CLASS), Byte), CType(fclsMain.prevClassTableEntries(PrevEnt).vuClassData.classInfo_(VU_TYPE), Byte))
             PrevDataEnt = fclsMain.prevClassTableEntries(PrevEnt).dataType
             ObjName = ""
             If PrevDataEnt < fclsMain.prevObjectDataEntries.Length Then

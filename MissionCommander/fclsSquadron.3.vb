@@ -377,8 +377,8 @@ Partial Public Class fclsSquadron
             'Get Make/Model and Family
             VehDataNr = m_classTableEntries(VehNr).dataType
             VehName = L.FixName(fclsMain.VehicleDataEntries(VehDataNr).Name)
-            Category = m_classTableEntries(VehNr).vuClassData.classInfo_(2)
-            Family = L.TypeToString(m_classTableEntries(VehNr).vuClassData.classInfo_(0), m_classTableEntries(VehNr).vuClassData.classInfo_(1), m_classTableEntries(VehNr).vuClassData.classInfo_(2))
+            Category = m_classTableEntries(VehNr).vuClassData.classInfo_(VU_TYPE)
+            Family = L.TypeToString(m_classTableEntries(VehNr).vuClassData.classInfo_(VU_DOMAIN), m_classTableEntries(VehNr).vuClassData.classInfo_(VU_CLASS), m_classTableEntries(VehNr).vuClassData.classInfo_(VU_TYPE))
 
 
             lblAircraft.Text = "Type: " & Family & " " & VehName

@@ -798,13 +798,13 @@ Partial Public Class fclsSquadron
 
         EntType = thisSquadron.entityType - 100
 
-        ' Index 0 is skipped, and only vehicle slot 0 decides. The classInfo_(2) of that vehicle's
+        ' Index 0 is skipped, and only vehicle slot 0 decides. The classInfo_(VU_TYPE) of that vehicle's
         ' class entry must equal 5.
         If EntType > 0 Then
             EntCounter = m_classTableEntries(EntType).dataType
             VehType = m_UnitDataEntries(EntCounter).VehicleType(0)
 
-            If m_classTableEntries(VehType).vuClassData.classInfo_(2) = 5 Then
+            If m_classTableEntries(VehType).vuClassData.classInfo_(VU_TYPE) = 5 Then
                 bRetVal = True
             End If
         End If
@@ -830,7 +830,7 @@ Partial Public Class fclsSquadron
                 ' Get the Task Force unit
                 unitEntNum = fclsMain.UnitTable(objCounter).entityType - 100
                 If unitEntNum > 0 Then
-                    Type = m_classTableEntries(unitEntNum).vuClassData.classInfo_(2)
+                    Type = m_classTableEntries(unitEntNum).vuClassData.classInfo_(VU_TYPE)
                     If Type = 1 Then ' Naval Vehicles
                         ' The returned dataType indexes m_UnitDataEntries in FillVehicles. A
                         ' return of -1 means no naval task force was found.

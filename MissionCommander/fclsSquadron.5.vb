@@ -68,7 +68,7 @@ Partial Public Class fclsSquadron
             For Temp As Integer = 0 To m_UnitDataEntries.Length - 1
                 unitCT = m_UnitDataEntries(Temp).Index
                 If unitCT >= 0 And unitCT < m_classTableEntries.Length Then
-                    If m_classTableEntries(unitCT).vuClassData.classInfo_(2) = 3 Then
+                    If m_classTableEntries(unitCT).vuClassData.classInfo_(VU_TYPE) = 3 Then
                         CT = m_UnitDataEntries(Temp).VehicleType(0)
                         If CT >= 0 And CT < m_classTableEntries.Length Then
                             vehicleNr = m_classTableEntries(CT).dataType

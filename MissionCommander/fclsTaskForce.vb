@@ -1047,7 +1047,7 @@ Public Class fclsTaskForce
 
         Dim X As Integer = ThisTaskforce.x
         Dim Y As Integer = ThisTaskforce.y
-        DataIndex = classTableEntries(ThisTaskforce.entityType - 100).vuClassData.classInfo_(3)
+        DataIndex = classTableEntries(ThisTaskforce.entityType - 100).vuClassData.classInfo_(VU_STYPE)
         Main = ThisTaskforce.owner
 
         VehicleSlot = fclsMain.GetUnitNrinUnitTable(ThisTaskforce.id)
@@ -1121,7 +1121,7 @@ Public Class fclsTaskForce
 
         Dim X As Integer = ThisTaskforce.x
         Dim Y As Integer = ThisTaskforce.y
-        DataIndex = classTableEntries(ThisTaskforce.entityType - 100).vuClassData.classInfo_(3)
+        DataIndex = classTableEntries(ThisTaskforce.entityType - 100).vuClassData.classInfo_(VU_STYPE)
         Main = ThisTaskforce.owner
 
         VehicleSlot = fclsMain.GetUnitNrinUnitTable(ThisTaskforce.id)

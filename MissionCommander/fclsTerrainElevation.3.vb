@@ -783,11 +783,11 @@ Partial Public Class fclsTerrainElevation
                 ' 50. Index 0 and out-of-range values are skipped.
                 AddIdx = m_ObjectiveTable(idx).entityType - 100
                 If AddIdx > 0 And AddIdx < Me.m_ClassTableEntries.Length Then
-                    ' Only objectives whose class has classInfo_(2) of 1, 2, 3 or 31 are listed.
-                    If Me.m_ClassTableEntries(AddIdx).vuClassData.classInfo_(2) = 1 Or _
-                       Me.m_ClassTableEntries(AddIdx).vuClassData.classInfo_(2) = 2 Or _
-                       Me.m_ClassTableEntries(AddIdx).vuClassData.classInfo_(2) = 3 Or _
-                       Me.m_ClassTableEntries(AddIdx).vuClassData.classInfo_(2) = 31 Then
+                    ' Only objectives whose class has classInfo_(VU_TYPE) of 1, 2, 3 or 31 are listed.
+                    If Me.m_ClassTableEntries(AddIdx).vuClassData.classInfo_(VU_TYPE) = 1 Or _
+                       Me.m_ClassTableEntries(AddIdx).vuClassData.classInfo_(VU_TYPE) = 2 Or _
+                       Me.m_ClassTableEntries(AddIdx).vuClassData.classInfo_(VU_TYPE) = 3 Or _
+                       Me.m_ClassTableEntries(AddIdx).vuClassData.classInfo_(VU_TYPE) = 31 Then
                         Name = fclsMain.GetAirbaseName(m_ObjectiveTable(idx).id)
                         ' Replace is case-sensitive. "North Airbase" becomes "North" after
                         ' trimming.

@@ -78,7 +78,7 @@ Partial Public Class fclsTerrainElevation
             ' Feature class indexes outside the class table are skipped without a mark.
             If FeatureIdx >= 0 And FeatureIdx < m_ClassTableEntries.Length Then
                 FeatureClass = m_ClassTableEntries(FeatureIdx).dataType
-                TileFeatureType = m_ClassTableEntries(FeatureIdx).vuClassData.classInfo_(2)
+                TileFeatureType = m_ClassTableEntries(FeatureIdx).vuClassData.classInfo_(VU_TYPE)
                 TileFeatureVisType = m_ClassTableEntries(FeatureIdx).visType(0)
 
                 If Not blnAllFeatures Then
@@ -321,7 +321,7 @@ Partial Public Class fclsTerrainElevation
 
             If FeatureIdx >= 0 And FeatureIdx < m_ClassTableEntries.Length Then
                 FeatureClass = m_ClassTableEntries(FeatureIdx).dataType
-                TileFeatureType = m_ClassTableEntries(FeatureIdx).vuClassData.classInfo_(2)
+                TileFeatureType = m_ClassTableEntries(FeatureIdx).vuClassData.classInfo_(VU_TYPE)
                 TileFeatureVisType = m_ClassTableEntries(FeatureIdx).visType(0)
 
                 If Not blnAllFeatures Then

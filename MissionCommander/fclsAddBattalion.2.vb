@@ -634,8 +634,8 @@ Partial Public Class fclsAddBattalion
             vteNr = m_UnitDataEntries(i).Index 'VTE Nr of unit
 
             If vteNr >= 0 And vteNr < m_classTableEntries.Length Then 'If vehicle is y.y.3.6
-                If (m_classTableEntries(vteNr).vuClassData.classInfo_(VU_DOMAIN) = 3) AndAlso  'VU_DOMAIN = 3
-                   (m_classTableEntries(vteNr).vuClassData.classInfo_(VU_TYPE) = 1) Then  'VU_CLASS = 1
+                If (m_classTableEntries(vteNr).vuClassData.classInfo_(VU_DOMAIN) = 3) AndAlso
+                   (m_classTableEntries(vteNr).vuClassData.classInfo_(VU_TYPE) = 1) Then
                     If UnitSubFilter = -1 Then
                         '===== Test for YearSelect
                         If chbYearFilter.Checked Then
@@ -653,7 +653,7 @@ Partial Public Class fclsAddBattalion
                             If Not DoNotAdd(vehname) Then cboType.Items.Add(vehname & " " & batname & " (CT:" & vteNr & ")")
                         End If
                     Else
-                        UnitCAT = m_classTableEntries(vteNr).vuClassData.classInfo_(VU_STYPE) 'VU_TYPE = (nr)
+                        UnitCAT = m_classTableEntries(vteNr).vuClassData.classInfo_(VU_STYPE)
                         If UnitSubFilter = UnitCAT Then
                             '===== Test for YearSelect
                             If chbYearFilter.Checked Then

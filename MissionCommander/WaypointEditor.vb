@@ -753,7 +753,7 @@ Friend Class WaypointEditor
 
         If intObj <> -1 Then
             ' The entity type minus 100 is used as the index into classTableEntries.
-            If uVehclass Then intUnitNr = CType(fclsMain.UnitTable(intObj), BMSUtils.CampaignBase).entityType - 100
+            If uVehclass Then intUnitNr = CType(fclsMain.UnitTable(intObj), BMSUtils.CampaignBase).entityType - ENTITY_TYPE_OFFSET
             If uVehclass Then intClass = fclsMain.classTableEntries(intUnitNr).dataType
             If uVehclass Then numStatuses = fclsMain.classTableEntries(intUnitNr).vuClassData.classInfo_(VU_STYPE)
             If uVehclass Then
@@ -766,7 +766,7 @@ Friend Class WaypointEditor
             Else
                 strName = fclsMain.GetObjTName(fclsMain.ObjectiveTable(intObj).id)
                 lblTargetVal.Text = strName & " (" & CStr(intObj) & ")"
-                lblTargetEntity.Text = "T_Extra: " & CStr(fclsMain.ObjectiveTable(intObj).entityType) & " CT: " & CStr(fclsMain.ObjectiveTable(intObj).entityType - 100)
+                lblTargetEntity.Text = "T_Extra: " & CStr(fclsMain.ObjectiveTable(intObj).entityType) & " CT: " & CStr(fclsMain.ObjectiveTable(intObj).entityType - ENTITY_TYPE_OFFSET)
                 lblTargetObj.Text = "numStatuses: " & fclsMain.ObjectiveTable(intObj).numStatuses
             End If
 

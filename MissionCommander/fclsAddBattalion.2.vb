@@ -436,7 +436,7 @@ Partial Public Class fclsAddBattalion
                 lblSamCapable.Text = "Obj is SAM capable: Yes"
 
 
-            Dim objtype As Integer = CType(m_ObjectiveTable(objNr), CampaignBase).entityType - 100
+            Dim objtype As Integer = CType(m_ObjectiveTable(objNr), CampaignBase).entityType - ENTITY_TYPE_OFFSET
 
             SamRadPt = fclsMain.GetObjPtCount(objtype, 4, 7)
             lblSamRadPtVal.Text = SamRadPt

@@ -389,7 +389,7 @@ Partial Public Class fclsAddBrigade
 
             ' Entity types are offset by 100 from the class table index, and the range check
             ' guards the lookups below.
-            vtype = fclsMain.ObjectiveTable(ob).entityType - 100
+            vtype = fclsMain.ObjectiveTable(ob).entityType - ENTITY_TYPE_OFFSET
 
             If vtype >= 0 And vtype < fclsMain.classTableEntries.Length Then
 

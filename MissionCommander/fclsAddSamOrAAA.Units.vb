@@ -22,7 +22,7 @@ Partial Public Class fclsAddSamOrAAA
         For i As Integer = 0 To fclsMain.BattalionTable.Length - 1
             Dim Bat As Battalion = fclsMain.BattalionTable(i)
             If Bat.aobj.num_ = ObjId.num_ AndAlso Bat.aobj.creator_ = ObjId.creator_ Then
-                If fclsMain.UnitIsSamOrAaa(Bat.entityType - 100) = AdKind Then Return True
+                If fclsMain.UnitIsSamOrAaa(Bat.entityType - ENTITY_TYPE_OFFSET) = AdKind Then Return True
             End If
         Next
         Return False

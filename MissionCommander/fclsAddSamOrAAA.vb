@@ -350,7 +350,7 @@ Public Class fclsAddSamOrAAA
         'Loop objective table
         For index = 0 To fclsMain.ObjectiveTable.Length - 1
             'Get Class Id of this objective
-            ObjClassId = fclsMain.ObjectiveTable(index).entityType - 100
+            ObjClassId = fclsMain.ObjectiveTable(index).entityType - ENTITY_TYPE_OFFSET
             'Check the get obj class id
             If (ObjClassId >= 0) And (ObjClassId <= fclsMain.classTableEntries.Length) Then
                 'Get real class id of objective
@@ -538,7 +538,7 @@ Public Class fclsAddSamOrAAA
         'Loop objective table
         For index = 0 To fclsMain.ObjectiveTable.Length - 1
             'Get Class Id of this objective
-            ObjClassId = fclsMain.ObjectiveTable(index).entityType - 100
+            ObjClassId = fclsMain.ObjectiveTable(index).entityType - ENTITY_TYPE_OFFSET
             'Check the get obj class id
             If (ObjClassId >= 0) Or (ObjClassId < fclsMain.classTableEntries.Length) Then
                 'Get real class id of objective
@@ -704,7 +704,7 @@ Public Class fclsAddSamOrAAA
             'check the country
             If fclsMain.BattalionTable(i).owner = country Then
                 'get class id
-                classInfo = fclsMain.BattalionTable(i).entityType - 100
+                classInfo = fclsMain.BattalionTable(i).entityType - ENTITY_TYPE_OFFSET
 
                 'check for sam
                 If fclsMain.UnitIsSamOrAaa(classInfo) > 0 Then

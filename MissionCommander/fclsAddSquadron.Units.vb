@@ -58,7 +58,7 @@ Partial Public Class fclsAddSquadron
     Private Sub FillAirbase()
         cboAirbase.Items.Clear()
         For i As Integer = 0 To ObjectiveTable.Length - 1
-            Dim classNr As Integer = ObjectiveTable(i).entityType - 100
+            Dim classNr As Integer = ObjectiveTable(i).entityType - ENTITY_TYPE_OFFSET
             If classNr < 0 Or classNr >= classTableEntries.Length Then Continue For
             Dim ci() As Byte = classTableEntries(classNr).vuClassData.classInfo_
             If ci(0) <> 3 Or ci(1) <> 4 Then Continue For
@@ -87,11 +87,11 @@ Partial Public Class fclsAddSquadron
     ''' <summary>Taskforce whose first vehicle's HighAlt + 100 is this objective type, -1 if none.</summary>
     Private Function GetCarrierTf(ByVal ObjEntityType As Integer) As Integer
         For i As Integer = 0 To TaskForceTable.Length - 1
-            Dim DataNr As Integer = classTableEntries(TaskForceTable(i).entityType - 100).dataType
+            Dim DataNr As Integer = classTableEntries(TaskForceTable(i).entityType - ENTITY_TYPE_OFFSET).dataType
             Dim VehCt As Integer = UnitDataEntries(DataNr).VehicleType(0)
             If VehCt >= 0 And VehCt < classTableEntries.Length Then
                 Dim VehNr As Integer = classTableEntries(VehCt).dataType
-                If VehNr >= 0 And VehNr < VehicleDataEntries.Length AndAlso VehicleDataEntries(VehNr).HighAlt + 100 = ObjEntityType Then Return i
+                If VehNr >= 0 And VehNr < VehicleDataEntries.Length AndAlso VehicleDataEntries(VehNr).HighAlt + ENTITY_TYPE_OFFSET = ObjEntityType Then Return i
             End If
         Next
         Return -1

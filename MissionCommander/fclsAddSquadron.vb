@@ -758,7 +758,7 @@ Partial Public Class fclsAddSquadron
                             tmpST = classTableEntries(vehClassNr).dataType
                             If tmpST >= 0 And tmpST < VehicleDataEntries.Length Then
                                 Heli = VehicleDataEntries(tmpST).HighAlt
-                                If ObjectiveTable(objNr).entityType = Heli + 100 Then
+                                If ObjectiveTable(objNr).entityType = Heli + ENTITY_TYPE_OFFSET Then
                                     foundTfNr = i
                                     Exit For
                                 End If
@@ -783,7 +783,7 @@ Partial Public Class fclsAddSquadron
                         ' force's class dataType. If no task force matches, m_X/m_Y keep their
                         ' previous values.
                         For i = 0 To TaskForceTable.Length - 1
-                            If foundTfNr = classTableEntries(TaskForceTable(i).entityType - 100).dataType Then
+                            If foundTfNr = classTableEntries(TaskForceTable(i).entityType - ENTITY_TYPE_OFFSET).dataType Then
                                 m_X = TaskForceTable(i).x
                                 m_Y = TaskForceTable(i).y
                                 Exit For
@@ -908,7 +908,7 @@ Partial Public Class fclsAddSquadron
         Else
             ' This reads the objNr field left by the last SetAirbase, and fclsMain.ObjectiveTable
             ' rather than this form's ObjectiveTable.
-            UnitType = fclsMain.ObjectiveTable(objNr).entityType - 100
+            UnitType = fclsMain.ObjectiveTable(objNr).entityType - ENTITY_TYPE_OFFSET
             HeliNr = fclsMain.GetObjPtCount(UnitType, 14, 16)
             lblHeliPtVal.Text = CStr(HeliNr)
             If HeliNr <= 0 Then
@@ -927,7 +927,7 @@ Partial Public Class fclsAddSquadron
         Dim unitTypeNr As Integer
         UnitIsCarrier = False
         ' An entity type of 99 gives -1, which is treated as no class and returns False.
-        unitTypeNr = TaskForceTable(uNr).entityType - 100
+        unitTypeNr = TaskForceTable(uNr).entityType - ENTITY_TYPE_OFFSET
         If unitTypeNr <> -1 Then
             If classTableEntries(unitTypeNr).vuClassData.classInfo_(VU_STYPE) = 2 Then
                 UnitIsCarrier = True
@@ -1017,7 +1017,7 @@ Partial Public Class fclsAddSquadron
         'campaign objectives
         For i = 0 To ObjectiveTable.Length - 1
 
-            classNr = ObjectiveTable(i).entityType - 100
+            classNr = ObjectiveTable(i).entityType - ENTITY_TYPE_OFFSET
             Dim DomainNr As Byte = classTableEntries(classNr).vuClassData.classInfo_(VU_DOMAIN)
             Dim TypeNr As Integer = classTableEntries(classNr).vuClassData.classInfo_(VU_CLASS)
             Dim objClass As Integer = classTableEntries(classNr).vuClassData.classInfo_(VU_TYPE)
@@ -1043,14 +1043,14 @@ Partial Public Class fclsAddSquadron
                                     Dim DataNrInUnitTable As Integer = -1
                                     'go to each carrier
                                     For ii = 0 To TaskForceTable.Length - 1
-                                        DataNrInUnitTable = TaskForceTable(ii).entityType - 100
+                                        DataNrInUnitTable = TaskForceTable(ii).entityType - ENTITY_TYPE_OFFSET
                                         CarrierNrVEH = classTableEntries(DataNrInUnitTable).dataType
                                         vehC = UnitDataEntries(CarrierNrVEH).VehicleType(0)
                                         If vehC >= 0 And vehC < classTableEntries.Length Then
                                             tmpST = classTableEntries(vehC).dataType
                                             If tmpST >= 0 And tmpST < VehicleDataEntries.Length Then
                                                 h = VehicleDataEntries(tmpST).HighAlt
-                                                If ObjectiveTable(i).entityType = h + 100 Then
+                                                If ObjectiveTable(i).entityType = h + ENTITY_TYPE_OFFSET Then
                                                     If fclsMain.IsAllied(Country, TaskForceTable(ii).owner) Then
                                                         flag = True
                                                         carrierNr = ii
@@ -1064,7 +1064,7 @@ Partial Public Class fclsAddSquadron
                                 If flag = False OrElse carrierNr = -1 Then Continue For
                                 ' found a group owned by the same country (prob)
                                 OwnerNr = fclsMain.GetTeamNr(TaskForceTable(carrierNr).owner)
-                                DataNr = TaskForceTable(carrierNr).entityType - 100
+                                DataNr = TaskForceTable(carrierNr).entityType - ENTITY_TYPE_OFFSET
                                 ' Class index 0 and out-of-range indices fall back to icon 0.
                                 If DataNr > 0 And DataNr < classTableEntries.Length Then
                                     tmpST = classTableEntries(DataNr).dataType
@@ -1114,7 +1114,7 @@ Partial Public Class fclsAddSquadron
                         Dim FullName As String
                         IX1 = TaskForceTable(i).x
                         IY1 = TaskForceTable(i).y
-                        UnitType = TaskForceTable(i).entityType - 100
+                        UnitType = TaskForceTable(i).entityType - ENTITY_TYPE_OFFSET
                         If UnitType >= 0 Then
                             VehArmyNr = classTableEntries(UnitType).dataType
                             FullName = CStr(TaskForceTable(i).name_id) & L.GetNumExt(CInt(TaskForceTable(i).name_id)) & " " & L.FixName(CStr(UnitDataEntries(VehArmyNr).Name))
@@ -1123,7 +1123,7 @@ Partial Public Class fclsAddSquadron
                         End If
                         OwnerNr = fclsMain.GetTeamNr(TaskForceTable(i).owner)
                         If UnitIsCarrier(i) = False Then
-                            Dim objType As Integer = TaskForceTable(i).entityType - 100
+                            Dim objType As Integer = TaskForceTable(i).entityType - ENTITY_TYPE_OFFSET
                             If objType <> -1 Then
                                 Dim decktypeup As Integer = classTableEntries(objType).vuClassData.classInfo_(VU_STYPE) ' groundobjectiveentities classInfo_(VU_STYPE)
                             End If

@@ -13,7 +13,7 @@ Partial Public Class fclsAdvBatOptions
         txtBattalionId.Text = thisBattalion.id.num_ & "/" & thisBattalion.id.creator_
         txtCampId.Text = CStr(thisBattalion.campId)
         txtClassId.Text = CStr(thisBattalion.entityType)
-        Dim ClassNr As Integer = thisBattalion.entityType - 100
+        Dim ClassNr As Integer = thisBattalion.entityType - ENTITY_TYPE_OFFSET
         If ClassNr >= 0 And ClassNr < fclsMain.classTableEntries.Length Then
             txtDomain.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(VU_DOMAIN))
             txtClass.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(VU_CLASS))

@@ -13,7 +13,7 @@ Partial Public Class fclsAdvFltOptions
         txtFlightId.Text = m_thisFlight.id.num_ & "/" & m_thisFlight.id.creator_
         txtCampId.Text = CStr(m_thisFlight.campId)
         txtClassId.Text = CStr(m_thisFlight.entityType)
-        Dim ClassNr As Integer = m_thisFlight.entityType - 100
+        Dim ClassNr As Integer = m_thisFlight.entityType - ENTITY_TYPE_OFFSET
         If ClassNr >= 0 And ClassNr < fclsMain.classTableEntries.Length Then
             txtDomain.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(VU_DOMAIN))
             txtClass.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(VU_CLASS))

@@ -13,7 +13,7 @@ Partial Public Class fclsAdvTFOptions
         txtBattalionId.Text = thisTaskF.id.num_ & "/" & thisTaskF.id.creator_
         txtCampId.Text = CStr(thisTaskF.campId)
         txtClassId.Text = CStr(thisTaskF.entityType)
-        Dim ClassNr As Integer = thisTaskF.entityType - 100
+        Dim ClassNr As Integer = thisTaskF.entityType - ENTITY_TYPE_OFFSET
         If ClassNr >= 0 And ClassNr < fclsMain.classTableEntries.Length Then
             txtDomain.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(VU_DOMAIN))
             txtClass.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(VU_CLASS))

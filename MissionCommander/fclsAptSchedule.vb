@@ -131,10 +131,10 @@ Public Class fclsAptSchedule
                     'get unitnr -> entitynr in unittable
                     tmpUnit = fclsMain.GetUnitNrinUnitTable(fclsMain.FlightTable(i).waypoints(0).TargetID)
                     If tmpUnit <> -1 Then
-                        Dim objtable2 As Integer = fclsMain.GetUnitNr(fclsMain.UnitTable(tmpUnit).entityType - 100)
+                        Dim objtable2 As Integer = fclsMain.GetUnitNr(fclsMain.UnitTable(tmpUnit).entityType - ENTITY_TYPE_OFFSET)
                         'find unit in objectivetable with same entitytype in unitdata
                         For c = 0 To fclsMain.ObjectiveTable.Length - 1
-                            Dim queryObj As Integer = fclsMain.UnitDataEntries(objtable2).Fuel + 100
+                            Dim queryObj As Integer = fclsMain.UnitDataEntries(objtable2).Fuel + ENTITY_TYPE_OFFSET
                             If fclsMain.ObjectiveTable(c).entityType = queryObj Then
                                 tempID = fclsMain.ObjectiveTable(c).id
                                 objnr = fclsMain.GetObjNr(tempID)

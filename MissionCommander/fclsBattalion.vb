@@ -82,7 +82,7 @@ Partial Public Class fclsBattalion
 
     ''' <summary>Name and type labels of the (possibly changed) type.</summary>
     Private Sub ShowType()
-        Dim ClassNr As Integer = m_EntityType - 100
+        Dim ClassNr As Integer = m_EntityType - ENTITY_TYPE_OFFSET
         Dim TypeName As String = ""
         If ClassNr >= 0 And ClassNr < classTableEntries.Length Then
             Dim DataNr As Integer = classTableEntries(ClassNr).dataType
@@ -103,7 +103,7 @@ Partial Public Class fclsBattalion
         If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
             fclsMain.blnYearOn = frm.YearOn
             fclsMain.YearSelected = frm.YearSelected
-            m_EntityType = frm.CT + 100
+            m_EntityType = frm.CT + ENTITY_TYPE_OFFSET
             txtRoster.Text = CStr(fclsMain.MaxRoster(frm.CT))
             ShowType()
         End If

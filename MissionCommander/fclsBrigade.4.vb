@@ -208,7 +208,7 @@ Partial Public Class fclsBrigade
         cboType.Sorted = True
         ' entityType is offset by 100 from the class table index; the class's dataType then
         ' indexes UnitDataEntries.
-        myClassNr = thisBrigade.entityType - 100
+        myClassNr = thisBrigade.entityType - ENTITY_TYPE_OFFSET
         Dim dataType As Integer = fclsMain.classTableEntries(myClassNr).dataType
         ' Selection is by the fixed name, so entries with the same name select the first match.
         cboType.SelectedItem = L.FixName(New String(fclsMain.UnitDataEntries(dataType).Name))

@@ -12,7 +12,7 @@ Partial Public Class fclsBrigade
         If thisBrigade.owner < cboOwner.Items.Count Then cboOwner.SelectedIndex = thisBrigade.owner
         cboOrders.SelectedItem = L.OrdersString(thisBrigade.orders)
 
-        Dim ClassNr As Integer = thisBrigade.entityType - 100
+        Dim ClassNr As Integer = thisBrigade.entityType - ENTITY_TYPE_OFFSET
         Dim DataNr As Integer = fclsMain.GetUnitNr(ClassNr)
         txtClassId.Text = CStr(thisBrigade.entityType)
         If ClassNr >= 0 And ClassNr < fclsMain.classTableEntries.Length Then
@@ -157,7 +157,7 @@ Partial Public Class fclsBrigade
     ''' <summary>One battalion row: Nr, Name, CT, Vehicles, Id "num/creator", Division, Country, X, Y, Assigned Obj.</summary>
     Private Sub AddBatRow(ByVal dgv As DataGridView, ByVal BattNr As Integer, ByVal Tally As Integer)
         Dim Bat As Battalion = fclsMain.BattalionTable(BattNr)
-        Dim ClassNr As Integer = Bat.entityType - 100
+        Dim ClassNr As Integer = Bat.entityType - ENTITY_TYPE_OFFSET
         Dim DataNr As Integer = fclsMain.GetUnitNr(ClassNr)
         Dim Name As String = Bat.name_id & L.GetNumExt(CInt(Bat.name_id))
         If DataNr >= 0 And DataNr < fclsMain.UnitDataEntries.Length Then Name &= " " & L.FixName(New String(fclsMain.UnitDataEntries(DataNr).Name))

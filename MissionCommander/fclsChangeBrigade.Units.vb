@@ -38,7 +38,7 @@ Partial Public Class fclsChangeBrigade
     Private Sub FillObjective()
         cboBrigades.Items.Clear()
         For i As Integer = 0 To fclsMain.ObjectiveTable.Length - 1
-            Dim classNr As Integer = fclsMain.ObjectiveTable(i).entityType - 100
+            Dim classNr As Integer = fclsMain.ObjectiveTable(i).entityType - ENTITY_TYPE_OFFSET
             If classNr < 0 Or classNr >= fclsMain.classTableEntries.Length Then Continue For
             If cboType.SelectedIndex > 0 AndAlso fclsMain.classTableEntries(classNr).vuClassData.classInfo_(VU_TYPE) <> cboType.SelectedIndex Then Continue For
             If fclsMain.IsAllied(fclsMain.GetObjCurrentOwner(fclsMain.ObjectiveTable(i).id), m_OwnerNr) Then
@@ -50,7 +50,7 @@ Partial Public Class fclsChangeBrigade
 
     ''' <summary>"12th Name" of a unit from its name number and entity type.</summary>
     Private Function UnitName(ByVal NameId As Integer, ByVal EntityType As Integer) As String
-        Dim DataNr As Integer = fclsMain.GetUnitNr(EntityType - 100)
+        Dim DataNr As Integer = fclsMain.GetUnitNr(EntityType - ENTITY_TYPE_OFFSET)
         Dim TypeName As String = ""
         If DataNr >= 0 And DataNr < fclsMain.UnitDataEntries.Length Then TypeName = L.FixName(New String(fclsMain.UnitDataEntries(DataNr).Name))
         Return NameId & L.GetNumExt(NameId) & " " & TypeName

@@ -724,7 +724,7 @@ Public Class fclsChangeBrigade
         If UnitNr >= 0 And UnitNr < fclsMain.BattalionTable.Length Then
             ' The first element battalion's entityType is offset by 100 before the vehicle name
             ' lookup.
-            Vehicle__ = fclsMain.BattalionTable(UnitNr).entityType - 100
+            Vehicle__ = fclsMain.BattalionTable(UnitNr).entityType - ENTITY_TYPE_OFFSET
             tmpName = fclsMain.GetBatVehName(Vehicle__)
         End If
 

@@ -36,7 +36,7 @@ Partial Public Class fclsDivision
     ''' <summary>"12th Name (num/creator)" of a unit.</summary>
     Private Function UnitName(ByVal NameId As Integer, ByVal EntityType As Integer, ByVal id As VU_ID) As String
         Dim L As New CampLib
-        Dim DataNr As Integer = fclsMain.GetUnitNr(EntityType - 100)
+        Dim DataNr As Integer = fclsMain.GetUnitNr(EntityType - ENTITY_TYPE_OFFSET)
         Dim TypeName As String = ""
         If DataNr >= 0 And DataNr < fclsMain.UnitDataEntries.Length Then TypeName = " " & L.FixName(New String(fclsMain.UnitDataEntries(DataNr).Name))
         Return NameId & L.GetNumExt(NameId) & TypeName & " (" & id.num_ & "/" & id.creator_ & ")"

@@ -263,7 +263,7 @@ Public Class fclsDivision
         Dim X As Integer
         ' entityType is 100 above its index in classTableEntries. For example, an entityType of
         ' 150 reads entry 50.
-        X = fclsMain.BattalionTable(BatNr).entityType - 100
+        X = fclsMain.BattalionTable(BatNr).entityType - ENTITY_TYPE_OFFSET
         If X > 0 Or X < fclsMain.classTableEntries.Length Then
             BatSubType = fclsMain.classTableEntries(X).vuClassData.classInfo_(VU_STYPE)
         End If
@@ -281,7 +281,7 @@ Public Class fclsDivision
         Dim BatSubType As Integer = -1
         Dim X As Integer
 
-        X = fclsMain.BrigadeTable(BriNr).entityType - 100
+        X = fclsMain.BrigadeTable(BriNr).entityType - ENTITY_TYPE_OFFSET
 
         If X > 0 Or X < fclsMain.classTableEntries.Length Then
 

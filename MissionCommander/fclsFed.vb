@@ -132,9 +132,9 @@ Public Class fclsFed
         If EntityType = -1 Then
             ' classTableEntries is indexed by entity type minus 100. An EntityType of -1 means the
             ' objective's own type is used.
-            SelObj = fclsMain.classTableEntries(fclsMain.ObjectiveTable(i).entityType - 100).dataType
+            SelObj = fclsMain.classTableEntries(fclsMain.ObjectiveTable(i).entityType - ENTITY_TYPE_OFFSET).dataType
         Else
-            SelObj = fclsMain.classTableEntries(EntityType - 100).dataType
+            SelObj = fclsMain.classTableEntries(EntityType - ENTITY_TYPE_OFFSET).dataType
         End If
 
         ' Objective 0 keeps an empty name. A nameId of 0 means the objective takes its parent's

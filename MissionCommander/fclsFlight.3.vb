@@ -203,7 +203,7 @@ Partial Public Class fclsFlight
         Dim nSquadName As Integer
         ' Entity types are offset by 100 from their class table index, so entityType 105 reads
         ' entry 5.
-        Dim nEntity As Integer = m_thisFlight.entityType - 100
+        Dim nEntity As Integer = m_thisFlight.entityType - ENTITY_TYPE_OFFSET
         Dim nDataType As Integer = fclsMain.classTableEntries(nEntity).dataType
         Dim sCampId As String = CStr(m_thisFlight.campId) & L.GetNumExt(m_thisFlight.campId)
         sUnitName = L.FixName(New String(fclsMain.UnitDataEntries(nDataType).Name))

@@ -55,11 +55,11 @@ Partial Public Class fclsFlight
                         tgtname2 = ""
                     Else
                         ' Unit entity types are offset by 100 from their class table index.
-                        n = fclsMain.UnitTable(I).entityType - 100
+                        n = fclsMain.UnitTable(I).entityType - ENTITY_TYPE_OFFSET
                         dataType = fclsMain.classTableEntries(n).dataType
                         Dim domain As Byte = fclsMain.classTableEntries(n).vuClassData.classInfo_(VU_STYPE)
                         Dim cl As Integer = fclsMain.classTableEntries(n).vuClassData.classInfo_(VU_SPTYPE)
-                        Dim ciType As Integer = fclsMain.UnitDataEntries(dataType).Fuel + 100
+                        Dim ciType As Integer = fclsMain.UnitDataEntries(dataType).Fuel + ENTITY_TYPE_OFFSET
 
                         ' Air units show vehicle and unit name. Other units show number with
                         ' suffix, unit name and type.

@@ -57,7 +57,7 @@ Partial Public Class fclsFlight
     ''' </summary>
     Private Sub LoadData()
         Squad = fclsMain.GetSquadNr(m_thisFlight.squadron)
-        Dim DataNr As Integer = fclsMain.classTableEntries(m_thisFlight.entityType - 100).dataType
+        Dim DataNr As Integer = fclsMain.classTableEntries(m_thisFlight.entityType - ENTITY_TYPE_OFFSET).dataType
         AcIdx = fclsMain.classTableEntries(fclsMain.UnitDataEntries(DataNr).VehicleType(0)).dataType
         NrOfAc = GetNrOfAc()
         numAc.Value = Math.Max(1, NrOfAc)
@@ -576,7 +576,7 @@ Partial Public Class fclsFlight
 
     ''' <summary>Gives the flight another aircraft type of its kind (a flight class naming that vehicle).</summary>
     Private Sub btnChangeAircraft_Click(sender As Object, e As EventArgs) Handles btnChangeAircraft.Click
-        Dim Ct As Integer = m_thisFlight.entityType - 100
+        Dim Ct As Integer = m_thisFlight.entityType - ENTITY_TYPE_OFFSET
         Dim frm As New fclsChangeFlight With {.ChangeWhat = "Aircraft", .VehName = VehName, .CT = Ct, _
                                               .classTableEntries = fclsMain.classTableEntries, .UnitDataEntries = fclsMain.UnitDataEntries, _
                                               .YearOn = fclsMain.blnYearOn, .YearSelected = fclsMain.YearSelected}
@@ -588,7 +588,7 @@ Partial Public Class fclsFlight
                 Dim Other() As Byte = fclsMain.classTableEntries(i).vuClassData.classInfo_
                 If Other(0) = Info(0) And Other(1) = Info(1) And Other(2) = Info(2) AndAlso _
                    fclsMain.GetVehName(fclsMain.classTableEntries(i).dataType) = frm.VehName Then
-                    m_thisFlight.entityType = CUShort(i + 100)
+                    m_thisFlight.entityType = CUShort(i + ENTITY_TYPE_OFFSET)
                     LoadData()
                     FillFlight()
                     Exit For
@@ -600,7 +600,7 @@ Partial Public Class fclsFlight
 
     ''' <summary>Gives the flight to another squadron flying its aircraft.</summary>
     Private Sub btnAssignToOtherSq_Click(sender As Object, e As EventArgs) Handles btnAssignToOtherSq.Click
-        Dim DataNr As Integer = fclsMain.classTableEntries(m_thisFlight.entityType - 100).dataType
+        Dim DataNr As Integer = fclsMain.classTableEntries(m_thisFlight.entityType - ENTITY_TYPE_OFFSET).dataType
         Dim frm As New fclsSelectSq With {.FlightVeh = fclsMain.UnitDataEntries(DataNr).VehicleType(0)}
         If frm.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso frm.SquadNr <> -1 Then
             m_thisFlight.squadron = fclsMain.SquadronTable(frm.SquadNr).id

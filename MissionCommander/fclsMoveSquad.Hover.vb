@@ -17,7 +17,7 @@ Partial Public Class fclsMoveSquad
         If fclsMain.ObjectiveTable Is Nothing Then Exit Sub
         For i As Integer = 0 To fclsMain.ObjectiveTable.Length - 1
             If cntMoveSqMap.IntX >= fclsMain.ObjectiveTable(i).x - 1 And cntMoveSqMap.IntX <= fclsMain.ObjectiveTable(i).x + 1 AndAlso (cntMoveSqMap.IntY >= fclsMain.ObjectiveTable(i).y - 1 And cntMoveSqMap.IntY <= fclsMain.ObjectiveTable(i).y + 1) Then
-                lastData = fclsMain.ObjectiveTable(i).entityType - 100
+                lastData = fclsMain.ObjectiveTable(i).entityType - ENTITY_TYPE_OFFSET
                 If fclsMain.classTableEntries(lastData).vuClassData.classInfo_(VU_DOMAIN) = 3 AndAlso fclsMain.classTableEntries(lastData).vuClassData.classInfo_(VU_CLASS) = 4 Then
                     Me.Cursor = Cursors.Hand
                     HoverID = fclsMain.ObjectiveTable(i).id

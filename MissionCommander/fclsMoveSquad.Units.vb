@@ -12,7 +12,7 @@ Partial Public Class fclsMoveSquad
     Private Sub FillAirbase()
         cboAirbase.Items.Clear()
         For i As Integer = 0 To fclsMain.ObjectiveTable.Length - 1
-            Dim classNr As Integer = fclsMain.ObjectiveTable(i).entityType - 100
+            Dim classNr As Integer = fclsMain.ObjectiveTable(i).entityType - ENTITY_TYPE_OFFSET
             If classNr < 0 Or classNr >= fclsMain.classTableEntries.Length Then Continue For
             Dim ci() As Byte = fclsMain.classTableEntries(classNr).vuClassData.classInfo_
             If ci(VU_DOMAIN) <> 3 Or ci(VU_CLASS) <> 4 Then Continue For

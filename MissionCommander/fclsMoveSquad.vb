@@ -398,7 +398,7 @@ Public Class fclsMoveSquad
                 lastData = fclsMain.classTableEntries(objType).dataType
                 If lastData >= 0 And lastData < fclsMain.VehicleDataEntries.Length Then
                     highAlt = fclsMain.VehicleDataEntries(lastData).HighAlt
-                    If (fclsMain.ObjectiveTable(objNr).entityType = (highAlt + 100)) Then
+                    If (fclsMain.ObjectiveTable(objNr).entityType = (highAlt + ENTITY_TYPE_OFFSET)) Then
                         ST = i
                         Exit For
                     End If
@@ -414,7 +414,7 @@ Public Class fclsMoveSquad
             ' There is no Exit For, so the last task force whose class dataType equals ST sets
             ' m_X/m_Y.
             For j As Integer = 0 To ((fclsMain.TaskForceTable.Length) - 1)
-                If ST = fclsMain.classTableEntries(fclsMain.TaskForceTable(j).entityType - 100).dataType Then
+                If ST = fclsMain.classTableEntries(fclsMain.TaskForceTable(j).entityType - ENTITY_TYPE_OFFSET).dataType Then
                     m_X = fclsMain.TaskForceTable(j).X
                     m_Y = fclsMain.TaskForceTable(j).Y
                 End If
@@ -565,7 +565,7 @@ Public Class fclsMoveSquad
         'Dump ALL objective icons on the Map. Passed each systems own Country ID.
         For intMapObjId = 0 To fclsMain.ObjectiveTable.Length - 1
 
-            lastData = fclsMain.ObjectiveTable(intMapObjId).entityType - 100
+            lastData = fclsMain.ObjectiveTable(intMapObjId).entityType - ENTITY_TYPE_OFFSET
             Dim lastDomain As Byte = fclsMain.classTableEntries(lastData).vuClassData.classInfo_(VU_DOMAIN)
             Dim lastClass As Integer = fclsMain.classTableEntries(lastData).vuClassData.classInfo_(VU_CLASS)
             Dim lastType As Integer = fclsMain.classTableEntries(lastData).vuClassData.classInfo_(VU_TYPE)
@@ -597,7 +597,7 @@ Public Class fclsMoveSquad
                                 Dim lastTF1 As Integer = -1
 
                                 For f As Integer = 0 To (fclsMain.TaskForceTable.Length - 1)
-                                    lastTF1 = fclsMain.TaskForceTable(f).entityType - 100
+                                    lastTF1 = fclsMain.TaskForceTable(f).entityType - ENTITY_TYPE_OFFSET
                                     lastData1 = fclsMain.classTableEntries(lastTF1).dataType
                                     ObjType1 = fclsMain.UnitDataEntries(lastData1).VehicleType(0)
 
@@ -606,7 +606,7 @@ Public Class fclsMoveSquad
                                         ID = fclsMain.classTableEntries(ObjType1).dataType
                                         If ID >= 0 And ID < fclsMain.VehicleDataEntries.Length Then
                                             HighAlt = fclsMain.VehicleDataEntries(ID).HighAlt
-                                            If (fclsMain.ObjectiveTable(intMapObjId).entityType = (HighAlt + 100)) Then
+                                            If (fclsMain.ObjectiveTable(intMapObjId).entityType = (HighAlt + ENTITY_TYPE_OFFSET)) Then
                                                 If fclsMain.IsAllied(Country, fclsMain.TaskForceTable(f).owner) Then
                                                     'This TF is the ship
                                                     IsShip = True
@@ -623,7 +623,7 @@ Public Class fclsMoveSquad
                             If ShipTFIndex = -1 Then Continue For
 
                             current_owner = fclsMain.GetTeamNr(fclsMain.TaskForceTable(ShipTFIndex).owner)
-                            lastData = fclsMain.TaskForceTable(ShipTFIndex).entityType - 100
+                            lastData = fclsMain.TaskForceTable(ShipTFIndex).entityType - ENTITY_TYPE_OFFSET
                             ' Index 0 is excluded along with out-of-range values, and both fall
                             ' back to icon 0.
                             If lastData > 0 And lastData < fclsMain.classTableEntries.Length Then
@@ -765,7 +765,7 @@ Public Class fclsMoveSquad
                     lastData = fclsMain.classTableEntries(objType).dataType
                     If lastData >= 0 And lastData < fclsMain.VehicleDataEntries.Length Then
                         highAlt = fclsMain.VehicleDataEntries(lastData).HighAlt
-                        If (fclsMain.ObjectiveTable(hoverObjNr).entityType = (highAlt + 100)) Then
+                        If (fclsMain.ObjectiveTable(hoverObjNr).entityType = (highAlt + ENTITY_TYPE_OFFSET)) Then
                             ST = i
                             Exit For
                         End If
@@ -787,7 +787,7 @@ Public Class fclsMoveSquad
                 ObjName = Replace(ObjName, "Army Base", "")
 
             Else
-                Dim shipIdx As Integer = (fclsMain.ObjectiveTable(hoverObjNr).entityType) - 100
+                Dim shipIdx As Integer = (fclsMain.ObjectiveTable(hoverObjNr).entityType) - ENTITY_TYPE_OFFSET
                 ObjName = fclsMain.GetCarrierName(shipIdx)
             End If
 
@@ -974,7 +974,7 @@ Public Class fclsMoveSquad
             lblHeliWarning.Text = ""
             Exit Sub
         End If
-        Dim ObjectClass As Integer = (fclsMain.ObjectiveTable(objNr).entityType) - 100
+        Dim ObjectClass As Integer = (fclsMain.ObjectiveTable(objNr).entityType) - ENTITY_TYPE_OFFSET
 
         Dim TotalHeliSpots As Integer = fclsMain.GetObjPtCount(ObjectClass, 14, 16)
         lblHeliPtVal.Text = CStr(TotalHeliSpots)

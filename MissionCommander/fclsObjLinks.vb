@@ -144,7 +144,7 @@ Public Class fclsObjLinks
 
         ' entityType minus 100 is the index into classTableEntries, so entityType 105 reads entry
         ' 5.
-        Dim ObjClass As Integer = (CType(fclsMain.ObjectiveTable(ObjNr), CampaignBase).entityType - 100)
+        Dim ObjClass As Integer = (CType(fclsMain.ObjectiveTable(ObjNr), CampaignBase).entityType - ENTITY_TYPE_OFFSET)
         Dim OBJClassString As String
         OBJClassString = L.TypeToString(fclsMain.classTableEntries(ObjClass).vuClassData.classInfo_(VU_DOMAIN), _
                                              fclsMain.classTableEntries(ObjClass).vuClassData.classInfo_(VU_CLASS), _

@@ -164,7 +164,7 @@ Public Class fclsSelectBat
         Dim l_sUnit As String
         Dim l_sName As String
 
-        l_iUnitNr = fclsMain.BattalionTable(PrevBatNr).entityType - 100
+        l_iUnitNr = fclsMain.BattalionTable(PrevBatNr).entityType - ENTITY_TYPE_OFFSET
         ' entityType minus 100 is the class table index. An index of 0, below 0 or past the table
         ' end gives "Unknown" with an empty name part, so the label then reads " Unknown
         ' Battalion". UnitNr set here is overwritten once Load changes the combo selection.
@@ -250,7 +250,7 @@ Public Class fclsSelectBat
         Dim l_iBatTypeNr As Integer
         ' The old battalion's type is resolved in the prev* tables, whereas FillNewRoster reads
         ' the current tables.
-        l_iBatTypeNr = fclsMain.BattalionTable(PrevBatNr).entityType - 100
+        l_iBatTypeNr = fclsMain.BattalionTable(PrevBatNr).entityType - ENTITY_TYPE_OFFSET
         Dim l_iVehicleType As Integer
         l_iVehicleType = fclsMain.prevClassTableEntries(l_iBatTypeNr).dataType
         Me.Name = New String(fclsMain.prevUnitDataEntries(l_iVehicleType).Name)

@@ -125,7 +125,7 @@ Public Class fclsSelectObj
         If (PrevNr >= 0) And (PrevNr < fclsMain.prevObjectiveTable.Length) Then
 
             ' Class table index is the entity type minus 100, e.g. entityType 105 gives entry 5.
-            PrevEnt = CType(fclsMain.prevObjectiveTable(PrevNr), BMSUtils.CampaignBase).entityType - 100
+            PrevEnt = CType(fclsMain.prevObjectiveTable(PrevNr), BMSUtils.CampaignBase).entityType - ENTITY_TYPE_OFFSET
             PrevType = fclsMain.prevClassTableEntries(PrevEnt).vuClassData.classInfo_(VU_TYPE)
 
             Prev = L.TypeToString(CType(fclsMain.prevClassTableEntries(PrevEnt).vuClassData.classInfo_(VU_DOMAIN), Byte), CType(fclsMain.prevClassTableEntries(PrevEnt).vuClassData.classInfo_(VU_CLASS), Byte), CType(fclsMain.prevClassTableEntries(PrevEnt).vuClassData.classInfo_(VU_TYPE), Byte))

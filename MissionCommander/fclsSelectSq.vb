@@ -58,7 +58,7 @@ Public Class fclsSelectSq
         cboSq.Items.Clear()
         For I = 0 To fclsMain.SquadronTable.Length - 1
             ' Entity types are offset by 100 from class table indices, e.g. 150 maps to entry 50.
-            Ct = fclsMain.SquadronTable(I).entityType - 100
+            Ct = fclsMain.SquadronTable(I).entityType - ENTITY_TYPE_OFFSET
             Dt = fclsMain.classTableEntries(Ct).dataType
             Dim Veh = fclsMain.UnitDataEntries(Dt).VehicleType(0)
             FirstWord = fclsMain.GetUnitVehName(Dt)

@@ -295,7 +295,7 @@ Partial Public Class fclsSquadron
         ' The class table index is the squadron's entityType minus 100; entityType 1234 reads
         ' class table entry 1134. The same offset is not applied to the roster slot's vehicle type
         ' below.
-        Dim intSqdEntity As Integer = ThisSquadron.entityType - 100
+        Dim intSqdEntity As Integer = ThisSquadron.entityType - ENTITY_TYPE_OFFSET
         Dim intSqdClass As Integer = m_classTableEntries(intSqdEntity).dataType
         If dgvRoster.CurrentRow Is Nothing Then Exit Sub
         Dim intSlot As Integer = dgvRoster.CurrentRow.Index

@@ -367,7 +367,7 @@ Partial Public Class fclsSquadron
             Dim VehDataNr As Integer
 
             'Generating Nr into Unit Table to Pickup all other variables
-            CT = thisSquadron.entityType - 100
+            CT = thisSquadron.entityType - ENTITY_TYPE_OFFSET
             UnitNr = m_classTableEntries(CT).dataType
             Type = L.FixName(m_UnitDataEntries(UnitNr).Name)
 
@@ -410,7 +410,7 @@ Partial Public Class fclsSquadron
 
             ' A result of -1 is treated as 99 texture sets, which gives a selectable range of 0 to
             ' 98.
-            numSkinSets = fclsMain.GetNumTextSets(fclsMain.GetUnitNr(thisSquadron.entityType - 100), 0)
+            numSkinSets = fclsMain.GetNumTextSets(fclsMain.GetUnitNr(thisSquadron.entityType - ENTITY_TYPE_OFFSET), 0)
             If numSkinSets = -1 Then
                 numSkinSets = 99
             End If
@@ -419,7 +419,7 @@ Partial Public Class fclsSquadron
             'Squadron Name
             Dim nameNr As Integer
             nameNr = thisSquadron.name_id
-            Unit = fclsMain.GetUnitNr(thisSquadron.entityType - 100)
+            Unit = fclsMain.GetUnitNr(thisSquadron.entityType - ENTITY_TYPE_OFFSET)
             Type = L.FixName(m_UnitDataEntries(Unit).Name)
             txtUnitName.Text = CInt(thisSquadron.name_id)
             ' Maximum is set before Value so the value is checked against this unit's range. A
@@ -567,7 +567,7 @@ Partial Public Class fclsSquadron
         Dim RoleScore As Integer
         Dim MaxUnitScore As Integer
         Dim CampaignScore As Integer
-        Dim unitNr As Integer = thisSquadron.entityType - 100
+        Dim unitNr As Integer = thisSquadron.entityType - ENTITY_TYPE_OFFSET
         Dim UnitDataNr As Integer
         If unitNr > 0 And unitNr < m_classTableEntries.Length Then
             UnitDataNr = m_classTableEntries(unitNr).dataType

@@ -45,7 +45,7 @@ Partial Public Class fclsSquadron
         bitArray2 = New BitArray(32)
 
         ' Entity types are offset by 100 from their index in the class table.
-        indexVT = thisSquadron.entityType - 100
+        indexVT = thisSquadron.entityType - ENTITY_TYPE_OFFSET
         Value = m_classTableEntries(indexVT).dataType
         Me.Name = New String(m_UnitDataEntries(Value).Name)
 
@@ -796,7 +796,7 @@ Partial Public Class fclsSquadron
         Dim EntCounter As Integer
         Dim VehType As Integer
 
-        EntType = thisSquadron.entityType - 100
+        EntType = thisSquadron.entityType - ENTITY_TYPE_OFFSET
 
         ' Index 0 is skipped, and only vehicle slot 0 decides. The classInfo_(VU_TYPE) of that vehicle's
         ' class entry must equal 5.
@@ -828,7 +828,7 @@ Partial Public Class fclsSquadron
             objCounter = fclsMain.GetUnitNrinUnitTable(thisSquadron.airbase_id)
             If objCounter <> -1 Then
                 ' Get the Task Force unit
-                unitEntNum = fclsMain.UnitTable(objCounter).entityType - 100
+                unitEntNum = fclsMain.UnitTable(objCounter).entityType - ENTITY_TYPE_OFFSET
                 If unitEntNum > 0 Then
                     Type = m_classTableEntries(unitEntNum).vuClassData.classInfo_(VU_TYPE)
                     If Type = 1 Then ' Naval Vehicles

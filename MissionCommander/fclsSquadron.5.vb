@@ -16,7 +16,7 @@ Partial Public Class fclsSquadron
 
             ' The count is taken for the objective at objNr, not from AirbaseID, so objNr must
             ' already point at this airbase.
-            Dim flag As Integer = fclsMain.ObjectiveTable(objNr).entityType - 100
+            Dim flag As Integer = fclsMain.ObjectiveTable(objNr).entityType - ENTITY_TYPE_OFFSET
             Dim cntHeli As Integer = fclsMain.GetObjPtCount(flag, 14, 16)
             ' Thresholds: 0 spots gives red, 1 to 3 gives orange, and 4 or more shows no warning.
             If cntHeli <= 0 Then
@@ -57,7 +57,7 @@ Partial Public Class fclsSquadron
         dlgChangeAC.UnitDataEntries = Me.m_UnitDataEntries
         dlgChangeAC.YearOn = fclsMain.blnYearOn
         dlgChangeAC.YearSelected = fclsMain.YearSelected
-        dlgChangeAC.CT = thisSquadron.entityType - 100
+        dlgChangeAC.CT = thisSquadron.entityType - ENTITY_TYPE_OFFSET
         dlgChangeAC.VehName = vehName
 
         If dlgChangeAC.ShowDialog() = Windows.Forms.DialogResult.OK Then
@@ -91,7 +91,7 @@ Partial Public Class fclsSquadron
                             ' A squadron's class table index is entityType minus 100, and this
                             ' offset is used wherever the squadron maps to a table entry. CUShort
                             ' throws if the index plus 100 exceeds 65535.
-                            thisSquadron.entityType = CUShort(m_UnitDataEntries(Temp).Index + 100)
+                            thisSquadron.entityType = CUShort(m_UnitDataEntries(Temp).Index + ENTITY_TYPE_OFFSET)
                             thisSquadron.roster = fclsMain.MaxRoster(m_UnitDataEntries(Temp).Index)
                             ' UnitNr must be set before FillData and ResupplyStores, since they
                             ' read m_UnitDataEntries(UnitNr).
@@ -105,10 +105,10 @@ Partial Public Class fclsSquadron
                                 If fclsMain.UnitIsActive(thisSquadron.unit_flags) Then
                                     fclsMain.AddSquadToInfoTable(thisSquadron.id, thisSquadron.airbase_id)
                                     SqNr = fclsMain.GetSquadNrinInfoTable(thisSquadron.id)
-                                    fclsMain.CampaignTable(0).SquadInfo(SqNr).descriptionIndex = CShort(thisSquadron.entityType - 100)
+                                    fclsMain.CampaignTable(0).SquadInfo(SqNr).descriptionIndex = CShort(thisSquadron.entityType - ENTITY_TYPE_OFFSET)
                                 End If
                             Else
-                                fclsMain.CampaignTable(0).SquadInfo(SqNr).descriptionIndex = CShort(thisSquadron.entityType - 100)
+                                fclsMain.CampaignTable(0).SquadInfo(SqNr).descriptionIndex = CShort(thisSquadron.entityType - ENTITY_TYPE_OFFSET)
                             End If
                             Exit For
                         End If
@@ -288,7 +288,7 @@ Partial Public Class fclsSquadron
                 '2 = "**"
                 '3 = "***" bound to Campaign Squadron ID
                 Dim ClsType As Integer = 0
-                SkinSet = tempSkinSet.GetSkin(thisSquadron.name_id, thisSquadron.entityType - 100, thisSquadron.id, thisSquadron.owner, numSkinSets, ClsType)
+                SkinSet = tempSkinSet.GetSkin(thisSquadron.name_id, thisSquadron.entityType - ENTITY_TYPE_OFFSET, thisSquadron.id, thisSquadron.owner, numSkinSets, ClsType)
                 ' A ClsType outside 0 to 3 leaves the label unchanged, but texSet is still written
                 ' below.
                 If ClsType = 0 Then

@@ -747,7 +747,7 @@ Public Class fclsStation
         If ObjectiveNr <> -1 Then
             ' entityType is offset by 100 into the class table. The bounds check skips index 0 and
             ' anything past the end of the table.
-            etype = m_ObjectiveTable(ObjectiveNr).entityType - 100
+            etype = m_ObjectiveTable(ObjectiveNr).entityType - ENTITY_TYPE_OFFSET
             If etype > 0 And etype < m_classTableEntries.Length Then
                 classnr = m_classTableEntries(etype).vuClassData.classInfo_(objclass)
                 If classnr = 1 Or classnr = 2 Then 'runway / runway with ILS

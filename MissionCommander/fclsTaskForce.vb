@@ -130,7 +130,7 @@ Public Class fclsTaskForce
 
         ' Entity types are stored offset by 100 from the class table index. ChangeTaskForceType
         ' adds the 100 back. For example, entityType 150 gives class table entry 50.
-        DataIndex = ThisTaskforce.entityType - 100
+        DataIndex = ThisTaskforce.entityType - ENTITY_TYPE_OFFSET
         UnitNameID = classTableEntries(DataIndex).dataType
 
         UnitName = ThisTaskforce.name_id & L.GetNumExt(ThisTaskforce.name_id) & " " & L.FixName(UnitDataEntries(UnitNameID).Name)
@@ -230,7 +230,7 @@ Public Class fclsTaskForce
         Dim VisID As Integer
         Dim VisName As String
 
-        UnitType = ThisTaskforce.entityType - 100
+        UnitType = ThisTaskforce.entityType - ENTITY_TYPE_OFFSET
         VehicleSlot = classTableEntries(UnitType).dataType
         ' Requires a current row in the roster grid. The row index selects one of the unit's 16
         ' vehicle slots.
@@ -605,7 +605,7 @@ Public Class fclsTaskForce
         CurrentRosterValue = {NewRoster}
         Bit = New BitArray(CurrentRosterValue)
 
-        DataIndex = ThisTaskforce.entityType - 100
+        DataIndex = ThisTaskforce.entityType - ENTITY_TYPE_OFFSET
         ' UnitNr is kept for the tooltip handler and reflects the type shown.
         UnitNr = classTableEntries(DataIndex).dataType
         Me.Name = UnitDataEntries(UnitNr).Name
@@ -909,7 +909,7 @@ Public Class fclsTaskForce
             Dim ct = frmChange.CT
             ' The class table index from the dialog is stored with the +100 offset. The roster is
             ' reset to the new type's maximum.
-            ThisTaskforce.entityType = ct + 100
+            ThisTaskforce.entityType = ct + ENTITY_TYPE_OFFSET
             ThisTaskforce.roster = fclsMain.MaxRoster(ct)
             LoadData()
         End If
@@ -1047,7 +1047,7 @@ Public Class fclsTaskForce
 
         Dim X As Integer = ThisTaskforce.x
         Dim Y As Integer = ThisTaskforce.y
-        DataIndex = classTableEntries(ThisTaskforce.entityType - 100).vuClassData.classInfo_(VU_STYPE)
+        DataIndex = classTableEntries(ThisTaskforce.entityType - ENTITY_TYPE_OFFSET).vuClassData.classInfo_(VU_STYPE)
         Main = ThisTaskforce.owner
 
         VehicleSlot = fclsMain.GetUnitNrinUnitTable(ThisTaskforce.id)
@@ -1121,12 +1121,12 @@ Public Class fclsTaskForce
 
         Dim X As Integer = ThisTaskforce.x
         Dim Y As Integer = ThisTaskforce.y
-        DataIndex = classTableEntries(ThisTaskforce.entityType - 100).vuClassData.classInfo_(VU_STYPE)
+        DataIndex = classTableEntries(ThisTaskforce.entityType - ENTITY_TYPE_OFFSET).vuClassData.classInfo_(VU_STYPE)
         Main = ThisTaskforce.owner
 
         VehicleSlot = fclsMain.GetUnitNrinUnitTable(ThisTaskforce.id)
         If VehicleSlot <> -1 Then
-            VehDataIndex = classTableEntries(fclsMain.UnitTable(VehicleSlot).entityType - 100).dataType
+            VehDataIndex = classTableEntries(fclsMain.UnitTable(VehicleSlot).entityType - ENTITY_TYPE_OFFSET).dataType
             Dim UnitName As String = fclsMain.UnitTable(VehicleSlot).name_id & L.GetNumExt(fclsMain.UnitTable(VehicleSlot).name_id) & " " & L.FixName(UnitDataEntries(VehDataIndex).Name)
 
             If fclsMain.MapZoom < 1 Then
@@ -1501,7 +1501,7 @@ Public Class fclsTaskForce
             editingtheater = fclsMain.DefObjDir
         End If
 
-        Dim EntNr As Integer = ThisTaskforce.entityType - 100
+        Dim EntNr As Integer = ThisTaskforce.entityType - ENTITY_TYPE_OFFSET
         Dim UnitNr As Integer = classTableEntries(EntNr).dataType
         ' Requires a current row in the roster grid. The row index is the vehicle slot.
         Dim VehicleNr As Integer = dgvRoster.CurrentRow.Index

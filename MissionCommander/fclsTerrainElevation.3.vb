@@ -781,7 +781,7 @@ Partial Public Class fclsTerrainElevation
             If GetFlatByCampId(m_ObjectiveTable(idx).campId) = -1 Then
                 ' entityType minus 100 is used as the class table index, e.g. entityType 150 ->
                 ' 50. Index 0 and out-of-range values are skipped.
-                AddIdx = m_ObjectiveTable(idx).entityType - 100
+                AddIdx = m_ObjectiveTable(idx).entityType - ENTITY_TYPE_OFFSET
                 If AddIdx > 0 And AddIdx < Me.m_ClassTableEntries.Length Then
                     ' Only objectives whose class has classInfo_(VU_TYPE) of 1, 2, 3 or 31 are listed.
                     If Me.m_ClassTableEntries(AddIdx).vuClassData.classInfo_(VU_TYPE) = 1 Or _

@@ -62,7 +62,7 @@ Partial Public Class fclsTerrainElevation
         TerrainGraphic.Clear(Color.Transparent)
 
         'Set FeatureData
-        FeatureCount = m_ClassTableEntries(m_ObjectiveTable(m_ObjNr).entityType - 100).dataType
+        FeatureCount = m_ClassTableEntries(m_ObjectiveTable(m_ObjNr).entityType - ENTITY_TYPE_OFFSET).dataType
         Dim ObjPosX As Single = CSng(m_ObjectiveTable(m_ObjNr).simPostion.x)
         Dim ObjPosY As Single = CSng(m_ObjectiveTable(m_ObjNr).simPostion.y)
 
@@ -283,7 +283,7 @@ Partial Public Class fclsTerrainElevation
         TerrainGraphic.Clear(Color.Transparent)
 
         'Set FeatureData
-        FeatureCount = m_ClassTableEntries(m_ObjectiveTable(m_ObjNr).entityType - 100).dataType
+        FeatureCount = m_ClassTableEntries(m_ObjectiveTable(m_ObjNr).entityType - ENTITY_TYPE_OFFSET).dataType
 
         If My.Forms.fclsMain.g_bEnableNewTerrain Then ' New Tile Handling / Viewer
             ' Get new tile coordinates

@@ -83,7 +83,7 @@ Partial Public Class fclsWaypoints
         lblBuildingVal.Text = ""
         TgtObjNr = fclsMain.GetObjNr(Wpt.TargetID)
         If TgtObjNr = -1 Or fclsMain.FeatureEntryDataTable Is Nothing Then Exit Sub
-        Dim DataNr As Integer = fclsMain.classTableEntries(fclsMain.ObjectiveTable(TgtObjNr).entityType - 100).dataType
+        Dim DataNr As Integer = fclsMain.classTableEntries(fclsMain.ObjectiveTable(TgtObjNr).entityType - ENTITY_TYPE_OFFSET).dataType
         Dim St() As Byte = fclsMain.ObjectiveTable(TgtObjNr).fStatus
         For c As Integer = 0 To fclsMain.ObjectDataEntries(DataNr).Features - 1
             Dim f As Integer = fclsMain.ObjectDataEntries(DataNr).FirstFeature + c

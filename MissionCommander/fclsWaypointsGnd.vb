@@ -151,7 +151,7 @@ Public Class fclsWaypointsGnd
     Private Sub FillBuilding(ByVal ObjNr As Integer)
         Dim BldngNr As Integer
         dgvTarget.Rows.Clear()
-        BldngNr = fclsMain.ObjectiveTable(ObjNr).entityType - 100
+        BldngNr = fclsMain.ObjectiveTable(ObjNr).entityType - ENTITY_TYPE_OFFSET
         Call fclsMain.GetFedNr(BldngNr)
     End Sub
 

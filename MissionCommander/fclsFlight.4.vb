@@ -58,8 +58,6 @@ Partial Public Class fclsFlight
                         n = fclsMain.UnitTable(I).entityType - ENTITY_TYPE_OFFSET
                         dataType = fclsMain.classTableEntries(n).dataType
                         Dim domain As Byte = fclsMain.classTableEntries(n).vuClassData.classInfo_(VU_STYPE)
-                        Dim cl As Integer = fclsMain.classTableEntries(n).vuClassData.classInfo_(VU_SPTYPE)
-                        Dim ciType As Integer = fclsMain.UnitDataEntries(dataType).Fuel + ENTITY_TYPE_OFFSET
 
                         ' Air units show vehicle and unit name. Other units show number with
                         ' suffix, unit name and type.

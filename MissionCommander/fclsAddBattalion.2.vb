@@ -629,7 +629,7 @@ Partial Public Class fclsAddBattalion
         UnitSubFilter = SubTypeToInteger(3, 6, 3, UnitFilter)
 
         cboType.Items.Clear()
-        '=== Fill cboType with all Unit defined in strtttt file
+        '=== Fill cboType with all Unit defined in Falcon4.ucd file
         For i = 0 To m_UnitDataEntries.Length - 1
             vteNr = m_UnitDataEntries(i).Index 'VTE Nr of unit
 

@@ -230,14 +230,14 @@ Public Class cntImageControl
             Case Windows.Forms.MouseButtons.Right
                 ' A right press clears the previous box before a new drag records its start.
                 If fclsMain.BoxstartX <> 0 And fclsMain.BoxStartY <> 0 Then
-                    Dim temp1 As Integer = System.Math.Abs(fclsMain.BoxEndX - fclsMain.BoxstartX)
-                    Dim temp2 As Integer = System.Math.Abs(fclsMain.BoxEndY - fclsMain.BoxStartY)
+                    Dim BoxWidth As Integer = System.Math.Abs(fclsMain.BoxEndX - fclsMain.BoxstartX)
+                    Dim BoxHeight As Integer = System.Math.Abs(fclsMain.BoxEndY - fclsMain.BoxStartY)
                     fclsMain.BoxstartX = 0
                     fclsMain.BoxStartY = 0
                     fclsMain.BoxEndX = 0
                     fclsMain.BoxEndY = 0
                     fclsMain.TempMap = Nothing
-                    If temp1 > 2 Or temp2 > 2 Then fclsMain.DrawSelectBox()
+                    If BoxWidth > 2 Or BoxHeight > 2 Then fclsMain.DrawSelectBox()
                 End If
         End Select
     End Sub

@@ -382,7 +382,6 @@ Partial Public Class fclsAddBattalion
         Dim subObjectiveType As Integer
         Dim supportURCount As Integer
         Dim dBDT As Integer
-        Dim lw As Integer
 
         Dim owner As Integer
         Dim sname As String
@@ -400,7 +399,6 @@ Partial Public Class fclsAddBattalion
             subObjectiveType = m_classTableEntries(ownerCl).vuClassData.classInfo_(VU_CLASS)
             supportURCount = m_classTableEntries(ownerCl).vuClassData.classInfo_(VU_TYPE)
             dBDT = m_classTableEntries(ownerCl).vuClassData.classInfo_(VU_STYPE)
-            lw = m_classTableEntries(ownerCl).vuClassData.classInfo_(VU_SPTYPE)
             owner = fclsMain.GetObjCurrentOwner(m_ObjectiveTable(i).ID)
             If fclsMain.MinorPart >= 35 And fclsMain.Build >= 20434 And fclsMain.intFileVer >= 103 Then
                 X = CInt(m_ObjectiveTable(i).simPostion.x / L.FEET_PER_KM - 0.5) * 2

@@ -436,7 +436,7 @@ Partial Public Class fclsAddBattalion
                 lblSamCapable.Text = "Obj is SAM capable: Yes"
 
 
-            Dim objtype As Integer = CType(m_ObjectiveTable(objNr), CampaignBase).entityType - 100
+            Dim objtype As Integer = CType(m_ObjectiveTable(objNr), CampaignBase).entityType - ENTITY_TYPE_OFFSET
 
             SamRadPt = fclsMain.GetObjPtCount(objtype, 4, 7)
             lblSamRadPtVal.Text = SamRadPt
@@ -629,13 +629,13 @@ Partial Public Class fclsAddBattalion
         UnitSubFilter = SubTypeToInteger(3, 6, 3, UnitFilter)
 
         cboType.Items.Clear()
-        '=== Fill cboType with all Unit defined in strtttt file
+        '=== Fill cboType with all Unit defined in Falcon4.ucd file
         For i = 0 To m_UnitDataEntries.Length - 1
             vteNr = m_UnitDataEntries(i).Index 'VTE Nr of unit
 
             If vteNr >= 0 And vteNr < m_classTableEntries.Length Then 'If vehicle is y.y.3.6
-                If (m_classTableEntries(vteNr).vuClassData.classInfo_(0) = 3) AndAlso  'VU_DOMAIN = 3
-                   (m_classTableEntries(vteNr).vuClassData.classInfo_(2) = 1) Then  'VU_CLASS = 1
+                If (m_classTableEntries(vteNr).vuClassData.classInfo_(VU_DOMAIN) = 3) AndAlso
+                   (m_classTableEntries(vteNr).vuClassData.classInfo_(VU_TYPE) = 1) Then
                     If UnitSubFilter = -1 Then
                         '===== Test for YearSelect
                         If chbYearFilter.Checked Then
@@ -653,7 +653,7 @@ Partial Public Class fclsAddBattalion
                             If Not DoNotAdd(vehname) Then cboType.Items.Add(vehname & " " & batname & " (CT:" & vteNr & ")")
                         End If
                     Else
-                        UnitCAT = m_classTableEntries(vteNr).vuClassData.classInfo_(3) 'VU_TYPE = (nr)
+                        UnitCAT = m_classTableEntries(vteNr).vuClassData.classInfo_(VU_STYPE)
                         If UnitSubFilter = UnitCAT Then
                             '===== Test for YearSelect
                             If chbYearFilter.Checked Then

@@ -13,12 +13,12 @@ Partial Public Class fclsAdvBatOptions
         txtBattalionId.Text = thisBattalion.id.num_ & "/" & thisBattalion.id.creator_
         txtCampId.Text = CStr(thisBattalion.campId)
         txtClassId.Text = CStr(thisBattalion.entityType)
-        Dim ClassNr As Integer = thisBattalion.entityType - 100
+        Dim ClassNr As Integer = thisBattalion.entityType - ENTITY_TYPE_OFFSET
         If ClassNr >= 0 And ClassNr < fclsMain.classTableEntries.Length Then
-            txtDomain.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(0))
-            txtClass.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(1))
-            txtType.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(2))
-            txtSubType.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(3))
+            txtDomain.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(VU_DOMAIN))
+            txtClass.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(VU_CLASS))
+            txtType.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(VU_TYPE))
+            txtSubType.Text = CStr(fclsMain.classTableEntries(ClassNr).vuClassData.classInfo_(VU_STYPE))
         End If
         txtDestX.Text = CStr(thisBattalion.dest_x)
         txtDestY.Text = CStr(thisBattalion.dest_y)

@@ -254,7 +254,7 @@ Public Class fclsDivision
 
 
     ''' <summary>
-    ''' Returns classInfo_(3) of the battalion's class entry as the subtype that GetIcon uses, or -1
+    ''' Returns classInfo_(VU_STYPE) of the battalion's class entry as the subtype that GetIcon uses, or -1
     ''' when the index test fails.
     ''' </summary>
     Private Function GetBatSubType(ByVal BatNr As Integer) As Integer
@@ -263,9 +263,9 @@ Public Class fclsDivision
         Dim X As Integer
         ' entityType is 100 above its index in classTableEntries. For example, an entityType of
         ' 150 reads entry 50.
-        X = fclsMain.BattalionTable(BatNr).entityType - 100
+        X = fclsMain.BattalionTable(BatNr).entityType - ENTITY_TYPE_OFFSET
         If X > 0 Or X < fclsMain.classTableEntries.Length Then
-            BatSubType = fclsMain.classTableEntries(X).vuClassData.classInfo_(3)
+            BatSubType = fclsMain.classTableEntries(X).vuClassData.classInfo_(VU_STYPE)
         End If
 
         Return BatSubType
@@ -281,11 +281,11 @@ Public Class fclsDivision
         Dim BatSubType As Integer = -1
         Dim X As Integer
 
-        X = fclsMain.BrigadeTable(BriNr).entityType - 100
+        X = fclsMain.BrigadeTable(BriNr).entityType - ENTITY_TYPE_OFFSET
 
         If X > 0 Or X < fclsMain.classTableEntries.Length Then
 
-            BatSubType = fclsMain.classTableEntries(X).vuClassData.classInfo_(3)
+            BatSubType = fclsMain.classTableEntries(X).vuClassData.classInfo_(VU_STYPE)
 
         End If
 

@@ -132,9 +132,9 @@ Public Class fclsFed
         If EntityType = -1 Then
             ' classTableEntries is indexed by entity type minus 100. An EntityType of -1 means the
             ' objective's own type is used.
-            SelObj = fclsMain.classTableEntries(fclsMain.ObjectiveTable(i).entityType - 100).dataType
+            SelObj = fclsMain.classTableEntries(fclsMain.ObjectiveTable(i).entityType - ENTITY_TYPE_OFFSET).dataType
         Else
-            SelObj = fclsMain.classTableEntries(EntityType - 100).dataType
+            SelObj = fclsMain.classTableEntries(EntityType - ENTITY_TYPE_OFFSET).dataType
         End If
 
         ' Objective 0 keeps an empty name. A nameId of 0 means the objective takes its parent's
@@ -1081,7 +1081,7 @@ Public Class fclsFed
                 If vis >= 0 And vis <= fclsMain.classTableEntries.Length Then
                     SearchClass = fclsMain.classTableEntries(vis).dataType
                     SearchType = L.FixName(New String(fclsMain.FeatureDataEntries(SearchClass).Name))
-                    facing = fclsMain.classTableEntries(vis).vuClassData.classInfo_(2)
+                    facing = fclsMain.classTableEntries(vis).vuClassData.classInfo_(VU_TYPE)
 
                     Dim VisType As Integer = fclsMain.classTableEntries(vis).visType(0)
 
@@ -1710,9 +1710,9 @@ Public Class fclsFed
             'STATIC CAMPAIGN DATA
             Dim ClassTable As Integer = fclsMain.FeatureEntryDataTable(i).Index
 
-            Dim DomainString As String = L.DomainToString(fclsMain.classTableEntries(ClassTable).vuClassData.classInfo_(0)) & " (" & fclsMain.classTableEntries(ClassTable).vuClassData.classInfo_(0) & ")"
-            Dim ClassString As String = L.ClassToString(fclsMain.classTableEntries(ClassTable).vuClassData.classInfo_(1)) & " (" & fclsMain.classTableEntries(ClassTable).vuClassData.classInfo_(1) & ")"
-            Dim TypeString As String = L.TypeToString(fclsMain.classTableEntries(ClassTable).vuClassData.classInfo_(0), fclsMain.classTableEntries(ClassTable).vuClassData.classInfo_(1), fclsMain.classTableEntries(ClassTable).vuClassData.classInfo_(2))
+            Dim DomainString As String = L.DomainToString(fclsMain.classTableEntries(ClassTable).vuClassData.classInfo_(VU_DOMAIN)) & " (" & fclsMain.classTableEntries(ClassTable).vuClassData.classInfo_(VU_DOMAIN) & ")"
+            Dim ClassString As String = L.ClassToString(fclsMain.classTableEntries(ClassTable).vuClassData.classInfo_(VU_CLASS)) & " (" & fclsMain.classTableEntries(ClassTable).vuClassData.classInfo_(VU_CLASS) & ")"
+            Dim TypeString As String = L.TypeToString(fclsMain.classTableEntries(ClassTable).vuClassData.classInfo_(VU_DOMAIN), fclsMain.classTableEntries(ClassTable).vuClassData.classInfo_(VU_CLASS), fclsMain.classTableEntries(ClassTable).vuClassData.classInfo_(VU_TYPE))
 
             North = ""
             East = ""

@@ -164,7 +164,7 @@ Public Class fclsSelectBat
         Dim l_sUnit As String
         Dim l_sName As String
 
-        l_iUnitNr = fclsMain.BattalionTable(PrevBatNr).entityType - 100
+        l_iUnitNr = fclsMain.BattalionTable(PrevBatNr).entityType - ENTITY_TYPE_OFFSET
         ' entityType minus 100 is the class table index. An index of 0, below 0 or past the table
         ' end gives "Unknown" with an empty name part, so the label then reads " Unknown
         ' Battalion". UnitNr set here is overwritten once Load changes the combo selection.
@@ -216,9 +216,9 @@ Public Class fclsSelectBat
             If l_iTypeNr >= 0 And l_iTypeNr < fclsMain.classTableEntries.Length Then
                 ' Only class table entries whose first three classInfo_ values are 3, 6 and 1 are
                 ' offered; each UnitDataEntries item is checked through its Index.
-                If fclsMain.classTableEntries(l_iTypeNr).vuClassData.classInfo_(0) = 3 Then
-                    If fclsMain.classTableEntries(l_iTypeNr).vuClassData.classInfo_(1) = 6 Then
-                        If fclsMain.classTableEntries(l_iTypeNr).vuClassData.classInfo_(2) = 1 Then
+                If fclsMain.classTableEntries(l_iTypeNr).vuClassData.classInfo_(VU_DOMAIN) = 3 Then
+                    If fclsMain.classTableEntries(l_iTypeNr).vuClassData.classInfo_(VU_CLASS) = 6 Then
+                        If fclsMain.classTableEntries(l_iTypeNr).vuClassData.classInfo_(VU_TYPE) = 1 Then
                             l_sVehicleName = fclsMain.GetBatVehName(l_iTypeNr)
                             ' The item text has the form "vehicle - unit (index)", where index is
                             ' the position in UnitDataEntries. cboBat_SelectedIndexChanged and
@@ -250,7 +250,7 @@ Public Class fclsSelectBat
         Dim l_iBatTypeNr As Integer
         ' The old battalion's type is resolved in the prev* tables, whereas FillNewRoster reads
         ' the current tables.
-        l_iBatTypeNr = fclsMain.BattalionTable(PrevBatNr).entityType - 100
+        l_iBatTypeNr = fclsMain.BattalionTable(PrevBatNr).entityType - ENTITY_TYPE_OFFSET
         Dim l_iVehicleType As Integer
         l_iVehicleType = fclsMain.prevClassTableEntries(l_iBatTypeNr).dataType
         Me.Name = New String(fclsMain.prevUnitDataEntries(l_iVehicleType).Name)

@@ -125,10 +125,10 @@ Public Class fclsSelectObj
         If (PrevNr >= 0) And (PrevNr < fclsMain.prevObjectiveTable.Length) Then
 
             ' Class table index is the entity type minus 100, e.g. entityType 105 gives entry 5.
-            PrevEnt = CType(fclsMain.prevObjectiveTable(PrevNr), BMSUtils.CampaignBase).entityType - 100
-            PrevType = fclsMain.prevClassTableEntries(PrevEnt).vuClassData.classInfo_(2)
+            PrevEnt = CType(fclsMain.prevObjectiveTable(PrevNr), BMSUtils.CampaignBase).entityType - ENTITY_TYPE_OFFSET
+            PrevType = fclsMain.prevClassTableEntries(PrevEnt).vuClassData.classInfo_(VU_TYPE)
 
-            Prev = L.TypeToString(CType(fclsMain.prevClassTableEntries(PrevEnt).vuClassData.classInfo_(0), Byte), CType(fclsMain.prevClassTableEntries(PrevEnt).vuClassData.classInfo_(1), Byte), CType(fclsMain.prevClassTableEntries(PrevEnt).vuClassData.classInfo_(2), Byte))
+            Prev = L.TypeToString(CType(fclsMain.prevClassTableEntries(PrevEnt).vuClassData.classInfo_(VU_DOMAIN), Byte), CType(fclsMain.prevClassTableEntries(PrevEnt).vuClassData.classInfo_(VU_CLASS), Byte), CType(fclsMain.prevClassTableEntries(PrevEnt).vuClassData.classInfo_(VU_TYPE), Byte))
             PrevDataEnt = fclsMain.prevClassTableEntries(PrevEnt).dataType
             ObjName = ""
             If PrevDataEnt < fclsMain.prevObjectDataEntries.Length Then

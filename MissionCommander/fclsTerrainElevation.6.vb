@@ -62,7 +62,7 @@ Partial Public Class fclsTerrainElevation
         TerrainGraphic.Clear(Color.Transparent)
 
         'Set FeatureData
-        FeatureCount = m_ClassTableEntries(m_ObjectiveTable(m_ObjNr).entityType - 100).dataType
+        FeatureCount = m_ClassTableEntries(m_ObjectiveTable(m_ObjNr).entityType - ENTITY_TYPE_OFFSET).dataType
         Dim ObjPosX As Single = CSng(m_ObjectiveTable(m_ObjNr).simPostion.x)
         Dim ObjPosY As Single = CSng(m_ObjectiveTable(m_ObjNr).simPostion.y)
 
@@ -78,7 +78,7 @@ Partial Public Class fclsTerrainElevation
             ' Feature class indexes outside the class table are skipped without a mark.
             If FeatureIdx >= 0 And FeatureIdx < m_ClassTableEntries.Length Then
                 FeatureClass = m_ClassTableEntries(FeatureIdx).dataType
-                TileFeatureType = m_ClassTableEntries(FeatureIdx).vuClassData.classInfo_(2)
+                TileFeatureType = m_ClassTableEntries(FeatureIdx).vuClassData.classInfo_(VU_TYPE)
                 TileFeatureVisType = m_ClassTableEntries(FeatureIdx).visType(0)
 
                 If Not blnAllFeatures Then
@@ -283,7 +283,7 @@ Partial Public Class fclsTerrainElevation
         TerrainGraphic.Clear(Color.Transparent)
 
         'Set FeatureData
-        FeatureCount = m_ClassTableEntries(m_ObjectiveTable(m_ObjNr).entityType - 100).dataType
+        FeatureCount = m_ClassTableEntries(m_ObjectiveTable(m_ObjNr).entityType - ENTITY_TYPE_OFFSET).dataType
 
         If My.Forms.fclsMain.g_bEnableNewTerrain Then ' New Tile Handling / Viewer
             ' Get new tile coordinates
@@ -321,7 +321,7 @@ Partial Public Class fclsTerrainElevation
 
             If FeatureIdx >= 0 And FeatureIdx < m_ClassTableEntries.Length Then
                 FeatureClass = m_ClassTableEntries(FeatureIdx).dataType
-                TileFeatureType = m_ClassTableEntries(FeatureIdx).vuClassData.classInfo_(2)
+                TileFeatureType = m_ClassTableEntries(FeatureIdx).vuClassData.classInfo_(VU_TYPE)
                 TileFeatureVisType = m_ClassTableEntries(FeatureIdx).visType(0)
 
                 If Not blnAllFeatures Then

@@ -82,6 +82,8 @@ Public Class clsLoadNewTile
         Dim TileX As Integer
         Dim TileY As Integer
 
+        ' A theater 2048 km wide is split into 32 tiles, any other width into 16. For example,
+        ' 1024 km / 16 gives 64 km tiles.
         Dim NumTilesWide As Integer = If(fclsMain.CampaignTable(0).TheaterSizeX = 2048, 32, 16)
         Dim TileFeetWide As Single
 
@@ -123,10 +125,6 @@ Public Class clsLoadNewTile
 
         GetNewTileXY(CtrX, CtrY, TileX, TileY)
 
-        ' A theater 2048 km wide is split into 32 tiles, any other width into 16. For example,
-        ' 1024 km / 16 gives 64 km tiles.
-        NumTilesWide = 16
-        If fclsMain.CampaignTable(0).TheaterSizeX = 2048 Then NumTilesWide = 32
         TileFeetWide = CSng(fclsMain.CampaignTable(0).TheaterSizeX / NumTilesWide) * L.FEET_PER_KM
         LeftX = TileX * TileFeetWide
         RightX = LeftX + TileFeetWide
@@ -528,8 +526,6 @@ Public Class clsLoadNewTile
 
         If leftEdge = False And topEdge = False Then
 
-            NumTilesWide = 16
-            If fclsMain.CampaignTable(0).TheaterSizeX = 2048 Then NumTilesWide = 32
             ' Same number as GetNewSatTile. It names both the cached JPEG and the source DDS.
             TargetName = TileY * NumTilesWide + TileX
             TargetNameHiRes = fclsMain.ProgramPath & "\TexturesNew\" & fclsMain.CampaignTable(0).TheaterName & "\" & TargetName & ".jpg"

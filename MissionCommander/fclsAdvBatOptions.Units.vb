@@ -43,7 +43,7 @@ Partial Public Class fclsAdvBatOptions
 
     ''' <summary>Writes the flags, owner, destination and tactic back to thisBattalion.</summary>
     Private Sub Apply()
-        If IsNumeric(txtBaseFlagVal.Text) AndAlso Math.Round(CDbl(txtBaseFlagVal.Text)) >= Short.MinValue AndAlso Math.Round(CDbl(txtBaseFlagVal.Text)) <= Short.MaxValue Then thisBattalion.baseFlags = CShort(txtBaseFlagVal.Text)
+        If fclsMain.IsShortText(txtBaseFlagVal.Text) Then thisBattalion.baseFlags = CShort(txtBaseFlagVal.Text)
         If IsNumeric(txtUnitFlags.Text) Then thisBattalion.unit_flags = CInt(txtUnitFlags.Text)
         If cboOwner.SelectedIndex <> -1 Then thisBattalion.owner = CByte(cboOwner.SelectedIndex)
         If IsNumeric(txtDestX.Text) Then thisBattalion.dest_x = CShort(txtDestX.Text)

@@ -262,7 +262,7 @@ Partial Public Class fclsAdvPackOptions
     Private Sub Apply()
         ' Fields whose text is not numeric keep their current package value. The point coordinates
         ' below are the exception: they are reset to 0.
-        If IsNumeric(txtBaseFlagVal.Text) AndAlso Math.Round(CDbl(txtBaseFlagVal.Text)) >= Short.MinValue AndAlso Math.Round(CDbl(txtBaseFlagVal.Text)) <= Short.MaxValue Then thisPackage.baseFlags = CShort(txtBaseFlagVal.Text)
+        If fclsMain.IsShortText(txtBaseFlagVal.Text) Then thisPackage.baseFlags = CShort(txtBaseFlagVal.Text)
 
         ' txtUnitFlags is disabled and only SetUnitFlags writes it. If no unit flag box was
         ' clicked, unit_flags keeps whatever value the text box already held.

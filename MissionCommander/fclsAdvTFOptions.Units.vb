@@ -36,7 +36,7 @@ Partial Public Class fclsAdvTFOptions
 
     ''' <summary>Writes the flags, owner and tactic back to thisTaskF.</summary>
     Private Sub Apply()
-        If IsNumeric(txtBaseFlagVal.Text) AndAlso Math.Round(CDbl(txtBaseFlagVal.Text)) >= Short.MinValue AndAlso Math.Round(CDbl(txtBaseFlagVal.Text)) <= Short.MaxValue Then thisTaskF.baseFlags = CShort(txtBaseFlagVal.Text)
+        If fclsMain.IsShortText(txtBaseFlagVal.Text) Then thisTaskF.baseFlags = CShort(txtBaseFlagVal.Text)
         If IsNumeric(txtUnitFlags.Text) Then thisTaskF.unit_flags = CInt(txtUnitFlags.Text)
         If cboOwner.SelectedIndex <> -1 Then thisTaskF.owner = CByte(cboOwner.SelectedIndex)
         thisTaskF.tactic = CByte(numTactic.Value)

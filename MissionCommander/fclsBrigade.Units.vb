@@ -182,7 +182,7 @@ Partial Public Class fclsBrigade
         If IsNumeric(txtDestY.Text) Then thisBrigade.dest_y = CShort(txtDestY.Text)
         If IsNumeric(txtRoster.Text) Then thisBrigade.roster = CInt(txtRoster.Text)
         If IsNumeric(txtUnitFlags.Text) Then thisBrigade.unit_flags = CInt(txtUnitFlags.Text)
-        If IsNumeric(txtBaseFlagVal.Text) AndAlso Math.Round(CDbl(txtBaseFlagVal.Text)) >= Short.MinValue AndAlso Math.Round(CDbl(txtBaseFlagVal.Text)) <= Short.MaxValue Then thisBrigade.baseFlags = CShort(txtBaseFlagVal.Text)
+        If fclsMain.IsShortText(txtBaseFlagVal.Text) Then thisBrigade.baseFlags = CShort(txtBaseFlagVal.Text)
         thisBrigade.tactic = CByte(numTactic.Value)
         thisBrigade.division = CShort(numDivision.Value)
 

@@ -455,5 +455,13 @@ Partial Public Class fclsMain
     End Sub
 #End Region
 
+    ''' <summary>
+    ''' True when the text is a number that CShort takes: within -32768..32767 once rounded. The unit
+    ''' option dialogs keep a field's old value otherwise.
+    ''' </summary>
+    Friend Shared Function IsShortText(ByVal strText As String) As Boolean
+        Return IsNumeric(strText) AndAlso Math.Round(CDbl(strText)) >= Short.MinValue AndAlso Math.Round(CDbl(strText)) <= Short.MaxValue
+    End Function
+
 End Class
 End Namespace

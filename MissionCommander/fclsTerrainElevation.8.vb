@@ -685,6 +685,14 @@ Partial Public Class fclsTerrainElevation
     End Function
 
     ''' <summary>
+    ''' True while one of the numeric boxes has focus; ProcessKeyPreview leaves their keys alone.
+    ''' </summary>
+    Private Function NumBoxFocused() As Boolean
+        Return numX.Focused = True Or numY.Focused = True Or numElevation.Focused = True Or numTreeDrawValue.Focused = True Or numWaterDrawValue.Focused = True _
+            Or numGlobalAlphaRed.Focused = True Or numHiResTile.Focused = True Or numCampId.Focused = True
+    End Function
+
+    ''' <summary>
     ''' Returning the default False lets every key go on to the focused control as usual. Numeric
     ''' boxes and the named text boxes keep their keys, and the brush is not reset while they have
     ''' focus.
@@ -700,8 +708,7 @@ Partial Public Class fclsTerrainElevation
             ' Releasing any key clears Ctrl. SetBrush then replaces a Shift or Alt brush with the
             ' radio selection.
             blnCtlPushed = False
-            If numX.Focused = True Or numY.Focused = True Or numElevation.Focused = True Or numTreeDrawValue.Focused = True Or numWaterDrawValue.Focused = True _
-            Or numGlobalAlphaRed.Focused = True Or numHiResTile.Focused = True Or numCampId.Focused = True Then
+            If NumBoxFocused() Then
             Else
                 If Me.ActiveControl.Name IsNot "txtCampID" And Me.ActiveControl.Name IsNot "txtName" And Me.ActiveControl.Name IsNot "txtElevation" Then
                     SetBrush(True)
@@ -711,8 +718,7 @@ Partial Public Class fclsTerrainElevation
         ElseIf m.Msg() = WM_SYSKEYUP Then
             blnFive = False
 
-            If numX.Focused = True Or numY.Focused = True Or numElevation.Focused = True Or numTreeDrawValue.Focused = True Or numWaterDrawValue.Focused = True _
-                Or numGlobalAlphaRed.Focused = True Or numHiResTile.Focused = True Or numCampId.Focused = True Then
+            If NumBoxFocused() Then
             Else
                 If Me.ActiveControl.Name IsNot "txtCampID" And Me.ActiveControl.Name IsNot "txtName" And Me.ActiveControl.Name IsNot "txtElevation" Then
                     SetBrush(True)
@@ -723,8 +729,7 @@ Partial Public Class fclsTerrainElevation
 
             ' A key press outside the numeric boxes drops the size flags. Ctrl marks blnCtlPushed, and Shift gives a
             ' temporary 3 brush until key up.
-            If Not (numX.Focused = True Or numY.Focused = True Or numElevation.Focused = True Or numTreeDrawValue.Focused = True Or numWaterDrawValue.Focused = True _
-                Or numGlobalAlphaRed.Focused = True Or numHiResTile.Focused = True Or numCampId.Focused = True) Then
+            If Not NumBoxFocused() Then
                 blnNine = False
                 blnSeven = False
                 blnFive = False
@@ -773,8 +778,7 @@ Partial Public Class fclsTerrainElevation
 
             ' All other messages handle digit brush choice and move numX/numY by one, staying
             ' within Minimum and Maximum. W raises Y and S lowers it.
-            If numX.Focused = True Or numY.Focused = True Or numElevation.Focused = True Or numTreeDrawValue.Focused = True Or numWaterDrawValue.Focused = True _
-                Or numGlobalAlphaRed.Focused = True Or numHiResTile.Focused = True Or numCampId.Focused = True Then
+            If NumBoxFocused() Then
             Else
                 If Me.ActiveControl.Name IsNot "txtCampID" And Me.ActiveControl.Name IsNot "txtName" And Me.ActiveControl.Name IsNot "txtElevation" Then
                     If m.WParam = CType(Keys.D1, System.IntPtr) Then

@@ -525,16 +525,7 @@ Public Class fclsLoadout
         Dim LT As Integer   'Loadout
         Dim i As Integer
 
-        ' Find AC
-        If blnLead = True Then
-            Ac = 0
-        ElseIf blnWing = True Then
-            Ac = 1
-        ElseIf blnElmLead = True Then
-            Ac = 2
-        ElseIf blnElmWing = True Then
-            Ac = 3
-        End If
+        Ac = SelectedAc()
 
         ' Copy the loadouts to all aircraft
         For i = 0 To m_NrOfAc - 1
@@ -1011,16 +1002,7 @@ Public Class fclsLoadout
 
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         dgvLoadOut.Rows.Clear()
-        ' Find AC
-        If blnLead = True Then
-            AC = 0
-        ElseIf blnWing = True Then
-            AC = 1
-        ElseIf blnElmLead = True Then
-            AC = 2
-        ElseIf blnElmWing = True Then
-            AC = 3
-        End If
+        AC = SelectedAc()
         Dim bfound As Boolean
         ' Scan all Stores
         For I = 0 To StoresList.Length - 1
@@ -1489,16 +1471,7 @@ Public Class fclsLoadout
         Dim Count As Integer      ' Anzahl Spalten
         Dim CurrentStoreIndex As Integer
 
-        ' Find AC
-        If blnLead = True Then
-            Ac = 0
-        ElseIf blnWing = True Then
-            Ac = 1
-        ElseIf blnElmLead = True Then
-            Ac = 2
-        ElseIf blnElmWing = True Then
-            Ac = 3
-        End If
+        Ac = SelectedAc()
 
         WpnName = dgvLoadOut.Item(0, RowIndex).Value
         WpnID = CInt(dgvLoadOut.Item(Me.dgvLoadOut.Columns.Count - 2, RowIndex).Value)
@@ -1648,20 +1621,28 @@ Public Class fclsLoadout
         dgvLoadOut.Visible = True
     End Sub
 
+    ''' <summary>
+    ''' The seat whose loadout is shown and edited: the first selected of Lead (0), Wing (1), Elm
+    ''' Lead (2) and Elm Wing (3), or 0 when none is selected.
+    ''' </summary>
+    Private Function SelectedAc() As Integer
+        If blnLead = True Then
+            Return 0
+        ElseIf blnWing = True Then
+            Return 1
+        ElseIf blnElmLead = True Then
+            Return 2
+        ElseIf blnElmWing = True Then
+            Return 3
+        End If
+        Return 0
+    End Function
+
     Private Sub SetSeat(ByVal fromClick As Boolean)
         Dim Acnr As Integer
         Dim Loadoutempty As Boolean
 
-        ' Find AC
-        If blnLead = True Then
-            Acnr = 0
-        ElseIf blnWing = True Then
-            Acnr = 1
-        ElseIf blnElmLead = True Then
-            Acnr = 2
-        ElseIf blnElmWing = True Then
-            Acnr = 3
-        End If
+        Acnr = SelectedAc()
         Try
             ' A failed name lookup leaves the title blank.
             lblAC.Text = L.FixName(New String(m_VehicleDataEntries(m_AcNr).Name))
@@ -1797,17 +1778,7 @@ Public Class fclsLoadout
         EmptyWeight = CInt(Me.m_VehicleDataEntries(m_AcNr).EmptyWt)
         MaxWeight = CInt(Me.m_VehicleDataEntries(m_AcNr).MaxWt)
         IntFuel = CInt(Me.m_VehicleDataEntries(m_AcNr).FuelWt)
-        Dim Ac As Integer
-        If blnLead = True Then
-            Ac = 0
-        ElseIf blnWing = True Then
-            Ac = 1
-        ElseIf blnElmLead = True Then
-            Ac = 2
-        ElseIf blnElmWing = True Then
-            Ac = 3
-        End If
-        Array.Copy(Aircraft(Ac).LoadoutTable, LoadoutTable, LoadoutTable.Length)
+        Array.Copy(Aircraft(SelectedAc()).LoadoutTable, LoadoutTable, LoadoutTable.Length)
         LoadWeight = 0
         LoadDrag = 0
         ' start at 1, index 0 has ACRP in it

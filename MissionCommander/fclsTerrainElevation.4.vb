@@ -248,9 +248,10 @@ Partial Public Class fclsTerrainElevation
         End If
     End Sub
 
-    Private Sub rbnTerrainMode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbnTerrainMode.Click
-        ' Pending edits from the previous mode are written out before the draw mode changes.
-        ' Calling SetDrawMode first would apply the new mode to cells still held by the old one.
+    ''' <summary>
+    ''' Writes out the pending tree, water map, coastline and global alpha edits.
+    ''' </summary>
+    Private Sub ProcessPendingCells()
         If SaveForest = True Then
             ProcessTreesCells()
         End If
@@ -263,6 +264,12 @@ Partial Public Class fclsTerrainElevation
         If SaveGlobalAlphaRed = True Then
             ProcessGlobalAlphaRed()
         End If
+    End Sub
+
+    Private Sub rbnTerrainMode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbnTerrainMode.Click
+        ' Pending edits from the previous mode are written out before the draw mode changes.
+        ' Calling SetDrawMode first would apply the new mode to cells still held by the old one.
+        ProcessPendingCells()
 
         SetDrawMode()
         ' Every mode switch turns water replace off and leaves tile marking only to global alpha
@@ -275,18 +282,7 @@ Partial Public Class fclsTerrainElevation
     End Sub
 
     Private Sub rbnWaterMode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbnWaterMode.Click
-        If SaveForest = True Then
-            ProcessTreesCells()
-        End If
-        If SaveWaterMap = True Then
-            ProcessWaterMapCells()
-        End If
-        If SaveCoastline = True Then
-            ProcessCoastCells()
-        End If
-        If SaveGlobalAlphaRed = True Then
-            ProcessGlobalAlphaRed()
-        End If
+        ProcessPendingCells()
 
         SetDrawMode()
         chbShowWater.Checked = True
@@ -299,18 +295,7 @@ Partial Public Class fclsTerrainElevation
     End Sub
 
     Private Sub rbnWaterRawMode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbnWaterRawMode.Click
-        If SaveForest = True Then
-            ProcessTreesCells()
-        End If
-        If SaveWaterMap = True Then
-            ProcessWaterMapCells()
-        End If
-        If SaveCoastline = True Then
-            ProcessCoastCells()
-        End If
-        If SaveGlobalAlphaRed = True Then
-            ProcessGlobalAlphaRed()
-        End If
+        ProcessPendingCells()
 
         SetDrawMode()
         chbShowRawWater.Checked = True
@@ -323,18 +308,7 @@ Partial Public Class fclsTerrainElevation
     End Sub
 
     Private Sub rbnCoastlineMode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbnCoastlineMode.Click
-        If SaveForest = True Then
-            ProcessTreesCells()
-        End If
-        If SaveWaterMap = True Then
-            ProcessWaterMapCells()
-        End If
-        If SaveCoastline = True Then
-            ProcessCoastCells()
-        End If
-        If SaveGlobalAlphaRed = True Then
-            ProcessGlobalAlphaRed()
-        End If
+        ProcessPendingCells()
 
         SetDrawMode()
         chbShowCoastline.Checked = True
@@ -347,18 +321,7 @@ Partial Public Class fclsTerrainElevation
     End Sub
 
     Private Sub rbnTreeMode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbnTreeMode.Click
-        If SaveForest = True Then
-            ProcessTreesCells()
-        End If
-        If SaveWaterMap = True Then
-            ProcessWaterMapCells()
-        End If
-        If SaveCoastline = True Then
-            ProcessCoastCells()
-        End If
-        If SaveGlobalAlphaRed = True Then
-            ProcessGlobalAlphaRed()
-        End If
+        ProcessPendingCells()
 
         SetDrawMode()
         chbShowForest.Checked = True
@@ -376,21 +339,7 @@ Partial Public Class fclsTerrainElevation
         ' The wait cursor covers the flush of pending edits as well as the redraw.
         Me.Cursor = Cursors.WaitCursor
 
-        If SaveForest = True Then
-            ProcessTreesCells()
-        End If
-
-        If SaveWaterMap = True Then
-            ProcessWaterMapCells()
-        End If
-
-        If SaveCoastline = True Then
-            ProcessCoastCells()
-        End If
-
-        If SaveGlobalAlphaRed = True Then
-            ProcessGlobalAlphaRed()
-        End If
+        ProcessPendingCells()
 
         ' Both parts must hold independently. For example, minor part 38 with build 24000 fails
         ' and takes the older path.
@@ -879,19 +828,8 @@ Partial Public Class fclsTerrainElevation
 
         ' Tree mode is forced while flat areas are hidden, and terrain mode is locked out.
         ' Changing Checked in code skips the mode Click handlers, so their flush of pending edits
-        ' is repeated here. SetDrawMode is called directly instead.
-        If SaveForest = True Then
-            ProcessTreesCells()
-        End If
-        If SaveWaterMap = True Then
-            ProcessWaterMapCells()
-        End If
-        If SaveCoastline = True Then
-            ProcessCoastCells()
-        End If
-        If SaveGlobalAlphaRed = True Then
-            ProcessGlobalAlphaRed()
-        End If
+        ' runs here. SetDrawMode is called directly instead.
+        ProcessPendingCells()
 
         If chbHideFlatArea.Checked = True Then
             rbnTreeMode.Checked = True

@@ -103,9 +103,9 @@ Public Class fclsAddSamOrAAA
     Private Sub cboObjectives_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cboObjectives.SelectedIndexChanged
         btnPlace.Text = "Place Battalion on all " & cboObjectives.Text
         If fclsMain.blnAdvancedDbUsers Then
-            ' The checkbox is only offered to advanced DB users, and only while the objective text
-            ' is exactly "SAM Site".
-            If cboObjectives.SelectedItem = "SAM Site" Then
+            ' The checkbox is only offered to advanced DB users in SAM mode, and only while the
+            ' objective text is exactly "SAM Site".
+            If m_SetSam AndAlso cboObjectives.SelectedItem = "SAM Site" Then
                 chbUseSubType.Visible = True
             Else
                 chbUseSubType.Visible = False
@@ -161,9 +161,9 @@ Public Class fclsAddSamOrAAA
         ' Aktuellen Wert auslesen ================================================= 
         ' Funktion zum erzeugen der AAA's aufrufen ================================ 
         If fclsMain.blnAdvancedDbUsers Then
-            ' Advanced DB users get PlaceSamsAuto for every "SAM Site" placement. The choice
-            ' depends only on the user level and the objective text.
-            If cboObjectives.SelectedItem = "SAM Site" Then
+            ' Advanced DB users get PlaceSamsAuto for "SAM Site" placements in SAM mode while
+            ' "Use SAM Objective SubType" is checked.
+            If m_SetSam AndAlso chbUseSubType.Checked AndAlso cboObjectives.SelectedItem = "SAM Site" Then
                 PlaceSamsAuto()
             Else
                 PlaceBattalions()

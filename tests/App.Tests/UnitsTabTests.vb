@@ -491,6 +491,28 @@ Public Class UnitsTabTests
     End Sub
 
     ''' <summary>
+    ''' Add SAMs as an advanced DB user on Blue's city, its class made a SAM Site, with "Use SAM
+    ''' Objective SubType" unchecked: Place puts the chosen SAM battalion there, as for other users.
+    ''' </summary>
+    <Fact>
+    Public Sub AddSam_UncheckedSubTypePlacesTheChosenTypeOnSamSites()
+        WithInstall(Sub(dir) OnInstallMain(dir, Sub(main)
+                                                    main.blnAdvancedDbUsers = True
+                                                    main.classTableEntries(12).vuClassData.classInfo_(VU_TYPE) = 31
+                                                    Using frm As New fclsAddSamOrAAA With {.SetSam = True}
+                                                        frm.Show()
+                                                        Ctl(Of ComboBox)(frm, "cboObjectives").SelectedItem = "SAM Site"
+                                                        Ctl(Of ComboBox)(frm, "cboType1").SelectedIndex = 1
+                                                        Ctl(Of NumericUpDown)(frm, "numNameStart1").Value = 1000
+                                                        Ctl(Of NumericUpDown)(frm, "numNameEnd1").Value = 1001
+                                                        CloseMessages(Sub() Ctl(Of Button)(frm, "btnPlace").PerformClick())
+                                                        Dim bat As BMSUtils.Battalion = main.BattalionTable(main.BattalionTable.Length - 1)
+                                                        Assert.Equal({120, 1, 1000, 6}, {CInt(bat.entityType), CInt(bat.owner), CInt(bat.name_id), CInt(bat.aobj.num_)})
+                                                    End Using
+                                                End Sub))
+    End Sub
+
+    ''' <summary>
     ''' All Units on the stand-in mission, as the filter button fills it: the squadrons' patches,
     ''' airbases and fuel, the F-16C flight's callsign, its squadron's airbase and its takeoff, the
     ''' task force's supply and no image cell left Nothing; the flight's UHF once the FLT Radio tab

@@ -498,7 +498,8 @@ Partial Public Class fclsMain
         End If
 
         ' Launcher.exe is preferred, then F4-BMS.exe. If neither exists, strFalconLoc falls back
-        ' to the registry value, blnFalconFound is False and the key is cleared.
+        ' to the registry value (the folder itself, which strFalconDir then keeps), blnFalconFound is
+        ' False and the key is cleared.
         Dim strExe As String
         strExe = strFalconDir & "\Launcher.exe"
         If System.IO.File.Exists(strExe) Then
@@ -517,7 +518,7 @@ Partial Public Class fclsMain
         End If
 
         If strFalconLoc <> "" Then
-            strFalconDir = System.IO.Path.GetDirectoryName(strFalconLoc)
+            strFalconDir = If(blnFalconFound, System.IO.Path.GetDirectoryName(strFalconLoc), strFalconLoc)
         End If
 
         SetDefaultDir()

@@ -49,6 +49,22 @@ Public Class StartupTests
     End Sub
 
     <Fact>
+    Public Sub FalconLoc_WithNoLauncherKeepsTheRegisteredFolder()
+        File.Delete(Path.Combine(m_Root, "Launcher.exe"))
+        FakeInstall.Program.WriteRegistry(m_Root, "9.45")
+        Try
+            Using frm As fclsMain = NewMain()
+                frm.FoundKeyName = "9.45"
+                ' The dialog asking for the launcher is cancelled; the registry folder stays.
+                CloseMessages(Sub() Run(frm, "FalconLoc"))
+                Assert.Equal(m_Dir, frm.strFalconDir)
+            End Using
+        Finally
+            Microsoft.Win32.Registry.LocalMachine.DeleteSubKeyTree("SOFTWARE\Benchmark Sims\Falcon BMS 9.45")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ReadSetup_GivesBackWhatSaveSetupWrote()
         Using frm1 As fclsMain = NewMain(), frm2 As New fclsMain
             frm1.SetupFileName = m_Dir & "\Setup.ini"

@@ -161,9 +161,9 @@ Partial Public Class fclsMain
                         If cy < 0 Or cy >= CampaignTable(0).TheaterSizeY - 4 Then GoTo nextY
                         'CampMap index MUST ne calculated according to Degrees
                         'SortOffSet  1 mile Top Left Corner Coord
-                        SortOffset = cx / MAP_RATIO
+                        SortOffset = cx \ MAP_RATIO
                         'SortShift 12 miles Top Left Corner Coord
-                        SortShift = cy / MAP_RATIO
+                        SortShift = cy \ MAP_RATIO
                         'Byte offset (i.e. 12 miles * bytes per Entry
                         'To calculates the cammap array ID
                         AbsMC = SortShift * intMapCols + SortOffset

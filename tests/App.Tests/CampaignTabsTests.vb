@@ -104,18 +104,31 @@ Public Class CampaignTabsTests
             Ctl(Of ComboBox)(frm, "cboPaintTeam").SelectedIndex = 2
             Ctl(Of ComboBox)(frm, "cboBrush").SelectedIndex = 0
             Ctl(Of CheckBox)(frm, "chbCampMapWater").Checked = False
-            ' A picture 1024 px wide shows the 1024 km theater at a px a km: pixel (238, 238) is
-            ' km (238, 786), the cell of 6 km in column 40 and row 131 of 170 columns: cell 22310,
+            ' A picture 1024 px wide shows the 1024 km theater at a px a km: pixel (242, 238) is
+            ' km (242, 786), the cell of 6 km in column 40 and row 131 of 170 columns: cell 22310,
             ' the low nibble of byte 11155.
             Ctl(Of PictureBox)(frm, "picCampMap").Width = 1024
-            Handler(frm, "picCampMap_MouseClick", "picCampMap", New MouseEventArgs(MouseButtons.Left, 1, 238, 238, 0))
+            Handler(frm, "picCampMap_MouseClick", "picCampMap", New MouseEventArgs(MouseButtons.Left, 1, 242, 238, 0))
             Assert.Equal(2, CInt(frm.CampaignTable(0).CampMap(11155)))
             Assert.Equal(1, frm.CampaignTable(0).CampMap.Count(Function(b) b <> 0))
-            ' Pixel (245, 238) is km (245, 786), cell 22311: Blue (1) goes into the high nibble of
+            ' Pixel (248, 238) is km (248, 786), cell 22311: Blue (1) goes into the high nibble of
             ' the same byte, which keeps Red in the low one.
             Ctl(Of ComboBox)(frm, "cboPaintTeam").SelectedIndex = 1
-            Handler(frm, "picCampMap_MouseClick", "picCampMap", New MouseEventArgs(MouseButtons.Left, 1, 245, 238, 0))
+            Handler(frm, "picCampMap_MouseClick", "picCampMap", New MouseEventArgs(MouseButtons.Left, 1, 248, 238, 0))
             Assert.Equal(&H12, CInt(frm.CampaignTable(0).CampMap(11155)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PaintOnCampMap_KmInTheUpperHalfOfACellWritesThatCell()
+        Using frm As fclsMain = OpenStandIn(m_Dir)
+            Ctl(Of ComboBox)(frm, "cboPaintTeam").SelectedIndex = 2
+            Ctl(Of ComboBox)(frm, "cboBrush").SelectedIndex = 0
+            Ctl(Of CheckBox)(frm, "chbCampMapWater").Checked = False
+            ' Km 238 lies in column 39 (km 234 to 239), not 40: cell 22309, the high nibble of byte 11154.
+            Ctl(Of PictureBox)(frm, "picCampMap").Width = 1024
+            Handler(frm, "picCampMap_MouseClick", "picCampMap", New MouseEventArgs(MouseButtons.Left, 1, 238, 238, 0))
+            Assert.Equal(&H20, CInt(frm.CampaignTable(0).CampMap(11154)))
         End Using
     End Sub
 

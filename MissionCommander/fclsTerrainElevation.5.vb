@@ -817,6 +817,8 @@ Partial Public Class fclsTerrainElevation
 					If actTile IsNot Nothing Then actTile.Dispose()
 					actTile = clsHAT.LoadNewHiResTile(Xcorr, Ycorr)
 				Else
+					R = (Y + j)
+					C = (X + i) + 1
 					TileNr = GetTexIdRowsCol(R, C, TexIdNr)
 					If TileNr > 0 Then
 						If actTile IsNot Nothing Then actTile.Dispose()

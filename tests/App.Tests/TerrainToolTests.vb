@@ -257,6 +257,55 @@ Public Class TerrainToolTests
     End Sub
 
     <Fact>
+    Public Sub HiResTiles_OlderBuildDrawsEachCellsOwnTile()
+        Dim strMap As String = NewHeightmap()
+        Dim strFlat As String = NewAreaList(strMap, {Area(7, 420, {}, {})})
+        Dim strDir As String = Path.Combine(Path.GetTempPath(), "L_" & Guid.NewGuid().ToString("N"))
+        OnDefaultMain(Sub(unused)
+                          ' An older build's TexID.raw (16-bit ids, 34 rows): tiles 1 (red) and 2 (blue) as a chequerboard.
+                          Dim strTexId As String = Path.Combine(strDir, "TexID.raw")
+                          Directory.CreateDirectory(strDir)
+                          Using bw As New BinaryWriter(File.Create(strTexId))
+                              For r As Integer = 0 To 33
+                                  For c As Integer = 0 To 33
+                                      bw.Write(CShort(1 + (r + c) Mod 2))
+                                  Next
+                              Next
+                          End Using
+                          Dim frm As fclsTerrainElevation = OpenTool(strFlat, strMap)
+                          Dim f As fclsMain = DefaultMain
+                          f.CampaignTable(0).TheaterName = "T"
+                          f.ProgramPath = Path.Combine(strDir, "p")
+                          f.terraindir = strDir & Path.DirectorySeparatorChar
+                          Directory.CreateDirectory(Path.Combine(f.ProgramPath, "TexturesNew", "T", "HiRes"))
+                          For Each kv In {New KeyValuePair(Of Integer, Color)(1, Color.Red), New KeyValuePair(Of Integer, Color)(2, Color.Blue)}
+                              Using bmpTile As New Bitmap(2048, 2048)
+                                  Using g As Graphics = Graphics.FromImage(bmpTile)
+                                      g.Clear(kv.Value)
+                                  End Using
+                                  bmpTile.Save(Path.Combine(f.ProgramPath, "TexturesNew", "T", "HiRes", kv.Key & ".jpg"), Imaging.ImageFormat.Jpeg)
+                                  bmpTile.Save(f.ProgramPath & "\TexturesNew\T\HiRes\" & kv.Key & ".jpg", Imaging.ImageFormat.Jpeg)
+                              End Using
+                          Next
+                          GetType(fclsTerrainElevation).GetField("TexIdFile", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(frm, strTexId)
+                          Dim intCell As Integer = 400 \ Fld(Of Integer)(frm, "Grid")
+                          Using bmp As Bitmap = CType(Run(frm, "DrawHiresTiles", New Bitmap(400, 400)), Bitmap)
+                              ' Neighbouring cells, across and down, show different tiles.
+                              Dim c00 As Color = bmp.GetPixel(intCell \ 2, intCell \ 2)
+                              Dim c10 As Color = bmp.GetPixel(intCell * 3 \ 2, intCell \ 2)
+                              Dim c01 As Color = bmp.GetPixel(intCell \ 2, intCell * 3 \ 2)
+                              Assert.True(c00.R > 200 Xor c00.B > 200)
+                              Assert.True(c10.R > 200 Xor c10.B > 200)
+                              Assert.NotEqual(c00.R > 200, c10.R > 200)
+                              Assert.NotEqual(c00.R > 200, c01.R > 200)
+                          End Using
+                          frm.Close()
+                      End Sub)
+        Directory.Delete(strDir, True)
+        File.Delete(strFlat) : File.Delete(strMap)
+    End Sub
+
+    <Fact>
     Public Sub CreateChart_DrawsTheChosenAreaWithWestOnTheLeft()
         ' A 1024 km theater, one height per km: sea (0 ft) west of km 512, hills (3000 ft) east.
         Dim f As New fclsMain()

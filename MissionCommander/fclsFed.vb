@@ -1431,7 +1431,7 @@ Public Class fclsFed
     Private Function CreateHitbox(ByVal Center As Point, ByVal ParentNr As Integer) As Drawing2D.GraphicsPath
         Dim DrawingPath As New Drawing2D.GraphicsPath
         If fclsMain.HDRTable.Parents Is Nothing Then Return DrawingPath
-        If ParentNr >= fclsMain.HDRTable.Parents.Length Then Return DrawingPath
+        If ParentNr < 0 Or ParentNr >= fclsMain.HDRTable.Parents.Length Then Return DrawingPath
 
         Dim bb1x1, bb1y1, bb1x2, bb1y2 As Single
         Dim x1, y1, x2, y2 As Single
@@ -2093,6 +2093,7 @@ Public Class fclsFed
         Dim vis2 As Integer
         vis2 = fclsMain.FeatureEntryDataTable(FedNr).Index
         Dim VisType As Integer = fclsMain.classTableEntries(vis2).visType(0)
+        If VisType = -1 Then Exit Sub
         Dim Lod0 As String
         Lod0 = CStr(fclsMain.HDRTable.Parents(VisType).Lods(0).Nr)
 

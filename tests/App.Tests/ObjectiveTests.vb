@@ -339,4 +339,30 @@ Public Class ObjectiveTests
                                                       End Sub))
     End Sub
 
+    ''' <summary>
+    ''' The feature view of the stand-in's second airbase with the hangar's visual type -1: the map
+    ''' is still drawn, and View 3D Model on the hangar opens nothing instead of throwing.
+    ''' </summary>
+    <Fact>
+    Public Sub FeatureView_VisualTypeNone_DrawsMapAndViewModelOpensNothing()
+        WithInstall(Sub(strDir) OnStandInMain(strDir, Sub(main)
+                                                          Dim Obj As Objective = main.ObjectiveTable(1)
+                                                          Dim SelObj As Integer = main.classTableEntries(Obj.entityType - ENTITY_TYPE_OFFSET).dataType
+                                                          main.classTableEntries(main.FeatureEntryDataTable(main.ObjectDataEntries(SelObj).FirstFeature + 1).Index).visType(0) = -1
+                                                          Using frm As New fclsFed
+                                                              frm.SelObjective = 1
+                                                              frm.SelObj = SelObj
+                                                              frm.ObjectiveX = Obj.x
+                                                              frm.ObjectiveY = Obj.y
+                                                              Ctl(Of CheckBox)(frm, "chbTiles").Checked = False
+                                                              frm.Show()
+                                                              Assert.NotNull(Ctl(Of cntImageControl)(frm, "cntFedMap").BackgroundImage)
+                                                              Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvFed")
+                                                              dgv.Rows(0).Selected = False
+                                                              dgv.Rows(1).Selected = True
+                                                              Ctl(Of Button)(frm, "btnViewModel").PerformClick()
+                                                          End Using
+                                                      End Sub))
+    End Sub
+
 End Class

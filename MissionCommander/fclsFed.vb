@@ -1100,8 +1100,8 @@ Public Class fclsFed
                     cX = fclsMain.FeatureEntryDataTable(i).Offset.x
                     cY = fclsMain.FeatureEntryDataTable(i).Offset.y
 
-                    cX = cX + CenterKmX * P.FEET_PER_KM
-                    cY = cY + CenterKmY * P.FEET_PER_KM
+                    cX = cX + CenterKmX * P.FEET_PER_KM + NewCntX
+                    cY = cY + CenterKmY * P.FEET_PER_KM + NewCntY
 
                     cX = cX + RemainFeetX
                     cY = cY + RemainFeetY
@@ -1195,8 +1195,8 @@ Public Class fclsFed
             End If
         Next ObjPart
 
-        ' Marks the map centre, where the objective origin sits before any fractional offset or
-        ' heading is applied.
+        ' Marks the map centre, where the objective origin (or the feature set as centre) sits
+        ' before any fractional offset or heading is applied.
         If chbCenter.Checked Then
             cX = 0
             cY = 0
@@ -1783,8 +1783,8 @@ Public Class fclsFed
 
     ''' <summary>
     ''' Re-centres on the feature in the selected grid row. NewCnt holds that feature's offset,
-    ''' negated. DrawRecon runs before SetMapLocation, so the zoom stored there only reaches the
-    ''' control on the next redraw.
+    ''' negated, which DrawFeatures adds to every feature. DrawRecon runs before SetMapLocation, so
+    ''' the zoom stored there only reaches the control on the next redraw.
     ''' </summary>
     Private Sub SetFeatureAsCenter()
         Dim FedNr As Integer = -1
@@ -1970,8 +1970,8 @@ Public Class fclsFed
         ' is about 1 km in feet.
         Dim TempX As Double = CurPos.X - SetMapSize / 2
         Dim TempY As Double = SetMapSize - CurPos.Y - SetMapSize / 2
-        CurFeet.X = CSng(TempX / GridSize)
-        CurFeet.Y = CSng(TempY / GridSize)
+        CurFeet.X = CSng(TempX / GridSize - NewCntX)
+        CurFeet.Y = CSng(TempY / GridSize - NewCntY)
 
         Dim FeetX As Double = ObjFeetX + CurFeet.X
         Dim FeetY As Double = ObjFeetY + CurFeet.Y

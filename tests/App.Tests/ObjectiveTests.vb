@@ -365,4 +365,36 @@ Public Class ObjectiveTests
                                                       End Sub))
     End Sub
 
+    ''' <summary>
+    ''' New Center on the hangar, 800 ft east and 300 ft south of the stand-in airbase's runway:
+    ''' the runway is drawn 800 ft west and 300 ft north of the map's middle, and the hangar is the
+    ''' feature under the cursor there.
+    ''' </summary>
+    <Fact>
+    Public Sub FeatureView_NewCenterOnHangar_DrawsAndHoversItInTheMiddle()
+        WithInstall(Sub(strDir) OnStandInMain(strDir, Sub(main)
+                                                          Dim Obj As Objective = main.ObjectiveTable(1)
+                                                          Using frm As New fclsFed
+                                                              frm.SelObjective = 1
+                                                              frm.SelObj = main.classTableEntries(Obj.entityType - ENTITY_TYPE_OFFSET).dataType
+                                                              frm.ObjectiveX = Obj.x
+                                                              frm.ObjectiveY = Obj.y
+                                                              Ctl(Of CheckBox)(frm, "chbTiles").Checked = False
+                                                              frm.Show()
+                                                              Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvFed")
+                                                              dgv.Rows(0).Selected = False
+                                                              dgv.Rows(1).Selected = True
+                                                              Ctl(Of Button)(frm, "btnNewCenter").PerformClick()
+                                                              Dim Map As cntImageControl = Ctl(Of cntImageControl)(frm, "cntFedMap")
+                                                              Dim FeetPerPixel As Double = 5 * CampLib.FEET_PER_KM / 4096
+                                                              Dim Runway As Drawing.Color = CType(Map.BackgroundImage, Drawing.Bitmap).GetPixel(CInt(2048 - 800 / FeetPerPixel), CInt(2048 - 300 / FeetPerPixel))
+                                                              Assert.NotEqual(0, CInt(Runway.A))
+                                                              Map.MouseX = CInt(2048 * Map.ZoomFactor)
+                                                              Map.MouseY = CInt(2048 * Map.ZoomFactor)
+                                                              frm.SetPosLabels()
+                                                              Assert.Equal(main.ObjectDataEntries(frm.SelObj).FirstFeature + 1, Fld(Of Integer)(frm, "CurContact"))
+                                                          End Using
+                                                      End Sub))
+    End Sub
+
 End Class

@@ -428,7 +428,7 @@ Public Class fclsStation
                     ' LDA adds 900 ft with the same cap. Example: length 9000, raw LDA 7500 →
                     ' min(9000, 8400) = 8400.
                     RwyLda = Math.Min(RwyLength, RwyLda + UseMaxLdaChange)
-                    lblLda2.Text = "LDA: " & RwyLda & "' / " & Math.Round((L.FT_TO_METERS * RwyLda), 0) & "m"
+                    lblLda1.Text = "LDA: " & RwyLda & "' / " & Math.Round((L.FT_TO_METERS * RwyLda), 0) & "m"
 
                 Else
                     lblRwy1.Text = ""
@@ -470,7 +470,7 @@ Public Class fclsStation
 
                     RwyLda = GetLDA(Rwys(RwyPrio))
                     RwyLda = Math.Min(RwyLength, RwyLda + UseMaxLdaChange)
-                    lblLda1.Text = "LDA: " & RwyLda & "' / " & Math.Round((L.FT_TO_METERS * RwyLda), 0) & "m"
+                    lblLda2.Text = "LDA: " & RwyLda & "' / " & Math.Round((L.FT_TO_METERS * RwyLda), 0) & "m"
 
                 Else
                     lblRwy2.Text = ""

@@ -538,7 +538,7 @@ Public Class fclsStation
 
                         RwyLda = GetLDA(Rwys(RwyPrio))
                         RwyLda = Math.Min(RwyLength, RwyLda + UseMaxLdaChange)
-                        lblLda4.Text = "LDA: " & RwyLda & "' / " & Math.Round((L.FT_TO_METERS * RwyLda), 0) & "m"
+                        lblLda3.Text = "LDA: " & RwyLda & "' / " & Math.Round((L.FT_TO_METERS * RwyLda), 0) & "m"
 
                     Else
                         lblRwy3.Text = ""
@@ -581,7 +581,7 @@ Public Class fclsStation
 
                         RwyLda = GetLDA(Rwys(RwyPrio))
                         RwyLda = Math.Min(RwyLength, RwyLda + UseMaxLdaChange)
-                        lblLda3.Text = "LDA: " & RwyLda & "' / " & Math.Round((L.FT_TO_METERS * RwyLda), 0) & "m"
+                        lblLda4.Text = "LDA: " & RwyLda & "' / " & Math.Round((L.FT_TO_METERS * RwyLda), 0) & "m"
                     Else
                         lblRwy4.Text = ""
                         lblRwyHdg4.Text = ""

@@ -217,4 +217,37 @@ Public Class StationsRadioStatsTests
                              End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Opens the station dialog on the stand-in airbase (CampId 4), its runway copied as a
+    ''' second one (Prio 1): true headings hdg in header order, that is slots 2, 1, 4 and 3.
+    ''' </summary>
+    Private Shared Function ShowStation(ByVal frm As fclsMain, ByVal hdg As Short()) As fclsStation
+        Run(frm, "tabStationIls_Enter", frm, EventArgs.Empty)
+        Dim Hdr As BMSUtils.F4Structs.PtHeaderDataType() = frm.PtHeaderDataEntries.Concat(frm.PtHeaderDataEntries).ToArray()
+        For i As Integer = 3 To 5
+            Hdr(i).runwayNum = 1
+            Hdr(i).nextHeader = CShort(If(i = 5, 0, i + 1))
+        Next
+        Hdr(2).nextHeader = 3
+        Hdr(0).data = hdg(0) : Hdr(1).data = hdg(1) : Hdr(3).data = hdg(2) : Hdr(4).data = hdg(3)
+        Dim dlg As New fclsStation With {.Nr = -1, .CampId = 4, .StatlionsIls = frm.StationIls, .classTableEntries = frm.classTableEntries,
+                                         .ObjectDataEntries = frm.ObjectDataEntries, .PtDataEntriesExtended = frm.PtDataEntriesExtended,
+                                         .PtHeaderDataEntries = Hdr, .ObjectiveTable = frm.ObjectiveTable}
+        dlg.Show()
+        Return dlg
+    End Function
+
+    ''' <summary>
+    ''' The two ends of a runway land from their own touch-down points (LDA 10799 and 11014 ft):
+    ''' each slot's LDA shows under that slot, on both runways.
+    ''' </summary>
+    <Fact>
+    Public Sub Stations_EachRunwaySlotShowsItsOwnLda()
+        OnStandInMain(m_Dir, Sub(frm)
+                                 Using dlg As fclsStation = ShowStation(frm, {45, 225, 45, 225})
+                                     Assert.Equal({"10799", "11014", "10799", "11014"}, {"lblLda1", "lblLda2", "lblLda3", "lblLda4"}.Select(Function(n) Ctl(Of Label)(dlg, n).Text.Split(" '".ToCharArray())(1)))
+                                 End Using
+                             End Sub)
+    End Sub
+
 End Class

@@ -396,6 +396,7 @@ Public Class fclsStation
                         lblRwyHdg1.Text = "True Hdg: " & HdgConvertedToStr & "° - Mag Hdg " & MagVarPointE & "°"
                     Else
                         HdgConvertedToStr = Format(Math.Round(Rwys(RwyPrio).Heading, 1), "#0.0")
+                        RwyHdg = Format(Math.Round(Rwys(RwyPrio).Heading, 1), "#0.0")
                         MagVarPointE = RwyHdg
                         lblRwyHdg1.Text = "Heading " & FixHeading(Rwys(RwyPrio).Heading)
                     End If
@@ -451,6 +452,7 @@ Public Class fclsStation
                         lblRwyHdg2.Text = "True Hdg: " & HdgConvertedToStr & "° - Mag Hdg " & MagVarPointE & "°"
                     Else
                         HdgConvertedToStr = Format(Math.Round(Rwys(RwyPrio).Heading, 1), "#0.0")
+                        RwyHdg = Format(Math.Round(Rwys(RwyPrio).Heading, 1), "#0.0")
                         MagVarPointE = RwyHdg
                         lblRwyHdg2.Text = "Heading " & FixHeading(Rwys(RwyPrio).Heading)
                     End If
@@ -517,6 +519,7 @@ Public Class fclsStation
                             lblRwyHdg3.Text = "True Hdg: " & HdgConvertedToStr & "° - Mag Hdg " & MagVarPointE & "°"
                         Else
                             HdgConvertedToStr = Format(Math.Round(Rwys(RwyPrio).Heading, 1), "#0.0")
+                            RwyHdg = Format(Math.Round(Rwys(RwyPrio).Heading, 1), "#0.0")
                             MagVarPointE = RwyHdg
                             lblRwyHdg3.Text = "Heading " & FixHeading(Rwys(RwyPrio).Heading)
                         End If
@@ -562,6 +565,7 @@ Public Class fclsStation
                             lblRwyHdg4.Text = "True Hdg: " & HdgConvertedToStr & "° - Mag Hdg " & MagVarPointE & "°"
                         Else
                             HdgConvertedToStr = Format(Math.Round(Rwys(RwyPrio).Heading, 1), "#0.0")
+                            RwyHdg = Format(Math.Round(Rwys(RwyPrio).Heading, 1), "#0.0")
                             MagVarPointE = RwyHdg
                             lblRwyHdg4.Text = "Heading " & FixHeading(Rwys(RwyPrio).Heading)
                         End If

@@ -250,4 +250,20 @@ Public Class StationsRadioStatsTests
                              End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Without a magnetic variation the runway names (from the magnetic heading in this
+    ''' version) come from the true headings, and crossing runways (10 and 100) are not parallel.
+    ''' </summary>
+    <Fact>
+    Public Sub Stations_WithoutMagVarRunwayNamesAndParallelTestUseTheTrueHeadings()
+        OnStandInMain(m_Dir, Sub(frm)
+                                 frm.blnGotMagVar = False
+                                 frm.MinorPart = 37
+                                 frm.Build = 24571
+                                 Using dlg As fclsStation = ShowStation(frm, {190, 10, 280, 100})
+                                     Assert.Equal({"01", "19", "10", "28"}, {"lblRwy1", "lblRwy2", "lblRwy3", "lblRwy4"}.Select(Function(n) Ctl(Of Label)(dlg, n).Text))
+                                 End Using
+                             End Sub)
+    End Sub
+
 End Class

@@ -457,6 +457,8 @@ Public Class fclsStation
                         lblRwyHdg2.Text = "Heading " & FixHeading(Rwys(RwyPrio).Heading)
                     End If
 
+                    Rwy2Hdg = RwyHdg
+
                     If fclsMain.MinorPart >= 37 And fclsMain.Build >= 24571 Then
                         lblRwy2.Text = fclsMain.GetRwyName(MagVarPointE, Rwys(RwyPrio).LtRt)  'old: on a.hdg from b.hdg as done in F4
                     Else

@@ -262,6 +262,7 @@ Public Class StationsRadioStatsTests
                                  frm.Build = 24571
                                  Using dlg As fclsStation = ShowStation(frm, {190, 10, 280, 100})
                                      Assert.Equal({"01", "19", "10", "28"}, {"lblRwy1", "lblRwy2", "lblRwy3", "lblRwy4"}.Select(Function(n) Ctl(Of Label)(dlg, n).Text))
+                                     Assert.StartsWith("Rwy diff: 90 deg - > Separate", Ctl(Of Label)(dlg, "lblParallelRwy").Text)
                                  End Using
                              End Sub)
     End Sub

@@ -390,6 +390,7 @@ Public Class fclsStation
                         ' 2.5.
                         Difference = Math.Round(Rwys(RwyPrio).Heading - MagVar, 1)
                         If Difference >= 360 Then Difference = Difference - 360
+                        If Difference < 0 Then Difference = Difference + 360
                         MagVarPointE = Format(Difference, "#0.0")
                         RwyHdg = Format(Math.Round(Rwys(RwyPrio).Heading, 1), "#0.0")
                         HdgConvertedToStr = Format(RwyHdg, "#0.0")
@@ -446,6 +447,7 @@ Public Class fclsStation
                     If fclsMain.blnGotMagVar Then
                         Difference = Math.Round(Rwys(RwyPrio).Heading - MagVar, 1)
                         If Difference >= 360 Then Difference = Difference - 360
+                        If Difference < 0 Then Difference = Difference + 360
                         MagVarPointE = Format(Difference, "#0.0")
                         RwyHdg = Format(Math.Round(Rwys(RwyPrio).Heading, 1), "#0.0")
                         HdgConvertedToStr = Format(RwyHdg, "#0.0")
@@ -514,6 +516,7 @@ Public Class fclsStation
                         If fclsMain.blnGotMagVar Then
                             Difference = Math.Round(Rwys(RwyPrio).Heading - MagVar, 1)
                             If Difference >= 360 Then Difference = Difference - 360
+                            If Difference < 0 Then Difference = Difference + 360
 
                             MagVarPointE = Format(Difference, "#0.0")
                             RwyHdg = Format(Math.Round(Rwys(RwyPrio).Heading, 1), "#0.0")
@@ -560,6 +563,7 @@ Public Class fclsStation
                         If fclsMain.blnGotMagVar Then
                             Difference = Math.Round(Rwys(RwyPrio).Heading - MagVar, 1)
                             If Difference >= 360 Then Difference = Difference - 360
+                            If Difference < 0 Then Difference = Difference + 360
 
                             MagVarPointE = Format(Difference, "#0.0")
                             RwyHdg = Format(Math.Round(Rwys(RwyPrio).Heading, 1), "#0.0")

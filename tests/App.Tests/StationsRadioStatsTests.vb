@@ -267,4 +267,22 @@ Public Class StationsRadioStatsTests
                              End Sub)
     End Sub
 
+    ''' <summary>
+    ''' A variation of 8 degrees east on a true heading of 3 gives the magnetic heading 355.0 and
+    ''' runway 36.
+    ''' </summary>
+    <Fact>
+    Public Sub Stations_MagneticHeadingBelowZeroWrapsTo360()
+        OnStandInMain(m_Dir, Sub(frm)
+                                 frm.blnGotMagVar = True
+                                 frm.MagVar = New Single(,) {{8}}
+                                 frm.MinorPart = 37
+                                 frm.Build = 24571
+                                 Using dlg As fclsStation = ShowStation(frm, {3, 183, 3, 183})
+                                     Assert.Contains("True Hdg: 3.0" & ChrW(176) & " - Mag Hdg 355.0", Ctl(Of Label)(dlg, "lblRwyHdg2").Text)
+                                     Assert.Equal("36", Ctl(Of Label)(dlg, "lblRwy2").Text)
+                                 End Using
+                             End Sub)
+    End Sub
+
 End Class

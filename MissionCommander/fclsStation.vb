@@ -390,12 +390,14 @@ Public Class fclsStation
                         ' 2.5.
                         Difference = Math.Round(Rwys(RwyPrio).Heading - MagVar, 1)
                         If Difference >= 360 Then Difference = Difference - 360
+                        If Difference < 0 Then Difference = Difference + 360
                         MagVarPointE = Format(Difference, "#0.0")
                         RwyHdg = Format(Math.Round(Rwys(RwyPrio).Heading, 1), "#0.0")
                         HdgConvertedToStr = Format(RwyHdg, "#0.0")
                         lblRwyHdg1.Text = "True Hdg: " & HdgConvertedToStr & "° - Mag Hdg " & MagVarPointE & "°"
                     Else
                         HdgConvertedToStr = Format(Math.Round(Rwys(RwyPrio).Heading, 1), "#0.0")
+                        RwyHdg = Format(Math.Round(Rwys(RwyPrio).Heading, 1), "#0.0")
                         MagVarPointE = RwyHdg
                         lblRwyHdg1.Text = "Heading " & FixHeading(Rwys(RwyPrio).Heading)
                     End If
@@ -428,7 +430,7 @@ Public Class fclsStation
                     ' LDA adds 900 ft with the same cap. Example: length 9000, raw LDA 7500 →
                     ' min(9000, 8400) = 8400.
                     RwyLda = Math.Min(RwyLength, RwyLda + UseMaxLdaChange)
-                    lblLda2.Text = "LDA: " & RwyLda & "' / " & Math.Round((L.FT_TO_METERS * RwyLda), 0) & "m"
+                    lblLda1.Text = "LDA: " & RwyLda & "' / " & Math.Round((L.FT_TO_METERS * RwyLda), 0) & "m"
 
                 Else
                     lblRwy1.Text = ""
@@ -445,15 +447,19 @@ Public Class fclsStation
                     If fclsMain.blnGotMagVar Then
                         Difference = Math.Round(Rwys(RwyPrio).Heading - MagVar, 1)
                         If Difference >= 360 Then Difference = Difference - 360
+                        If Difference < 0 Then Difference = Difference + 360
                         MagVarPointE = Format(Difference, "#0.0")
                         RwyHdg = Format(Math.Round(Rwys(RwyPrio).Heading, 1), "#0.0")
                         HdgConvertedToStr = Format(RwyHdg, "#0.0")
                         lblRwyHdg2.Text = "True Hdg: " & HdgConvertedToStr & "° - Mag Hdg " & MagVarPointE & "°"
                     Else
                         HdgConvertedToStr = Format(Math.Round(Rwys(RwyPrio).Heading, 1), "#0.0")
+                        RwyHdg = Format(Math.Round(Rwys(RwyPrio).Heading, 1), "#0.0")
                         MagVarPointE = RwyHdg
                         lblRwyHdg2.Text = "Heading " & FixHeading(Rwys(RwyPrio).Heading)
                     End If
+
+                    Rwy2Hdg = RwyHdg
 
                     If fclsMain.MinorPart >= 37 And fclsMain.Build >= 24571 Then
                         lblRwy2.Text = fclsMain.GetRwyName(MagVarPointE, Rwys(RwyPrio).LtRt)  'old: on a.hdg from b.hdg as done in F4
@@ -470,7 +476,7 @@ Public Class fclsStation
 
                     RwyLda = GetLDA(Rwys(RwyPrio))
                     RwyLda = Math.Min(RwyLength, RwyLda + UseMaxLdaChange)
-                    lblLda1.Text = "LDA: " & RwyLda & "' / " & Math.Round((L.FT_TO_METERS * RwyLda), 0) & "m"
+                    lblLda2.Text = "LDA: " & RwyLda & "' / " & Math.Round((L.FT_TO_METERS * RwyLda), 0) & "m"
 
                 Else
                     lblRwy2.Text = ""
@@ -510,6 +516,7 @@ Public Class fclsStation
                         If fclsMain.blnGotMagVar Then
                             Difference = Math.Round(Rwys(RwyPrio).Heading - MagVar, 1)
                             If Difference >= 360 Then Difference = Difference - 360
+                            If Difference < 0 Then Difference = Difference + 360
 
                             MagVarPointE = Format(Difference, "#0.0")
                             RwyHdg = Format(Math.Round(Rwys(RwyPrio).Heading, 1), "#0.0")
@@ -517,6 +524,7 @@ Public Class fclsStation
                             lblRwyHdg3.Text = "True Hdg: " & HdgConvertedToStr & "° - Mag Hdg " & MagVarPointE & "°"
                         Else
                             HdgConvertedToStr = Format(Math.Round(Rwys(RwyPrio).Heading, 1), "#0.0")
+                            RwyHdg = Format(Math.Round(Rwys(RwyPrio).Heading, 1), "#0.0")
                             MagVarPointE = RwyHdg
                             lblRwyHdg3.Text = "Heading " & FixHeading(Rwys(RwyPrio).Heading)
                         End If
@@ -538,7 +546,7 @@ Public Class fclsStation
 
                         RwyLda = GetLDA(Rwys(RwyPrio))
                         RwyLda = Math.Min(RwyLength, RwyLda + UseMaxLdaChange)
-                        lblLda4.Text = "LDA: " & RwyLda & "' / " & Math.Round((L.FT_TO_METERS * RwyLda), 0) & "m"
+                        lblLda3.Text = "LDA: " & RwyLda & "' / " & Math.Round((L.FT_TO_METERS * RwyLda), 0) & "m"
 
                     Else
                         lblRwy3.Text = ""
@@ -555,6 +563,7 @@ Public Class fclsStation
                         If fclsMain.blnGotMagVar Then
                             Difference = Math.Round(Rwys(RwyPrio).Heading - MagVar, 1)
                             If Difference >= 360 Then Difference = Difference - 360
+                            If Difference < 0 Then Difference = Difference + 360
 
                             MagVarPointE = Format(Difference, "#0.0")
                             RwyHdg = Format(Math.Round(Rwys(RwyPrio).Heading, 1), "#0.0")
@@ -562,6 +571,7 @@ Public Class fclsStation
                             lblRwyHdg4.Text = "True Hdg: " & HdgConvertedToStr & "° - Mag Hdg " & MagVarPointE & "°"
                         Else
                             HdgConvertedToStr = Format(Math.Round(Rwys(RwyPrio).Heading, 1), "#0.0")
+                            RwyHdg = Format(Math.Round(Rwys(RwyPrio).Heading, 1), "#0.0")
                             MagVarPointE = RwyHdg
                             lblRwyHdg4.Text = "Heading " & FixHeading(Rwys(RwyPrio).Heading)
                         End If
@@ -581,7 +591,7 @@ Public Class fclsStation
 
                         RwyLda = GetLDA(Rwys(RwyPrio))
                         RwyLda = Math.Min(RwyLength, RwyLda + UseMaxLdaChange)
-                        lblLda3.Text = "LDA: " & RwyLda & "' / " & Math.Round((L.FT_TO_METERS * RwyLda), 0) & "m"
+                        lblLda4.Text = "LDA: " & RwyLda & "' / " & Math.Round((L.FT_TO_METERS * RwyLda), 0) & "m"
                     Else
                         lblRwy4.Text = ""
                         lblRwyHdg4.Text = ""

@@ -43,21 +43,21 @@ Partial Public Class fclsMain
             '""""converts coordinates
             'factor to convert pic coord to map coord
             f = CSng(picCampMap.Width / picCampMap.BackgroundImage.Width)
-            ' Both axes are scaled by the width ratio, so the picture is taken to have the
-            ' theatre's aspect.
+            ' The map is stretched over the picture, so X is scaled by the width ratio and Y by
+            ' the height ratio.
             m = CSng(picCampMap.Width / CampaignTable(0).TheaterSizeX)
             'MC = Mouse coordinates within picturebox (Top Left 0,0)
             MC.X = e.X.ToString()
             MC.Y = e.Y.ToString()
             'PC = Map Pixel Coordinate (UI Map)
             PC.X = MC.X / f
-            PC.Y = MC.Y / f
+            PC.Y = MC.Y * picCampMap.BackgroundImage.Height / picCampMap.Height
             'mp = Map 12x12 Miles coordinate
             mp.X = MC.X / m
             ' Map Y grows upward while screen Y grows downward, so the row is flipped. For
-            ' example, with a 512 px wide picture, TheaterSizeX 1024 (m = 0.5) and TheaterSizeY
-            ' 1024, mouse (100, 40) gives map mile (200, 944).
-            mp.Y = CampaignTable(0).TheaterSizeY - (MC.Y / m)
+            ' example, with a 512 x 256 px picture, TheaterSizeX 1024 (m = 0.5) and TheaterSizeY
+            ' 1024, mouse (100, 40) gives map mile (200, 864).
+            mp.Y = CampaignTable(0).TheaterSizeY - (MC.Y * CampaignTable(0).TheaterSizeY / picCampMap.Height)
             'Specific map points
             lblCampMouseX.Text = MC.X
             lblCampMouseY.Text = MC.Y

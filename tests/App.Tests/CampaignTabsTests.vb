@@ -104,10 +104,10 @@ Public Class CampaignTabsTests
             Ctl(Of ComboBox)(frm, "cboPaintTeam").SelectedIndex = 2
             Ctl(Of ComboBox)(frm, "cboBrush").SelectedIndex = 0
             Ctl(Of CheckBox)(frm, "chbCampMapWater").Checked = False
-            ' A picture 1024 px wide shows the 1024 km theater at a px a km: pixel (242, 238) is
-            ' km (242, 786), the cell of 6 km in column 40 and row 131 of 170 columns: cell 22310,
-            ' the low nibble of byte 11155.
-            Ctl(Of PictureBox)(frm, "picCampMap").Width = 1024
+            ' A picture of 1024 x 1024 px shows the 1024 km theater at a px a km: pixel (242, 238)
+            ' is km (242, 786), the cell of 6 km in column 40 and row 131 of 170 columns: cell
+            ' 22310, the low nibble of byte 11155.
+            Ctl(Of PictureBox)(frm, "picCampMap").Size = New Drawing.Size(1024, 1024)
             Handler(frm, "picCampMap_MouseClick", "picCampMap", New MouseEventArgs(MouseButtons.Left, 1, 242, 238, 0))
             Assert.Equal(2, CInt(frm.CampaignTable(0).CampMap(11155)))
             Assert.Equal(1, frm.CampaignTable(0).CampMap.Count(Function(b) b <> 0))
@@ -120,14 +120,15 @@ Public Class CampaignTabsTests
     End Sub
 
     <Fact>
-    Public Sub PaintOnCampMap_KmInTheUpperHalfOfACellWritesThatCell()
+    Public Sub PaintOnCampMap_WritesTheCellUnderTheClickOnAStretchedPicture()
         Using frm As fclsMain = OpenStandIn(m_Dir)
             Ctl(Of ComboBox)(frm, "cboPaintTeam").SelectedIndex = 2
             Ctl(Of ComboBox)(frm, "cboBrush").SelectedIndex = 0
             Ctl(Of CheckBox)(frm, "chbCampMapWater").Checked = False
-            ' Km 238 lies in column 39 (km 234 to 239), not 40: cell 22309, the high nibble of byte 11154.
-            Ctl(Of PictureBox)(frm, "picCampMap").Width = 1024
-            Handler(frm, "picCampMap_MouseClick", "picCampMap", New MouseEventArgs(MouseButtons.Left, 1, 238, 238, 0))
+            ' The theater is stretched over 1024 x 512 px: pixel (238, 119) is km (238, 786). Km 238
+            ' lies in column 39 (km 234 to 239), not 40: cell 22309, the high nibble of byte 11154.
+            Ctl(Of PictureBox)(frm, "picCampMap").Size = New Drawing.Size(1024, 512)
+            Handler(frm, "picCampMap_MouseClick", "picCampMap", New MouseEventArgs(MouseButtons.Left, 1, 238, 119, 0))
             Assert.Equal(&H20, CInt(frm.CampaignTable(0).CampMap(11154)))
         End Using
     End Sub

@@ -303,6 +303,25 @@ Public Class ObjectiveTests
     End Sub
 
     ''' <summary>
+    ''' The feature view of the stand-in's second airbase, shown without the tiles (which need the
+    ''' game's DDS converter) and with the hangar's row selected.
+    ''' </summary>
+    Private Shared Function ShowFeatureView(ByVal main As fclsMain) As fclsFed
+        Dim Obj As Objective = main.ObjectiveTable(1)
+        Dim frm As New fclsFed
+        frm.SelObjective = 1
+        frm.SelObj = main.classTableEntries(Obj.entityType - ENTITY_TYPE_OFFSET).dataType
+        frm.ObjectiveX = Obj.x
+        frm.ObjectiveY = Obj.y
+        Ctl(Of CheckBox)(frm, "chbTiles").Checked = False
+        frm.Show()
+        Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvFed")
+        dgv.Rows(0).Selected = False
+        dgv.Rows(1).Selected = True
+        Return frm
+    End Function
+
+    ''' <summary>
     ''' The feature view of the stand-in te_new.tac's second airbase, opened on the program's main
     ''' form as the objective editor opens it: Set Destroyed on the hangar and on the runway before it
     ''' and Apply (which redraws the features through the FedInfo table and the model boxes) leave a
@@ -313,17 +332,8 @@ Public Class ObjectiveTests
         WithInstall(Sub(strDir) OnStandInMain(strDir, Sub(main)
                                                           Dim Obj As Objective = main.ObjectiveTable(1)
 
-                                                          Using frm As New fclsFed
-                                                              frm.SelObjective = 1
-                                                              frm.SelObj = main.classTableEntries(Obj.entityType - ENTITY_TYPE_OFFSET).dataType
-                                                              frm.ObjectiveX = Obj.x
-                                                              frm.ObjectiveY = Obj.y
-                                                              ' Without the tiles, which need the game's DDS converter.
-                                                              Ctl(Of CheckBox)(frm, "chbTiles").Checked = False
-                                                              frm.Show()
+                                                          Using frm As fclsFed = ShowFeatureView(main)
                                                               Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvFed")
-                                                              dgv.Rows(0).Selected = False
-                                                              dgv.Rows(1).Selected = True
                                                               Dim cms As ContextMenuStrip = Ctl(Of ContextMenuStrip)(frm, "cmsFed")
                                                               Dim Item As ToolStripItem = cms.Items.Cast(Of ToolStripItem)().First(Function(it) it.Text = "Set Destroyed")
                                                               Run(frm, "cmsFed_ItemClicked", cms, New ToolStripItemClickedEventArgs(Item))
@@ -349,17 +359,8 @@ Public Class ObjectiveTests
                                                           Dim Obj As Objective = main.ObjectiveTable(1)
                                                           Dim SelObj As Integer = main.classTableEntries(Obj.entityType - ENTITY_TYPE_OFFSET).dataType
                                                           main.classTableEntries(main.FeatureEntryDataTable(main.ObjectDataEntries(SelObj).FirstFeature + 1).Index).visType(0) = -1
-                                                          Using frm As New fclsFed
-                                                              frm.SelObjective = 1
-                                                              frm.SelObj = SelObj
-                                                              frm.ObjectiveX = Obj.x
-                                                              frm.ObjectiveY = Obj.y
-                                                              Ctl(Of CheckBox)(frm, "chbTiles").Checked = False
-                                                              frm.Show()
+                                                          Using frm As fclsFed = ShowFeatureView(main)
                                                               Assert.NotNull(Ctl(Of cntImageControl)(frm, "cntFedMap").BackgroundImage)
-                                                              Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvFed")
-                                                              dgv.Rows(0).Selected = False
-                                                              dgv.Rows(1).Selected = True
                                                               Ctl(Of Button)(frm, "btnViewModel").PerformClick()
                                                           End Using
                                                       End Sub))
@@ -373,17 +374,7 @@ Public Class ObjectiveTests
     <Fact>
     Public Sub FeatureView_NewCenterOnHangar_DrawsAndHoversItInTheMiddle()
         WithInstall(Sub(strDir) OnStandInMain(strDir, Sub(main)
-                                                          Dim Obj As Objective = main.ObjectiveTable(1)
-                                                          Using frm As New fclsFed
-                                                              frm.SelObjective = 1
-                                                              frm.SelObj = main.classTableEntries(Obj.entityType - ENTITY_TYPE_OFFSET).dataType
-                                                              frm.ObjectiveX = Obj.x
-                                                              frm.ObjectiveY = Obj.y
-                                                              Ctl(Of CheckBox)(frm, "chbTiles").Checked = False
-                                                              frm.Show()
-                                                              Dim dgv As DataGridView = Ctl(Of DataGridView)(frm, "dgvFed")
-                                                              dgv.Rows(0).Selected = False
-                                                              dgv.Rows(1).Selected = True
+                                                          Using frm As fclsFed = ShowFeatureView(main)
                                                               Ctl(Of Button)(frm, "btnNewCenter").PerformClick()
                                                               Dim Map As cntImageControl = Ctl(Of cntImageControl)(frm, "cntFedMap")
                                                               Dim FeetPerPixel As Double = 5 * CampLib.FEET_PER_KM / 4096
